@@ -1,0 +1,113 @@
+Partial Public Class Coolbar
+    Inherits Form
+
+    Friend WithEvents FirstMenuItem As ToolStripMenuItem
+    Friend WithEvents SecondMenuItem As ToolStripMenuItem
+    Friend WithEvents ThirdMenuItem As ToolStripMenuItem
+    Friend WithEvents FourthMenuItem As ToolStripMenuItem
+    Friend WithEvents FifthMenuItem As ToolStripMenuItem
+    Friend WithEvents SixthMenuItem As ToolStripMenuItem
+    Friend WithEvents SeventhMenuItem As ToolStripMenuItem
+    Friend WithEvents EighthMenuItem As ToolStripMenuItem
+    Friend WithEvents LeadingSeparator As ToolStripSeparator
+    Friend WithEvents TrailingSeparator As ToolStripSeparator
+    Friend WithEvents FirstTimer As Timer
+    Friend WithEvents SecondTimer As Timer
+    Friend WithEvents NinthMenuItem As ToolStripMenuItem
+    Friend WithEvents MiddleSeparator As ToolStripSeparator
+    Friend WithEvents TenthMenuItem As ToolStripMenuItem
+    Friend WithEvents DropDownMenuItem As ToolStripMenuItem
+    Friend WithEvents DropDownSeparator As ToolStripSeparator
+    Friend WithEvents LastMenuItem As ToolStripMenuItem
+    Friend WithEvents FinalSeparator As ToolStripSeparator
+    Friend WithEvents ClosingSeparator As ToolStripSeparator
+
+    Friend Property DockOffset As Integer
+        Get
+            Return _hoverIndex
+        End Get
+        Set(value As Integer)
+            _hoverIndex = value
+        End Set
+    End Property
+
+    Friend Property DockThickness As Integer
+        Get
+            Dim isVertical As Boolean = _dockPosition = DockPosition.Left OrElse _dockPosition = DockPosition.Right
+            If isVertical Then
+                ' Thickness is capped one pixel below the bar's own size on the docked axis, e.g.
+                ' Spacing 40 on a 30-wide left bar gives 29. Spacing below the size is returned as
+                ' is.
+                Return CInt(IIf(Spacing >= Me.Width, Me.Width - 1, Spacing))
+            Else
+                Return CInt(IIf(Spacing >= Me.Height, Me.Height - 1, Spacing))
+            End If
+        End Get
+        Set(value As Integer)
+            Spacing = value
+        End Set
+    End Property
+
+    Friend Sub ApplyWorkingArea(ByRef scrn As Screen)
+        ' WorkingArea leaves out the taskbar and docked toolbars, so the bar bounds start from the
+        ' usable desktop.
+        Dim screenArea = scrn.WorkingArea
+        _barWidth = screenArea.Width
+        _barHeight = screenArea.Height
+        _barLeft = screenArea.Left
+        _barTop = screenArea.Top
+    End Sub
+
+    Friend Sub PopulateScreenList()
+        AppSettings.MinimizeToTray = True
+        Dim count = Screen.AllScreens.Length
+        Dim prevScreenCount = CInt(My.Application.Preferences.GetValue(StringTable.GetString(-2071414293)))
+        Dim orientation = CInt(_settings.GetValue(StringTable.GetString(-2071418312)))
+        Dim currentScreen = AppSettings.CurrentScreen()
+
+        ' The stored screen count only ever grows, so screens seen before stay listed after being
+        ' unplugged.
+        If count > prevScreenCount Then
+            My.Application.Preferences.SetValue(StringTable.GetString(-2071414293), count)
+            prevScreenCount = count
+        End If
+
+        Dim ddScreen = DirectCast(My.Forms.SettingsForm.Controls.Find(StringTable.GetString(-2071417900) & Name, True)(0), ComboBox)
+        ddScreen.Items.Clear()
+        ddScreen.Items.Add(StringTable.GetString(-2071417885))
+
+        For i = 0 To prevScreenCount - 1
+            ' With one known screen, the list holds only the first fixed entry.
+            If prevScreenCount > 1 Then
+                If i = currentScreen Then
+                    ddScreen.Items.Add(StringTable.GetString(-2071417859) & CStr(i + 1) & StringTable.GetString(-2071417970))
+                Else
+                    ' Indexes at or beyond the live screen count get an extra suffix, marking
+                    ' screens no longer attached.
+                    ddScreen.Items.Add(StringTable.GetString(-2071417859) & CStr(i + 1) & IIf(i + 1 > count, StringTable.GetString(-2071417955), String.Empty))
+                End If
+            End If
+        Next
+
+        ' A stored index past the end of the list falls back to the first entry.
+        ddScreen.SelectedIndex = CInt(IIf(orientation <= ddScreen.Items.Count - 1, orientation, 0))
+        AppSettings.MinimizeToTray = False
+    End Sub
+
+    Friend Sub RestoreControlStates()
+        ' Each Find(...)(0) throws when no control matches. The empty Catch then skips the
+        ' remaining controls without any error.
+        Try
+            Dim chkEnabled = DirectCast(My.Forms.SettingsForm.Controls.Find(StringTable.GetString(-2071417929) & Name, True)(0), CheckBox)
+            chkEnabled.Checked = Enabled
+            Dim ddDockPosition = DirectCast(My.Forms.SettingsForm.Controls.Find(StringTable.GetString(-2071417923) & Name, True)(0), ComboBox)
+            ddDockPosition.SelectedIndex = CInt(_dockPosition)
+            Dim chkShowBorder = DirectCast(My.Forms.SettingsForm.Controls.Find(StringTable.GetString(-2071418037) & Name, True)(0), CheckBox)
+            chkShowBorder.Checked = GetFlowPanel().BorderStyle = BorderStyle.FixedSingle
+            Dim btnBackColour = DirectCast(My.Forms.SettingsForm.Controls.Find(StringTable.GetString(-2071418021) & Name, True)(0), Button)
+            btnBackColour.BackColor = GetFlowPanel().BackColor
+        Catch
+        End Try
+    End Sub
+
+End Class

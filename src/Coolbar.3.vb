@@ -1,0 +1,440 @@
+Partial Public Class Coolbar
+    Inherits Form
+
+#Region " Declarations "
+
+#End Region
+
+    Friend Sub HandleMouseMove(ByVal location As Point)
+        ' DoEvents in the wait loops below can raise this handler again. The flag makes such
+        ' nested calls return at once instead of starting a second loop.
+        Static _isBusy2 As Boolean = False
+        If _isBusy2 Then Exit Sub
+        Try
+            _isBusy2 = True
+            If Not _isBusy Then
+                If Me.Visible = False Then
+                    Dim canShow As Boolean
+                    ' While _autoHide2 is set, the bar shows without any zone or focus test.
+                    If _autoHide2 Then
+                        ShowBar()
+                    ElseIf IsPointInDockZone(location, _dockPosition, True) AndAlso IsFocusOutsideBars() Then
+                        canShow = True
+                    End If
+                    If canShow Then
+                        ' An interval of 0 or 1 counts as no delay.
+                        If FirstTimer.Interval <= 1 Then
+                            ShowBar()
+                        Else
+                            FirstTimer.Enabled = True
+                            ' Waits out FirstTimer's delay before showing. DoEvents lets the
+                            ' timer's tick run and clear Enabled. The pointer and focus are
+                            ' rechecked on every pass, so leaving the zone early cancels the show.
+                            Do While FirstTimer.Enabled
+                                Threading.Thread.Sleep(1) : Application.DoEvents()
+                                If Not (IsPointInDockZone(Cursor.Position, _dockPosition, True) AndAlso IsFocusOutsideBars()) Then
+                                    FirstTimer.Enabled = False
+                                    Exit Sub
+                                End If
+                            Loop
+                            ShowBar()
+                        End If
+                    End If
+                ElseIf Me.Visible AndAlso CanAutoShow() AndAlso _dockPosition <> DockPosition.Bottom AndAlso (IsInTopLeftZone(location) OrElse IsInTopRightZone(location)) Then
+                    Dim inCorner As Boolean = False
+                    Select Case _dockPosition
+                        Case DockPosition.Top
+                            If (My.Forms.MainForm.TopLeftCornerMenuItem.Checked AndAlso IsInTopLeftZone(location)) OrElse (My.Forms.MainForm.TopRightCornerMenuItem.Checked AndAlso IsInTopRightZone(location)) Then inCorner = True
+                        Case DockPosition.Left
+                            If My.Forms.MainForm.TopLeftCornerMenuItem.Checked AndAlso IsInTopLeftZone(location) Then inCorner = True
+                        Case DockPosition.Right
+                            If My.Forms.MainForm.TopRightCornerMenuItem.Checked AndAlso IsInTopRightZone(location) Then inCorner = True
+                    End Select
+                    ' Reaching a checked corner calls SetBarVisible(True), which always hides a
+                    ' visible bar at once, with no fade and no delay.
+                    If inCorner Then
+                        SetBarVisible(True)
+                    End If
+                ElseIf Me.Visible AndAlso Not GetSecondTimer.Enabled Then
+                    If CanAutoShow() AndAlso IsPointInDockZone(location, _dockPosition, False) Then
+                        If SecondTimer.Interval <= 1 Then
+                            SetBarVisible(False)
+                        Else
+                            SecondTimer.Enabled = True
+                            ' This is the same pattern as the show loop, but for hiding. If the
+                            ' pointer comes back into the bar, or auto-show is blocked, the hide
+                            ' is cancelled.
+                            Do While SecondTimer.Enabled
+                                Threading.Thread.Sleep(1) : Application.DoEvents()
+                                If Not (IsPointInDockZone(Cursor.Position, _dockPosition, False) AndAlso CanAutoShow()) Then
+                                    SecondTimer.Enabled = False
+                                    Exit Sub
+                                End If
+                            Loop
+                            SetBarVisible(False)
+                        End If
+                    End If
+                End If
+            End If
+        Catch
+        Finally
+            _isBusy2 = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' With inside True, this tests whether the pointer is on the thin trigger strip at the dock
+    ''' edge. With inside False, it tests whether the pointer has left the whole bar. When the
+    ''' matching corner option is checked, that corner reverses the answer. Bottom has no corner
+    ''' handling.
+    ''' </summary>
+    Private Function IsPointInDockZone(ByVal location As Point, ByVal position As DockPosition, ByVal inside As Boolean) As Boolean
+        With Me
+            Select Case position
+                Case DockPosition.Top
+                    If inside Then
+                        ' Top dock example: with Top 0 and DockThickness 2, Y from 0 to 2
+                        ' triggers, but only within the bar's horizontal span.
+                        If location.Y > .Top + .DockThickness Then Return False 'Not in X or Y
+                        If (location.X < _barLeft) OrElse (location.X > (_barLeft + _barWidth)) Then Return False 'Not in X or Y
+                    Else
+                        If location.Y > .Top + .Height Then Return True
+                        If (location.X < _barLeft) OrElse (location.X > (_barLeft + _barWidth)) Then Return True
+                    End If
+                    If My.Forms.MainForm.TopLeftCornerMenuItem.Checked AndAlso IsInTopLeftZone(location) Then Return Not inside
+                    If My.Forms.MainForm.TopRightCornerMenuItem.Checked AndAlso IsInTopRightZone(location) Then Return Not inside
+                    Return inside
+                Case DockPosition.Bottom
+                    If inside Then
+                        ' Bottom and Right measure the strip back from the far edge, with an extra
+                        ' 1-pixel offset.
+                        If location.Y < .Top + .Height - .DockThickness - 1 Then Return False 'Not in X or Y
+                        If (location.X < _barLeft) OrElse (location.X > (_barLeft + _barWidth)) Then Return False 'Not in X or Y
+                    Else
+                        If location.Y < .Top Then Return True
+                        If (location.X < _barLeft) OrElse (location.X > (_barLeft + _barWidth)) Then Return True
+                    End If
+                    Return inside
+                Case DockPosition.Left
+                    If inside Then
+                        If (location.X > .Left + .DockThickness) OrElse (location.X < .Left) Then Return False
+                        If (location.Y < _barTop) OrElse (location.Y > _barTop + _barHeight) Then Return False
+                    Else
+                        If location.X > .Left + .Width - 1 OrElse (location.X < .Left) Then Return True
+                        If (location.Y < _barTop) OrElse (location.Y > _barTop + _barHeight) Then Return True
+                    End If
+                    If My.Forms.MainForm.TopLeftCornerMenuItem.Checked AndAlso IsInTopLeftZone(location) Then
+                        Return Not inside
+                    Else
+                        Return inside
+                    End If
+                Case DockPosition.Right
+                    If inside Then
+                        If (location.X < .Left + .Width - .DockThickness - 1 OrElse location.X > .Left + .Width) Then Return False 'Not in X or Y
+                        If (location.Y < _barTop) OrElse (location.Y > _barTop + _barHeight) Then Return False
+                    Else
+                        If (location.X < .Left) OrElse location.X > .Left + .Width Then Return True 'Not in X or Y
+                        If (location.Y < _barTop) OrElse (location.Y > _barTop + _barHeight) Then Return True
+                    End If
+                    If My.Forms.MainForm.TopRightCornerMenuItem.Checked AndAlso IsInTopRightZone(location) Then
+                        Return Not inside
+                    Else
+                        Return inside
+                    End If
+            End Select
+        End With
+    End Function
+
+    Friend Function IsInTopLeftZone(ByVal location As Point) As Boolean
+        With Me
+            ' The corner zone is a 5-pixel square at the bar's origin. With _barLeft and _barTop
+            ' at 0, X < 5 and Y < 5 is the corner.
+            If (location.Y < ._barTop + 5) AndAlso (location.X < ._barLeft + 5) Then
+                Return True
+            Else
+                Return False
+            End If
+        End With
+    End Function
+
+    Friend Function IsInTopRightZone(ByVal location As Point) As Boolean
+        With Me
+            ' With _barLeft 0 and _barWidth 800, X > 795 and Y < _barTop + 5 is the corner.
+            If (location.Y < ._barTop + 5) AndAlso (location.X > ._barLeft + ._barWidth - 5) Then
+                Return True
+            Else
+                Return False
+            End If
+        End With
+    End Function
+
+    Friend Function IsFocusOutsideBars() As Boolean
+        For Each bar As Coolbar In My.Forms.MainForm.Coolbars
+            ' If another bar is visible, not in _autoHide2 mode and not fading out, this bar must
+            ' not show. This keeps at most one such bar on screen.
+            If Not bar Is Me AndAlso Not bar._autoHide2 AndAlso bar.Visible AndAlso bar.GetSecondTimer.Enabled = False AndAlso bar.SecondTimer.Enabled = False Then
+                Return False
+            End If
+        Next
+        If _autoHide2 AndAlso Not Me.Visible AndAlso GetFirstTimer.Enabled = False Then
+            Return True
+        ElseIf Me.Visible AndAlso Me.GetFirstTimer.Enabled = False Then
+            Return True
+        ElseIf Not My.Forms.MainForm.AlwaysShowMenuItem.Checked Then
+            ' No foreground window counts as focus being outside.
+            Dim foreground As Integer = CInt(NativeMethods.GetForegroundWindow()) : If foreground = 0 Then Return True
+            If foreground = My.Forms.MainForm.Handle Then Return True
+            For i As Integer = 0 To My.Forms.MainForm.Coolbars.Length - 1
+                If My.Forms.MainForm.Coolbars(i).Handle = foreground Then Return True
+            Next
+            If NativeMethods.IsDesktopActive OrElse NativeMethods.IsTaskbarActive OrElse NativeMethods.IsStartMenuActive OrElse NativeMethods.IsTrayActive Then
+                Return True
+            Else
+                Return False
+            End If
+        Else
+            ' With the always-show option checked, holding Ctrl suppresses showing.
+            If My.Computer.Keyboard.CtrlKeyDown Then Return False
+            Return True
+        End If
+    End Function
+
+    Friend Function CanAutoShow() As Boolean
+        With Me
+            ' Auto show and auto hide stay off during every editing, arranging, refresh or update
+            ' state.
+            If ._autoHide2 OrElse .IsUpdating OrElse ._isAdding OrElse _isEditing OrElse _alwaysVisible OrElse _isArranging OrElse _debugEnabled OrElse _isRefreshing2 OrElse _isRefreshing Then
+                Return False
+            Else
+                Return True
+            End If
+        End With
+    End Function
+
+    Friend Sub SetBarVisible(ByVal shown As Boolean)
+        Dim fade = My.Application.Store.GetValue(StringTable.GetString(-2071413679))
+        ' shown True always hides at once. shown False starts a fade-out on GetSecondTimer when
+        ' fading is enabled, and otherwise hides at once.
+        Dim startFade As Boolean = fade And (Not shown)
+        With Me
+            If startFade Then
+                If .GetFirstTimer.Enabled Then .GetFirstTimer.Enabled = False
+                .GetSecondTimer.Enabled = True
+            Else
+                If .GetSecondTimer.Enabled Then .GetSecondTimer.Enabled = False
+                .Hide()
+                ' Opacity is left at 0 so the next fade-in starts from transparent.
+                .Opacity = 0
+            End If
+            ' Shortcuts are saved on every hide while _canArrange is set.
+            If ._canArrange Then SaveShortcuts()
+            If AppSettings.IsCompact Then AppSettings.ApplyCompact()
+        End With
+    End Sub
+
+    Friend Sub ShowBar()
+        Static _activeWindowHandle As IntPtr
+        With Me
+            If ._isCentered Then
+                ._isCentered = False
+                .UpdateLayout(False)
+            End If
+            If CBool(My.Application.Store.GetValue(StringTable.GetString(-2071413679))) Then
+                ' 0.9999 stands for fully shown throughout this class. A bar left fully opaque is
+                ' reset so the fade-in is visible.
+                If .Opacity >= 0.9999 Then
+                    .Opacity = 0
+                End If
+                .Show()
+                ' TopMost is cleared first, so the assignment below is always a change of value.
+                .TopMost = False
+                If Not ._autoHide2 OrElse ._pinnedOnTop Then
+                    .TopMost = True
+                Else
+                    .TopMost = False
+                End If
+                If .GetSecondTimer.Enabled Then .GetSecondTimer.Enabled = False
+                .GetFirstTimer.Enabled = True
+            Else
+                If .GetFirstTimer.Enabled Then .GetFirstTimer.Enabled = False
+                ' The first show paints the window while it is nearly transparent, then raises it
+                ' to full opacity.
+                If .IsInitialized Then
+                    .IsInitialized = False
+                    .Opacity = 0.01
+                    .Show()
+                    .Refresh()
+                    .Opacity = 0.9999
+                Else
+                    .Opacity = 0.9999
+                    .Show()
+                End If
+                .TopMost = False
+                If Not ._autoHide2 OrElse ._pinnedOnTop Then
+                    .TopMost = True
+                Else
+                    .TopMost = False
+                End If
+                _activeWindowHandle = NativeMethods.GetForegroundWindow()
+                ' Keyboard focus is only taken when auto hide is on, the panel scrolls, and
+                ' another window holds the foreground.
+                If ._autoHide AndAlso .GetFlowPanel.AutoScroll AndAlso _activeWindowHandle <> .Handle Then
+                    For Each bar As Coolbar In My.Forms.MainForm.Coolbars
+                        If Not bar.Equals(Me) Then
+                            ' The main form and other bars belong to this application, so Activate
+                            ' works without attaching input.
+                            If _activeWindowHandle = bar.Handle OrElse _activeWindowHandle = My.Forms.MainForm.Handle Then
+                                .Activate()
+                                .Focus()
+                                .GetFlowPanel.Select()
+                                Exit Sub
+                            End If
+                        End If
+                    Next
+                    Try
+                        ' The foreground window's input is attached to this thread so that
+                        ' Activate and Focus can take focus from it. The detach call below must
+                        ' always follow; keep the two calls paired.
+                        If NativeMethods.AttachThreadInput(NativeMethods.GetWindowThreadProcessId(CInt(_activeWindowHandle), 0), NativeMethods.GetCurrentThreadId, -1) Then
+                            AppSettings.Log(StringTable.GetString(-2071418004), False, AppSettings.LogLevel.Information)
+                        Else
+                            AppSettings.Log(StringTable.GetString(-2071418103), False, AppSettings.LogLevel.Information)
+                        End If
+                        .Activate()
+                        .Focus()
+                        .GetFlowPanel.Select()
+                        ' Detaches the input that was attached above.
+                        If NativeMethods.AttachThreadInput(NativeMethods.GetWindowThreadProcessId(CInt(_activeWindowHandle), 0), NativeMethods.GetCurrentThreadId, 0) Then
+                            AppSettings.Log(StringTable.GetString(-2071418066), False, AppSettings.LogLevel.Information)
+                        Else
+                            AppSettings.Log(StringTable.GetString(-2071417653), False, AppSettings.LogLevel.Information)
+                        End If
+                    Catch ex As Exception
+                        AppSettings.Log(ex.Message, False, AppSettings.LogLevel.Information)
+                    End Try
+                End If
+            End If
+        End With
+    End Sub
+
+    Friend Sub HandleKeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Delete Then
+            Me.DeleteShortcut(GetDenaryMenuItem, Nothing)
+        End If
+    End Sub
+
+    Private Sub HandleDeactivate(ByVal sender As Object, ByVal e As EventArgs)
+        Me.UpdateLayout(False)
+    End Sub
+
+    Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+        ' The user cannot close a bar. Closing for any other reason goes ahead.
+        If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True
+    End Sub
+
+    Private Sub HandleVisibleChanged(ByVal sender As Object, ByVal e As EventArgs)
+        With Me
+            ' The Enabled state is persisted whenever visibility changes. A disabled bar is hidden
+            ' at once.
+            If .Enabled <> ._settings.GetValue(StringTable.GetString(-2071417632)) Then
+                _settings.SetValue(StringTable.GetString(-2071417632), Me.Enabled)
+            End If
+            If Not Me.Enabled Then
+                SetBarVisible(True)
+            End If
+            RestoreControlStates()
+        End With
+    End Sub
+
+    Private Sub HandleControlAdded(ByVal sender As Object, ByVal e As ControlEventArgs)
+
+    End Sub
+
+    Private Sub HandleControlRemoved(ByVal sender As Object, ByVal e As ControlEventArgs)
+
+    End Sub
+
+    Private Sub HandleDragEnter(ByVal sender As Object, ByVal e As DragEventArgs)
+        ' Activation here can turn a running fade-out back into a fade-in while the drag is over
+        ' the bar.
+        Me.HandleActivate(Me, Nothing)
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            e.Effect = DragDropEffects.Copy
+        Else
+            e.Effect = DragDropEffects.None
+        End If
+    End Sub
+
+    Private Sub HandleDragDrop(ByVal sender As Object, ByVal e As DragEventArgs)
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            ' Shortcuts are saved only when AddShortcuts reports success.
+            If Me.AddShortcuts(CType(e.Data.GetData(DataFormats.FileDrop), String())) Then SaveShortcuts()
+        End If
+    End Sub
+
+    Friend Sub HandleActivate(ByVal sender As Object, ByVal e As EventArgs)
+        Static _hookHandle As IntPtr
+        With Me
+            ' Activation during a fade-out reverses it, but only when IsFocusOutsideBars allows
+            ' showing.
+            If .GetSecondTimer.Enabled Then
+                If .IsFocusOutsideBars() Then
+                    .GetSecondTimer.Enabled = False
+                    GetFirstTimer.Enabled = True
+                End If
+            End If
+            If _autoHide AndAlso GetFlowPanel.AutoScroll Then
+                _hookHandle = NativeMethods.GetForegroundWindow()
+                If _hookHandle = .Handle Then Exit Sub
+                For Each bar As Coolbar In My.Forms.MainForm.Coolbars
+                    If Not bar.Equals(Me) Then
+                        If _hookHandle = bar.Handle OrElse _hookHandle = My.Forms.MainForm.Handle Then
+                            Me.Activate()
+                            Me.Focus()
+                            GetFlowPanel.Select()
+                            Exit Sub
+                        End If
+                    End If
+                Next
+                ' This follows the same attach, activate, detach order as ShowBar.
+                If NativeMethods.AttachThreadInput(NativeMethods.GetWindowThreadProcessId(CInt(_hookHandle), 0), NativeMethods.GetCurrentThreadId, -1) Then
+                    AppSettings.Log(StringTable.GetString(-2071418004), False, AppSettings.LogLevel.Information)
+                Else
+                    AppSettings.Log(StringTable.GetString(-2071418103), False, AppSettings.LogLevel.Information)
+                End If
+                Me.Activate()
+                Me.Focus()
+                GetFlowPanel.Select()
+                If NativeMethods.AttachThreadInput(NativeMethods.GetWindowThreadProcessId(CInt(_hookHandle), 0), NativeMethods.GetCurrentThreadId, 0) Then
+                    AppSettings.Log(StringTable.GetString(-2071418066), False, AppSettings.LogLevel.Information)
+                Else
+                    AppSettings.Log(StringTable.GetString(-2071417653), False, AppSettings.LogLevel.Information)
+                End If
+            End If
+        End With
+    End Sub
+
+    Friend Sub HandleMouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+
+    End Sub
+
+    Private Function CreateButton(ByRef shortcut As XmlShortcut) As CoolbarButton
+        Try
+            Dim button As New CoolbarButton
+
+            With button
+                .Link = shortcut
+                .SetMaximumWidth(DockOffset)
+                button.ApplyStyle(_buttonStyle)
+                GetHoverToolTip.SetToolTip(button, shortcut.Text)
+                Return button
+            End With
+        Catch ex As Exception
+            ' On failure the error is logged and shown, and a blank button is returned, so callers
+            ' never receive Nothing.
+            Dim message As String = StringTable.GetString(-2071417605) & ex.Message : AppSettings.Log(message & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Critical)
+            MsgBox(message, MsgBoxStyle.Critical) : Return New CoolbarButton
+        End Try
+    End Function
+
+End Class

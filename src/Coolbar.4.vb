@@ -1,0 +1,336 @@
+Option Strict On
+Option Explicit On
+Option Infer On
+
+Imports System.IO
+
+Partial Public Class Coolbar
+    Inherits Form
+
+#Region " Friend Variables "
+
+#End Region
+
+#Region " Methods "
+
+    Friend Sub RebuildToolbar()
+
+        Dim XmlShortcuts As List(Of XmlShortcut) = Me._layout.GetShortcuts(False)
+
+        ' Layout stays suspended while every button is removed and recreated, and it is resumed
+        ' once at the end.
+        Me.GetFlowPanel().SuspendLayout()
+        Me.GetFlowPanel().Controls.Clear()
+
+        Dim MessageArray(4) As String
+        MessageArray(0) = StringTable.GetString(-2071417691)
+        MessageArray(1) = Me.Name
+        MessageArray(2) = StringTable.GetString(-2071412790)
+        MessageArray(3) = Me._dockPosition.ToString
+        MessageArray(4) = StringTable.GetString(-2071417674)
+        ErrorLogger.Log(String.Concat(MessageArray), False, ErrorLogger.LogLevel.Information)
+
+        ' Buttons are added in the order GetShortcuts returns, which sets the on-screen order.
+        For Each _XmlShortcut As XmlShortcut In XmlShortcuts
+            GetFlowPanel().Controls.Add(CreateButton(_XmlShortcut))
+        Next
+
+        GetFlowPanel().ResumeLayout(True)
+        ResizeCoolbar(True)
+
+        If GetFlowPanel().Controls.Count > 0 Then
+            GetFlowPanel().Controls(0).Select()
+        End If
+
+        ' Set backcolor, forecolor & text alignment specified in settings.
+        Try
+            Me.SetButtonBackColor(CType(_settings.GetValue(StringTable.GetString(-2071417789)), Color))
+        Catch
+            SetButtonBackColor(Color.FromKnownColor(KnownColor.Control))
+        End Try
+
+        Try
+            Me.SetButtonForeColor(CType(_settings.GetValue(StringTable.GetString(-2071417766)), Color))
+        Catch
+            SetButtonForeColor(Color.FromKnownColor(KnownColor.ControlText))
+        End Try
+
+        Try
+            Me.SetOtherButtonBackColor(CType(_settings.GetValue(StringTable.GetString(-2071417731)), Color))
+        Catch
+            SetOtherButtonBackColor(Color.FromKnownColor(KnownColor.Control))
+        End Try
+
+        Try
+            Me.SetOtherButtonForeColor(CType(_settings.GetValue(StringTable.GetString(-2071417839)), Color))
+        Catch
+            SetOtherButtonForeColor(Color.FromKnownColor(KnownColor.ControlText))
+        End Try
+
+        Try
+            ' If the stored alignment cannot be read, the setting's default value is used.
+            SetTextAlignment(CStr(_settings.GetValue(StringTable.GetString(-2071417807))))
+        Catch
+            SetTextAlignment(CStr(_settings.GetDefaultValue(StringTable.GetString(-2071417807))))
+        End Try
+
+    End Sub
+
+    Friend Sub ResizeButtons()
+
+        With Me.GetFlowPanel()
+            Try
+                .SuspendLayout()
+                Dim maxSize As New Size(0, 0)
+
+                ' With icon-only styles or a Top/Bottom dock, the uniform-width pass below is
+                ' skipped. Buttons without an image lose their text and get a thin minimum size
+                ' instead.
+                If Me._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon OrElse Me._buttonStyle = CoolbarButton.ButtonStyles.SmallIcon OrElse Me._dockPosition = DockPosition.Top OrElse Me._dockPosition = DockPosition.Bottom Then
+                    For Each button As CoolbarButton In .Controls
+                        If button.GetNoImage() Then
+                            button.Text = String.Empty
+                            ' On a horizontal dock the imageless button is 14 wide and as tall as
+                            ' the icon row (40 for large, 24 for small). A vertical dock swaps the
+                            ' two.
+                            If _dockPosition = DockPosition.Top OrElse _dockPosition = DockPosition.Bottom Then
+                                If _buttonStyle = CoolbarButton.ButtonStyles.LargeIcon OrElse _buttonStyle = CoolbarButton.ButtonStyles.LargeIconText Then
+                                    button.MinimumSize = New Size(14, 40)
+                                Else
+                                    button.MinimumSize = New Size(14, 24)
+                                End If
+                            Else
+                                If _buttonStyle = CoolbarButton.ButtonStyles.LargeIcon OrElse _buttonStyle = CoolbarButton.ButtonStyles.LargeIconText Then
+                                    button.MinimumSize = New Size(40, 14)
+                                Else
+                                    button.MinimumSize = New Size(24, 14)
+                                End If
+                            End If
+                        Else
+                            ' maxSize is still 0x0 on this path, so image buttons have their
+                            ' minimum size reset, not widened.
+                            If Not button.MinimumSize.Width = maxSize.Width Then button.MinimumSize = maxSize
+                        End If
+                    Next
+                    ' Exit Sub inside the Try still runs the Finally block, so ResumeLayout also
+                    ' happens on this early return.
+                    Exit Sub
+                End If
+
+                For Each button As CoolbarButton In .Controls
+                    ' The widest measured width wins, so every button shares one width. For
+                    ' example, widths 80, 112 and 96 give 112 for all.
+                    If button.GetMeasuredWidth() > maxSize.Width Then maxSize.Width = button.GetMeasuredWidth()
+                    If button.Height > maxSize.Height Then maxSize.Height = button.Height
+                Next
+
+                ' The measured height is discarded. It becomes 24 for small-icon styles and 40
+                ' otherwise.
+                If _buttonStyle = CoolbarButton.ButtonStyles.SmallIcon OrElse _buttonStyle = CoolbarButton.ButtonStyles.SmallIconText Then
+                    maxSize.Height = 24
+                Else
+                    maxSize.Height = 40
+                End If
+
+                For Each button As CoolbarButton In .Controls
+                    ' Setting both minimum and maximum pins image buttons to exactly maxSize.
+                    ' Imageless buttons keep the shared width and are 24 tall with text, 14
+                    ' without.
+                    If Not button.GetNoImage() Then
+                        If button.MinimumSize <> maxSize Then
+                            button.MinimumSize = maxSize
+                            button.MaximumSize = maxSize
+                        End If
+                    Else
+                        If button.Text <> String.Empty Then
+                            button.MinimumSize = New Size(maxSize.Width, 24)
+                            button.MaximumSize = New Size(maxSize.Width, 24)
+                        Else
+                            button.MinimumSize = New Size(maxSize.Width, 14)
+                            button.MaximumSize = New Size(maxSize.Width, 14)
+                        End If
+                    End If
+                Next
+            Catch ex As Exception
+                Dim message As String = String.Concat(StringTable.GetString(-2071417391), ex.Message)
+                ErrorLogger.Log(String.Concat(message, StringTable.GetString(-2071413321), ex.ToString()), True, ErrorLogger.LogLevel.Error)
+                MsgBox(message, MsgBoxStyle.Critical)
+            Finally
+                .ResumeLayout(True)
+            End Try
+        End With
+
+    End Sub
+
+    Friend Function AddShortcuts(ByVal paths As String()) As Boolean
+
+        Try
+            ' The Finally block restores the cursor and clears IsUpdating even when adding fails.
+            Me.IsUpdating = True
+            Me.Cursor = Cursors.WaitCursor
+            Dim anyAdded As Boolean = False
+            Dim resolveLinks As Boolean = CBool(My.Application.Settings.GetValue(StringTable.GetString(-2071414461)))
+            Me.GetFlowPanel().SuspendLayout()
+
+            For Each path As String In paths
+                Try
+                    ' Empty paths are skipped, and a shortcut already in the layout adds no second
+                    ' button.
+                    If path = String.Empty Then Continue For
+
+                    Dim shortcut As New XmlShortcut(path, resolveLinks)
+                    If Not _layout.Contains(shortcut) Then
+                        Dim button As CoolbarButton = CreateButton(shortcut)
+                        button.BackColor = CType(_settings.GetValue(StringTable.GetString(-2071417789)), Color)
+                        Dim buttonColor As Color = CType(_settings.GetValue(StringTable.GetString(-2071417789)), Color)
+                        ' Two specific ARGB values or the Control known color turn on the
+                        ' visual-style background. Any other color is drawn as set.
+                        button.UseVisualStyleBackColor = buttonColor.ToArgb = -986896 OrElse buttonColor.ToArgb = -1250856 OrElse buttonColor.ToKnownColor = KnownColor.Control
+                        button.ForeColor = CType(_settings.GetValue(StringTable.GetString(-2071417766)), Color)
+                        _layout.Add(button.Link)
+                        GetFlowPanel().Controls.Add(button)
+                        If Not anyAdded Then anyAdded = True
+                    End If
+                    ' IsUpdating stays True across these DoEvents calls until the Finally block
+                    ' clears it.
+                    Application.DoEvents()
+                Catch ex As Exception
+                    Dim message As String = StringTable.GetString(-2071417466) & ex.Message
+                    ErrorLogger.Log(message & StringTable.GetString(-2071413321) & ex.ToString(), True, ErrorLogger.LogLevel.Error)
+                    MsgBox(message, MsgBoxStyle.Critical)
+                End Try
+            Next
+
+            GetFlowPanel().ResumeLayout(True)
+            ' Sizing runs after layout resumes, so the new buttons are included in the
+            ' measurement.
+            ResizeButtons()
+            ResizeCoolbar(False)
+            ' New buttons are appended, so this selects the last one added, or the last existing
+            ' button if none were added.
+            If GetFlowPanel().Controls.Count > 0 Then GetFlowPanel().Controls(GetFlowPanel().Controls.Count - 1).Select()
+            ' Returns False when nothing new was added. If the outer Catch runs, the function
+            ' returns the default False.
+            Return anyAdded
+        Catch ex As Exception
+            Dim message As String = StringTable.GetString(-2071417444) & ex.Message
+            ErrorLogger.Log(message & StringTable.GetString(-2071413321) & ex.ToString(), True, ErrorLogger.LogLevel.Error)
+            MsgBox(message, MsgBoxStyle.Critical)
+        Finally
+            Me.Cursor = Cursors.Default
+            IsUpdating = False
+        End Try
+
+    End Function
+
+    Friend Sub SaveShortcuts()
+
+        Try
+            ' The stored list is rebuilt from the panel, so the saved order matches the on-screen
+            ' order.
+            Me._layout.GetShortcuts(True).Clear()
+            For i As Integer = 0 To Me.GetFlowPanel().Controls.Count - 1
+                Me._layout.Add(CType(Me.GetFlowPanel().Controls(i), CoolbarButton).Link)
+                ' TabIndex follows position, so keyboard order matches the saved order.
+                GetFlowPanel().Controls(i).TabIndex = i
+            Next
+
+            Dim MessageArray(4) As String
+            MessageArray(0) = StringTable.GetString(-2071417423)
+            MessageArray(1) = Me.Name
+            MessageArray(2) = StringTable.GetString(-2071412790)
+            MessageArray(3) = _dockPosition.ToString
+            MessageArray(4) = StringTable.GetString(-2071417533)
+            ErrorLogger.Log(String.Concat(MessageArray), True, ErrorLogger.LogLevel.Information)
+            _layout.Save(String.Empty)
+            ' Cleared only after Save returns without throwing.
+            _canArrange = False
+        Catch ex As Exception
+            Dim MessageArray(5) As String
+            MessageArray(0) = StringTable.GetString(-2071417512)
+            MessageArray(1) = Me.Name
+            MessageArray(2) = StringTable.GetString(-2071412790)
+            MessageArray(3) = _dockPosition.ToString
+            MessageArray(4) = StringTable.GetString(-2071417484)
+            MessageArray(5) = ex.Message
+            Dim message As String = String.Concat(MessageArray)
+            ErrorLogger.Log(message & StringTable.GetString(-2071413321) & ex.ToString(), True, ErrorLogger.LogLevel.Error)
+            MsgBox(message, MsgBoxStyle.Critical)
+        End Try
+
+    End Sub
+
+    Friend Sub SetPanelBackColor(ByVal newColor As Color)
+
+        Me.GetFlowPanel().BackColor = newColor
+        Me.Refresh()
+
+    End Sub
+
+    Friend Sub SetButtonBackColor(ByVal newColor As Color)
+
+        ' Affects only buttons with an image. Imageless buttons are handled by the SetOther
+        ' methods.
+        For Each button As CoolbarButton In Me.GetFlowPanel().Controls
+            If Not button.GetNoImage() Then
+                If button.BackColor <> newColor Then button.BackColor = newColor
+                ' Same rule as in AddShortcuts: two specific ARGB values or KnownColor.Control use
+                ' the visual-style background.
+                button.UseVisualStyleBackColor = newColor.ToArgb = -986896 OrElse newColor.ToArgb = -1250856 OrElse newColor.ToKnownColor = KnownColor.Control
+            End If
+        Next
+
+    End Sub
+
+    Friend Sub SetButtonForeColor(ByVal newColor As Color)
+
+        For Each button As CoolbarButton In Me.GetFlowPanel().Controls
+            If Not button.GetNoImage() Then
+                If button.ForeColor <> newColor Then button.ForeColor = newColor
+            End If
+        Next
+
+    End Sub
+
+    Friend Sub SetOtherButtonBackColor(ByVal newColor As Color)
+
+        For Each button As CoolbarButton In Me.GetFlowPanel().Controls
+            If button.GetNoImage() Then
+                If button.BackColor <> newColor Then button.BackColor = newColor
+                button.UseVisualStyleBackColor = newColor.ToArgb = -986896 OrElse newColor.ToArgb = -1250856 OrElse newColor.ToKnownColor = KnownColor.Control
+            End If
+        Next
+
+    End Sub
+
+    Friend Sub SetOtherButtonForeColor(ByVal newColor As Color)
+
+        For Each button As CoolbarButton In Me.GetFlowPanel().Controls
+            If button.GetNoImage() Then
+                If button.ForeColor <> newColor Then button.ForeColor = newColor
+            End If
+        Next
+
+    End Sub
+
+    Friend Sub SetTextAlignment(ByVal alignment As String)
+
+        For Each button As CoolbarButton In Me.GetFlowPanel().Controls
+            If button.GetNoImage() Then
+                ' An alignment string matching none of the cases leaves TextAlign unchanged.
+                Select Case alignment
+                    Case StringTable.GetString(-2071414022)
+                        button.TextAlign = ContentAlignment.BottomLeft
+                    Case StringTable.GetString(-2071417592)
+                        button.TextAlign = ContentAlignment.BottomCenter
+                    Case StringTable.GetString(-2071414095)
+                        button.TextAlign = ContentAlignment.BottomRight
+                End Select
+            End If
+        Next
+
+    End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,5 @@
+Option Explicit On
+Partial Public Class Coolbar
+    Inherits Form
+
+End Class

@@ -1,0 +1,408 @@
+Imports System.IO
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region " Fields "
+
+#End Region
+
+#Region " Alignment & Side Menu checkboxes "
+
+    Private Sub SyncToolbarSelection(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            Cursor = Cursors.WaitCursor
+
+            Dim checkBox As CheckBox = DirectCast(sender, CheckBox)
+            Dim savedValue As String = CStr(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413767)))
+
+            For Each toolbar As Coolbar In Coolbars
+                ' Matches if the dock position appears anywhere in the checkbox name. The handler
+                ' below requires it at the end of the name.
+                If Not checkBox.Name.Contains(toolbar._dockPosition.ToString()) Then Continue For
+
+                ' Indexing (0) throws if no control with this name exists; the Catch below reports
+                ' that.
+                Dim toolbarCheckBox As CheckBox = DirectCast(Controls.Find(StringTable.GetString(-2071420261) & toolbar._dockPosition.ToString(), True)(0), CheckBox)
+                toolbarCheckBox.Enabled = checkBox.Checked
+                If checkBox.Checked Then
+                    ' The stored value is one string of dock position names joined without
+                    ' separators, so membership is a substring test. Checking appends the name
+                    ' once; unchecking removes every occurrence.
+                    If Not savedValue.Contains(toolbar._dockPosition.ToString()) Then savedValue += toolbar._dockPosition.ToString()
+                Else
+                    If savedValue.Contains(toolbar._dockPosition.ToString()) Then savedValue = savedValue.Replace(toolbar._dockPosition.ToString(), String.Empty)
+                End If
+
+                'save new values:
+                My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413767), savedValue)
+
+                toolbar.UpdateLayout(False)
+
+                ' The toolbar stays on top unless it auto-hides and is not pinned.
+                toolbar.TopMost = Not toolbar._autoHide2 OrElse toolbar._pinnedOnTop
+                ' Only the first toolbar whose dock position matches the sender's name is updated
+                ' and saved.
+                Exit For
+            Next
+        Catch ex As Exception
+            Dim errMsg As String = StringTable.GetString(-2071404053) & ex.Message
+            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(errMsg, vbCritical)
+        Finally
+            Cursor = Cursors.Default
+        End Try
+    End Sub
+
+    Private Sub SyncToolbarSelectionByEnd(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            Cursor = Cursors.WaitCursor
+
+            Dim checkBox As CheckBox = DirectCast(sender, CheckBox)
+            Dim savedValue As String = CStr(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413867)))
+
+            For Each toolbar As Coolbar In Coolbars
+                If Not checkBox.Name.EndsWith(toolbar._dockPosition.ToString()) Then Continue For
+
+                Dim toolbarCheckBox As CheckBox = DirectCast(Controls.Find(StringTable.GetString(-2071420261) & toolbar._dockPosition.ToString(), True)(0), CheckBox)
+                If checkBox.Checked Then
+                    If Not savedValue.Contains(toolbar._dockPosition.ToString()) Then savedValue += toolbar._dockPosition.ToString()
+                Else
+                    If savedValue.Contains(toolbar._dockPosition.ToString()) Then savedValue = savedValue.Replace(toolbar._dockPosition.ToString(), String.Empty)
+                End If
+
+                'save new values:
+                My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413867), savedValue)
+
+                toolbar.UpdateLayout(False)
+
+                toolbar.TopMost = Not toolbar._autoHide2 OrElse toolbar._pinnedOnTop
+                Exit For
+            Next
+        Catch ex As Exception
+            Dim errMsg As String = StringTable.GetString(-2071404123) & ex.Message
+            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(errMsg, vbCritical)
+        Finally
+            Cursor = Cursors.Default
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Unsorted "
+
+    Private Sub SaveOptionOne(ByVal sender As Object, ByVal e As EventArgs)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413946), LogCheckBox.Checked)
+    End Sub
+
+    Private Sub SaveOptionTwo(ByVal sender As Object, ByVal e As EventArgs)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413925), ShowHiddenCheckBox.Checked)
+    End Sub
+
+    Private Sub SaveOptionThree(ByVal sender As Object, ByVal e As EventArgs)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414358), PreviewCheckBox.Checked)
+    End Sub
+
+    Private Sub ConfirmApplyShellLaunch(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            Cursor = Cursors.WaitCursor
+
+            ' The choice is saved before the prompt. Answering No keeps the new setting but leaves
+            ' existing shortcuts unchanged.
+            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414461), AutoSaveCheckBox2.Checked)
+
+            ' When ErrorLogger.ConfirmExit is True, the setting is saved with no prompt and no
+            ' shortcut is touched.
+            Dim showWarning As Boolean = Not ErrorLogger.ConfirmExit
+            If Not showWarning Then Return
+
+            Dim message As String = String.Empty
+            If AutoSaveCheckBox2.Checked Then
+                message = StringTable.GetString(-2071404188)
+            Else
+                message = StringTable.GetString(-2071404259)
+            End If
+            message &= StringTable.GetString(-2071403812)
+
+            Select Case MsgBox(message, vbQuestion + vbYesNo + vbDefaultButton2)
+                Case MsgBoxResult.Yes
+                    Cursor = Cursors.WaitCursor
+                    For Each toolbar As Coolbar In Coolbars
+                        For Each link As XmlShortcut In toolbar._layout.ReadXml(True)
+                            ' The extension is compared in lower case, and only links whose file
+                            ' still exists are changed.
+                            If link.Shortcut.ToLower.EndsWith(StringTable.GetString(-2071416912)) AndAlso File.Exists(link.Shortcut) Then
+                                link.LaunchShellShortcut = AutoSaveCheckBox2.Checked
+                            End If
+                        Next
+                        ' Every toolbar's layout is written back, even when none of its links
+                        ' changed.
+                        toolbar._layout.SaveToXml(String.Empty)
+                    Next
+                Case MsgBoxResult.No
+                    Return
+            End Select
+
+        Catch ex As Exception
+            Dim errMsg As String = StringTable.GetString(-2071403879) & ex.Message
+            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(errMsg, vbCritical)
+        Finally
+            Cursor = Cursors.Default
+        End Try
+    End Sub
+
+    Private Sub SaveOptionFour(ByVal sender As Object, ByVal e As EventArgs)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414437), GetEnableCheckBox.Checked)
+    End Sub
+
+    Private Sub SaveOptionAndReset(ByVal sender As Object, ByVal e As EventArgs)
+        Cursor = Cursors.WaitCursor
+
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414677), ShowHintsCheckBox.Checked)
+        ErrorLogger.Reset(ShowHintsCheckBox.Checked)
+
+        Cursor = Cursors.Default
+    End Sub
+
+    Private Sub SaveOptionFive(ByVal sender As Object, ByVal e As EventArgs)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414780), GetSecondCheckBox.Checked)
+    End Sub
+
+    Private Sub SaveOptionSix(ByVal sender As Object, ByVal e As EventArgs)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414766), EnableCheckBox.Checked)
+    End Sub
+
+    Private Sub CheckForUpdatesClick(ByVal sender As Object, ByVal e As EventArgs)
+        My.Forms.frmUpdate.CheckUpdates(True, False)
+    End Sub
+
+    Private Sub ResetStoredPath(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            Cursor = Cursors.WaitCursor
+
+            Dim resetDefaultValues As Boolean = False
+            ' With nothing stored, only an information message is shown and nothing is reset.
+            If My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)) = String.Empty Then
+                MsgBox(StringTable.GetString(-2071403942), MsgBoxStyle.Information)
+            Else
+                resetDefaultValues = MsgBox(StringTable.GetString(-2071404031) & My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)), MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes
+            End If
+
+            If resetDefaultValues Then
+                My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414740), String.Empty)
+                ' Unlike the other handlers, this one writes the store out at once.
+                My.Application.SettingsStore.Save(String.Empty)
+                MsgBox(StringTable.GetString(-2071403576), MsgBoxStyle.Information)
+            End If
+
+        Catch ex As Exception
+            Dim errMsg As String = StringTable.GetString(-2071403645) & ex.Message
+            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(errMsg, vbCritical)
+        Finally
+            Cursor = Cursors.Default
+        End Try
+    End Sub
+
+    Private Sub SaveActiveOption(ByVal sender As Object, ByVal e As EventArgs)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414306), AutoStartCheckBox.Checked)
+
+        ' The hint tooltip is active only while this option is checked.
+        Me.GetHintToolTip.Active = AutoStartCheckBox.Checked
+    End Sub
+
+    Private Sub SaveVisibleOption(ByVal sender As Object, ByVal e As EventArgs)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414335), GetFirstCheckBox.Checked)
+
+        Me.TrayIcon.Visible = GetFirstCheckBox.Checked
+    End Sub
+
+    Private Sub ApplyMainTimerInterval(ByVal sender As Object, ByVal e As EventArgs)
+        ' While ErrorLogger.SaveWindowState is True, changes to this control are neither saved nor
+        ' applied.
+        If ErrorLogger.SaveWindowState Then Return
+
+        Try
+            ' The value is stored before it is applied. An interval of zero or less makes the
+            ' timer throw, and then the stored value is one that was never applied.
+            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414278), IntervalUpDown.Value)
+            RefreshTimer3.Interval = CInt(IntervalUpDown.Value)
+
+        Catch ex As Exception
+            Dim errMsg As String = StringTable.GetString(-2071403605) & ex.Message
+            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(errMsg, vbCritical)
+        End Try
+    End Sub
+
+    Private Sub SaveAndApplyFlagOption(ByVal sender As Object, ByVal e As EventArgs)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414377), ShowIconsCheck.Checked)
+
+        ErrorLogger.IsCompact = ShowIconsCheck.Checked
+        If ErrorLogger.IsCompact Then ErrorLogger.ApplyCompact()
+    End Sub
+
+    Private Sub UpdateMemoryTooltip(ByVal sender As Object, ByVal e As EventArgs)
+        ' The limit is shown in three scales. For example, 2097152 shows as 2097152, 2048 and 2.
+        Dim tip As String = Format(GetLimitUpDown.Value, StringTable.GetString(-2071403696)) & _
+            StringTable.GetString(-2071403666) & _
+            Format(CDbl(GetLimitUpDown.Value) / 1024, StringTable.GetString(-2071403696)) & _
+            StringTable.GetString(-2071403650) & _
+            Format(CDbl(GetLimitUpDown.Value) / 1048576, StringTable.GetString(-2071403696)) & _
+            StringTable.GetString(-2071403775)
+        GetHintToolTip.SetToolTip(GetHintLabel2, tip)
+
+        ' The tooltip above is refreshed even while saving is suspended.
+        If ErrorLogger.SaveWindowState Then Return
+
+        Try
+            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414514), GetLimitUpDown.Value)
+            ' CInt throws OverflowException for a value above Integer.MaxValue; the Catch reports
+            ' it.
+            ErrorLogger.MaxCacheBytes = CInt(GetLimitUpDown.Value)
+        Catch ex As Exception
+            Dim errMsg As String = StringTable.GetString(-2071403753) & ex.Message
+            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(errMsg, vbCritical)
+        End Try
+    End Sub
+
+    Private Sub SaveFlagOption(ByVal sender As Object, ByVal e As EventArgs)
+        If ErrorLogger.SaveWindowState Then Return
+
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414413), GetShowGridCheckBox.Checked)
+        ErrorLogger.IsDirty = GetShowGridCheckBox.Checked
+    End Sub
+
+    Private Sub SaveCompactOption(ByVal sender As Object, ByVal e As EventArgs)
+        ' Also skipped while ErrorLogger.StartMinimized is True.
+        If ErrorLogger.SaveWindowState OrElse ErrorLogger.StartMinimized Then Return
+
+        ' Both radio states are stored, so the two settings always agree with each other.
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414512), GetRightRadio.Checked)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414486), GetLeftRadio.Checked)
+        ErrorLogger.ShowStatusBar = GetRightRadio.Checked
+    End Sub
+
+    Private Sub ToggleDependentControls(ByVal sender As Object, ByVal e As EventArgs)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413679), AutoSaveCheckBox.Checked)
+
+        ' The dependent groups and the fade checkbox are usable only while this option is checked.
+        Me.GetOptionsGroup.Enabled = AutoSaveCheckBox.Checked
+        GetActionsGroup.Enabled = AutoSaveCheckBox.Checked
+        SecondGroupBox.Enabled = AutoSaveCheckBox.Checked
+        FadeDialogCheckBox.Enabled = AutoSaveCheckBox.Checked
+    End Sub
+
+    Private Sub SaveEnabledOption(ByVal sender As Object, ByVal e As EventArgs)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413651), FadeDialogCheckBox.Checked)
+    End Sub
+
+    Private Sub ApplyToolbarTimerInterval(ByVal sender As Object, ByVal e As EventArgs)
+        If ErrorLogger.SaveWindowState Then Return
+
+        Try
+            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413638), DelaySpinner.Value)
+            DelayTimer.Interval = CInt(DelaySpinner.Value)
+            ' Every open toolbar gets the same delay as the form's own timer.
+            For i As Integer = 0 To Coolbars.Length - 1
+                Coolbars(i).GetFirstTimer.Interval = CInt(DelaySpinner.Value)
+            Next
+        Catch ex As Exception
+            Dim errMsg As String = StringTable.GetString(-2071403717) & ex.Message
+            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(errMsg, vbCritical)
+        End Try
+    End Sub
+
+    Private Sub ApplyToolbarAnimationInterval(ByVal sender As Object, ByVal e As EventArgs)
+        If ErrorLogger.SaveWindowState Then Return
+
+        Try
+            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413706), LevelSpinner.Value)
+
+            FadeOutTimer.Interval = CInt(LevelSpinner.Value)
+
+            ' Every open toolbar gets the same interval as the form's fade timer.
+            For i As Integer = 0 To Coolbars.Length - 1
+                Coolbars(i).GetSecondTimer.Interval = CInt(LevelSpinner.Value)
+            Next
+        Catch ex As Exception
+            Dim errMsg As String = StringTable.GetString(-2071403296) & ex.Message
+            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(errMsg, vbCritical)
+        End Try
+    End Sub
+
+    Private Sub SetPrimaryOpacity(ByVal sender As Object, ByVal e As EventArgs)
+        ' The slider works in permille. For example, 500 gives 0.5, shown as 50.
+        ErrorLogger.ScrollSpeed = BalanceTrackBar.Value / 1000
+        FadeStep = ErrorLogger.ScrollSpeed
+        FooterLabel.Text = CStr(ErrorLogger.ScrollSpeed * 100) & StringTable.GetString(-2071403372)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413742), ErrorLogger.ScrollSpeed)
+    End Sub
+
+    Private Sub SetSecondaryOpacity(ByVal sender As Object, ByVal e As EventArgs)
+        ErrorLogger.ZoomLevel = VolumeTrackBar2.Value / 1000
+        SecondaryOpacity = ErrorLogger.ZoomLevel
+        SubtitleLabel.Text = CStr(ErrorLogger.ZoomLevel * 100) & StringTable.GetString(-2071403372)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413299), ErrorLogger.ZoomLevel)
+    End Sub
+
+    Private Sub ApplyToolbarOpacity(ByVal sender As Object, ByVal e As EventArgs)
+        ' This slider works in percent. For example, 85 gives 0.85.
+        ErrorLogger.OpacityLevel = VolumeTrackBar.Value / 100
+        SecondGroupBox.Text = StringTable.GetString(-2071403364) & CStr(ErrorLogger.OpacityLevel * 100) & StringTable.GetString(-2071403372)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413280), ErrorLogger.OpacityLevel)
+
+        For Each toolbar As Coolbar In Coolbars
+            ' Only enabled, visible toolbars that are refreshing or auto-hiding take the new
+            ' opacity.
+            If toolbar.Enabled AndAlso _
+                toolbar.Visible AndAlso _
+                (toolbar._isRefreshing2 OrElse toolbar._autoHide2) _
+            Then
+                ' The refresh flag is replaced by the checkbox state. Once it is cleared, a
+                ' toolbar is only updated again here while it auto-hides.
+                toolbar._isRefreshing2 = DebugCheckBox.Checked
+                ' Subtracting 0.0001 keeps the toolbar just under full opacity, so a slider at 100
+                ' gives 0.9999 rather than 1.0.
+                toolbar.Opacity = ErrorLogger.OpacityLevel - 0.0001
+            End If
+        Next
+    End Sub
+
+    Private Sub SetSliderPermille(ByRef slider As TrackBar, ByVal value As Double)
+        Try
+            ' For example, 0.5 becomes 500. TrackBar.Value throws ArgumentOutOfRangeException when
+            ' the result is outside the slider's Minimum to Maximum.
+            slider.Value = CInt(value * 1000)
+        Catch ex As Exception
+            Dim errMsg As String = StringTable.GetString(-2071403337) & ex.Message
+            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(errMsg, vbCritical)
+            ' The fallback is 50 permille, which is 0.05. It must lie within the slider's range,
+            ' or this line throws out of the Catch.
+            slider.Value = 50
+        End Try
+    End Sub
+
+    Private Sub SetSliderPercent(ByRef slider As TrackBar, ByVal value As Double)
+        Try
+            ' For example, 0.85 becomes 85. A result outside the slider's range throws and falls
+            ' back below.
+            slider.Value = CInt(value * 100)
+        Catch ex As Exception
+            Dim errMsg As String = StringTable.GetString(-2071403417) & ex.Message
+            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(errMsg, vbCritical)
+            ' The fallback is 100 percent, which is 1.0. It must lie within the slider's range.
+            slider.Value = 100
+        End Try
+    End Sub
+
+#End Region
+
+End Class

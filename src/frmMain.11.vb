@@ -1,0 +1,370 @@
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+
+#Region "For TransColor..."
+
+    Private Sub ApplyCheckedState(ByVal sender As Object, ByVal e As EventArgs)
+        For Each bar In Coolbars
+            ' This flag follows the checkbox on every bar, whether or not the bar is shown below.
+            bar._isRefreshing2 = DebugCheckBox.Checked
+            ' A bar is shown only while the box is checked and the bar is enabled. It must also be
+            ' hidden or have its second timer running.
+            If (DebugCheckBox.Checked AndAlso Not (bar.Visible AndAlso Not bar.GetSecondTimer.Enabled)) Then
+                If (bar.Enabled) Then
+                    bar.ShowBar()
+                End If
+            End If
+        Next
+    End Sub
+
+    Private Sub DisableAndFadeOut(ByVal sender As Object, ByVal e As EventArgs)
+        Me.DebugCheckBox.Checked = False
+        ' Pending store changes are saved only when something changed, and before the window fades
+        ' out.
+        If (AppContext.Current.Store.IsDirty) Then
+            AppContext.Current.Store.Save(String.Empty)
+        End If
+        Me.FadeOut()
+        If (AppSettings.IsCompact) Then
+            AppSettings.ApplyCompact()
+        End If
+    End Sub
+
+#End Region
+
+    
+    '---- For Texts
+
+    Private Sub UpdateStatusText()
+        Me.GetCaptionLabel.Text = "alarm set for " & AppSettings.AlarmTime
+        ' One is added to DaysLeft before display, so 0 shows as "to be completed in 1".
+        Me.GetValueLabel.Text = "to be completed in " & (AppSettings.DaysLeft + 1)
+    End Sub
+
+    Private Sub RefreshWindowInfo(ByVal sender As Object, ByVal e As EventArgs)
+        ' Static locals keep their values between polls, so one CoolbarState is reused instead of
+        ' being created on each call.
+        Static CursorPoint As NativeMethods.CoolbarState = New NativeMethods.CoolbarState()
+        Static ForegroundWindowHandle As String
+        Static WindowUnderCursor As String
+        CursorPoint.X = Windows.Forms.Cursor.Position.X
+        CursorPoint.Y = Windows.Forms.Cursor.Position.Y
+        ForegroundWindowHandle = "Cursor Winow: " & Hex(NativeMethods.GetForegroundWindow().ToInt32())
+        WindowUnderCursor = "Relative to Screen Control: " & Hex(NativeMethods.WindowFromPoint(CursorPoint).ToInt32())
+        ' Labels are assigned only when the text differs, so an unchanged label is left alone on
+        ' each poll.
+        If ForegroundWindowHandle <> StatusLabel.Text Then
+            StatusLabel.Text = ForegroundWindowHandle
+        End If
+        If WindowUnderCursor <> GetInfoLabel.Text Then
+            GetInfoLabel.Text = WindowUnderCursor
+        End If
+    End Sub
+
+
+    Private Sub StopPollTimer(ByVal sender As Object, ByVal e As EventArgs)
+        Me.RefreshTimer2.Enabled = False
+    End Sub
+
+    Private Sub DisableAndRunSafely(ByVal sender As Object, ByVal e As EventArgs)
+        ' The timer is stopped before hiding, so no further tick runs. Any error from hiding the
+        ' bars is ignored.
+        Me.RefreshTimer.Enabled = False
+        Try
+            Me.HideCoolbars()
+        Catch
+        End Try
+    End Sub
+
+    Friend Sub ApplyUpDownIntervals(ByVal sender As Object, ByVal e As EventArgs)
+        ' While either setting is on, changes to the numerics are neither stored nor applied.
+        If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
+            Try
+                For Each bar In Coolbars
+                    ' Only a bar whose dock position text is part of the sender's Name is changed.
+                    ' If no bar matches, nothing is stored or applied.
+                    If (Not DirectCast(sender, NumericUpDown).Name.Contains(bar._dockPosition.ToString)) Then
+                        Continue For
+                    End If
+                    ' The four values are joined with colons, for example 1000, 1000, 900 and 900
+                    ' are stored as "1000:1000:900:900". This is written only when a bar matches.
+                    AppContext.Current.Store.SetValue("AlarmIntervals", _
+                    Me.GetDepthNumeric.Value & ":" & _
+                    Me.GetMarginNumeric.Value & ":" & _
+                    Me.GetWidthNumeric.Value & ":" & _
+                    Me.GetHeightNumeric.Value)
+                    ' Timer.Interval rejects values below 1, so zero or negative input is clamped
+                    ' to 1. Convert.ToInt32 rounds a decimal to the nearest whole number, with
+                    ' ties to even (2.5 gives 2).
+                    If DirectCast(sender, NumericUpDown).Value > 0 Then
+                        bar.FirstTimer.Interval = Convert.ToInt32(DirectCast(sender, NumericUpDown).Value)
+                    Else
+                        bar.FirstTimer.Interval = 1
+                    End If
+                    ' Only the first matching bar is updated.
+                    Exit For
+                Next
+            Catch ex As Exception
+                ' Errors are shown to the user instead of leaving the event handler.
+                MsgBox("Please note on the following, before continuing:" + vbNewLine + ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.OkOnly)
+            End Try
+        End If
+    End Sub
+
+    Friend Sub ApplyUpDownIntervalsAlt(ByVal sender As Object, ByVal e As EventArgs)
+        If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
+            Try
+                For Each bar In Coolbars
+                    If (Not DirectCast(sender, NumericUpDown).Name.Contains(bar._dockPosition.ToString)) Then
+                        Continue For
+                    End If
+                    AppContext.Current.Store.SetValue("AlarmIntervalsCount", _
+                    Me.FirstSoundCountNumeric.Value & ":" & _
+                    Me.GetThresholdNumeric.Value & ":" & _
+                    Me.GetOpacityNumeric.Value & ":" & _
+                    Me.GetSpacingNumeric.Value)
+                    If DirectCast(sender, NumericUpDown).Value > 0 Then
+                        bar.SecondTimer.Interval = Convert.ToInt32((DirectCast(sender, NumericUpDown).Value))
+                    Else
+                        bar.SecondTimer.Interval = 1
+                    End If
+                    Exit For
+                Next
+            Catch ex As Exception
+                MsgBox("Please note on the following, before continuing:" + vbNewLine + ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.OkOnly)
+            End Try
+        End If
+    End Sub
+
+    Private Sub ApplyUpDownEnabled(ByVal sender As Object, ByVal e As EventArgs)
+        If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
+            Try
+                Me.Cursor = Windows.Forms.Cursors.WaitCursor
+                For Each bar In Coolbars
+                    If (Not DirectCast(sender, NumericUpDown).Name.Contains(bar._dockPosition.ToString)) Then
+                        Continue For
+                    End If
+                    AppContext.Current.Store.SetValue("Alarms", _
+                    Me.GetPaddingNumeric.Value & ":" & _
+                    Me.GetBorderNumeric.Value & ":" & _
+                    Me.GetRadiusNumeric.Value & ":" & _
+                    Me.FourthCheckTimeNumeric.Value)
+                    ' Zero or a negative value is ignored, so the bar keeps its current offset and
+                    ' is not refreshed.
+                    If DirectCast(sender, NumericUpDown).Value > 0 Then
+                        bar.DockOffset(Convert.ToInt32(DirectCast(sender, NumericUpDown).Value))
+                        bar.RefreshBar(True)
+                    End If
+                    Exit For
+                Next
+            Catch ex As Exception
+                MsgBox("Please note on the following, before continuing:" + vbNewLine + ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.OkOnly)
+            Finally
+                ' The Finally block restores the cursor even when the change fails.
+                Me.Cursor = Windows.Forms.Cursors.Default
+            End Try
+        End If
+    End Sub
+
+    Private Sub ApplyUpDownIndexValues(ByVal sender As Object, ByVal e As EventArgs)
+        If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
+            Try
+                For Each bar In Coolbars
+                    If (Not DirectCast(sender, NumericUpDown).Name.Contains(bar._dockPosition.ToString)) Then
+                        Continue For
+                    End If
+                    AppContext.Current.Store.SetValue("AlarmSounds", _
+                    Me.FourthNumericUpDown.Value & ":" & _
+                    Me.FifthNumericUpDown.Value & ":" & _
+                    Me.SecondNumericUpDown.Value & ":" & _
+                    Me.FourthFadeNumeric.Value)
+                    ' Zero is accepted for spacing, unlike the timer and offset handlers, which
+                    ' need a positive value.
+                    If DirectCast(sender, NumericUpDown).Value >= 0 Then
+                        bar.Spacing = Convert.ToInt32((DirectCast(sender, NumericUpDown).Value))
+                    End If
+                    Exit For
+                Next
+            Catch ex As Exception
+                MsgBox("Please note on the following, before continuing:" + vbNewLine + ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.OkOnly)
+            End Try
+        End If
+    End Sub
+
+    Private Sub PromptForGroupOne(ByVal sender As Object, ByVal e As EventArgs)
+        Do
+            Try
+                Dim input As String = InputBox("Enter a number value that denotes the number of" + vbNewLine + "counts to set all the alarm count intervals." + vbNewLine + vbNewLine + "Values between 900 - 10000 are recommended.", "Counting Intervals Will Be Set To...", 0)
+                ' InputBox returns an empty string on Cancel or blank input, which ends the loop
+                ' without changes. Any other failure shows a message and asks again.
+                If (input = String.Empty) Then
+                    Exit Do
+                End If
+                ' Non-numeric text is thrown here so it reaches the same message box as an
+                ' out-of-range value.
+                If Not IsNumeric(input) Then
+                    Throw New Exception("Please enter a valid number value...only.")
+                End If
+                ' Each Value setter throws if the number is outside that control's
+                ' Minimum..Maximum. Controls assigned before the failing one keep the new value.
+                ' The message reports only the first control's bounds.
+                Me.GetDepthNumeric.Value = Val(input)
+                Me.GetMarginNumeric.Value = Val(input)
+                Me.GetWidthNumeric.Value = Val(input)
+                Me.GetHeightNumeric.Value = Val(input)
+                Exit Do
+            Catch ex As Exception
+                MsgBox("Cannot set out of bounds value, please note the following before continuing:" + vbNewLine + _
+                "For counting intervals setting." + vbNewLine + _
+                "The minimum possible value is " & Me.GetDepthNumeric.Minimum & "," + vbNewLine + _
+                "and the maximum possible value is " & Me.GetDepthNumeric.Maximum & ", inclusively.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
+            End Try
+        Loop
+    End Sub
+
+    Private Sub PromptForGroupTwo(ByVal sender As Object, ByVal e As EventArgs)
+        Do
+            Try
+                Dim input As String = InputBox("Enter a number value that denotes the number of" + vbNewLine + "counts to set all the alarm sound counts to repeat." + vbNewLine + vbNewLine + "Default value of 3 is recommended.", "Sound Counting Intervals Will Be Set To...", 0)
+                If (input = String.Empty) Then
+                    Exit Do
+                End If
+                If Not IsNumeric(input) Then
+                    Throw New Exception("Please enter a valid number value...only.")
+                End If
+                Me.FirstSoundCountNumeric.Value = Val(input)
+                Me.GetThresholdNumeric.Value = Val(input)
+                Me.GetOpacityNumeric.Value = Val(input)
+                Me.GetSpacingNumeric.Value = Val(input)
+                Exit Do
+            Catch ex As Exception
+                MsgBox("Cannot set out of bounds value, please note the following before continuing:" + vbNewLine + _
+                "For sound counting setting." + vbNewLine + _
+                "The minimum possible value is " & Me.FirstSoundCountNumeric.Minimum & "," + vbNewLine + _
+                "and the maximum possible value is " & Me.FirstSoundCountNumeric.Maximum & ", inclusively.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
+            End Try
+        Loop
+    End Sub
+
+    Private Sub PromptForGroupThree(ByVal sender As Object, ByVal e As EventArgs)
+        Do
+            Try
+                Me.Cursor = Windows.Forms.Cursors.WaitCursor
+                Dim input As String = InputBox("Enter a time value that denotes the time of" + vbNewLine + "next check for all the scheduled alarms." + vbNewLine + vbNewLine + "Values between 180 - 2880 are recommended, in minutes.", "Schedule Alarm Check Times Will Be Set To...", 180)
+                If (input = String.Empty) Then
+                    Exit Do
+                End If
+                If Not IsNumeric(input) Then
+                    Throw New Exception("Please enter a valid number value...only.")
+                End If
+                Me.GetPaddingNumeric.Value = Val(input)
+                Me.GetBorderNumeric.Value = Val(input)
+                Me.GetRadiusNumeric.Value = Val(input)
+                Me.FourthCheckTimeNumeric.Value = Val(input)
+                Exit Do
+            Catch ex As Exception
+                MsgBox("Cannot set out of bounds value, please note the following before continuing:" + vbNewLine + _
+                "For the next check in time for scheduled alarms." + vbNewLine + _
+                "The minimum possible value is " & Me.GetPaddingNumeric.Minimum & "," + vbNewLine + _
+                "and the maximum possible value is " & Me.GetPaddingNumeric.Maximum & ", inclusively.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
+            Finally
+                ' This resets the cursor on every pass, including the pass that exits the loop.
+                Me.Cursor = Windows.Forms.Cursors.Default
+            End Try
+        Loop
+    End Sub
+
+    Private Sub PromptForGroupFour(ByVal sender As Object, ByVal e As EventArgs)
+        Do
+            Try
+                Me.Cursor = Windows.Forms.Cursors.WaitCursor
+                Dim input As String = InputBox("Enter a time value that denotes the volume decrement" + vbNewLine + "duration for all the decreasing alarm sounds." + vbNewLine + vbNewLine + "Values between 0 - 7500 are recommended, in milliseconds.", "Sound Volume Fade Out Will Be Set To...", 0)
+                If (input = String.Empty) Then
+                    Exit Do
+                End If
+                If Not IsNumeric(input) Then
+                    Throw New Exception("Please enter a valid number value...only.")
+                End If
+                Me.FourthNumericUpDown.Value = Val(input)
+                Me.FifthNumericUpDown.Value = Val(input)
+                Me.SecondNumericUpDown.Value = Val(input)
+                Me.FourthFadeNumeric.Value = Val(input)
+                Exit Do
+            Catch ex As Exception
+                MsgBox("Cannot set out of bounds value, please note the following before continuing:" + vbNewLine + _
+                "For sound volume fade out interval setting." + vbNewLine + _
+                "The minimum possible value is " & Me.FourthNumericUpDown.Minimum & "," + vbNewLine + _
+                "and the maximum possible value is " & Me.FourthNumericUpDown.Maximum & ", inclusively.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
+            Finally
+                Me.Cursor = Windows.Forms.Cursors.Default
+            End Try
+        Loop
+    End Sub
+
+    Private Sub OnNoOpOne(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
+
+    Private Sub OnNoOpTwo(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
+
+
+    Private Sub SaveComboSelection0(ByVal sender As Object, ByVal e As EventArgs)
+        ' While this setting is on, a combo change is neither saved nor applied.
+        If AppSettings.MinimizeToTray Then Return
+        ' Each combo box writes to a fixed bar index (0 to 3), so Coolbars must hold at least four
+        ' bars.
+        Me.Coolbars(0)._settings.SetValue(StringTable.GetString(-2071418312), Me.GetFontComboBox.SelectedIndex)
+        Coolbars(0).RefreshBar(False)
+    End Sub
+    Private Sub SaveComboSelection1(ByVal sender As Object, ByVal e As EventArgs)
+        If AppSettings.MinimizeToTray Then Return
+        Me.Coolbars(1)._settings.SetValue(StringTable.GetString(-2071418312), Me.GetColorComboBox.SelectedIndex)
+        Coolbars(1).RefreshBar(False)
+    End Sub
+    Private Sub SaveComboSelection2(ByVal sender As Object, ByVal e As EventArgs)
+        If AppSettings.MinimizeToTray Then Return
+        Me.Coolbars(2)._settings.SetValue(StringTable.GetString(-2071418312), Me.GetSizeComboBox.SelectedIndex)
+        Coolbars(2).RefreshBar(False)
+    End Sub
+    Private Sub SaveComboSelection3(ByVal sender As Object, ByVal e As EventArgs)
+        If AppSettings.MinimizeToTray Then Return
+        Me.Coolbars(3)._settings.SetValue(StringTable.GetString(-2071418312), Me.GetThemeComboBox.SelectedIndex)
+        Coolbars(3).RefreshBar(False)
+    End Sub
+
+    Public Sub FadeIn()
+        ' Fading happens only when both store flags are true. Otherwise the window is shown at
+        ' once.
+        If CBool(AppContext.Current.Store.GetValue(StringTable.GetString(-2071413679))) AndAlso CBool(AppContext.Current.Store.GetValue(StringTable.GetString(-2071413651))) Then
+            ' A window already fully shown restarts the fade from 0. A lower opacity, such as one
+            ' left by an interrupted fade-out, fades in from where it is.
+            If Me.Opacity >= 0.9999 Then
+                Opacity = 0
+            End If
+            Me.Show()
+            ' The fade-out timer is stopped first so the two timers do not change Opacity against
+            ' each other.
+            If FadeOutTimer.Enabled Then
+                FadeOutTimer.Enabled = False
+            End If
+            ' The fade step is read again from the store each time a fade starts, so a changed
+            ' setting takes effect on the next fade.
+            FadeStep = CDbl(AppContext.Current.Store.GetValue(StringTable.GetString(-2071413742)))
+            FadeInTimer.Enabled = True
+        Else
+            If FadeInTimer.Enabled Then
+                FadeInTimer.Enabled = False
+            End If
+            ' Without fading, the form is shown almost transparent and repainted first, then
+            ' raised to 0.9999 so it appears already drawn.
+            Opacity = 0.01
+            Me.Show()
+            Me.Refresh()
+            ' 0.9999 counts as fully shown here, matching the check in the fade branch. Staying
+            ' below 1 keeps the form a layered window.
+            Opacity = 0.9999
+        End If
+    End Sub
+
+End Class

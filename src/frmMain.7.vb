@@ -1,0 +1,295 @@
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+
+#Region " Coolbar Properties "
+
+#End Region
+
+
+#Region " Functions "
+
+    ''' <summary>
+    ''' Loads settings and shortcuts for every slot in Coolbars. Returns False on the first failed
+    ''' shortcut load or unhandled error; bars already processed stay loaded.
+    ''' </summary>
+    Private Function LoadBars() As Boolean
+        Try
+            Dim UsedDockPositions As New List(Of Coolbar.DockPosition)
+
+            ' /// ADD COOLBARS
+            For n As Integer = 0 To Me.Coolbars.Length - 1
+
+                If Not IsNothing(Me.Coolbars(n)) Then
+
+                    ' On a reload the old stores are cleared and released before new ones replace
+                    ' them.
+                    Me.Coolbars(n)._settings.GetSettings(True).Clear()
+                    Me.Coolbars(n)._settings = Nothing
+                    Me.Coolbars(n)._layout.GetShortcuts(True).Clear()
+                    Me.Coolbars(n)._layout = Nothing
+
+                Else
+
+                    Me.Coolbars(n) = New Coolbar
+                    ' The name must match the suffix of the controls looked up further down, and
+                    ' it is also used in the file paths.
+                    Me.Coolbars(n).Name = StringTable.GetString(-2071418343) & CStr(n + 1)
+
+                End If
+
+                With Me.Coolbars(n)
+
+                    Dim specVersionCuPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & StringTable.GetString(-2071414690) & Application.CompanyName & StringTable.GetString(-2071414690) & Application.ProductName & StringTable.GetString(-2071414690) & Me.Coolbars(n).Name & StringTable.GetString(-2071414682)
+                    Dim exeVersionCuFilepath As String = My.Application.Info.DirectoryPath & StringTable.GetString(-2071414690) & Me.Coolbars(n).Name & StringTable.GetString(-2071414682)
+
+                    ' AutoUpdate forces the profile path and ConfirmDelete forces the program
+                    ' folder. Otherwise the program-folder file is used only if it already exists.
+                    If AppSettings.AutoUpdate Then
+                        ._settings = New SettingsStore(specVersionCuPath)
+                    ElseIf AppSettings.ConfirmDelete Then
+                        ._settings = New SettingsStore(exeVersionCuFilepath)
+                    Else
+                        If System.IO.File.Exists(exeVersionCuFilepath) Then
+                            ._settings = New SettingsStore(exeVersionCuFilepath)
+                        Else
+                            ._settings = New SettingsStore(specVersionCuPath)
+                        End If
+                    End If
+
+                    AppSettings.ShowMessage(StringTable.GetString(-2071398549) & CStr(n + 1) & StringTable.GetString(-2071398652), False, AppSettings.LogLevel.Info)
+
+                    ._settings.Load()
+                    ' Slot n is the default edge, so bar 1 gets position 0, bar 2 gets position 1,
+                    ' and so on.
+                    ._settings.Add(StringTable.GetString(-2071420382), CType(n, Coolbar.DockPosition))
+                    ._settings.Add(StringTable.GetString(-2071398637), Color.FromKnownColor(Drawing.KnownColor.Control))
+                    ._settings.Add(StringTable.GetString(-2071417789), Color.FromKnownColor(Drawing.KnownColor.Control))
+                    ._settings.Add(StringTable.GetString(-2071417766), Color.FromKnownColor(Drawing.KnownColor.ControlText))
+                    ._settings.Add(StringTable.GetString(-2071417731), Color.FromKnownColor(Drawing.KnownColor.Control))
+                    ._settings.Add(StringTable.GetString(-2071417839), Color.FromKnownColor(Drawing.KnownColor.ControlText))
+                    ._settings.Add(StringTable.GetString(-2071417807), StringTable.GetString(-2071417592))
+                    ._settings.SetDefaultValue(StringTable.GetString(-2071417807), StringTable.GetString(-2071417592))
+                    ._settings.Add(StringTable.GetString(-2071417573), True)
+
+                    ' /// DOCK POSITION
+
+                    Try
+                        ' The loop does not stop at the first free edge, so the highest-numbered
+                        ' free edge is chosen. If bars 1 and 2 took 0 and 1, a clashing bar 3 gets
+                        ' 3. Any failure here keeps the stored value.
+                        If UsedDockPositions.Contains(CType(._settings.GetValue(StringTable.GetString(-2071420382)), Coolbar.DockPosition)) Then
+                            For q As Integer = 0 To 3
+                                If Not UsedDockPositions.Contains(CType(q, Coolbar.DockPosition)) Then
+                                    ._settings.SetValue(StringTable.GetString(-2071420382), CType(q, Coolbar.DockPosition))
+                                End If
+                            Next
+                        End If
+
+                    Catch
+
+                    End Try
+
+                    Try
+                        ._dockPosition = CType(._settings.GetValue(StringTable.GetString(-2071420382)), Coolbar.DockPosition)
+                    Catch
+                        ._dockPosition = CType(n, Coolbar.DockPosition)
+                    End Try
+
+                    ' The edge is recorded only after it is resolved, so later bars avoid it.
+                    UsedDockPositions.Add(._dockPosition)
+
+                    Try
+                        ' This is a substring test of the edge name against the stored text. A
+                        ' missing value gives False.
+                        ._autoHide2 = My.Application.Schema.GetValue(StringTable.GetString(-2071413767)).ToString().Contains(._dockPosition.ToString())
+                    Catch
+                        ._autoHide2 = False
+                    End Try
+
+                    ._settings.Add(StringTable.GetString(-2071418312), 0)
+
+                    ' This key is dropped from Schema on every load, and the per-bar key is
+                    ' dropped from the bar settings.
+                    If My.Application.Schema.Contains(StringTable.GetString(-2071418312)) Then My.Application.Schema.Remove(StringTable.GetString(-2071418312))
+                    If ._settings.Contains(StringTable.GetString(-2071413767)) Then ._settings.Remove(StringTable.GetString(-2071413767))
+
+                    ' The fourth bar (n = 3) is the only one given False here.
+                    If Not (n = 3) Then
+                        ._settings.Add(StringTable.GetString(-2071417632), True)
+                    Else
+                        ._settings.Add(StringTable.GetString(-2071417632), False)
+                    End If
+
+                    If CBool(._settings.GetValue(StringTable.GetString(-2071417573))) Then
+                        .GetFlowPanel().BorderStyle = BorderStyle.FixedSingle
+                    Else
+                        .GetFlowPanel().BorderStyle = BorderStyle.None
+                    End If
+
+                    ' Each list holds one value per edge and is indexed by the edge's numeric
+                    ' value. Empty entries are dropped, so later values shift left and a short
+                    ' list throws. There is no local Try, so an error ends the whole load.
+                    .DockOffset(CInt(My.Application.Schema.GetValue(StringTable.GetString(-2071413629)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition)))
+
+                    Try
+                        .Spacing = CInt(My.Application.Schema.GetValue(StringTable.GetString(-2071413592)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
+                    Catch ex As Exception
+                        Dim MsgStr As String = StringTable.GetString(-2071398616) & Me.Coolbars(n).Name & StringTable.GetString(-2071412790) & Me.Coolbars(n)._dockPosition.ToString() & StringTable.GetString(-2071402261) & ex.Message
+                        AppSettings.ShowMessage(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
+                        MsgBox(MsgStr, MsgBoxStyle.Critical)
+                        .Spacing = 0
+                    End Try
+
+                    Try
+                        Dim delayValue As Integer = CInt(My.Application.Schema.GetValue(StringTable.GetString(-2071413551)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
+                        ' Values below 1 become 1. For example, 0 or -5 gives an interval of 1.
+                        .FirstTimer.Interval = CInt(IIf(delayValue > 0, delayValue, 1))
+                    Catch ex As Exception
+                        Dim MsgStr As String = StringTable.GetString(-2071402255) & Me.Coolbars(n).Name & StringTable.GetString(-2071412790) & Me.Coolbars(n)._dockPosition.ToString() & StringTable.GetString(-2071402261) & ex.Message
+                        AppSettings.ShowMessage(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
+                        MsgBox(MsgStr, MsgBoxStyle.Critical)
+                        .FirstTimer.Interval = 1
+                    End Try
+
+                    Try
+                        Dim rateValue As Integer = CInt(My.Application.Schema.GetValue(StringTable.GetString(-2071413517)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
+                        .SecondTimer.Interval = CInt(IIf(rateValue > 0, rateValue, 1))
+                    Catch ex As Exception
+                        Dim MsgStr As String = StringTable.GetString(-2071402326) & Me.Coolbars(n).Name & StringTable.GetString(-2071412790) & Me.Coolbars(n)._dockPosition.ToString() & StringTable.GetString(-2071402261) & ex.Message
+                        AppSettings.ShowMessage(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
+                        MsgBox(MsgStr, MsgBoxStyle.Critical)
+                        .SecondTimer.Interval = 1
+                    End Try
+
+                    ' A button style kept in the bar settings is moved into Schema under key plus
+                    ' edge name, then removed, so this runs only once per file.
+                    If ._settings.Contains(StringTable.GetString(-2071418325)) Then
+                        My.Application.Schema.SetValue(StringTable.GetString(-2071418325) & ._dockPosition.ToString(), ._settings.GetValue(StringTable.GetString(-2071418325)))
+                        ._settings.Remove(StringTable.GetString(-2071418325))
+                    End If
+
+                    Try
+                        ' Because the key uses the edge name, a bar that moves edge picks up that
+                        ' edge's style.
+                        ._buttonStyle = CType(My.Application.Schema.GetValue(StringTable.GetString(-2071418325) & ._dockPosition.ToString()), CoolbarButton.ButtonStyles)
+                    Catch ex As Exception
+                        ._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon
+                    End Try
+
+                    ' /// COOLBAR ENABLED
+
+                    Try
+                        .Enabled = CBool(._settings.GetValue(StringTable.GetString(-2071417632)))
+                    Catch ex As Exception
+                        .Enabled = True
+                    End Try
+
+                    ' /// COOLBAR BACKCOLOR
+
+                    Try
+                        .SetPanelBackColor(CType(._settings.GetValue(StringTable.GetString(-2071398637)), Color))
+                    Catch
+
+                        .SetPanelBackColor(Color.FromKnownColor(Drawing.KnownColor.Control))
+
+                    End Try
+
+                    ' Find(...)(0) throws if no control with this name exists, which aborts the
+                    ' load through the outer Catch.
+                    Dim MiniSettingsButton As Button = CType(Me.Controls.Find(StringTable.GetString(-2071418021) & .Name, True)(0), Button)
+                    MiniSettingsButton.BackColor = .GetFlowPanel().BackColor
+
+                    Dim DisplayCheckbox As CheckBox = CType(Me.Controls.Find(StringTable.GetString(-2071418037) & .Name, True)(0), CheckBox)
+
+                    Try
+                        DisplayCheckbox.Checked = CBool(._settings.GetValue(StringTable.GetString(-2071417573)))
+                    Catch
+                        DisplayCheckbox.Checked = True
+                    End Try
+
+                    ' This runs after the settings and colours are applied and before the
+                    ' shortcuts are loaded.
+                    .RestoreControlStates()
+
+                    Dim specVersionCcPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & StringTable.GetString(-2071414690) & Application.CompanyName & StringTable.GetString(-2071414690) & Application.ProductName & StringTable.GetString(-2071414690) & Me.Coolbars(n).Name & StringTable.GetString(-2071402397)
+                    Dim exeVersionCcFilepath As String = My.Application.Info.DirectoryPath & StringTable.GetString(-2071414690) & Me.Coolbars(n).Name & StringTable.GetString(-2071402397)
+
+                    If AppSettings.AutoUpdate Then
+                        ._layout = New ShortcutStore(specVersionCcPath)
+                    ElseIf AppSettings.ConfirmDelete Then
+                        ._layout = New ShortcutStore(exeVersionCcFilepath)
+                    Else
+                        If System.IO.File.Exists(exeVersionCcFilepath) Then
+                            ._layout = New ShortcutStore(exeVersionCcFilepath)
+                        Else
+                            ._layout = New ShortcutStore(specVersionCcPath)
+                        End If
+                    End If
+
+                    ' A failed shortcut load stops here, so the remaining bars are left as they
+                    ' were.
+                    If Not ._layout.Load() Then Return False
+
+                    .RebuildToolbar()
+
+                    AppSettings.ShowMessage(StringTable.GetString(-2071402382), False, AppSettings.LogLevel.Info)
+
+                End With
+
+                ' This lets the window process messages between bars.
+                Application.DoEvents()
+
+            Next
+            Return True
+        Catch ex As Exception
+            Dim MsgStr As String = StringTable.GetString(-2071402480) & ex.Message
+            AppSettings.ShowMessage(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
+            MsgBox(MsgStr, MsgBoxStyle.Critical)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Copies general options from Schema into the options controls and AppSettings. It returns
+    ''' False if any step fails.
+    ''' </summary>
+    Private Function LoadSettings() As Boolean
+        Try
+            ' This stays True only while loading. The Finally block resets it on every path.
+            AppSettings.ConfirmExit = True
+            Try
+                GetLimitUpDown().Value = CDec(My.Application.Schema.GetValue(StringTable.GetString(-2071414514)))
+            Catch ex As Exception
+                Dim msgStr As String = StringTable.GetString(-2071402447) & ex.Message
+                AppSettings.ShowMessage(msgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
+                MsgBox(msgStr, MsgBoxStyle.Critical)
+                ' The value is reset to its default and read again. If that read also fails, the
+                ' outer Catch reports it.
+                My.Application.Schema.Reset(StringTable.GetString(-2071414514))
+                GetLimitUpDown().Value = CDec(My.Application.Schema.GetValue(StringTable.GetString(-2071414514)))
+            End Try
+
+            ' Convert.ToInt32 rounds the decimal to the nearest even integer on halves, so 2.5
+            ' becomes 2.
+            AppSettings.MaxCacheBytes = Convert.ToInt32(GetLimitUpDown().Value)
+            GetShowGridCheckBox().Checked = CBool(My.Application.Schema.GetValue(StringTable.GetString(-2071414413)))
+            AppSettings.IsDirty = GetShowGridCheckBox().Checked
+            GetRightRadio().Checked = CBool(My.Application.Schema.GetValue(StringTable.GetString(-2071414512)))
+            AppSettings.ShowStatusBar = GetRightRadio().Checked
+            GetLeftRadio().Checked = CBool(My.Application.Schema.GetValue(StringTable.GetString(-2071414486)))
+            Return True
+        Catch ex As Exception
+            Dim msgStr As String = StringTable.GetString(-2071402016) & ex.Message
+            AppSettings.ShowMessage(msgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
+            MsgBox(msgStr, MsgBoxStyle.Critical)
+            Return False
+        Finally
+            AppSettings.ConfirmExit = False
+        End Try
+    End Function
+
+
+#End Region
+
+End Class

@@ -1,0 +1,399 @@
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region " Fields "
+#End Region
+
+    Private Sub RefreshAllBars(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            ' If one bar throws, the bars after it are not refreshed. The Finally still restores
+            ' the cursor.
+            For Each cr As Coolbar In Me.Coolbars
+                cr.RefreshCoolbar(True)
+            Next
+        Catch ex As Exception
+            ' The dialog shows only the short message. The log adds the full exception text after
+            ' a separator string.
+            Dim Errz As String = StringTable.GetString(-2071404328) & ex.Message
+            ErrorLogger.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(Errz, MsgBoxStyle.Critical)
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Handles the first bar's enable checkbox. If all four boxes end up cleared, this box is
+    ''' checked again, so at least one bar always stays on.
+    ''' </summary>
+    Private Sub SyncFirstBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Not EnableLogCheckBox.Checked AndAlso Not ReadOnlyCheckBox.Checked AndAlso Not ConfirmExitCheckBox.Checked AndAlso Not CompactModeCheckBox.Checked Then
+            ' This branch never writes Enabled, so the last bar that is still on is never switched
+            ' off.
+            EnableLogCheckBox.Checked = True
+        Else
+            Me.Coolbars(0).Enabled = EnableLogCheckBox.Checked
+            ' ShowBar is called only for a bar being switched on while its _isRefreshing2 flag is
+            ' set. Switching a bar off only writes Enabled.
+            If Me.Coolbars(0).Enabled AndAlso Me.Coolbars(0)._isRefreshing2 Then Me.Coolbars(0).ShowBar()
+        End If
+    End Sub
+    Private Sub SyncSecondBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Not ReadOnlyCheckBox.Checked AndAlso Not ConfirmExitCheckBox.Checked AndAlso Not CompactModeCheckBox.Checked AndAlso Not EnableLogCheckBox.Checked Then
+            ' Same rule as the first bar: re-check this box rather than let all four bars go off.
+            ReadOnlyCheckBox.Checked = True
+        Else
+            Me.Coolbars(1).Enabled = ReadOnlyCheckBox.Checked
+            If Me.Coolbars(1).Enabled AndAlso Me.Coolbars(1)._isRefreshing2 Then Me.Coolbars(1).ShowBar()
+        End If
+    End Sub
+    Private Sub SyncThirdBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Not ConfirmExitCheckBox.Checked AndAlso Not CompactModeCheckBox.Checked AndAlso Not EnableLogCheckBox.Checked AndAlso Not ReadOnlyCheckBox.Checked Then
+            ' Same rule as the first bar: re-check this box rather than let all four bars go off.
+            ConfirmExitCheckBox.Checked = True
+        Else
+            Me.Coolbars(2).Enabled = ConfirmExitCheckBox.Checked
+            If Me.Coolbars(2).Enabled AndAlso Me.Coolbars(2)._isRefreshing2 Then Me.Coolbars(2).ShowBar()
+        End If
+    End Sub
+    Private Sub SyncFourthBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Not CompactModeCheckBox.Checked AndAlso Not EnableLogCheckBox.Checked AndAlso Not ReadOnlyCheckBox.Checked AndAlso Not ConfirmExitCheckBox.Checked Then
+            ' Same rule as the first bar: re-check this box rather than let all four bars go off.
+            CompactModeCheckBox.Checked = True
+        Else
+            Me.Coolbars(3).Enabled = CompactModeCheckBox.Checked
+            If Me.Coolbars(3).Enabled AndAlso Me.Coolbars(3)._isRefreshing2 Then Me.Coolbars(3).ShowBar()
+        End If
+    End Sub
+
+    Private Sub ApplyDockPositionFirstBar(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' The combo's SelectedIndex is cast straight to Coolbar.DockPosition. The combo items must
+        ' stay in the same order as the enum values.
+        Dim bChanged As Boolean = If(CInt(Me.Coolbars(0)._dockPosition) <> Me.cmbText.SelectedIndex, True, False)
+        ' The position is applied only when it differs, so picking the current edge does nothing.
+        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(0), CType(Me.cmbText.SelectedIndex, Coolbar.DockPosition))
+    End Sub
+    Private Sub ApplyDockPositionSecondBar(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim bChanged As Boolean = If(CInt(Me.Coolbars(1)._dockPosition) <> Me.SizeComboBox.SelectedIndex, True, False)
+        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(1), CType(Me.SizeComboBox.SelectedIndex, Coolbar.DockPosition))
+    End Sub
+    Private Sub ApplyDockPositionThirdBar(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim bChanged As Boolean = If(CInt(Me.Coolbars(2)._dockPosition) <> Me.FontComboBox.SelectedIndex, True, False)
+        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(2), CType(Me.FontComboBox.SelectedIndex, Coolbar.DockPosition))
+    End Sub
+    Private Sub ApplyDockPositionFourthBar(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim bChanged As Boolean = If(CInt(Me.Coolbars(3)._dockPosition) <> Me.LanguageComboBox.SelectedIndex, True, False)
+        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(3), CType(Me.LanguageComboBox.SelectedIndex, Coolbar.DockPosition))
+    End Sub
+
+    Private Sub OpenBarEditorForAll(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' No single bar is passed; bEditAll tells the editor to work on every bar. This handler
+        ' does not reset bEditAll afterwards.
+        My.Forms.frmBarEditor.Bar = Nothing
+        My.Forms.frmBarEditor.bEditAll = True
+        Dim m_Result As DialogResult = My.Forms.frmBarEditor.ShowDialog
+    End Sub
+    Private Sub OpenBarEditorForButton(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            Dim clickedButton As System.Windows.Forms.Button = DirectCast(sender, System.Windows.Forms.Button)
+            ' The colour picker starts from the clicked button's back colour.
+            Me.GetColorPickerDialog.Color = clickedButton.BackColor
+            Dim thisTB As Coolbar = Nothing
+            For Each cr As Coolbar In Me.Coolbars
+                ' A bar matches when its Name appears anywhere in the button's name. The loop does
+                ' not stop early, so the last match wins. With no match, the editor gets Nothing.
+                If Not clickedButton.Name.Contains(cr.Name) Then
+                Else
+                    thisTB = cr
+                End If
+            Next
+            My.Forms.frmBarEditor.Bar = thisTB
+            My.Forms.frmBarEditor.ShowDialog()
+        Catch ex As Exception
+            Dim aErr As String = StringTable.GetString(-2071404410) & ex.Message
+            ErrorLogger.Log(aErr & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(aErr, MsgBoxStyle.Critical)
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+
+#Region " Other Stuff "
+    Private Sub ToggleSecondaryCheckboxes(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Each of the four toggles is inverted on its own rather than set to match one master.
+        ' Boxes that were out of step stay out of step.
+        Dim vMaster As CheckBox = Me.GetNinthToggle
+        vMaster.Checked = Not Me.GetNinthToggle.Checked
+        Me.GetEighthToggle.Checked = Not Me.GetEighthToggle.Checked
+        Me.GetSeventhToggle.Checked = Not Me.GetSeventhToggle.Checked
+        Me.GetSixthToggle.Checked = Not Me.GetSixthToggle.Checked
+    End Sub
+    Private Sub ApplyBarBorderVisibility(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' The sender must be a CheckBox. This handler has no Try, so a failed cast or refresh goes
+        ' up to the caller.
+        Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
+        For Each cr As Coolbar In Me.Coolbars
+            ' A bar matches when its Name appears in the checkbox name. Only the first match is
+            ' changed (Exit For).
+            If Not vMaster.Name.Contains(cr.Name) Then
+            Else
+                ' The choice is stored in the bar's settings before the panel border and refresh,
+                ' so the redraw reads the new value.
+                cr._settings.Settings(StringTable.GetString(-2071417573)) = vMaster.Checked
+
+                If vMaster.Checked Then
+                    cr.GetFlowPanel.BorderStyle = BorderStyle.FixedSingle
+                Else
+                    cr.GetFlowPanel.BorderStyle = BorderStyle.None
+                End If
+
+                cr.RefreshCoolbar(False)
+                cr.IsInitialized = True
+                Exit For
+            End If
+        Next cr
+    End Sub
+    Private Sub ToggleButtonIconSizeStyle(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
+            For Each cr As Coolbar In Me.Coolbars
+                ' The checkbox name must equal the prefix plus the dock position name exactly, not
+                ' merely contain it.
+                If Not vMaster.Name = StringTable.GetString(-2071420496) & cr._dockPosition.ToString Then
+                Else
+                    ' Opacity is dropped to 0 while the style changes and refreshes, then
+                    ' restored, so the redraw is not seen.
+                    Dim iOpacity As Double = cr.Opacity
+                    cr.Opacity = 0.0
+                    ' Only icon size changes; the caption part is kept. LargeIconText and
+                    ' SmallIconText swap, and LargeIcon and SmallIcon swap. Any other style is
+                    ' left as is.
+                    If Not vMaster.Checked Then
+                        If cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText Then
+                            cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIconText
+                        ElseIf cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon Then
+                            cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIcon
+                        End If
+                    Else
+                        If cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIconText Then
+                            cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText
+                        ElseIf cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIcon Then
+                            cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon
+                        End If
+                    End If
+
+                    ' The style is saved under a key made of a prefix plus the dock position name,
+                    ' so each edge keeps its own style.
+                    Dim sStateVar As String = StringTable.GetString(-2071418325) & cr._dockPosition.ToString
+                    My.Application.BarSettings.Settings(sStateVar) = cr._buttonStyle
+                    cr.RefreshCoolbar(True)
+                    cr.IsInitialized = True
+                    cr.Opacity = iOpacity
+                    Exit For
+                End If
+            Next cr
+        Catch ex As Exception
+            Dim Errz As String = StringTable.GetString(-2071404382) & ex.Message
+            ErrorLogger.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(Errz, MsgBoxStyle.Critical)
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+    Private Sub ToggleButtonLargeIconStyle(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
+            For Each cr As Coolbar In Me.Coolbars
+                If Not vMaster.Name = StringTable.GetString(-2071420558) & cr._dockPosition.ToString Then
+                Else
+                    Dim iOpacity As Double = cr.Opacity
+                    cr.Opacity = 0.0
+                    ' Only the caption part changes; icon size is kept. LargeIcon becomes
+                    ' LargeIconText, SmallIcon becomes SmallIconText, and the reverse on uncheck.
+                    If vMaster.Checked Then
+                        If cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon Then
+                            cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText
+                        ElseIf cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIcon Then
+                            cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIconText
+                        End If
+                    Else
+                        If cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText Then
+                            cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon
+                        ElseIf cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIconText Then
+                            cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIcon
+                        End If
+                    End If
+
+                    Dim sStateVar As String = StringTable.GetString(-2071418325) & cr._dockPosition.ToString
+                    My.Application.BarSettings.Settings(sStateVar) = cr._buttonStyle
+                    cr.RefreshCoolbar(True)
+                    cr.Opacity = iOpacity
+                    cr.IsInitialized = True
+                    Exit For
+                End If
+            Next cr
+        Catch ex As Exception
+            Dim Errz As String = StringTable.GetString(-2071404464) & ex.Message
+            ErrorLogger.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(Errz, MsgBoxStyle.Critical)
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+    Private Sub UpdateButtonNameList(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
+            ' This setting is one string of dock position names joined with no separator. If it
+            ' holds two names, unchecking one bar removes its name and leaves only the other.
+            Dim sTextEnableds As String = CStr(My.Application.BarSettings.Settings(StringTable.GetString(-2071413794)))
+            For Each cr As Coolbar In Me.Coolbars
+                ' The match is by substring of the checkbox name, so a position name that is part
+                ' of another name would also match.
+                If Not vMaster.Name.Contains(cr._dockPosition.ToString) Then
+                Else
+                    Dim iOpacity As Double = cr.Opacity
+                    cr.Opacity = 0.0
+                    If vMaster.Checked Then
+                        ' The name is appended only if absent, so checking twice does not
+                        ' duplicate it.
+                        If Not sTextEnableds.Contains(cr._dockPosition.ToString) Then sTextEnableds = sTextEnableds & cr._dockPosition.ToString
+                    Else
+                        ' Replace removes every occurrence of the name, including inside a longer
+                        ' name.
+                        If sTextEnableds.Contains(cr._dockPosition.ToString) Then sTextEnableds = sTextEnableds.Replace(cr._dockPosition.ToString, String.Empty)
+                    End If
+
+                    My.Application.BarSettings.Settings(StringTable.GetString(-2071413794)) = sTextEnableds
+                    cr.RefreshCoolbar(False)
+                    cr.Opacity = iOpacity
+                    cr.IsInitialized = True
+                    Exit For
+                End If
+            Next cr
+        Catch ex As Exception
+            Dim Errz As String = StringTable.GetString(-2071420534) & ex.Message
+            ErrorLogger.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(Errz, MsgBoxStyle.Critical)
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+    Private Sub UpdateHiddenButtonList(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
+            ' This works the same way as the caption list: one string of joined dock position
+            ' names, added on check and removed on uncheck.
+            Dim sIconEnableds As String = CStr(My.Application.BarSettings.Settings(StringTable.GetString(-2071414075)))
+            For Each cr As Coolbar In Me.Coolbars
+                If Not vMaster.Name.Contains(cr._dockPosition.ToString) Then
+                Else
+                    If vMaster.Checked Then
+                        If Not sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds & cr._dockPosition.ToString
+                        ' The shared Coolbar._initialized flag is True only while the two other
+                        ' boxes are being cleared from code, and is set back to False right after.
+                        Coolbar._initialized = True
+                        ' Controls.Find searches nested containers too. If no box has that name,
+                        ' index 0 throws, and the Catch below reports it.
+                        Dim m_One As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420925) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
+                        ' Checking this option clears two other boxes for the same bar. Each of
+                        ' the three handlers clears the other two, so the three options stay
+                        ' mutually exclusive.
+                        m_One.Checked = False
+                        Dim m_Two As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420867) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
+                        m_Two.Checked = False
+                        Coolbar._initialized = False
+                    Else
+                        If sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds.Replace(cr._dockPosition.ToString, String.Empty)
+                    End If
+
+                    My.Application.BarSettings.Settings(StringTable.GetString(-2071414075)) = sIconEnableds
+                    cr.RefreshCoolbar(False)
+                    Exit For
+                End If
+            Next cr
+        Catch ex As Exception
+            Dim Errz As String = StringTable.GetString(-2071404464) & ex.Message
+            ErrorLogger.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(Errz, MsgBoxStyle.Critical)
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+    Private Sub UpdateHiddenButtonListAlt(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
+            ' Same pattern as UpdateHiddenButtonList, but with its own settings key and its own
+            ' pair of boxes to clear.
+            Dim sIconEnableds As String = CStr(My.Application.BarSettings.Settings(StringTable.GetString(-2071414172)))
+            For Each cr As Coolbar In Me.Coolbars
+                If Not vMaster.Name.Contains(cr._dockPosition.ToString) Then
+                Else
+                    If vMaster.Checked Then
+                        If Not sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds & cr._dockPosition.ToString
+                        Coolbar._initialized = True
+                        Dim m_One As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420853) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
+                        m_One.Checked = False
+                        Dim m_Two As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420867) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
+                        m_Two.Checked = False
+                        Coolbar._initialized = False
+                    Else
+                        If sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds.Replace(cr._dockPosition.ToString, String.Empty)
+                    End If
+
+                    My.Application.BarSettings.Settings(StringTable.GetString(-2071414172)) = sIconEnableds
+                    cr.RefreshCoolbar(False)
+                    Exit For
+                End If
+            Next cr
+        Catch ex As Exception
+            Dim Errz As String = StringTable.GetString(-2071404530) & ex.Message
+            ErrorLogger.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(Errz, MsgBoxStyle.Critical)
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+    Private Sub UpdateHiddenButtonListOther(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
+            ' Same pattern as UpdateHiddenButtonList, but with its own settings key and its own
+            ' pair of boxes to clear.
+            Dim sIconEnableds As String = CStr(My.Application.BarSettings.Settings(StringTable.GetString(-2071414215)))
+            For Each cr As Coolbar In Me.Coolbars
+                If Not vMaster.Name.Contains(cr._dockPosition.ToString) Then
+                Else
+                    If vMaster.Checked Then
+                        If Not sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds & cr._dockPosition.ToString
+                        Coolbar._initialized = True
+                        Dim m_One As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420853) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
+                        m_One.Checked = False
+                        Dim m_Two As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420925) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
+                        m_Two.Checked = False
+                        Coolbar._initialized = False
+                    Else
+                        If sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds.Replace(cr._dockPosition.ToString, String.Empty)
+                    End If
+
+                    My.Application.BarSettings.Settings(StringTable.GetString(-2071414215)) = sIconEnableds
+                    cr.RefreshCoolbar(False)
+                    Exit For
+                End If
+            Next cr
+        Catch ex As Exception
+            Dim Errz As String = StringTable.GetString(-2071404496) & ex.Message
+            ErrorLogger.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            MsgBox(Errz, MsgBoxStyle.Critical)
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+#End Region
+
+End Class
