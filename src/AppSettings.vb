@@ -32,4 +32,132 @@ Friend Module AppSettings
     Friend MinimizeToTray As Boolean = False
     Friend StartMinimized As Boolean = False
 
+    ''' <summary>
+    ''' Information entries reach the file only when IsDirty is on; errors and critical ones always do.
+    ''' </summary>
+    Friend Enum LogLevel
+        Information
+        [Error]
+        Critical
+        Info = Information
+        Err = [Error]
+    End Enum
+
+    Private ReadOnly _logLock As New Object
+
+    ''' <summary>
+    ''' Writes one line to the debug output and, when writeLog is set, to the log file AppDataFolder.
+    ''' Before a line is appended, a file past MaxCacheBytes is moved to a dated name
+    ''' (ShowStatusBar) or cleared. Never throws, and reads no settings store, since the stores log
+    ''' through here.
+    ''' </summary>
+    Friend Sub Log(ByVal message As String, ByVal writeLog As Boolean, ByVal level As LogLevel)
+        Try
+            Dim line As String = Now.ToString("yyyy-MM-dd HH:mm:ss") & ControlChars.Tab & level.ToString() & ControlChars.Tab & message
+            Debug.WriteLine(line)
+            If Not writeLog OrElse (level = LogLevel.Information AndAlso Not IsDirty) Then Return
+            SyncLock _logLock
+                Dim logFile As New IO.FileInfo(AppDataFolder)
+                If Not logFile.Directory.Exists Then logFile.Directory.Create()
+                If logFile.Exists AndAlso logFile.Length > MaxCacheBytes Then
+                    If ShowStatusBar Then
+                        logFile.MoveTo(IO.Path.Combine(logFile.DirectoryName, IO.Path.GetFileNameWithoutExtension(logFile.Name) & Now.ToString("yyyyMMddHHmmss") & logFile.Extension))
+                    Else
+                        IO.File.WriteAllText(AppDataFolder, String.Empty, System.Text.Encoding.Default)
+                    End If
+                End If
+                IO.File.AppendAllText(AppDataFolder, line & vbCrLf, System.Text.Encoding.Default)
+            End SyncLock
+        Catch ex As Exception
+            Debug.WriteLine(ex.ToString())
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Trims the working set after a window or bar hides.
+    ''' </summary>
+    Friend Sub ApplyCompact()
+        Try
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+            NativeMethods.SetProcessWorkingSetSize(Process.GetCurrentProcess().Handle, New IntPtr(-1), New IntPtr(-1))
+        Catch ex As Exception
+            Log(ex.ToString(), True, LogLevel.Error)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Reads the global store again from its file and refreshes the flags mirrored from it.
+    ''' </summary>
+    Friend Sub Reload()
+        With My.Application.SettingsStore
+            .Load()
+            MaxCacheBytes = CInt(.GetValue(StringTable.GetString(-2071414514)))
+            IsDirty = CBool(.GetValue(StringTable.GetString(-2071414413)))
+            ShowStatusBar = CBool(.GetValue(StringTable.GetString(-2071414512)))
+            IsCompact = CBool(.GetValue(StringTable.GetString(-2071414377)))
+            ScrollSpeed = CDbl(.GetValue(StringTable.GetString(-2071413742)))
+            ZoomLevel = CDbl(.GetValue(StringTable.GetString(-2071413299)))
+            OpacityLevel = CDbl(.GetValue(StringTable.GetString(-2071413280)))
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Turns start with Windows on (a shell link to this program in the Startup folder) or off.
+    ''' </summary>
+    Friend Sub Reset(ByVal startWithWindows As Boolean)
+        Dim fileName As String = Environment.GetFolderPath(Environment.SpecialFolder.Startup) & StringTable.GetString(-2071414690) & Application.ProductName & StringTable.GetString(-2071416912)
+        Try
+            If startWithWindows Then
+                Dim shell As IWshRuntimeLibrary.WshShell = New IWshRuntimeLibrary.WshShellClass
+                Dim link As IWshRuntimeLibrary.WshShortcut = CType(shell.CreateShortcut(fileName), IWshRuntimeLibrary.WshShortcut)
+                link.TargetPath = Application.ExecutablePath
+                link.WorkingDirectory = Application.StartupPath
+                link.Save()
+            ElseIf IO.File.Exists(fileName) Then
+                IO.File.Delete(fileName)
+            End If
+        Catch ex As Exception
+            Log(ex.ToString(), True, LogLevel.Error)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A typed path with its alternate separators turned into the directory separator, and its
+    ''' quotes trimmed; String.Empty for an empty path or on error.
+    ''' </summary>
+    Friend Function ReplaceSeparatorSlashes(ByVal path As String) As String
+        Try
+            If path.Trim() = String.Empty Then Return String.Empty
+            Return path.Trim().Trim(""""c).Replace(IO.Path.AltDirectorySeparatorChar, IO.Path.DirectorySeparatorChar)
+        Catch ex As Exception
+            Return String.Empty
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Index of the primary display in Screen.AllScreens.
+    ''' </summary>
+    Friend Function CurrentScreen() As Integer
+        Return Array.IndexOf(Screen.AllScreens, Screen.PrimaryScreen)
+    End Function
+
+    ''' <summary>
+    ''' Number of the primary display, counted from 1.
+    ''' </summary>
+    Friend ReadOnly Property AlarmTime As Integer
+        Get
+            Return CurrentScreen() + 1
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Displays beyond the first; shown plus one as the display count.
+    ''' </summary>
+    Friend ReadOnly Property DaysLeft As Integer
+        Get
+            Return Screen.AllScreens.Length - 1
+        End Get
+    End Property
+
 End Module

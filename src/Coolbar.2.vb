@@ -61,18 +61,18 @@ Partial Public Class Coolbar
     Friend Sub PopulateScreenList()
         AppSettings.MinimizeToTray = True
         Dim count = Screen.AllScreens.Length
-        Dim prevScreenCount = CInt(My.Application.Preferences.GetValue(StringTable.GetString(-2071414293)))
+        Dim prevScreenCount = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414293)))
         Dim orientation = CInt(_settings.GetValue(StringTable.GetString(-2071418312)))
         Dim currentScreen = AppSettings.CurrentScreen()
 
         ' The stored screen count only ever grows, so screens seen before stay listed after being
         ' unplugged.
         If count > prevScreenCount Then
-            My.Application.Preferences.SetValue(StringTable.GetString(-2071414293), count)
+            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414293), count)
             prevScreenCount = count
         End If
 
-        Dim ddScreen = DirectCast(My.Forms.SettingsForm.Controls.Find(StringTable.GetString(-2071417900) & Name, True)(0), ComboBox)
+        Dim ddScreen = DirectCast(My.Forms.frmMain.Controls.Find(StringTable.GetString(-2071417900) & Name, True)(0), ComboBox)
         ddScreen.Items.Clear()
         ddScreen.Items.Add(StringTable.GetString(-2071417885))
 
@@ -98,13 +98,13 @@ Partial Public Class Coolbar
         ' Each Find(...)(0) throws when no control matches. The empty Catch then skips the
         ' remaining controls without any error.
         Try
-            Dim chkEnabled = DirectCast(My.Forms.SettingsForm.Controls.Find(StringTable.GetString(-2071417929) & Name, True)(0), CheckBox)
+            Dim chkEnabled = DirectCast(My.Forms.frmMain.Controls.Find(StringTable.GetString(-2071417929) & Name, True)(0), CheckBox)
             chkEnabled.Checked = Enabled
-            Dim ddDockPosition = DirectCast(My.Forms.SettingsForm.Controls.Find(StringTable.GetString(-2071417923) & Name, True)(0), ComboBox)
+            Dim ddDockPosition = DirectCast(My.Forms.frmMain.Controls.Find(StringTable.GetString(-2071417923) & Name, True)(0), ComboBox)
             ddDockPosition.SelectedIndex = CInt(_dockPosition)
-            Dim chkShowBorder = DirectCast(My.Forms.SettingsForm.Controls.Find(StringTable.GetString(-2071418037) & Name, True)(0), CheckBox)
+            Dim chkShowBorder = DirectCast(My.Forms.frmMain.Controls.Find(StringTable.GetString(-2071418037) & Name, True)(0), CheckBox)
             chkShowBorder.Checked = GetFlowPanel().BorderStyle = BorderStyle.FixedSingle
-            Dim btnBackColour = DirectCast(My.Forms.SettingsForm.Controls.Find(StringTable.GetString(-2071418021) & Name, True)(0), Button)
+            Dim btnBackColour = DirectCast(My.Forms.frmMain.Controls.Find(StringTable.GetString(-2071418021) & Name, True)(0), Button)
             btnBackColour.BackColor = GetFlowPanel().BackColor
         Catch
         End Try

@@ -44,11 +44,11 @@ Partial Public Class Coolbar
                     Dim inCorner As Boolean = False
                     Select Case _dockPosition
                         Case DockPosition.Top
-                            If (My.Forms.MainForm.TopLeftCornerMenuItem.Checked AndAlso IsInTopLeftZone(location)) OrElse (My.Forms.MainForm.TopRightCornerMenuItem.Checked AndAlso IsInTopRightZone(location)) Then inCorner = True
+                            If (My.Forms.frmMain.TopLeftCornerMenuItem.Checked AndAlso IsInTopLeftZone(location)) OrElse (My.Forms.frmMain.TopRightCornerMenuItem.Checked AndAlso IsInTopRightZone(location)) Then inCorner = True
                         Case DockPosition.Left
-                            If My.Forms.MainForm.TopLeftCornerMenuItem.Checked AndAlso IsInTopLeftZone(location) Then inCorner = True
+                            If My.Forms.frmMain.TopLeftCornerMenuItem.Checked AndAlso IsInTopLeftZone(location) Then inCorner = True
                         Case DockPosition.Right
-                            If My.Forms.MainForm.TopRightCornerMenuItem.Checked AndAlso IsInTopRightZone(location) Then inCorner = True
+                            If My.Forms.frmMain.TopRightCornerMenuItem.Checked AndAlso IsInTopRightZone(location) Then inCorner = True
                     End Select
                     ' Reaching a checked corner calls SetBarVisible(True), which always hides a
                     ' visible bar at once, with no fade and no delay.
@@ -101,8 +101,8 @@ Partial Public Class Coolbar
                         If location.Y > .Top + .Height Then Return True
                         If (location.X < _barLeft) OrElse (location.X > (_barLeft + _barWidth)) Then Return True
                     End If
-                    If My.Forms.MainForm.TopLeftCornerMenuItem.Checked AndAlso IsInTopLeftZone(location) Then Return Not inside
-                    If My.Forms.MainForm.TopRightCornerMenuItem.Checked AndAlso IsInTopRightZone(location) Then Return Not inside
+                    If My.Forms.frmMain.TopLeftCornerMenuItem.Checked AndAlso IsInTopLeftZone(location) Then Return Not inside
+                    If My.Forms.frmMain.TopRightCornerMenuItem.Checked AndAlso IsInTopRightZone(location) Then Return Not inside
                     Return inside
                 Case DockPosition.Bottom
                     If inside Then
@@ -123,7 +123,7 @@ Partial Public Class Coolbar
                         If location.X > .Left + .Width - 1 OrElse (location.X < .Left) Then Return True
                         If (location.Y < _barTop) OrElse (location.Y > _barTop + _barHeight) Then Return True
                     End If
-                    If My.Forms.MainForm.TopLeftCornerMenuItem.Checked AndAlso IsInTopLeftZone(location) Then
+                    If My.Forms.frmMain.TopLeftCornerMenuItem.Checked AndAlso IsInTopLeftZone(location) Then
                         Return Not inside
                     Else
                         Return inside
@@ -136,7 +136,7 @@ Partial Public Class Coolbar
                         If (location.X < .Left) OrElse location.X > .Left + .Width Then Return True 'Not in X or Y
                         If (location.Y < _barTop) OrElse (location.Y > _barTop + _barHeight) Then Return True
                     End If
-                    If My.Forms.MainForm.TopRightCornerMenuItem.Checked AndAlso IsInTopRightZone(location) Then
+                    If My.Forms.frmMain.TopRightCornerMenuItem.Checked AndAlso IsInTopRightZone(location) Then
                         Return Not inside
                     Else
                         Return inside
@@ -169,7 +169,7 @@ Partial Public Class Coolbar
     End Function
 
     Friend Function IsFocusOutsideBars() As Boolean
-        For Each bar As Coolbar In My.Forms.MainForm.Coolbars
+        For Each bar As Coolbar In My.Forms.frmMain.Coolbars
             ' If another bar is visible, not in _autoHide2 mode and not fading out, this bar must
             ' not show. This keeps at most one such bar on screen.
             If Not bar Is Me AndAlso Not bar._autoHide2 AndAlso bar.Visible AndAlso bar.GetSecondTimer.Enabled = False AndAlso bar.SecondTimer.Enabled = False Then
@@ -180,12 +180,12 @@ Partial Public Class Coolbar
             Return True
         ElseIf Me.Visible AndAlso Me.GetFirstTimer.Enabled = False Then
             Return True
-        ElseIf Not My.Forms.MainForm.AlwaysShowMenuItem.Checked Then
+        ElseIf Not My.Forms.frmMain.AlwaysShowMenuItem.Checked Then
             ' No foreground window counts as focus being outside.
             Dim foreground As Integer = CInt(NativeMethods.GetForegroundWindow()) : If foreground = 0 Then Return True
-            If foreground = My.Forms.MainForm.Handle Then Return True
-            For i As Integer = 0 To My.Forms.MainForm.Coolbars.Length - 1
-                If My.Forms.MainForm.Coolbars(i).Handle = foreground Then Return True
+            If foreground = My.Forms.frmMain.Handle Then Return True
+            For i As Integer = 0 To My.Forms.frmMain.Coolbars.Length - 1
+                If My.Forms.frmMain.Coolbars(i).Handle = foreground Then Return True
             Next
             If NativeMethods.IsDesktopActive OrElse NativeMethods.IsTaskbarActive OrElse NativeMethods.IsStartMenuActive OrElse NativeMethods.IsTrayActive Then
                 Return True
@@ -212,7 +212,7 @@ Partial Public Class Coolbar
     End Function
 
     Friend Sub SetBarVisible(ByVal shown As Boolean)
-        Dim fade = My.Application.Store.GetValue(StringTable.GetString(-2071413679))
+        Dim fade = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413679))
         ' shown True always hides at once. shown False starts a fade-out on GetSecondTimer when
         ' fading is enabled, and otherwise hides at once.
         Dim startFade As Boolean = fade And (Not shown)
@@ -239,7 +239,7 @@ Partial Public Class Coolbar
                 ._isCentered = False
                 .UpdateLayout(False)
             End If
-            If CBool(My.Application.Store.GetValue(StringTable.GetString(-2071413679))) Then
+            If CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413679))) Then
                 ' 0.9999 stands for fully shown throughout this class. A bar left fully opaque is
                 ' reset so the fade-in is visible.
                 If .Opacity >= 0.9999 Then
@@ -279,11 +279,11 @@ Partial Public Class Coolbar
                 ' Keyboard focus is only taken when auto hide is on, the panel scrolls, and
                 ' another window holds the foreground.
                 If ._autoHide AndAlso .GetFlowPanel.AutoScroll AndAlso _activeWindowHandle <> .Handle Then
-                    For Each bar As Coolbar In My.Forms.MainForm.Coolbars
+                    For Each bar As Coolbar In My.Forms.frmMain.Coolbars
                         If Not bar.Equals(Me) Then
                             ' The main form and other bars belong to this application, so Activate
                             ' works without attaching input.
-                            If _activeWindowHandle = bar.Handle OrElse _activeWindowHandle = My.Forms.MainForm.Handle Then
+                            If _activeWindowHandle = bar.Handle OrElse _activeWindowHandle = My.Forms.frmMain.Handle Then
                                 .Activate()
                                 .Focus()
                                 .GetFlowPanel.Select()
@@ -386,9 +386,9 @@ Partial Public Class Coolbar
             If _autoHide AndAlso GetFlowPanel.AutoScroll Then
                 _hookHandle = NativeMethods.GetForegroundWindow()
                 If _hookHandle = .Handle Then Exit Sub
-                For Each bar As Coolbar In My.Forms.MainForm.Coolbars
+                For Each bar As Coolbar In My.Forms.frmMain.Coolbars
                     If Not bar.Equals(Me) Then
-                        If _hookHandle = bar.Handle OrElse _hookHandle = My.Forms.MainForm.Handle Then
+                        If _hookHandle = bar.Handle OrElse _hookHandle = My.Forms.frmMain.Handle Then
                             Me.Activate()
                             Me.Focus()
                             GetFlowPanel.Select()

@@ -169,7 +169,7 @@ Partial Public Class Coolbar
             Me.IsUpdating = True
             Me.Cursor = Cursors.WaitCursor
             Dim anyAdded As Boolean = False
-            Dim resolveLinks As Boolean = CBool(My.Application.Settings.GetValue(StringTable.GetString(-2071414461)))
+            Dim resolveLinks As Boolean = CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414461)))
             Me.GetFlowPanel().SuspendLayout()
 
             For Each path As String In paths

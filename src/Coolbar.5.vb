@@ -37,10 +37,10 @@ Partial Public Class Coolbar
 
             ' Each item is checked when its setting string contains the current dock position's
             ' name, a substring match.
-            FourthMenuItem().Checked = (My.Application.Settings.GetValue(StringTable.GetString(-2071414075)).ToString.Contains(_dockPosition.ToString))
-            FifthMenuItem().Checked = (My.Application.Settings.GetValue(StringTable.GetString(-2071414172)).ToString.Contains(_dockPosition.ToString))
-            SixthMenuItem().Checked = (My.Application.Settings.GetValue(StringTable.GetString(-2071414215)).ToString.Contains(_dockPosition.ToString))
-            SeventhMenuItem().Checked = (My.Application.Settings.GetValue(StringTable.GetString(-2071413794)).ToString.Contains(_dockPosition.ToString))
+            FourthMenuItem().Checked = (My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414075)).ToString.Contains(_dockPosition.ToString))
+            FifthMenuItem().Checked = (My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414172)).ToString.Contains(_dockPosition.ToString))
+            SixthMenuItem().Checked = (My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414215)).ToString.Contains(_dockPosition.ToString))
+            SeventhMenuItem().Checked = (My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413794)).ToString.Contains(_dockPosition.ToString))
             ' Checked for both large-icon styles. The next line is checked for both styles that
             ' show text.
             GetOctodenaryMenuItem().Checked = (_buttonStyle = CoolbarButton.ButtonStyles.LargeIconText) OrElse (_buttonStyle = CoolbarButton.ButtonStyles.LargeIcon)
@@ -51,7 +51,7 @@ Partial Public Class Coolbar
             ' Pinned-on-top can be changed only while autohide is on.
             LastMenuItem().Enabled = _autoHide2
             ' Disabled while the theme editor form is visible.
-            EighthMenuItem().Enabled = Not My.Forms.frmThemeEditor.Visible
+            EighthMenuItem().Enabled = Not My.Forms.frmStyle.Visible
 
             'Check the dropdown menu item based on the settings
             Select Case _dockPosition
@@ -81,7 +81,7 @@ Partial Public Class Coolbar
 
                 ' Folder contents are listed only when this setting is on. Otherwise the submenu
                 ' is hidden.
-                If CBool(My.Application.Settings.GetValue(StringTable.GetString(-2071414437))) Then
+                If CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414437))) Then
                     Try
                         Me.Cursor = Cursors.WaitCursor
                         Dim cbButton As CoolbarButton = CType(Me.ActiveControl, CoolbarButton)
@@ -146,7 +146,7 @@ Partial Public Class Coolbar
                         xsSC = Nothing
                     Catch ex As Exception
                         Dim s As String = StringTable.GetString(-2071417559) & ex.Message
-                        ErrorLogger.WriteLog(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                        ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
                         MsgBox(s, MsgBoxStyle.Critical)
                     Finally
                         Me.Cursor = Cursors.Default
@@ -172,7 +172,7 @@ Partial Public Class Coolbar
 
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071417123) & ex.Message
-            ErrorLogger.WriteLog(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
 
         End Try
@@ -233,7 +233,7 @@ Partial Public Class Coolbar
             frmEdit.GetWorkingDirectoryTextBox().Text = String.Empty
             ' The two radio buttons are kept opposite. The default launch mode comes from the
             ' application setting.
-            frmEdit.GetShellLinkRadioButton().Checked = CBool(My.Application.Settings.GetValue(StringTable.GetString(-2071414461)))
+            frmEdit.GetShellLinkRadioButton().Checked = CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414461)))
             frmEdit.GetTargetRadioButton().Checked = Not frmEdit.GetShellLinkRadioButton().Checked
 
             'Display the form
@@ -312,7 +312,7 @@ Partial Public Class Coolbar
             frmEdit = Nothing
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071417179) & ex.Message
-            ErrorLogger.WriteLog(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
         Finally
             _isAdding = False
@@ -381,7 +381,7 @@ Partial Public Class Coolbar
 
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071417272) & ex.Message
-            ErrorLogger.WriteLog(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
         Finally
             _isEditing = False
@@ -418,7 +418,7 @@ Partial Public Class Coolbar
 
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071416940) & ex.Message
-            ErrorLogger.WriteLog(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
         Finally
             IsUpdating = False
@@ -504,7 +504,7 @@ Partial Public Class Coolbar
 
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071417027) & ex.Message
-            ErrorLogger.WriteLog(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
         Finally
             IsUpdating = False
@@ -520,7 +520,7 @@ Partial Public Class Coolbar
             UpdateDisplay(True)
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071420712) & ex.Message
-            ErrorLogger.WriteLog(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
         Finally
             IsUpdating = False
@@ -549,7 +549,7 @@ Partial Public Class Coolbar
 
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071420775) & _dockPosition.ToString & StringTable.GetString(-2071420750) & ex.Message
-            ErrorLogger.WriteLog(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
         Finally
             _isArranging = False
@@ -563,12 +563,12 @@ Partial Public Class Coolbar
             ' The checkbox is found by a name built from a table prefix plus the dock position,
             ' searching all child controls. If nothing matches, the (0) index throws and the error
             ' is logged below.
-            Dim chkDock As CheckBox = CType(My.Forms.frmOptions.Controls.Find(StringTable.GetString(-2071420853) & _dockPosition.ToString, True)(0), CheckBox)
+            Dim chkDock As CheckBox = CType(My.Forms.frmMain.Controls.Find(StringTable.GetString(-2071420853) & _dockPosition.ToString, True)(0), CheckBox)
             chkDock.Checked = Not chkDock.Checked
 
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071420838) & ex.Message
-            ErrorLogger.WriteLog(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default

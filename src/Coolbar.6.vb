@@ -195,13 +195,13 @@ Partial Public Class Coolbar
         ' indexed by the DockPosition value. With "4,8,4,8" and Top (1), the offset is 8. Empty
         ' entries are dropped, so "4,,8" shifts the later sides down one slot. A list shorter than
         ' four, or a non-numeric entry, throws here with no handler.
-        DockOffset(CInt(My.Application.CurrentStyle.GetValue("BarDock").ToString.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)(_dockPosition)))
-        Spacing = CInt(My.Application.CurrentStyle.GetValue("DockSz").ToString.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)(_dockPosition))
+        DockOffset(CInt(My.Application.SettingsStore.GetValue("BarDock").ToString.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)(_dockPosition)))
+        Spacing = CInt(My.Application.SettingsStore.GetValue("DockSz").ToString.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)(_dockPosition))
         ' Sizing is turned on first and turned off again only when the flow panel scrolls.
         SetSizable(True)
         If GetFlowPanel().AutoScroll Then SetSizable(False)
-        Dim fadeIn() As String = My.Application.CurrentStyle.GetValue("DockSpeed").ToString.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
-        Dim hideOut() As String = My.Application.CurrentStyle.GetValue("UndockSpeed").ToString.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
+        Dim fadeIn() As String = My.Application.SettingsStore.GetValue("DockSpeed").ToString.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
+        Dim hideOut() As String = My.Application.SettingsStore.GetValue("UndockSpeed").ToString.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
         Dim _tmpIncFadein As Integer = CInt(fadeIn(_dockPosition))
         Dim _tmpIncHideOut As Integer = CInt(hideOut(_dockPosition))
         ' A Windows Forms Timer rejects an Interval below 1, so a zero or negative speed becomes 1

@@ -226,7 +226,7 @@ Partial Public NotInheritable Class CoolbarButton
         Catch Ex As Exception
             Dim strError As String = StringTable.GetString(-2071419937) + Ex.Message
 
-            AppSettings.writeLogFile(StringTable.GetString(-2071419937) + Ex.ToString, True, AppSettings.LogLevel.Error)
+            AppSettings.Log(StringTable.GetString(-2071419937) + Ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(strError, MsgBoxStyle.Critical)
         End Try
 
@@ -244,14 +244,14 @@ Partial Public NotInheritable Class CoolbarButton
 
             ' The enabled timer is the repeat-launch guard. It is switched on before StartLaunch,
             ' so a launch that throws still blocks further clicks.
-            If My.Forms.MainForm.LaunchDelayTimer.Enabled = False Then
-                My.Forms.MainForm.LaunchDelayTimer.Enabled = True
+            If My.Forms.frmMain.LaunchDelayTimer.Enabled = False Then
+                My.Forms.frmMain.LaunchDelayTimer.Enabled = True
                 Me.Link.StartLaunch()
             End If
         Catch Ex As Exception
             Dim strError As String = StringTable.GetString(-2071419905) + Ex.Message
 
-            AppSettings.writeLogFile(StringTable.GetString(-2071419905) + Ex.ToString, True, AppSettings.LogLevel.Error)
+            AppSettings.Log(StringTable.GetString(-2071419905) + Ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(strError, MsgBoxStyle.Critical)
         End Try
 
@@ -305,7 +305,7 @@ Partial Public NotInheritable Class CoolbarButton
         Catch Ex As Exception
             Dim strError As String = StringTable.GetString(-2071419984) + Ex.Message
 
-            AppSettings.writeLogFile(strError + StringTable.GetString(-2071413321) + Ex.ToString, True, AppSettings.LogLevel.Error)
+            AppSettings.Log(strError + StringTable.GetString(-2071413321) + Ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(strError, MsgBoxStyle.Critical)
         End Try
 
@@ -318,7 +318,7 @@ Partial Public NotInheritable Class CoolbarButton
     Private Sub worker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles WorkerGetIcon.RunWorkerCompleted
 
         Try
-            AppSettings.writeLogFile(Me.Link.Text + _
+            AppSettings.Log(Me.Link.Text + _
                             StringTable.GetString(-2071413321) + Me.Link.Shortcut + _
                             StringTable.GetString(-2071413321) + Me.Link.Target, _
                             False, AppSettings.LogLevel.Info)
@@ -336,7 +336,7 @@ Partial Public NotInheritable Class CoolbarButton
         Catch Ex As Exception
             Dim strError As String = StringTable.GetString(-2071420069) + Ex.Message
 
-            AppSettings.writeLogFile(strError + StringTable.GetString(-2071413321) + Ex.ToString, True, AppSettings.LogLevel.Error)
+            AppSettings.Log(strError + StringTable.GetString(-2071413321) + Ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(strError, MsgBoxStyle.Critical)
         End Try
     End Sub

@@ -35,6 +35,33 @@ Partial Public NotInheritable Class RecentFileMenuItem
         End If
     End Sub
 
+    ''' <summary>
+    ''' The path the item stands for.
+    ''' </summary>
+    Private Sub f_Path_Item(ByVal value As String)
+        p_NodeName = value
+    End Sub
+
+    Private Function f_Path_Item() As String
+        Return p_NodeName
+    End Function
+
+    Public Function GetFullPath() As String
+        Return p_NodeName
+    End Function
+
+    ''' <summary>
+    ''' The text shown for the item.
+    ''' </summary>
+    Private Sub f_NameItem(ByVal value As String)
+        p_ItemText = value
+    End Sub
+
+    Private Function f_NameItem() As String
+        Return p_ItemText
+    End Function
+
 #End Region
+
 
 End Class

@@ -129,10 +129,10 @@ Public Class frmArrange
             .intColumn = 0
             .intSortOrder = SortOrder.None
 
-            .crBackColor3 = CType(crThis._settings.RetrieveValue(StringTable.GetString(-2071417789)), Color)
-            .crForeColor3 = CType(crThis._settings.RetrieveValue(StringTable.GetString(-2071417766)), Color)
-            .crBackColor4 = CType(crThis._settings.RetrieveValue(StringTable.GetString(-2071417731)), Color)
-            .crForeColor4 = CType(crThis._settings.RetrieveValue(StringTable.GetString(-2071417839)), Color)
+            .crBackColor3 = CType(crThis._settings.GetValue(StringTable.GetString(-2071417789)), Color)
+            .crForeColor3 = CType(crThis._settings.GetValue(StringTable.GetString(-2071417766)), Color)
+            .crBackColor4 = CType(crThis._settings.GetValue(StringTable.GetString(-2071417731)), Color)
+            .crForeColor4 = CType(crThis._settings.GetValue(StringTable.GetString(-2071417839)), Color)
 
             ' Selected colors are picked to differ from the configured normal colors. When the
             ' normal back color is already Navy, selection uses Navy text on White. Buttons

@@ -129,7 +129,7 @@ Partial Public Class frmMain
                 Case MsgBoxResult.Yes
                     Cursor = Cursors.WaitCursor
                     For Each toolbar As Coolbar In Coolbars
-                        For Each link As XmlShortcut In toolbar._layout.ReadXml(True)
+                        For Each link As XmlShortcut In toolbar._layout.GetShortcuts(True)
                             ' The extension is compared in lower case, and only links whose file
                             ' still exists are changed.
                             If link.Shortcut.ToLower.EndsWith(StringTable.GetString(-2071416912)) AndAlso File.Exists(link.Shortcut) Then
@@ -138,7 +138,7 @@ Partial Public Class frmMain
                         Next
                         ' Every toolbar's layout is written back, even when none of its links
                         ' changed.
-                        toolbar._layout.SaveToXml(String.Empty)
+                        toolbar._layout.Save(String.Empty)
                     Next
                 Case MsgBoxResult.No
                     Return
@@ -175,7 +175,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub CheckForUpdatesClick(ByVal sender As Object, ByVal e As EventArgs)
-        My.Forms.frmUpdate.CheckUpdates(True, False)
+        My.Forms.frmUpdater.CheckUpdates(True, False)
     End Sub
 
     Private Sub ResetStoredPath(ByVal sender As Object, ByVal e As EventArgs)

@@ -22,8 +22,8 @@ Partial Public Class frmMain
         Me.DebugCheckBox.Checked = False
         ' Pending store changes are saved only when something changed, and before the window fades
         ' out.
-        If (AppContext.Current.Store.IsDirty) Then
-            AppContext.Current.Store.Save(String.Empty)
+        If (My.Application.SettingsStore.IsDirty()) Then
+            My.Application.SettingsStore.Save(String.Empty)
         End If
         Me.FadeOut()
         If (AppSettings.IsCompact) Then
@@ -89,7 +89,7 @@ Partial Public Class frmMain
                     End If
                     ' The four values are joined with colons, for example 1000, 1000, 900 and 900
                     ' are stored as "1000:1000:900:900". This is written only when a bar matches.
-                    AppContext.Current.Store.SetValue("AlarmIntervals", _
+                    My.Application.SettingsStore.SetValue("AlarmIntervals", _
                     Me.GetDepthNumeric.Value & ":" & _
                     Me.GetMarginNumeric.Value & ":" & _
                     Me.GetWidthNumeric.Value & ":" & _
@@ -119,7 +119,7 @@ Partial Public Class frmMain
                     If (Not DirectCast(sender, NumericUpDown).Name.Contains(bar._dockPosition.ToString)) Then
                         Continue For
                     End If
-                    AppContext.Current.Store.SetValue("AlarmIntervalsCount", _
+                    My.Application.SettingsStore.SetValue("AlarmIntervalsCount", _
                     Me.FirstSoundCountNumeric.Value & ":" & _
                     Me.GetThresholdNumeric.Value & ":" & _
                     Me.GetOpacityNumeric.Value & ":" & _
@@ -145,7 +145,7 @@ Partial Public Class frmMain
                     If (Not DirectCast(sender, NumericUpDown).Name.Contains(bar._dockPosition.ToString)) Then
                         Continue For
                     End If
-                    AppContext.Current.Store.SetValue("Alarms", _
+                    My.Application.SettingsStore.SetValue("Alarms", _
                     Me.GetPaddingNumeric.Value & ":" & _
                     Me.GetBorderNumeric.Value & ":" & _
                     Me.GetRadiusNumeric.Value & ":" & _
@@ -174,7 +174,7 @@ Partial Public Class frmMain
                     If (Not DirectCast(sender, NumericUpDown).Name.Contains(bar._dockPosition.ToString)) Then
                         Continue For
                     End If
-                    AppContext.Current.Store.SetValue("AlarmSounds", _
+                    My.Application.SettingsStore.SetValue("AlarmSounds", _
                     Me.FourthNumericUpDown.Value & ":" & _
                     Me.FifthNumericUpDown.Value & ":" & _
                     Me.SecondNumericUpDown.Value & ":" & _
@@ -336,7 +336,7 @@ Partial Public Class frmMain
     Public Sub FadeIn()
         ' Fading happens only when both store flags are true. Otherwise the window is shown at
         ' once.
-        If CBool(AppContext.Current.Store.GetValue(StringTable.GetString(-2071413679))) AndAlso CBool(AppContext.Current.Store.GetValue(StringTable.GetString(-2071413651))) Then
+        If CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413679))) AndAlso CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413651))) Then
             ' A window already fully shown restarts the fade from 0. A lower opacity, such as one
             ' left by an interrupted fade-out, fades in from where it is.
             If Me.Opacity >= 0.9999 Then
@@ -350,7 +350,7 @@ Partial Public Class frmMain
             End If
             ' The fade step is read again from the store each time a fade starts, so a changed
             ' setting takes effect on the next fade.
-            FadeStep = CDbl(AppContext.Current.Store.GetValue(StringTable.GetString(-2071413742)))
+            FadeStep = CDbl(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413742)))
             FadeInTimer.Enabled = True
         Else
             If FadeInTimer.Enabled Then

@@ -1,7 +1,7 @@
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents reverseAlignTopCheckBox As System.Windows.Forms.CheckBox
+    Friend reverseAlignTopCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents reverseAlignLeftCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents loadingLabel As System.Windows.Forms.Label
     Friend WithEvents browseApplicationDataMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -30,5 +30,5 @@ Partial Public Class frmMain : Inherits System.Windows.Forms.Form
     Friend WithEvents onlineDocumentationMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents previewCoolbarsCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents trayNotifyIcon As System.Windows.Forms.NotifyIcon
-    Friend WithEvents trayMenu As System.Windows.Forms.ContextMenuStrip
+    Friend trayMenu As System.Windows.Forms.ContextMenuStrip
 End Class

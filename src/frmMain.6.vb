@@ -11,7 +11,7 @@ Partial Public Class frmMain
             ShowTooltips = True
             Dim startMessage As String = GetString(-2071399626)
             Dim writeLog As Boolean = True
-            cj(startMessage, writeLog, LogLevel.Info)
+            Log(startMessage, writeLog, LogLevel.Info)
             If Not LoadSettings() Then
                 Dim questionParts(4) As String
                 questionParts(0) = GetString(-2071399223)
@@ -24,10 +24,10 @@ Partial Public Class frmMain
                 If resetConfirmed Then
                     Try
                         'Delete configuration file
-                        If IO.File.Exists(My.Application.ar.aja) Then
-                            IO.File.Delete(My.Application.ar.aja)
+                        If IO.File.Exists(My.Application.SettingsStore.GetFilePath()) Then
+                            IO.File.Delete(My.Application.SettingsStore.GetFilePath())
                             'Ensure deletion
-                            resetConfirmed = IO.File.Exists(My.Application.ar.aja)
+                            resetConfirmed = IO.File.Exists(My.Application.SettingsStore.GetFilePath())
                             If resetConfirmed = False Then
                                 Dim infoParts(4) As String
                                 infoParts(0) = GetString(-2071399320)
@@ -41,7 +41,7 @@ Partial Public Class frmMain
                     Catch deleteError As Exception
                         Dim errorMessage As String = GetString(-2071398923) + Application.ProductName + GetString(-2071399017) + _
                                                 deleteError.Message
-                        cj(errorMessage + GetString(-2071413321) + deleteError.ToString, True, LogLevel.Err)
+                        Log(errorMessage + GetString(-2071413321) + deleteError.ToString, True, LogLevel.Err)
                         MsgBox(errorMessage, MsgBoxStyle.Critical, Nothing)
                     End Try
                     ' Every exit path during startup sets ShowHiddenFiles first, so ConfirmClose
@@ -56,7 +56,7 @@ Partial Public Class frmMain
             Icon = AppResources.aiz()
             Cursor = Cursors.WaitCursor
             If ShowLineNumbers Then
-                cj(GetString(-2071399008), True, LogLevel.Info)
+                Log(GetString(-2071399008), True, LogLevel.Info)
             Else
                 If MainTabs.TabPages.Contains(SettingsTab) Then
                     MainTabs.TabPages.Remove(SettingsTab)
@@ -71,13 +71,13 @@ Partial Public Class frmMain
             Try
                 ' Any failure to read or convert the value falls back to 10 ms. This includes a
                 ' zero or negative interval, which Timer rejects with an exception.
-                FadeInTimer.Interval = CInt(My.Application.ar.ajd(GetString(-2071413638)))
+                FadeInTimer.Interval = CInt(My.Application.SettingsStore.GetValue(GetString(-2071413638)))
             Catch fadeInError As Exception
                 Dim fadeInMessage As String = GetString(-2071399081) + fadeInError.Message
                 FadeInTimer.Interval = 10
             End Try
             Try
-                FadeOutTimer.Interval = CInt(My.Application.ar.ajd(GetString(-2071413706)))
+                FadeOutTimer.Interval = CInt(My.Application.SettingsStore.GetValue(GetString(-2071413706)))
             Catch fadeOutError As Exception
                 Dim fadeOutMessage As String = GetString(-2071399168) + fadeOutError.Message
                 FadeOutTimer.Interval = 10
@@ -87,7 +87,7 @@ Partial Public Class frmMain
             If WindowState = FormWindowState.Minimized Then
                 UseDarkMode = True
             End If
-            If UseDarkMode = False AndAlso My.Application.ar.ajd(GetString(-2071414780)) = False Then
+            If UseDarkMode = False AndAlso My.Application.SettingsStore.GetValue(GetString(-2071414780)) = False Then
                 ' The window stays disabled, with its tabs hidden, while the bars load. It is
                 ' enabled again only when startup reaches the end successfully.
                 Enabled = False
@@ -105,18 +105,18 @@ Partial Public Class frmMain
             End If
             TrayIcon.Icon = Icon.FromHandle(AppResources.dl.GetHicon)
             TrayIcon.Text = Text + GetString(-2071399112)
-            TrayIcon.Visible = CBool(My.Application.ar.ajd(GetString(-2071414335)))
+            TrayIcon.Visible = CBool(My.Application.SettingsStore.GetValue(GetString(-2071414335)))
             Application.DoEvents()
-            cj(GetString(-2071398698), True, LogLevel.Info)
+            Log(GetString(-2071398698), True, LogLevel.Info)
             If LoadBars() = False Then
                 ShowHiddenFiles = True
                 Application.Exit()
                 Return
             End If
-            cj(GetString(-2071398674), False, LogLevel.Info)
+            Log(GetString(-2071398674), False, LogLevel.Info)
             ' Needs Coolbars to have been filled by LoadBars just above.
             ResetCoolbars()
-            cj(GetString(-2071398771), True, LogLevel.Info)
+            Log(GetString(-2071398771), True, LogLevel.Info)
             If ApplySettings() = False Then
                 Dim applyParts(4) As String
                 applyParts(0) = GetString(-2071398748)
@@ -129,10 +129,10 @@ Partial Public Class frmMain
                 If applyResetConfirmed Then
                     Try
                         'Delete configuration file
-                        If IO.File.Exists(My.Application.ar.aja) Then
-                            IO.File.Delete(My.Application.ar.aja)
+                        If IO.File.Exists(My.Application.SettingsStore.GetFilePath()) Then
+                            IO.File.Delete(My.Application.SettingsStore.GetFilePath())
                             'Ensure deletion
-                            applyResetConfirmed = IO.File.Exists(My.Application.ar.aja)
+                            applyResetConfirmed = IO.File.Exists(My.Application.SettingsStore.GetFilePath())
                             If applyResetConfirmed = False Then
                                 Dim deletedParts(4) As String
                                 deletedParts(0) = GetString(-2071399320)
@@ -146,7 +146,7 @@ Partial Public Class frmMain
                     Catch applyError As Exception
                         Dim applyMessage As String = GetString(-2071398923) + Application.ProductName + GetString(-2071399017) + _
                                                 applyError.Message
-                        cj(applyMessage + GetString(-2071413321) + applyError.ToString, True, LogLevel.Err)
+                        Log(applyMessage + GetString(-2071413321) + applyError.ToString, True, LogLevel.Err)
                         MsgBox(applyMessage, MsgBoxStyle.Critical, Nothing)
                     End Try
                     ShowHiddenFiles = True
@@ -157,7 +157,7 @@ Partial Public Class frmMain
             ' Started only after the bars are loaded and the settings applied, so it never runs
             ' against bars that are not ready.
             RefreshTimer3.Enabled = True
-            If UseDarkMode = False AndAlso My.Application.ar.ajd(GetString(-2071414780)) = False Then
+            If UseDarkMode = False AndAlso My.Application.SettingsStore.GetValue(GetString(-2071414780)) = False Then
                 StatusLabel2.Visible = False
                 Enabled = True
                 MainTabs.Visible = True
@@ -167,9 +167,9 @@ Partial Public Class frmMain
             TrayIcon.Text = Text
             TrayIcon.ContextMenuStrip = TrayContextMenu
             Cursor = Cursors.Default
-            My.Forms.ajo.CheckUpdates(False, CBool(Not My.Application.ar.ajd(GetString(-2071414766))))
-            ck()
-            cj(GetString(-2071398794), True, LogLevel.Info)
+            My.Forms.frmUpdater.CheckUpdates(False, CBool(Not My.Application.SettingsStore.GetValue(GetString(-2071414766))))
+            If IsCompact Then ApplyCompact()
+            Log(GetString(-2071398794), True, LogLevel.Info)
             My.Application._shutdownTime = Now
             If ShowLineNumbers Then
                 Dim elapsed As TimeSpan = My.Application.aio
@@ -198,7 +198,7 @@ Partial Public Class frmMain
             End If
         Catch startupError As Exception
             Dim startupMessage As String = GetString(-2071398434) + Application.ProductName + GetString(-2071413344) + startupError.Message
-            cj(startupMessage + GetString(-2071413321) + startupError.ToString, True, LogLevel.Err)
+            Log(startupMessage + GetString(-2071413321) + startupError.ToString, True, LogLevel.Err)
             MsgBox(startupMessage, MsgBoxStyle.Critical, Nothing)
             ShowHiddenFiles = True
             Application.Exit()
@@ -224,25 +224,25 @@ Partial Public Class frmMain
         ' The startup failure paths set this flag, so a half-started program never writes settings
         ' or touches a possibly empty Coolbars array.
         If ShowHiddenFiles Then
-            cj(GetString(-2071398508) + Application.ProductName + GetString(-2071398491), True, LogLevel.Info)
+            Log(GetString(-2071398508) + Application.ProductName + GetString(-2071398491), True, LogLevel.Info)
         Else
-            If My.Application.ar.dx Then
-                cj(GetString(-2071398480), True, LogLevel.Info)
-                My.Application.ar.dw(String.Empty)
+            If My.Application.SettingsStore.IsDirty() Then
+                Log(GetString(-2071398480), True, LogLevel.Info)
+                My.Application.SettingsStore.Save(String.Empty)
             End If
             ' Each bar saves its settings only when its dx flag is set. Its shortcuts are saved
             ' only when _canArrange is set.
             For barIndex As Integer = 0 To Coolbars.Length - 1
-                If Coolbars(barIndex)._settings.dx Then
-                    cj(GetString(-2071417423) + Coolbars(barIndex).Name + GetString(-2071412790) + _
+                If Coolbars(barIndex)._settings.IsDirty() Then
+                    Log(GetString(-2071417423) + Coolbars(barIndex).Name + GetString(-2071412790) + _
                             Coolbars(barIndex)._dockPosition.ToString + GetString(-2071398563), True, LogLevel.Info)
-                    Coolbars(barIndex)._settings.dw(String.Empty)
+                    Coolbars(barIndex)._settings.Save(String.Empty)
                 End If
                 If Coolbars(barIndex)._canArrange Then
                     Coolbars(barIndex).SaveShortcuts()
                 End If
             Next
-            cj(GetString(-2071398508) + Application.ProductName + GetString(-2071398872), True, LogLevel.Info)
+            Log(GetString(-2071398508) + Application.ProductName + GetString(-2071398872), True, LogLevel.Info)
             ' SystemEvents is static and keeps a reference to this form. Removing the handler
             ' before the fade stops RefreshLayout from running while the form closes.
             RemoveHandler SystemEvents.DisplaySettingsChanged, AddressOf RefreshLayout
@@ -262,12 +262,12 @@ Partial Public Class frmMain
         If firstShow Then
             ' This is true when UseDarkMode is set or the ajd setting is true. It is the same case
             ' in which startup skipped the fade-in and minimized the window.
-            If Not (Not UseDarkMode AndAlso Not CBool(My.Application.ar.ajd(GetString(-2071414780)))) Then
+            If Not (Not UseDarkMode AndAlso Not CBool(My.Application.SettingsStore.GetValue(GetString(-2071414780)))) Then
                 Hide()
             End If
             firstShow = False
             If IsCompact Then
-                Call ck()
+                Call ApplyCompact()
             End If
         End If
     End Sub

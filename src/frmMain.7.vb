@@ -57,7 +57,7 @@ Partial Public Class frmMain
                         End If
                     End If
 
-                    AppSettings.ShowMessage(StringTable.GetString(-2071398549) & CStr(n + 1) & StringTable.GetString(-2071398652), False, AppSettings.LogLevel.Info)
+                    AppSettings.Log(StringTable.GetString(-2071398549) & CStr(n + 1) & StringTable.GetString(-2071398652), False, AppSettings.LogLevel.Info)
 
                     ._settings.Load()
                     ' Slot n is the default edge, so bar 1 gets position 0, bar 2 gets position 1,
@@ -102,7 +102,7 @@ Partial Public Class frmMain
                     Try
                         ' This is a substring test of the edge name against the stored text. A
                         ' missing value gives False.
-                        ._autoHide2 = My.Application.Schema.GetValue(StringTable.GetString(-2071413767)).ToString().Contains(._dockPosition.ToString())
+                        ._autoHide2 = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413767)).ToString().Contains(._dockPosition.ToString())
                     Catch
                         ._autoHide2 = False
                     End Try
@@ -111,7 +111,7 @@ Partial Public Class frmMain
 
                     ' This key is dropped from Schema on every load, and the per-bar key is
                     ' dropped from the bar settings.
-                    If My.Application.Schema.Contains(StringTable.GetString(-2071418312)) Then My.Application.Schema.Remove(StringTable.GetString(-2071418312))
+                    If My.Application.SettingsStore.Contains(StringTable.GetString(-2071418312)) Then My.Application.SettingsStore.Remove(StringTable.GetString(-2071418312))
                     If ._settings.Contains(StringTable.GetString(-2071413767)) Then ._settings.Remove(StringTable.GetString(-2071413767))
 
                     ' The fourth bar (n = 3) is the only one given False here.
@@ -130,34 +130,34 @@ Partial Public Class frmMain
                     ' Each list holds one value per edge and is indexed by the edge's numeric
                     ' value. Empty entries are dropped, so later values shift left and a short
                     ' list throws. There is no local Try, so an error ends the whole load.
-                    .DockOffset(CInt(My.Application.Schema.GetValue(StringTable.GetString(-2071413629)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition)))
+                    .DockOffset(CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413629)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition)))
 
                     Try
-                        .Spacing = CInt(My.Application.Schema.GetValue(StringTable.GetString(-2071413592)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
+                        .Spacing = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413592)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
                     Catch ex As Exception
                         Dim MsgStr As String = StringTable.GetString(-2071398616) & Me.Coolbars(n).Name & StringTable.GetString(-2071412790) & Me.Coolbars(n)._dockPosition.ToString() & StringTable.GetString(-2071402261) & ex.Message
-                        AppSettings.ShowMessage(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
+                        AppSettings.Log(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
                         MsgBox(MsgStr, MsgBoxStyle.Critical)
                         .Spacing = 0
                     End Try
 
                     Try
-                        Dim delayValue As Integer = CInt(My.Application.Schema.GetValue(StringTable.GetString(-2071413551)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
+                        Dim delayValue As Integer = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413551)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
                         ' Values below 1 become 1. For example, 0 or -5 gives an interval of 1.
                         .FirstTimer.Interval = CInt(IIf(delayValue > 0, delayValue, 1))
                     Catch ex As Exception
                         Dim MsgStr As String = StringTable.GetString(-2071402255) & Me.Coolbars(n).Name & StringTable.GetString(-2071412790) & Me.Coolbars(n)._dockPosition.ToString() & StringTable.GetString(-2071402261) & ex.Message
-                        AppSettings.ShowMessage(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
+                        AppSettings.Log(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
                         MsgBox(MsgStr, MsgBoxStyle.Critical)
                         .FirstTimer.Interval = 1
                     End Try
 
                     Try
-                        Dim rateValue As Integer = CInt(My.Application.Schema.GetValue(StringTable.GetString(-2071413517)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
+                        Dim rateValue As Integer = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413517)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
                         .SecondTimer.Interval = CInt(IIf(rateValue > 0, rateValue, 1))
                     Catch ex As Exception
                         Dim MsgStr As String = StringTable.GetString(-2071402326) & Me.Coolbars(n).Name & StringTable.GetString(-2071412790) & Me.Coolbars(n)._dockPosition.ToString() & StringTable.GetString(-2071402261) & ex.Message
-                        AppSettings.ShowMessage(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
+                        AppSettings.Log(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
                         MsgBox(MsgStr, MsgBoxStyle.Critical)
                         .SecondTimer.Interval = 1
                     End Try
@@ -165,14 +165,14 @@ Partial Public Class frmMain
                     ' A button style kept in the bar settings is moved into Schema under key plus
                     ' edge name, then removed, so this runs only once per file.
                     If ._settings.Contains(StringTable.GetString(-2071418325)) Then
-                        My.Application.Schema.SetValue(StringTable.GetString(-2071418325) & ._dockPosition.ToString(), ._settings.GetValue(StringTable.GetString(-2071418325)))
+                        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071418325) & ._dockPosition.ToString(), ._settings.GetValue(StringTable.GetString(-2071418325)))
                         ._settings.Remove(StringTable.GetString(-2071418325))
                     End If
 
                     Try
                         ' Because the key uses the edge name, a bar that moves edge picks up that
                         ' edge's style.
-                        ._buttonStyle = CType(My.Application.Schema.GetValue(StringTable.GetString(-2071418325) & ._dockPosition.ToString()), CoolbarButton.ButtonStyles)
+                        ._buttonStyle = CType(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071418325) & ._dockPosition.ToString()), CoolbarButton.ButtonStyles)
                     Catch ex As Exception
                         ._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon
                     End Try
@@ -233,7 +233,7 @@ Partial Public Class frmMain
 
                     .RebuildToolbar()
 
-                    AppSettings.ShowMessage(StringTable.GetString(-2071402382), False, AppSettings.LogLevel.Info)
+                    AppSettings.Log(StringTable.GetString(-2071402382), False, AppSettings.LogLevel.Info)
 
                 End With
 
@@ -244,7 +244,7 @@ Partial Public Class frmMain
             Return True
         Catch ex As Exception
             Dim MsgStr As String = StringTable.GetString(-2071402480) & ex.Message
-            AppSettings.ShowMessage(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
+            AppSettings.Log(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
             MsgBox(MsgStr, MsgBoxStyle.Critical)
             Return False
         End Try
@@ -259,29 +259,29 @@ Partial Public Class frmMain
             ' This stays True only while loading. The Finally block resets it on every path.
             AppSettings.ConfirmExit = True
             Try
-                GetLimitUpDown().Value = CDec(My.Application.Schema.GetValue(StringTable.GetString(-2071414514)))
+                GetLimitUpDown().Value = CDec(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414514)))
             Catch ex As Exception
                 Dim msgStr As String = StringTable.GetString(-2071402447) & ex.Message
-                AppSettings.ShowMessage(msgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
+                AppSettings.Log(msgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
                 MsgBox(msgStr, MsgBoxStyle.Critical)
                 ' The value is reset to its default and read again. If that read also fails, the
                 ' outer Catch reports it.
-                My.Application.Schema.Reset(StringTable.GetString(-2071414514))
-                GetLimitUpDown().Value = CDec(My.Application.Schema.GetValue(StringTable.GetString(-2071414514)))
+                My.Application.SettingsStore.Reset(StringTable.GetString(-2071414514))
+                GetLimitUpDown().Value = CDec(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414514)))
             End Try
 
             ' Convert.ToInt32 rounds the decimal to the nearest even integer on halves, so 2.5
             ' becomes 2.
             AppSettings.MaxCacheBytes = Convert.ToInt32(GetLimitUpDown().Value)
-            GetShowGridCheckBox().Checked = CBool(My.Application.Schema.GetValue(StringTable.GetString(-2071414413)))
+            GetShowGridCheckBox().Checked = CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414413)))
             AppSettings.IsDirty = GetShowGridCheckBox().Checked
-            GetRightRadio().Checked = CBool(My.Application.Schema.GetValue(StringTable.GetString(-2071414512)))
+            GetRightRadio().Checked = CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414512)))
             AppSettings.ShowStatusBar = GetRightRadio().Checked
-            GetLeftRadio().Checked = CBool(My.Application.Schema.GetValue(StringTable.GetString(-2071414486)))
+            GetLeftRadio().Checked = CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414486)))
             Return True
         Catch ex As Exception
             Dim msgStr As String = StringTable.GetString(-2071402016) & ex.Message
-            AppSettings.ShowMessage(msgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
+            AppSettings.Log(msgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
             MsgBox(msgStr, MsgBoxStyle.Critical)
             Return False
         Finally

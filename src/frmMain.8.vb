@@ -35,7 +35,7 @@ Partial Public Class frmMain
             If Not IsNothing(currentBar) Then currentBar.ApplyDockPosition(oldPosition)
         Catch ex As Exception
             Dim msg As String = StringTable.GetString(-2071401939) & ex.Message
-            AppSettings.LogEvent(msg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
+            AppSettings.Log(msg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(msg, MsgBoxStyle.Critical)
         Finally
             ' Runs on success and failure alike, so the wait cursor never stays set.
@@ -57,13 +57,14 @@ Partial Public Class frmMain
             ' throws.
             AppSettings.StartMinimized = True
 
-            My.Application.GlobalSettings.Clear()
-            My.Application.GlobalSettings.Save(String.Empty)
+            My.Application.SettingsStore.GetSettings(True).Clear()
+            My.Application.AddDefaultSettings()
+            My.Application.SettingsStore.Save(String.Empty)
 
             ' Every bar's settings are cleared and saved before LoadBars, so the reload runs after
             ' the emptied state is written.
             For Each cbx As Coolbar In Coolbars
-                cbx._settings.Clear()
+                cbx._settings.GetSettings(True).Clear()
                 cbx._settings.Save(String.Empty)
             Next
 
@@ -72,7 +73,7 @@ Partial Public Class frmMain
             ApplySettings()
         Catch ex As Exception
             Dim msg As String = StringTable.GetString(-2071401567) & ex.Message
-            AppSettings.LogEvent(msg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
+            AppSettings.Log(msg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(msg, MsgBoxStyle.Critical)
         Finally
             AppSettings.StartMinimized = False
@@ -96,22 +97,22 @@ Partial Public Class frmMain
                 If System.IO.File.Exists(fileName) Then System.IO.File.Delete(fileName)
             Catch ex As Exception
                 Dim msg As String = StringTable.GetString(-2071401686) & ex.Message
-                AppSettings.LogEvent(msg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
+                AppSettings.Log(msg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
                 MsgBox(msg, MsgBoxStyle.Critical)
             End Try
 
             '*** Delete mystuff files ***'
             Try
-                If System.IO.File.Exists(My.Application.GlobalSettings.GetFilePath()) Then System.IO.File.Delete(My.Application.GlobalSettings.GetFilePath())
+                If System.IO.File.Exists(My.Application.SettingsStore.GetFilePath()) Then System.IO.File.Delete(My.Application.SettingsStore.GetFilePath())
 
                 For Each cbx As Coolbar In Coolbars
-                    cbx._settings.Save(False)
+                    cbx._settings.SetWritable(False)
                     If System.IO.File.Exists(cbx._settings.GetFilePath()) Then System.IO.File.Delete(cbx._settings.GetFilePath())
                     If System.IO.File.Exists(cbx._layout.GetFilePath()) Then System.IO.File.Delete(cbx._layout.GetFilePath())
                 Next
             Catch ex As Exception
                 Dim msg As String = StringTable.GetString(-2071401262) & ex.Message
-                AppSettings.LogEvent(msg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
+                AppSettings.Log(msg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
                 MsgBox(msg, MsgBoxStyle.Critical)
             End Try
 
@@ -124,20 +125,20 @@ Partial Public Class frmMain
                 End If
             Catch ex As Exception
                 Dim msg As String = StringTable.GetString(-2071401220) & ex.Message
-                AppSettings.LogEvent(msg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
+                AppSettings.Log(msg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
                 MsgBox(msg, MsgBoxStyle.Critical)
             End Try
 
             ' Not guarded by an inner Try: a failure here goes to the outer Catch and
             ' Application.Exit is skipped.
-            My.Application.GlobalSettings.Save(False)
+            My.Application.SettingsStore.SetWritable(False)
             For Each cbx As Coolbar In Coolbars
-                cbx._settings.Save(False)
+                cbx._settings.SetWritable(False)
             Next
             Application.Exit()
         Catch ex As Exception
             Dim msg As String = StringTable.GetString(-2071401299) & ex.Message
-            AppSettings.LogEvent(msg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
+            AppSettings.Log(msg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(msg, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
@@ -146,7 +147,7 @@ Partial Public Class frmMain
 
     Private Sub OpenLogFile(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            Process.Start(StringTable.GetString(-2071416180), StringTable.GetString(-2071416246) & My.Application.GlobalSettings.GetFilePath() & StringTable.GetString(-2071416167))
+            Process.Start(StringTable.GetString(-2071416180), StringTable.GetString(-2071416246) & My.Application.SettingsStore.GetFilePath() & StringTable.GetString(-2071416167))
         Catch ex As Exception
             ' Failures here are only shown, not logged.
             MsgBox(StringTable.GetString(-2071401407) & ex.Message, MsgBoxStyle.Exclamation)
@@ -170,7 +171,7 @@ Partial Public Class frmMain
         ' The base text is set first so the suffix replaces the previous one instead of piling up
         ' on each call.
         SettingsChangedMenuItem().Text = StringTable.GetString(-2071399718)
-        If My.Application.GlobalSettings.IsDropDownEnabled() = True Then
+        If My.Application.SettingsStore.IsDirty() = True Then
             SettingsChangedMenuItem().Text &= StringTable.GetString(-2071401354)
         Else
             SettingsChangedMenuItem().Text &= StringTable.GetString(-2071401467)
@@ -360,10 +361,10 @@ Partial Public Class frmMain
     Private Sub ShowOptionsDialog(ByVal sender As Object, ByVal e As System.EventArgs)
         ' ShowDialog on a form that is already visible throws, so a shown dialog is only
         ' activated.
-        If My.Forms.frmOptions.Visible = True Then
-            My.Forms.frmOptions.Activate()
+        If My.Forms.frmMain.Visible = True Then
+            My.Forms.frmMain.Activate()
         Else
-            My.Forms.frmOptions.ShowDialog()
+            My.Forms.frmMain.ShowDialog()
         End If
     End Sub
 

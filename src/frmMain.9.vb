@@ -89,9 +89,9 @@ Partial Public Class frmMain
     Private Sub OpenBarEditorForAll(ByVal sender As Object, ByVal e As System.EventArgs)
         ' No single bar is passed; bEditAll tells the editor to work on every bar. This handler
         ' does not reset bEditAll afterwards.
-        My.Forms.frmBarEditor.Bar = Nothing
-        My.Forms.frmBarEditor.bEditAll = True
-        Dim m_Result As DialogResult = My.Forms.frmBarEditor.ShowDialog
+        My.Forms.frmStyle.Bar = Nothing
+        My.Forms.frmStyle.bEditAll = True
+        Dim m_Result As DialogResult = My.Forms.frmStyle.ShowDialog
     End Sub
     Private Sub OpenBarEditorForButton(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
@@ -108,8 +108,8 @@ Partial Public Class frmMain
                     thisTB = cr
                 End If
             Next
-            My.Forms.frmBarEditor.Bar = thisTB
-            My.Forms.frmBarEditor.ShowDialog()
+            My.Forms.frmStyle.Bar = thisTB
+            My.Forms.frmStyle.ShowDialog()
         Catch ex As Exception
             Dim aErr As String = StringTable.GetString(-2071404410) & ex.Message
             ErrorLogger.Log(aErr & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
@@ -140,7 +140,7 @@ Partial Public Class frmMain
             Else
                 ' The choice is stored in the bar's settings before the panel border and refresh,
                 ' so the redraw reads the new value.
-                cr._settings.Settings(StringTable.GetString(-2071417573)) = vMaster.Checked
+                cr._settings.SetValue(StringTable.GetString(-2071417573), vMaster.Checked)
 
                 If vMaster.Checked Then
                     cr.GetFlowPanel.BorderStyle = BorderStyle.FixedSingle
@@ -187,7 +187,7 @@ Partial Public Class frmMain
                     ' The style is saved under a key made of a prefix plus the dock position name,
                     ' so each edge keeps its own style.
                     Dim sStateVar As String = StringTable.GetString(-2071418325) & cr._dockPosition.ToString
-                    My.Application.BarSettings.Settings(sStateVar) = cr._buttonStyle
+                    My.Application.SettingsStore.SetValue(sStateVar, cr._buttonStyle)
                     cr.RefreshCoolbar(True)
                     cr.IsInitialized = True
                     cr.Opacity = iOpacity
@@ -228,7 +228,7 @@ Partial Public Class frmMain
                     End If
 
                     Dim sStateVar As String = StringTable.GetString(-2071418325) & cr._dockPosition.ToString
-                    My.Application.BarSettings.Settings(sStateVar) = cr._buttonStyle
+                    My.Application.SettingsStore.SetValue(sStateVar, cr._buttonStyle)
                     cr.RefreshCoolbar(True)
                     cr.Opacity = iOpacity
                     cr.IsInitialized = True
@@ -249,7 +249,7 @@ Partial Public Class frmMain
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
             ' This setting is one string of dock position names joined with no separator. If it
             ' holds two names, unchecking one bar removes its name and leaves only the other.
-            Dim sTextEnableds As String = CStr(My.Application.BarSettings.Settings(StringTable.GetString(-2071413794)))
+            Dim sTextEnableds As String = CStr(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413794)))
             For Each cr As Coolbar In Me.Coolbars
                 ' The match is by substring of the checkbox name, so a position name that is part
                 ' of another name would also match.
@@ -267,7 +267,7 @@ Partial Public Class frmMain
                         If sTextEnableds.Contains(cr._dockPosition.ToString) Then sTextEnableds = sTextEnableds.Replace(cr._dockPosition.ToString, String.Empty)
                     End If
 
-                    My.Application.BarSettings.Settings(StringTable.GetString(-2071413794)) = sTextEnableds
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413794), sTextEnableds)
                     cr.RefreshCoolbar(False)
                     cr.Opacity = iOpacity
                     cr.IsInitialized = True
@@ -288,7 +288,7 @@ Partial Public Class frmMain
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
             ' This works the same way as the caption list: one string of joined dock position
             ' names, added on check and removed on uncheck.
-            Dim sIconEnableds As String = CStr(My.Application.BarSettings.Settings(StringTable.GetString(-2071414075)))
+            Dim sIconEnableds As String = CStr(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414075)))
             For Each cr As Coolbar In Me.Coolbars
                 If Not vMaster.Name.Contains(cr._dockPosition.ToString) Then
                 Else
@@ -311,7 +311,7 @@ Partial Public Class frmMain
                         If sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds.Replace(cr._dockPosition.ToString, String.Empty)
                     End If
 
-                    My.Application.BarSettings.Settings(StringTable.GetString(-2071414075)) = sIconEnableds
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414075), sIconEnableds)
                     cr.RefreshCoolbar(False)
                     Exit For
                 End If
@@ -330,7 +330,7 @@ Partial Public Class frmMain
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
             ' Same pattern as UpdateHiddenButtonList, but with its own settings key and its own
             ' pair of boxes to clear.
-            Dim sIconEnableds As String = CStr(My.Application.BarSettings.Settings(StringTable.GetString(-2071414172)))
+            Dim sIconEnableds As String = CStr(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414172)))
             For Each cr As Coolbar In Me.Coolbars
                 If Not vMaster.Name.Contains(cr._dockPosition.ToString) Then
                 Else
@@ -346,7 +346,7 @@ Partial Public Class frmMain
                         If sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds.Replace(cr._dockPosition.ToString, String.Empty)
                     End If
 
-                    My.Application.BarSettings.Settings(StringTable.GetString(-2071414172)) = sIconEnableds
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414172), sIconEnableds)
                     cr.RefreshCoolbar(False)
                     Exit For
                 End If
@@ -365,7 +365,7 @@ Partial Public Class frmMain
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
             ' Same pattern as UpdateHiddenButtonList, but with its own settings key and its own
             ' pair of boxes to clear.
-            Dim sIconEnableds As String = CStr(My.Application.BarSettings.Settings(StringTable.GetString(-2071414215)))
+            Dim sIconEnableds As String = CStr(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414215)))
             For Each cr As Coolbar In Me.Coolbars
                 If Not vMaster.Name.Contains(cr._dockPosition.ToString) Then
                 Else
@@ -381,7 +381,7 @@ Partial Public Class frmMain
                         If sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds.Replace(cr._dockPosition.ToString, String.Empty)
                     End If
 
-                    My.Application.BarSettings.Settings(StringTable.GetString(-2071414215)) = sIconEnableds
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414215), sIconEnableds)
                     cr.RefreshCoolbar(False)
                     Exit For
                 End If

@@ -20,7 +20,6 @@ Partial Class frmMain
     Friend WithEvents borderCoolbar2CheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents borderCoolbar1CheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents firstGroupBox As System.Windows.Forms.GroupBox
-    Friend WithEvents mainMenuStrip As System.Windows.Forms.MenuStrip
     Friend WithEvents fileMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents restoreDefaultsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cleanupProgramMenuItem As System.Windows.Forms.ToolStripMenuItem

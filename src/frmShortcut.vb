@@ -187,7 +187,7 @@ Public Class frmShortcut
             Catch ex As Exception
                 Dim strError As String
                 strError = "Error setting starting path for opening search dialog: " & ex.Message
-                ErrorLogger.LogToFile(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                ErrorLogger.Log(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
                 MsgBox(strError, MsgBoxStyle.Critical)
             End Try
 
@@ -203,7 +203,7 @@ Public Class frmShortcut
         Catch ex As Exception
             Dim strError As String
             strError = "Error retrieving information from shortcut xml: " & ex.Message
-            ErrorLogger.LogToFile(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            ErrorLogger.Log(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(strError, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
@@ -237,7 +237,7 @@ Public Class frmShortcut
             Catch ex As Exception
                 Dim strError As String
                 strError = "Error setting starting path for opening search dialog: " & ex.Message
-                ErrorLogger.LogToFile(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                ErrorLogger.Log(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
                 MsgBox(strError, MsgBoxStyle.Critical)
             End Try
 
@@ -276,7 +276,7 @@ Public Class frmShortcut
         Catch ex As Exception
             Dim strError As String
             strError = "Error retrieving information from file: " & ex.Message
-            ErrorLogger.LogToFile(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            ErrorLogger.Log(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(strError, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
@@ -304,7 +304,7 @@ Public Class frmShortcut
             Catch ex As Exception
                 Dim strError As String
                 strError = "Error setting starting path for opening folder dialog: " & ex.Message
-                ErrorLogger.LogToFile(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                ErrorLogger.Log(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
                 MsgBox(strError, MsgBoxStyle.Critical)
             End Try
 
@@ -314,7 +314,7 @@ Public Class frmShortcut
         Catch ex As Exception
             Dim strError As String
             strError = "Error when opening folder dialog: " & ex.Message
-            ErrorLogger.LogToFile(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            ErrorLogger.Log(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(strError, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default

@@ -158,7 +158,7 @@ Public Class frmStyle
                     _bar._settings.SetValue("SeparatorTextAlign", SeparatorTextAlignComboBox.Text)
                     ' Runs after the individual values are stored, with an empty name, for every
                     ' bar that was written.
-                    _bar._settings.SetPreset(String.Empty)
+                    _bar._settings.Save(String.Empty)
                     ' Runs only after all six values are stored, so the bar restores from the new
                     ' settings.
                     _bar.RestoreControlStates()
@@ -170,13 +170,13 @@ Public Class frmStyle
                 Bar._settings.SetValue("SeparatorColor", SeparatorColorButton.BackColor)
                 Bar._settings.SetValue("SeparatorTextColor", SeparatorTextColorButton.BackColor)
                 Bar._settings.SetValue("SeparatorTextAlign", SeparatorTextAlignComboBox.Text)
-                Bar._settings.SetPreset(String.Empty)
+                Bar._settings.Save(String.Empty)
                 Bar.RestoreControlStates()
             End If
 
         Catch ex As Exception
             Dim _sError As String = "Coolbarz has encountered an error while VB forcefully applied your style change. Details:" & ex.Message
-            ErrorLogger.LogError(_sError & vbNewLine & ex.ToString, True, ErrorLogger.LogLevel.Critical)
+            ErrorLogger.Log(_sError & vbNewLine & ex.ToString, True, ErrorLogger.LogLevel.Critical)
             MsgBox(_sError, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
@@ -213,7 +213,7 @@ Public Class frmStyle
             End If
         Catch ex As Exception
             Dim _sError As String = "Coolbarz has encountered an error while VB forcefully OR this was the point when you canceled your changes. If cancel was selected, this MsgBox is erroneous. Details:" & ex.Message
-            ErrorLogger.LogError(_sError & vbNewLine & ex.ToString, True, ErrorLogger.LogLevel.Critical)
+            ErrorLogger.Log(_sError & vbNewLine & ex.ToString, True, ErrorLogger.LogLevel.Critical)
             MsgBox(_sError, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default

@@ -99,11 +99,11 @@ Public Class frmUpdater
     Private Sub frmUpdater_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' If the checkmark box is checked, add the new version number to the list ...
         If chkIgnoreVersion.Checked = True Then
-            If My.Application.AppSettings.GetSetting(UpdaterSection & ValueName).ToString.Contains(strCurrentVersion) = False Then
-                If My.Application.AppSettings.GetSetting(UpdaterSection & ValueName) = String.Empty Then
-                    My.Application.AppSettings.SaveSetting(UpdaterSection & ValueName, strCurrentVersion)
+            If My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)).ToString.Contains(strCurrentVersion) = False Then
+                If My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)) = String.Empty Then
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414740), strCurrentVersion)
                 Else 'add the new value with a delimeter
-                    My.Application.AppSettings.SaveSetting(UpdaterSection & ValueName, My.Application.AppSettings.GetSetting(UpdaterSection & ValueName) & "&&" & strCurrentVersion)
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414740), My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)) & "&&" & strCurrentVersion)
                 End If
             End If
         End If
@@ -121,7 +121,7 @@ Public Class frmUpdater
             End If
         Catch ex As Exception
             Dim ErrMessage As String = "Error: " & ex.Message
-            ErrorLogger.LogException(ErrMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            ErrorLogger.Log(ErrMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(ErrMessage, MsgBoxStyle.Critical)
         End Try
     End Sub
@@ -214,7 +214,7 @@ Public Class frmUpdater
                     Next
                 Catch ex As Exception
                     Dim ErrMessage As String = "Error: " & ex.Message
-                    ErrorLogger.LogException(ErrMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                    ErrorLogger.Log(ErrMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
                     MsgBox(ErrMessage, MsgBoxStyle.Critical)
                 Finally
                     Try
@@ -264,7 +264,7 @@ Public Class frmUpdater
                 Exit Sub
             End If
             'The user chose to ignore this version earlier
-            If bIgnore = False AndAlso My.Application.AppSettings.GetSetting(UpdaterSection & ValueName).ToString.Contains(strCurrentVersion) = True Then Exit Sub
+            If bIgnore = False AndAlso My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)).ToString.Contains(strCurrentVersion) = True Then Exit Sub
             'We're only checking if the version has changed
             If bVersionOK Then Exit Sub
             Beep()
@@ -300,7 +300,7 @@ Public Class frmUpdater
                     Exit Sub
                 End If
                 Dim sExceptionMessage As String = "Unexpected error downloading OK." & vbCrLf & ex.Message
-                ErrorLogger.LogException(sExceptionMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                ErrorLogger.Log(sExceptionMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
                 MsgBox(sExceptionMessage, MsgBoxStyle.Critical)
                 Exit Sub
             End Try
@@ -314,7 +314,7 @@ Public Class frmUpdater
                 End If
             Catch ex As Exception
                 Dim ErrMessage As String = "Error: " & ex.Message
-                ErrorLogger.LogException(ErrMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                ErrorLogger.Log(ErrMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
                 MsgBox(ErrMessage, MsgBoxStyle.Critical)
                 Exit Sub
             End Try
@@ -352,7 +352,7 @@ RunInstaller:
                             MsgBox("Web server is offline. Try again soon." & vbCrLf & sManualDownloadHint, MsgBoxStyle.Exclamation)
                         Else
                             Dim sExceptionMessage As String = "Unexpected error downloading OK." & vbCrLf & ex.Message
-                            ErrorLogger.LogException(sExceptionMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                            ErrorLogger.Log(sExceptionMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
                             MsgBox(sExceptionMessage, MsgBoxStyle.Critical)
                         End If
                         LaunchExecutable()
@@ -381,7 +381,7 @@ RunInstaller:
                     Application.Exit()
                 Catch ex As Exception
                     Dim sExceptionMessage As String = "I can't execute the patch." & vbCrLf & ex.Message & vbCrLf & sManualDownloadHint
-                    ErrorLogger.LogException(sExceptionMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                    ErrorLogger.Log(sExceptionMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
                     MsgBox(sExceptionMessage, MsgBoxStyle.Critical)
                     'Show the downloaded file instead ...
                     LaunchExecutable()
@@ -390,7 +390,7 @@ RunInstaller:
             End If
         Catch ex As Exception
             Dim ErrMessage As String = "Error: " & ex.Message
-            ErrorLogger.LogException(ErrMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            ErrorLogger.Log(ErrMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(ErrMessage, MsgBoxStyle.Critical)
         Finally
             My.Forms.frmMain.mnuHelpOnlineDocumentation.Visible = Not strOnlineDocumentationURL = String.Empty
@@ -413,7 +413,7 @@ RunInstaller:
             End If
         Catch ex As Exception
             Dim sExceptionMessage As String = "I couldn't launch the executable...sorry." & vbCrLf & ex.Message
-            ErrorLogger.LogException(sExceptionMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            ErrorLogger.Log(sExceptionMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(sExceptionMessage, MsgBoxStyle.Critical)
         End Try
     End Sub
