@@ -33,4 +33,37 @@ Friend Module ShellNativeMethods
         <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=80)> Dim TypeName As String
     End Structure
 
+    Private Const SHGFI_ICON As Integer = &H100
+    Private Const SHGFI_LARGEICON As Integer = &H0
+    Private Const SHGFI_SMALLICON As Integer = &H1
+
+    ''' <summary>
+    ''' The shell's icon for a file or folder, small (16x16) or large (32x32). The returned Icon is
+    ''' a copy that owns its data, because the shell's handle is destroyed before returning.
+    ''' Nothing when the shell gives no icon.
+    ''' </summary>
+    Public Function GetIcon(ByVal path As String, ByVal small As Boolean) As Icon
+        Try
+            Dim info As New ShellFileInfo
+            Dim flags As Integer = SHGFI_ICON Or If(small, SHGFI_SMALLICON, SHGFI_LARGEICON)
+            If SHGetFileInfo(path, 0, info, Marshal.SizeOf(info), flags) = IntPtr.Zero OrElse info.IconHandle = IntPtr.Zero Then Return Nothing
+            Try
+                Using shellIcon As Icon = Icon.FromHandle(info.IconHandle)
+                    Return CType(shellIcon.Clone(), Icon)
+                End Using
+            Finally
+                DestroyIcon(info.IconHandle)
+            End Try
+        Catch ex As Exception
+            Return Nothing
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Same as GetIcon; the name the recent file menu uses.
+    ''' </summary>
+    Public Function IconFromFilePath(ByVal path As String, ByVal small As Boolean) As Icon
+        Return GetIcon(path, small)
+    End Function
+
 End Module

@@ -1,0 +1,55 @@
+''' <summary>
+''' Answers the program's message boxes while a test runs: a WinForms timer on the test's thread
+''' ticks inside the box's modal loop, keeps its text and closes it with the given answer.
+''' </summary>
+Public NotInheritable Class DialogAnswerer
+    Implements IDisposable
+
+    Private WithEvents _timer As New Timer With {.Interval = 50}
+    Private ReadOnly _answer As DialogResult
+    Public ReadOnly Texts As New List(Of String)
+
+    Public Sub New(Optional ByVal answer As DialogResult = DialogResult.OK)
+        _answer = answer
+        _timer.Start()
+    End Sub
+
+    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
+        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If form.Modal AndAlso form.GetType().Name.Contains("MessageBox") Then
+                Texts.Add(String.Join(" ", form.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+                form.DialogResult = _answer
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _timer.Dispose()
+    End Sub
+
+End Class
+
+''' <summary>
+''' A fresh folder under the temporary folder, removed afterwards.
+''' </summary>
+Public NotInheritable Class TempFolder
+    Implements IDisposable
+
+    Public ReadOnly Path As String = IO.Path.Combine(IO.Path.GetTempPath(), "coolbarz-" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        Directory.CreateDirectory(Path)
+    End Sub
+
+    Public Function File(ByVal name As String) As String
+        Return IO.Path.Combine(Path, name)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            Directory.Delete(Path, True)
+        Catch
+        End Try
+    End Sub
+
+End Class
