@@ -1,26 +1,31 @@
 Partial Public Class Coolbar
     Inherits Form
 
-    Friend WithEvents FirstMenuItem As ToolStripMenuItem
-    Friend WithEvents SecondMenuItem As ToolStripMenuItem
-    Friend WithEvents ThirdMenuItem As ToolStripMenuItem
-    Friend WithEvents FourthMenuItem As ToolStripMenuItem
-    Friend WithEvents FifthMenuItem As ToolStripMenuItem
-    Friend WithEvents SixthMenuItem As ToolStripMenuItem
-    Friend WithEvents SeventhMenuItem As ToolStripMenuItem
-    Friend WithEvents EighthMenuItem As ToolStripMenuItem
-    Friend WithEvents LeadingSeparator As ToolStripSeparator
-    Friend WithEvents TrailingSeparator As ToolStripSeparator
-    Friend WithEvents FirstTimer As Timer
-    Friend WithEvents SecondTimer As Timer
-    Friend WithEvents NinthMenuItem As ToolStripMenuItem
-    Friend WithEvents MiddleSeparator As ToolStripSeparator
-    Friend WithEvents TenthMenuItem As ToolStripMenuItem
-    Friend WithEvents DropDownMenuItem As ToolStripMenuItem
-    Friend WithEvents DropDownSeparator As ToolStripSeparator
-    Friend WithEvents LastMenuItem As ToolStripMenuItem
-    Friend WithEvents FinalSeparator As ToolStripSeparator
-    Friend WithEvents ClosingSeparator As ToolStripSeparator
+    ' The delay and fade timers, the folder submenu and the button panel under the names the
+    ' rest of the code uses for them.
+    Friend Function FirstTimer() As Timer
+        Return _showDelayTimer
+    End Function
+
+    Friend Function SecondTimer() As Timer
+        Return _hideDelayTimer
+    End Function
+
+    Friend Function DropDownMenuItem() As ToolStripMenuItem
+        Return _browsePathMenuItem
+    End Function
+
+    Friend Function GetFlowPanel() As FlowLayoutPanel
+        Return _flowPanel
+    End Function
+
+    Friend Function GetFirstTimer() As Timer
+        Return _fadeInTimer
+    End Function
+
+    Friend Function GetSecondTimer() As Timer
+        Return _fadeOutTimer
+    End Function
 
     Friend Property DockOffset As Integer
         Get

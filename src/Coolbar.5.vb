@@ -30,35 +30,35 @@ Partial Public Class Coolbar
         Try
             ' All four dock items are unchecked first so the Select below leaves at most one
             ' checked. If _dockPosition matches no case, none is checked.
-            If GetSenaryMenuItem().Checked = True Then GetSenaryMenuItem().Checked = False
-            If GetQuaternaryMenuItem().Checked = True Then GetQuaternaryMenuItem().Checked = False
-            If GetSeptenaryMenuItem().Checked = True Then GetSeptenaryMenuItem().Checked = False
-            If GetQuinaryMenuItem().Checked = True Then GetQuinaryMenuItem().Checked = False
+            If _dockTopMenuItem.Checked = True Then _dockTopMenuItem.Checked = False
+            If _dockLeftMenuItem.Checked = True Then _dockLeftMenuItem.Checked = False
+            If _dockRightMenuItem.Checked = True Then _dockRightMenuItem.Checked = False
+            If _dockBottomMenuItem.Checked = True Then _dockBottomMenuItem.Checked = False
 
             ' Each item is checked when its setting string contains the current dock position's
             ' name, a substring match.
-            FourthMenuItem().Checked = (My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414075)).ToString.Contains(_dockPosition.ToString))
-            FifthMenuItem().Checked = (My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414172)).ToString.Contains(_dockPosition.ToString))
-            SixthMenuItem().Checked = (My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414215)).ToString.Contains(_dockPosition.ToString))
-            SeventhMenuItem().Checked = (My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413794)).ToString.Contains(_dockPosition.ToString))
+            _stretchMenuItem.Checked = (My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414075)).ToString.Contains(_dockPosition.ToString))
+            _centerMenuItem.Checked = (My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414172)).ToString.Contains(_dockPosition.ToString))
+            _reverseAlignMenuItem.Checked = (My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414215)).ToString.Contains(_dockPosition.ToString))
+            _scrollableMenuItem.Checked = (My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413794)).ToString.Contains(_dockPosition.ToString))
             ' Checked for both large-icon styles. The next line is checked for both styles that
             ' show text.
-            GetOctodenaryMenuItem().Checked = (_buttonStyle = CoolbarButton.ButtonStyles.LargeIconText) OrElse (_buttonStyle = CoolbarButton.ButtonStyles.LargeIcon)
-            SecondMenuItem().Checked = (_buttonStyle = CoolbarButton.ButtonStyles.LargeIconText) OrElse (_buttonStyle = CoolbarButton.ButtonStyles.SmallIconText)
-            ThirdMenuItem().Checked = CBool(_settings.GetValue(StringTable.GetString(-2071417573)))
-            TenthMenuItem().Checked = _autoHide2
-            LastMenuItem().Checked = _pinnedOnTop
+            _largeIconsMenuItem.Checked = (_buttonStyle = CoolbarButton.ButtonStyles.LargeIconText) OrElse (_buttonStyle = CoolbarButton.ButtonStyles.LargeIcon)
+            _showTextMenuItem.Checked = (_buttonStyle = CoolbarButton.ButtonStyles.LargeIconText) OrElse (_buttonStyle = CoolbarButton.ButtonStyles.SmallIconText)
+            _showBorderMenuItem.Checked = CBool(_settings.GetValue(StringTable.GetString(-2071417573)))
+            _alwaysVisibleMenuItem.Checked = _autoHide2
+            _topmostMenuItem.Checked = _pinnedOnTop
             ' Pinned-on-top can be changed only while autohide is on.
-            LastMenuItem().Enabled = _autoHide2
+            _topmostMenuItem.Enabled = _autoHide2
             ' Disabled while the theme editor form is visible.
-            EighthMenuItem().Enabled = Not My.Forms.frmStyle.Visible
+            _changeColorsMenuItem.Enabled = Not My.Forms.frmStyle.Visible
 
             'Check the dropdown menu item based on the settings
             Select Case _dockPosition
-                Case DockPosition.Top : GetSenaryMenuItem().Checked = True
-                Case DockPosition.Left : GetQuaternaryMenuItem().Checked = True
-                Case DockPosition.Right : GetSeptenaryMenuItem().Checked = True
-                Case DockPosition.Bottom : GetQuinaryMenuItem().Checked = True
+                Case DockPosition.Top : _dockTopMenuItem.Checked = True
+                Case DockPosition.Left : _dockLeftMenuItem.Checked = True
+                Case DockPosition.Right : _dockRightMenuItem.Checked = True
+                Case DockPosition.Bottom : _dockBottomMenuItem.Checked = True
             End Select
 
             'Clear the add item menu options
@@ -67,16 +67,16 @@ Partial Public Class Coolbar
             ' The folder submenu was cleared just above, so its contents are read from disk again
             ' on every opening.
             If TypeOf Me.ActiveControl Is CoolbarButton Then  'When the active control is actually a button...
-                GetUndenaryMenuItem().Enabled = True
-                GetDenaryMenuItem().Enabled = True
+                _editItemMenuItem.Enabled = True
+                _removeItemMenuItem.Enabled = True
 
                 ' The image-related item and its separator show only when the button has an image.
                 If Not CType(Me.ActiveControl, CoolbarButton).GetNoImage Then
-                    NinthMenuItem().Visible = True
-                    GetTertiarySeparator().Visible = True
+                    _browseMenuItem.Visible = True
+                    _itemSeparator.Visible = True
                 Else
-                    NinthMenuItem().Visible = False
-                    GetTertiarySeparator().Visible = False
+                    _browseMenuItem.Visible = False
+                    _itemSeparator.Visible = False
                 End If
 
                 ' Folder contents are listed only when this setting is on. Otherwise the submenu
@@ -157,18 +157,18 @@ Partial Public Class Coolbar
 
             Else    'When the active control is NOT a valid button...
                 'Disable the appropriate menus
-                GetUndenaryMenuItem().Enabled = False
-                GetDenaryMenuItem().Enabled = False
-                NinthMenuItem().Visible = False
+                _editItemMenuItem.Enabled = False
+                _removeItemMenuItem.Enabled = False
+                _browseMenuItem.Visible = False
                 DropDownMenuItem().Visible = False
-                GetTertiarySeparator().Visible = False
+                _itemSeparator.Visible = False
             End If
 
             'Enable the clear display menu item if controls are present on the form
-            GetPrimaryMenuItem().Enabled = (GetFlowPanel().Controls.Count > 0)
+            _clearItemsMenuItem.Enabled = (GetFlowPanel().Controls.Count > 0)
 
             'Enable the arrange icons menu item if there are at least two controls on the form
-            GetOctonaryMenuItem().Enabled = (GetFlowPanel().Controls.Count > 1)
+            _arrangeItemsMenuItem.Enabled = (GetFlowPanel().Controls.Count > 1)
 
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071417123) & ex.Message
@@ -301,7 +301,7 @@ Partial Public Class Coolbar
                     'Resize the buttons
                     ResizeButtons()
 
-                    UpdateDisplay(False)
+                    ResizeCoolbar(False)
 
                 End If  'Shortcut exists
 
@@ -371,10 +371,10 @@ Partial Public Class Coolbar
                 cbButton.ApplyStyle(_buttonStyle)
 
                 'Update the tooltip
-                GetHoverToolTip().SetToolTip(cbButton, cbButton.Link.Text)
+                _infoToolTip.SetToolTip(cbButton, cbButton.Link.Text)
 
                 ResizeButtons()
-                UpdateDisplay(False)
+                ResizeCoolbar(False)
                 SaveShortcuts()
             End If
             frmEdit = Nothing
@@ -411,7 +411,7 @@ Partial Public Class Coolbar
                 _layout.Remove(cbButton.Link)
                 GetFlowPanel().Controls.Remove(Me.ActiveControl)
                 ResizeButtons()
-                UpdateDisplay(False)
+                ResizeCoolbar(False)
                 SaveShortcuts()
 
             End If
@@ -498,7 +498,7 @@ Partial Public Class Coolbar
                 GetFlowPanel().SuspendLayout()
                 GetFlowPanel().Controls.Clear()
                 GetFlowPanel().ResumeLayout(True)
-                UpdateDisplay(False)
+                ResizeCoolbar(False)
                 SaveShortcuts()
             End If
 
@@ -517,7 +517,7 @@ Partial Public Class Coolbar
             Me.Cursor = Cursors.WaitCursor
             IsUpdating = True
             ' Only this handler passes True. Add, edit, delete and clear all pass False.
-            UpdateDisplay(True)
+            ResizeCoolbar(True)
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071420712) & ex.Message
             ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)

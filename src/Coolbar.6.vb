@@ -195,7 +195,7 @@ Partial Public Class Coolbar
         ' indexed by the DockPosition value. With "4,8,4,8" and Top (1), the offset is 8. Empty
         ' entries are dropped, so "4,,8" shifts the later sides down one slot. A list shorter than
         ' four, or a non-numeric entry, throws here with no handler.
-        DockOffset(CInt(My.Application.SettingsStore.GetValue("BarDock").ToString.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)(_dockPosition)))
+        DockOffset = CInt(My.Application.SettingsStore.GetValue("BarDock").ToString.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)(_dockPosition))
         Spacing = CInt(My.Application.SettingsStore.GetValue("DockSz").ToString.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)(_dockPosition))
         ' Sizing is turned on first and turned off again only when the flow panel scrolls.
         SetSizable(True)

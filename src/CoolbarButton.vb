@@ -238,14 +238,14 @@ Partial Public NotInheritable Class CoolbarButton
 
         Try
             ' While this toolbar menu item is checked, clicks launch nothing.
-            If CType(Me.Parent.Parent, Coolbar).GetOctonaryMenuItem().Checked = True Then
+            If CType(Me.Parent.Parent, Coolbar)._arrangeItemsMenuItem.Checked = True Then
                 Exit Sub
             End If
 
             ' The enabled timer is the repeat-launch guard. It is switched on before StartLaunch,
             ' so a launch that throws still blocks further clicks.
-            If My.Forms.frmMain.LaunchDelayTimer.Enabled = False Then
-                My.Forms.frmMain.LaunchDelayTimer.Enabled = True
+            If My.Forms.frmMain.RefreshTimer2.Enabled = False Then
+                My.Forms.frmMain.RefreshTimer2.Enabled = True
                 Me.Link.StartLaunch()
             End If
         Catch Ex As Exception
@@ -270,6 +270,15 @@ Partial Public NotInheritable Class CoolbarButton
         lastOverItem = CType(Me.Parent.Parent, Coolbar)
         lastOverItem.HandleActivate(sender, e)
 
+    End Sub
+
+    ''' <summary>
+    ''' Keys go to the toolbar's HandleKeyDown, where Delete removes this button.
+    ''' </summary>
+    Private Sub toolStripButton_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Static lastKeyItem As Coolbar = Nothing
+        lastKeyItem = CType(Me.Parent.Parent, Coolbar)
+        lastKeyItem.HandleKeyDown(sender, e)
     End Sub
 
     ''' <summary>
