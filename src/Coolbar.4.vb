@@ -162,6 +162,160 @@ Partial Public Class Coolbar
 
     End Sub
 
+    ''' <summary>
+    ''' Puts the bar on its edge of its chosen screen, sized to its buttons and following the
+    ''' stretch, center, reverse and scroll options of its side. With sizeButtons set, the buttons
+    ''' are measured again first.
+    ''' </summary>
+    Friend Sub ResizeCoolbar(ByVal sizeButtons As Boolean)
+
+        Try
+            If sizeButtons Then ResizeButtons()
+
+            ' Each option is a list of side names, and the bar follows those that name its side.
+            Dim side As String = _dockPosition.ToString
+            Dim isVertical As Boolean = _dockPosition = DockPosition.Left OrElse _dockPosition = DockPosition.Right
+            Dim stretch As Boolean = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414075)).ToString.Contains(side)
+            Dim center As Boolean = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414172)).ToString.Contains(side)
+            Dim reverse As Boolean = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414215)).ToString.Contains(side)
+            Dim scrollable As Boolean = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413794)).ToString.Contains(side)
+
+            ' Entry 0 of the screen list is the current screen and entry n is screen n. A screen
+            ' that is no longer attached falls back to entry 0.
+            Dim screens() As Screen = Screen.AllScreens
+            Dim screenIndex As Integer = CInt(_settings.GetValue(StringTable.GetString(-2071418312)))
+            If screenIndex < 1 OrElse screenIndex > screens.Length Then screenIndex = AppSettings.CurrentScreen() + 1
+            ApplyWorkingArea(screens(screenIndex - 1))
+
+            ' Top and Bottom bars run left to right, Left and Right bars top down. Reverse runs
+            ' them from the far end.
+            With Me.GetFlowPanel()
+                If isVertical Then
+                    .FlowDirection = If(reverse, FlowDirection.BottomUp, FlowDirection.TopDown)
+                Else
+                    .FlowDirection = If(reverse, FlowDirection.RightToLeft, FlowDirection.LeftToRight)
+                End If
+                .AutoScroll = scrollable
+            End With
+
+            ' The bar is as long as its buttons. Stretch makes it as long as the edge. A scrollable
+            ' bar longer than the edge is cut to it and gets room for its scroll bar.
+            Dim barSize As Size = Me.GetFlowPanel().GetPreferredSize(Size.Empty)
+            Dim edgeLength As Integer = If(isVertical, _barHeight, _barWidth)
+            Dim barLength As Integer = If(isVertical, barSize.Height, barSize.Width)
+            Dim isCut As Boolean = scrollable AndAlso barLength > edgeLength
+            If stretch OrElse isCut Then barLength = edgeLength
+            SetSizable(Not (stretch OrElse isCut))
+            If isVertical Then
+                Me.Size = New Size(barSize.Width + If(isCut, SystemInformation.VerticalScrollBarWidth, 0), barLength)
+            Else
+                Me.Size = New Size(barLength, barSize.Height + If(isCut, SystemInformation.HorizontalScrollBarHeight, 0))
+            End If
+
+            ' The bar starts at the near end of the edge, in its middle when centered, or at its
+            ' far end when reversed, and lies against the edge itself.
+            Dim edgeStart As Integer = If(isVertical, _barTop, _barLeft)
+            Dim barStart As Integer = edgeStart
+            If center Then
+                barStart = edgeStart + (edgeLength - If(isVertical, Me.Height, Me.Width)) \ 2
+            ElseIf reverse Then
+                barStart = edgeStart + edgeLength - If(isVertical, Me.Height, Me.Width)
+            End If
+            Select Case _dockPosition
+                Case DockPosition.Top : Me.Location = New Point(barStart, _barTop)
+                Case DockPosition.Bottom : Me.Location = New Point(barStart, _barTop + _barHeight - Me.Height)
+                Case DockPosition.Left : Me.Location = New Point(_barLeft, barStart)
+                Case DockPosition.Right : Me.Location = New Point(_barLeft + _barWidth - Me.Width, barStart)
+            End Select
+        Catch ex As Exception
+            Dim message As String = String.Concat(StringTable.GetString(-2071417391), ex.Message)
+            ErrorLogger.Log(String.Concat(message, StringTable.GetString(-2071413321), ex.ToString()), True, ErrorLogger.LogLevel.Error)
+            MsgBox(message, MsgBoxStyle.Critical)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' True lets the bar and its panel grow and shrink with the buttons. False leaves the length
+    ''' to the layout, so a stretched bar keeps the edge length and a cut one scrolls.
+    ''' </summary>
+    Friend Sub SetSizable(ByVal sizable As Boolean)
+
+        Me.AutoSize = sizable
+        Me.GetFlowPanel().AutoSize = sizable
+
+    End Sub
+
+    ''' <summary>
+    ''' Reads the always-visible and pinned-on-top lists for the bar's side again, then lays the
+    ''' bar out.
+    ''' </summary>
+    Friend Sub UpdateLayout(ByVal sizeButtons As Boolean)
+
+        ' A list that cannot be read counts as not naming the side, as in LoadBars.
+        Try
+            _autoHide2 = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413767)).ToString().Contains(_dockPosition.ToString())
+        Catch
+            _autoHide2 = False
+        End Try
+
+        Try
+            _pinnedOnTop = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413867)).ToString().Contains(_dockPosition.ToString())
+        Catch
+            _pinnedOnTop = False
+        End Try
+
+        ResizeCoolbar(sizeButtons)
+
+    End Sub
+
+    ''' <summary>
+    ''' Reads the settings of the bar's side again and lays it out. With restyle set, every button
+    ''' takes the width limit and style again and is measured anew.
+    ''' </summary>
+    Friend Sub RefreshCoolbar(ByVal restyle As Boolean)
+
+        ' The style is kept per side, so a bar that moved takes the style of its new side. If it
+        ' cannot be read, the bar keeps its style.
+        Try
+            _buttonStyle = CType(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071418325) & _dockPosition.ToString()), CoolbarButton.ButtonStyles)
+        Catch
+        End Try
+
+        If restyle Then
+            For Each button As CoolbarButton In Me.GetFlowPanel().Controls
+                button.SetMaximumWidth(DockOffset)
+                button.ApplyStyle(_buttonStyle)
+            Next
+        End If
+
+        UpdateLayout(restyle)
+
+    End Sub
+
+    Friend Sub RefreshBar(ByVal restyle As Boolean)
+
+        RefreshCoolbar(restyle)
+
+    End Sub
+
+    Friend Sub RefreshButtons(ByVal sizeButtons As Boolean)
+
+        ResizeCoolbar(sizeButtons)
+
+    End Sub
+
+    ''' <summary>
+    ''' After the displays change, the bar is hidden at once and fitted to its screen again. The
+    ''' pointer shows it there the next time it reaches the edge.
+    ''' </summary>
+    Friend Sub iv(ByVal sizeButtons As Boolean)
+
+        SetBarVisible(True)
+        UpdateLayout(sizeButtons)
+
+    End Sub
+
     Friend Function AddShortcuts(ByVal paths As String()) As Boolean
 
         Try

@@ -208,6 +208,8 @@ Partial Public Class Coolbar
         ' ms.
         If _tmpIncFadein > 0 Then FirstTimer().Interval = _tmpIncFadein Else FirstTimer().Interval = 1
         If _tmpIncHideOut > 0 Then SecondTimer().Interval = _tmpIncHideOut Else SecondTimer().Interval = 1
+        ' The style and flags kept for the new side are read again, and the bar is laid out there.
+        RefreshCoolbar(True)
         Opacity = beforeOp
         ' This flag is set before control states are restored.
         IsInitialized = True
