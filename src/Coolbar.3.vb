@@ -323,19 +323,18 @@ Partial Public Class Coolbar
         End If
     End Sub
 
-    Private Sub HandleDeactivate(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub HandleDeactivate(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Deactivate
         Me.UpdateLayout(False)
     End Sub
 
-    Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' The user cannot close a bar. Closing for any other reason goes ahead.
         If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True
     End Sub
 
-    Private Sub HandleVisibleChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub HandleVisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.EnabledChanged
         With Me
-            ' The Enabled state is persisted whenever visibility changes. A disabled bar is hidden
-            ' at once.
+            ' The Enabled state is persisted whenever it changes. A disabled bar is hidden at once.
             If .Enabled <> ._settings.GetValue(StringTable.GetString(-2071417632)) Then
                 _settings.SetValue(StringTable.GetString(-2071417632), Me.Enabled)
             End If
@@ -346,15 +345,15 @@ Partial Public Class Coolbar
         End With
     End Sub
 
-    Private Sub HandleControlAdded(ByVal sender As Object, ByVal e As ControlEventArgs)
+    Private Sub HandleControlAdded(ByVal sender As Object, ByVal e As ControlEventArgs) Handles _flowPanel.ControlAdded
 
     End Sub
 
-    Private Sub HandleControlRemoved(ByVal sender As Object, ByVal e As ControlEventArgs)
+    Private Sub HandleControlRemoved(ByVal sender As Object, ByVal e As ControlEventArgs) Handles _flowPanel.ControlRemoved
 
     End Sub
 
-    Private Sub HandleDragEnter(ByVal sender As Object, ByVal e As DragEventArgs)
+    Private Sub HandleDragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles _flowPanel.DragEnter
         ' Activation here can turn a running fade-out back into a fade-in while the drag is over
         ' the bar.
         Me.HandleActivate(Me, Nothing)
@@ -365,14 +364,14 @@ Partial Public Class Coolbar
         End If
     End Sub
 
-    Private Sub HandleDragDrop(ByVal sender As Object, ByVal e As DragEventArgs)
+    Private Sub HandleDragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles _flowPanel.DragDrop
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             ' Shortcuts are saved only when AddShortcuts reports success.
             If Me.AddShortcuts(CType(e.Data.GetData(DataFormats.FileDrop), String())) Then SaveShortcuts()
         End If
     End Sub
 
-    Friend Sub HandleActivate(ByVal sender As Object, ByVal e As EventArgs)
+    Friend Sub HandleActivate(ByVal sender As Object, ByVal e As EventArgs) Handles _flowPanel.MouseEnter
         Static _hookHandle As IntPtr
         With Me
             ' Activation during a fade-out reverses it, but only when IsFocusOutsideBars allows

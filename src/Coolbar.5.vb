@@ -23,7 +23,7 @@ Partial Public Class Coolbar
     ' 
     ' Returns:	        Nothing
     '***********************************************************************************
-    Private Sub UpdateMenuState(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub UpdateMenuState(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles _contextMenu.Opening
         ' This flag is not cleared at the end of this method, even on error. It stays set while
         ' the menu is open and is reset only in OnMenuClosed.
         _isRefreshing = True
@@ -188,7 +188,7 @@ Partial Public Class Coolbar
     ' 
     ' Returns:	        Nothing
     '***********************************************************************************
-    Private Sub OnMenuClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripDropDownClosedEventArgs)
+    Private Sub OnMenuClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripDropDownClosedEventArgs) Handles _contextMenu.Closed
         _isRefreshing = False
     End Sub
 
@@ -207,7 +207,7 @@ Partial Public Class Coolbar
     ' 
     ' Returns:	        Nothing
     '***********************************************************************************
-    Private Sub AddShortcut(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub AddShortcut(ByVal sender As Object, ByVal e As System.EventArgs) Handles _addItemMenuItem.Click
         Dim frmEdit As frmShortcut
         Dim cbNew As CoolbarButton
 
@@ -320,7 +320,7 @@ Partial Public Class Coolbar
         End Try
     End Sub
 
-    Private Sub EditShortcut(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub EditShortcut(ByVal sender As Object, ByVal e As EventArgs) Handles _editItemMenuItem.Click
         Dim cbButton As CoolbarButton
         Dim frmEdit As frmShortcut
 
@@ -389,7 +389,7 @@ Partial Public Class Coolbar
         End Try
     End Sub
 
-    Private Sub DeleteShortcut(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DeleteShortcut(ByVal sender As Object, ByVal e As EventArgs) Handles _removeItemMenuItem.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             IsUpdating = True
@@ -426,7 +426,7 @@ Partial Public Class Coolbar
         End Try
     End Sub
 
-    Private Sub OpenShortcutTarget(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OpenShortcutTarget(ByVal sender As Object, ByVal e As EventArgs) Handles _browseMenuItem.Click
         Dim cbSelected As CoolbarButton
         Dim xsSC As XmlShortcut
         Dim strOpen As String
@@ -479,11 +479,19 @@ Partial Public Class Coolbar
 
     Private Sub OnPlaceholderClick(ByVal sender As Object, ByVal e As EventArgs)
     End Sub
+
+    Private Sub AddListedItem(ByVal sender As Object, ByVal e As ToolStripItemClickedEventArgs) Handles _browsePathMenuItem.DropDownItemClicked
+        ' A file or folder picked from the folder listing is added from disk like a dropped file,
+        ' and shortcuts are saved only when it was added.
+        If TypeOf e.ClickedItem Is RecentFileMenuItem Then
+            If Me.AddShortcuts(New String() {CType(e.ClickedItem, RecentFileMenuItem).GetFullPath}) Then SaveShortcuts()
+        End If
+    End Sub
 #End Region
 
 #Region "Display Handlers"
 
-    Private Sub ClearAllShortcuts(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ClearAllShortcuts(ByVal sender As Object, ByVal e As EventArgs) Handles _clearItemsMenuItem.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             IsUpdating = True
@@ -512,7 +520,7 @@ Partial Public Class Coolbar
         End Try
     End Sub
 
-    Private Sub RefreshLayout(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RefreshLayout(ByVal sender As Object, ByVal e As EventArgs) Handles _refreshMenuItem.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             IsUpdating = True
@@ -531,7 +539,7 @@ Partial Public Class Coolbar
     Private Sub OnReservedClick(ByVal sender As Object, ByVal e As EventArgs)
     End Sub
 
-    Private Sub ArrangeButtons(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ArrangeButtons(ByVal sender As Object, ByVal e As EventArgs) Handles _arrangeItemsMenuItem.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             ' The current shortcuts are saved before the arrange dialog opens, but only when
@@ -557,7 +565,7 @@ Partial Public Class Coolbar
         End Try
     End Sub
 
-    Private Sub ToggleCheckBox(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleCheckBox(ByVal sender As Object, ByVal e As EventArgs) Handles _stretchMenuItem.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             ' The checkbox is found by a name built from a table prefix plus the dock position,

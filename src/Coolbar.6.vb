@@ -4,13 +4,13 @@ Partial Public Class Coolbar
 #Region "Methods"
 
 #Region "Events"
-    Private Sub ToggleDockAlignOption(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleDockAlignOption(ByVal sender As Object, ByVal e As EventArgs) Handles _largeIconsMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
-            ' The target name is a prefix plus the side's name, e.g. "chkNone" + "Top" gives
-            ' "chkNoneTop". If no such control exists, Find returns an empty array and the index
-            ' throws, which is reported below.
-            With DirectCast(frmMain.Controls.Find("chkNone" + _dockPosition.ToString, True)(0), CheckBox)
+            ' The target name is a table prefix plus the side's name, the Name the main form gives
+            ' that side's checkbox. If no such control exists, Find returns an empty array and the
+            ' index throws, which is reported below.
+            With DirectCast(frmMain.Controls.Find(StringTable.GetString(-2071420496) & _dockPosition.ToString, True)(0), CheckBox)
                 .Checked = Not .Checked
             End With
         Catch Exep As Exception
@@ -21,10 +21,10 @@ Partial Public Class Coolbar
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleDockSizeOption(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleDockSizeOption(ByVal sender As Object, ByVal e As EventArgs) Handles _showTextMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
-            With DirectCast(frmMain.Controls.Find("chkCompact" + _dockPosition.ToString, True)(0), CheckBox)
+            With DirectCast(frmMain.Controls.Find(StringTable.GetString(-2071420558) & _dockPosition.ToString, True)(0), CheckBox)
                 .Checked = Not .Checked
             End With
         Catch Exep As Exception
@@ -35,10 +35,10 @@ Partial Public Class Coolbar
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleDockFlagOption(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleDockFlagOption(ByVal sender As Object, ByVal e As EventArgs) Handles _scrollableMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
-            With DirectCast(frmMain.Controls.Find("chkClassVertical" + _dockPosition.ToString, True)(0), CheckBox)
+            With DirectCast(frmMain.Controls.Find(StringTable.GetString(-2071423487) & _dockPosition.ToString, True)(0), CheckBox)
                 .Checked = Not .Checked
             End With
         Catch Exep As Exception
@@ -49,10 +49,10 @@ Partial Public Class Coolbar
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleDockStyleOption(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleDockStyleOption(ByVal sender As Object, ByVal e As EventArgs) Handles _centerMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
-            With DirectCast(frmMain.Controls.Find("chkClassHorizontal" + _dockPosition.ToString, True)(0), CheckBox)
+            With DirectCast(frmMain.Controls.Find(StringTable.GetString(-2071420925) & _dockPosition.ToString, True)(0), CheckBox)
                 .Checked = Not .Checked
             End With
         Catch Exep As Exception
@@ -63,10 +63,10 @@ Partial Public Class Coolbar
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleDockModeOption(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleDockModeOption(ByVal sender As Object, ByVal e As EventArgs) Handles _reverseAlignMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
-            With DirectCast(frmMain.Controls.Find("chkVista" + _dockPosition.ToString, True)(0), CheckBox)
+            With DirectCast(frmMain.Controls.Find(StringTable.GetString(-2071420867) & _dockPosition.ToString, True)(0), CheckBox)
                 .Checked = Not .Checked
             End With
         Catch Exep As Exception
@@ -77,11 +77,11 @@ Partial Public Class Coolbar
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleNamedCheckBox(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleNamedCheckBox(ByVal sender As Object, ByVal e As EventArgs) Handles _showBorderMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
             ' This name uses the form's Name, not the dock side.
-            With DirectCast(frmMain.Controls.Find("chkXP" + Name, True)(0), CheckBox)
+            With DirectCast(frmMain.Controls.Find(StringTable.GetString(-2071418037) & Name, True)(0), CheckBox)
                 .Checked = Not .Checked
             End With
         Catch Exep As Exception
@@ -92,10 +92,10 @@ Partial Public Class Coolbar
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleDockGripOption(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleDockGripOption(ByVal sender As Object, ByVal e As EventArgs) Handles _alwaysVisibleMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
-            With DirectCast(frmMain.Controls.Find("chkStyle" + _dockPosition.ToString, True)(0), CheckBox)
+            With DirectCast(frmMain.Controls.Find(StringTable.GetString(-2071421054) & _dockPosition.ToString, True)(0), CheckBox)
                 .Checked = Not .Checked
             End With
         Catch Exep As Exception
@@ -106,10 +106,10 @@ Partial Public Class Coolbar
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleDockLockOption(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleDockLockOption(ByVal sender As Object, ByVal e As EventArgs) Handles _topmostMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
-            With DirectCast(frmMain.Controls.Find("ChkLock" + _dockPosition.ToString, True)(0), CheckBox)
+            With DirectCast(frmMain.Controls.Find(StringTable.GetString(-2071420261) & _dockPosition.ToString, True)(0), CheckBox)
                 .Checked = Not .Checked
             End With
         Catch Exep As Exception
@@ -120,7 +120,7 @@ Partial Public Class Coolbar
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ShowStyleDialog(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ShowStyleDialog(ByVal sender As Object, ByVal e As EventArgs) Handles _changeColorsMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
             ' ShowDialog throws on a form that is already visible, so the dialog opens only when
@@ -138,7 +138,7 @@ Partial Public Class Coolbar
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ConfirmAndResetBar(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ConfirmAndResetBar(ByVal sender As Object, ByVal e As EventArgs) Handles _disableMenuItem.Click
         Try
             ' IsUpdating is raised before the prompt, so it stays set while the question is open.
             IsUpdating = True
@@ -146,7 +146,7 @@ Partial Public Class Coolbar
             Dim Cancel As Boolean = (MsgBox(Msg, MsgBoxStyle.Question Or MsgBoxStyle.YesNo) <> MsgBoxResult.Yes)
             If Cancel Then Exit Sub
             Me.Cursor = Cursors.WaitCursor
-            With DirectCast(frmMain.Controls.Find("chkClass" + Name, True)(0), CheckBox)
+            With DirectCast(frmMain.Controls.Find(StringTable.GetString(-2071417929) & Name, True)(0), CheckBox)
                 .Checked = Not .Checked
             End With
         Catch Exep As Exception
@@ -160,7 +160,7 @@ Partial Public Class Coolbar
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleMainWindow(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleMainWindow(ByVal sender As Object, ByVal e As EventArgs) Handles _settingsMenuItem.Click
         Dim OldShow As Boolean = frmMain.Visible
         If OldShow Then
             frmMain.BringToFront()
@@ -176,7 +176,7 @@ Partial Public Class Coolbar
         If HideMe Then frmMain.WindowState = FormWindowState.Normal
         frmMain.Refresh()
     End Sub
-    Private Sub ExitApplication(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ExitApplication(ByVal sender As Object, ByVal e As EventArgs) Handles _exitMenuItem.Click
         Windows.Forms.Application.Exit()
     End Sub
 #End Region
@@ -186,22 +186,23 @@ Partial Public Class Coolbar
         ' redone.
         If _dockPosition = CurrentAlign Then Exit Sub
         _dockPosition = CurrentAlign
-        _settings.SetValue("chkdock", _dockPosition)
+        _settings.SetValue(StringTable.GetString(-2071420382), _dockPosition)
         Dim beforeOp As Double = Opacity
         ' The bar stays fully transparent while offset, spacing and sizing are reapplied, and gets
         ' its previous opacity back afterwards.
         Opacity = 0
-        ' BarDock, DockSz, DockSpeed and UndockSpeed each hold one comma-separated value per side,
-        ' indexed by the DockPosition value. With "4,8,4,8" and Top (1), the offset is 8. Empty
-        ' entries are dropped, so "4,,8" shifts the later sides down one slot. A list shorter than
-        ' four, or a non-numeric entry, throws here with no handler.
-        DockOffset = CInt(My.Application.SettingsStore.GetValue("BarDock").ToString.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)(_dockPosition))
-        Spacing = CInt(My.Application.SettingsStore.GetValue("DockSz").ToString.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)(_dockPosition))
+        ' The button width, pointer distance, show delay and hide delay lists each hold one value
+        ' per side, split on the table separator and indexed by the DockPosition value. With 4, 8,
+        ' 4, 8 and Top (1), the offset is 8. Empty entries are dropped, so an empty entry shifts
+        ' the later sides down one slot. A list shorter than four, or a non-numeric entry, throws
+        ' here with no handler.
+        DockOffset = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413629)).ToString.Split(StringTable.GetString(-2071420360).ToCharArray, StringSplitOptions.RemoveEmptyEntries)(_dockPosition))
+        Spacing = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413592)).ToString.Split(StringTable.GetString(-2071420360).ToCharArray, StringSplitOptions.RemoveEmptyEntries)(_dockPosition))
         ' Sizing is turned on first and turned off again only when the flow panel scrolls.
         SetSizable(True)
         If GetFlowPanel().AutoScroll Then SetSizable(False)
-        Dim fadeIn() As String = My.Application.SettingsStore.GetValue("DockSpeed").ToString.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
-        Dim hideOut() As String = My.Application.SettingsStore.GetValue("UndockSpeed").ToString.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
+        Dim fadeIn() As String = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413551)).ToString.Split(StringTable.GetString(-2071420360).ToCharArray, StringSplitOptions.RemoveEmptyEntries)
+        Dim hideOut() As String = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413517)).ToString.Split(StringTable.GetString(-2071420360).ToCharArray, StringSplitOptions.RemoveEmptyEntries)
         Dim _tmpIncFadein As Integer = CInt(fadeIn(_dockPosition))
         Dim _tmpIncHideOut As Integer = CInt(hideOut(_dockPosition))
         ' A Windows Forms Timer rejects an Interval below 1, so a zero or negative speed becomes 1
@@ -217,22 +218,22 @@ Partial Public Class Coolbar
     End Sub
 
     'Events for context menu
-    Private Sub DockTop(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DockTop(ByVal sender As Object, ByVal e As EventArgs) Handles _dockTopMenuItem.Click
         ' Side changes go through the main form rather than calling ApplyDockPosition here
         ' directly.
         If _dockPosition <> DockPosition.Top Then frmMain.ApplyDockPosition(Me, DockPosition.Top)
     End Sub
-    Private Sub DockBottom(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DockBottom(ByVal sender As Object, ByVal e As EventArgs) Handles _dockBottomMenuItem.Click
         If _dockPosition <> DockPosition.Bottom Then frmMain.ApplyDockPosition(Me, DockPosition.Bottom)
     End Sub
-    Private Sub DockLeft(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DockLeft(ByVal sender As Object, ByVal e As EventArgs) Handles _dockLeftMenuItem.Click
         If _dockPosition <> DockPosition.Left Then frmMain.ApplyDockPosition(Me, DockPosition.Left)
     End Sub
-    Private Sub DockRight(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DockRight(ByVal sender As Object, ByVal e As EventArgs) Handles _dockRightMenuItem.Click
         If _dockPosition <> DockPosition.Right Then frmMain.ApplyDockPosition(Me, DockPosition.Right)
     End Sub
 
-    Private Sub FadeInTimerTick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FadeInTimerTick(ByVal sender As Object, ByVal e As EventArgs) Handles _fadeInTimer.Tick
         ' While the bar is hidden this branch is never taken, so the timer keeps running and
         ' adding ScrollSpeed.
         If (Opacity + ScrollSpeed >= OpacityLevel) AndAlso Visible Then
@@ -244,7 +245,7 @@ Partial Public Class Coolbar
         End If
     End Sub
 
-    Private Sub FadeOutTimerTick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FadeOutTimerTick(ByVal sender As Object, ByVal e As EventArgs) Handles _fadeOutTimer.Tick
         ' The stop check runs on the tick after opacity reaches zero. The bar is hidden only if it
         ' is still visible, otherwise ZoomLevel keeps being subtracted.
         If (Opacity <= 0) AndAlso Visible Then
@@ -256,11 +257,11 @@ Partial Public Class Coolbar
         End If
     End Sub
 
-    Private Sub StopShowTimer(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub StopShowTimer(ByVal sender As Object, ByVal e As EventArgs) Handles _showDelayTimer.Tick
         FirstTimer().Enabled = False
     End Sub
 
-    Private Sub StopHideTimer(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub StopHideTimer(ByVal sender As Object, ByVal e As EventArgs) Handles _hideDelayTimer.Tick
         SecondTimer().Enabled = False
     End Sub
 
