@@ -293,12 +293,18 @@ Partial Public Class Coolbar
 
     End Sub
 
+    ''' <summary>
+    ''' Another name for RefreshCoolbar.
+    ''' </summary>
     Friend Sub RefreshBar(ByVal restyle As Boolean)
 
         RefreshCoolbar(restyle)
 
     End Sub
 
+    ''' <summary>
+    ''' Another name for ResizeCoolbar.
+    ''' </summary>
     Friend Sub RefreshButtons(ByVal sizeButtons As Boolean)
 
         ResizeCoolbar(sizeButtons)
