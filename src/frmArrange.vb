@@ -351,7 +351,7 @@ Public Class frmArrange
                 .crThis.GetFlowPanel().ResumeLayout(True)
                 ' Resizing and refreshing run once after all removals, not once per button.
                 .crThis.ResizeButtons()
-                .crThis.RefreshButtons(False)
+                .crThis.ResizeCoolbar(False)
             End With
         Catch ex As System.Exception
             Me.crThis.GetFlowPanel().ResumeLayout(True)

@@ -15,39 +15,39 @@ Public Class frmColor
         If bEditAll Then
             Me.Text = "Set Color for all Coolbars"
         Else
-            Me.Text = Bar.strName.ToString & " - Set Colors"
+            Me.Text = Bar._dockPosition.ToString & " - Set Colors"
         End If
 
         If bEditAll Then
-            For Each cbTmp As Coolbar In cbMain.cbTotal.colBars
+            For Each cbTmp As Coolbar In My.Forms.frmMain.Coolbars
                 If cbTmp.Enabled Then
-                    cbTmp.blnPreview = True
-                    ' Visible bars whose parent panel is disabled are marked for preview but not
-                    ' refreshed.
-                    If Not (cbTmp.Visible AndAlso cbTmp.pnlParent.Enabled = False) Then
-                        cbTmp.RefreshBar()
+                    cbTmp._debugEnabled = True
+                    ' Visible bars whose fade-out timer is stopped are marked for preview but not
+                    ' shown again.
+                    If Not (cbTmp.Visible AndAlso cbTmp._fadeOutTimer.Enabled = False) Then
+                        cbTmp.ShowBar()
                     End If
                 End If
             Next
         Else
             If Bar.Enabled Then
-                Bar.blnPreview = True
-                If Not (Bar.Visible AndAlso Bar.pnlParent.Enabled = False) Then
-                    Bar.RefreshBar()
+                Bar._debugEnabled = True
+                If Not (Bar.Visible AndAlso Bar._fadeOutTimer.Enabled = False) Then
+                    Bar.ShowBar()
                 End If
             End If
         End If
 
         If bEditAll Then
-            ' In all-bars mode the swatches show the first bar's saved colours, so colBars must
+            ' In all-bars mode the swatches show the first bar's saved colours, so Coolbars must
             ' hold at least one bar.
-            btnColorCoolbar.BackColor = cbMain.cbTotal.colBars(0).eProperties.GetProperty("CoolbarColor")
-            btnColorButton.BackColor = cbMain.cbTotal.colBars(0).eProperties.GetProperty("ButtonColor")
-            btnColorButtonText.BackColor = cbMain.cbTotal.colBars(0).eProperties.GetProperty("ButtonTextColor")
+            btnColorCoolbar.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue(StringTable.GetString(-2071398637))
+            btnColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue(StringTable.GetString(-2071417789))
+            btnColorButtonText.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue(StringTable.GetString(-2071417766))
         Else
-            btnColorCoolbar.BackColor = Bar.eProperties.GetProperty("CoolbarColor")
-            btnColorButton.BackColor = Bar.eProperties.GetProperty("ButtonColor")
-            btnColorButtonText.BackColor = Bar.eProperties.GetProperty("ButtonTextColor")
+            btnColorCoolbar.BackColor = Bar._settings.GetValue(StringTable.GetString(-2071398637))
+            btnColorButton.BackColor = Bar._settings.GetValue(StringTable.GetString(-2071417789))
+            btnColorButtonText.BackColor = Bar._settings.GetValue(StringTable.GetString(-2071417766))
         End If
     End Sub
 
@@ -56,12 +56,12 @@ Public Class frmColor
         ' In all-bars mode preview is cleared on every bar, including disabled ones. A single bar
         ' is cleared only if enabled.
         If bEditAll Then
-            For Each cbTmp As Coolbar In cbMain.cbTotal.colBars
-                cbTmp.blnPreview = False
+            For Each cbTmp As Coolbar In My.Forms.frmMain.Coolbars
+                cbTmp._debugEnabled = False
             Next
         Else
             If Bar.Enabled Then
-                Bar.blnPreview = False
+                Bar._debugEnabled = False
             End If
         End If
 
@@ -112,16 +112,16 @@ Public Class frmColor
     End Sub
 
     ''' <summary>
-    ''' These previews change the live bars only. OK saves them to eProperties, and Cancel or
+    ''' These previews change the live bars only. OK saves them to the bar settings, and Cancel or
     ''' closing reloads the saved values.
     ''' </summary>
     Private Sub PreviewCoolbarBackColor()
         If bEditAll Then
-            For Each cbTmp As Coolbar In cbMain.cbTotal.colBars
-                cbTmp.CoolBarColor = btnColorCoolbar.BackColor
+            For Each cbTmp As Coolbar In My.Forms.frmMain.Coolbars
+                cbTmp.SetPanelBackColor(btnColorCoolbar.BackColor)
             Next
         Else
-            Bar.CoolBarColor = btnColorCoolbar.BackColor
+            Bar.SetPanelBackColor(btnColorCoolbar.BackColor)
         End If
         ' The button colour is applied again after the bar colour, so both show the dialog's
         ' current choices.
@@ -130,21 +130,21 @@ Public Class frmColor
 
     Private Sub PreviewButtonColor()
         If bEditAll Then
-            For Each cbTmp As Coolbar In cbMain.cbTotal.colBars
-                cbTmp.ButtonColor = btnColorButton.BackColor
+            For Each cbTmp As Coolbar In My.Forms.frmMain.Coolbars
+                cbTmp.SetButtonBackColor(btnColorButton.BackColor)
             Next
         Else
-            Bar.ButtonColor = btnColorButton.BackColor
+            Bar.SetButtonBackColor(btnColorButton.BackColor)
         End If
     End Sub
 
     Private Sub PreviewButtonTextColor()
         If bEditAll Then
-            For Each cbTmp As Coolbar In cbMain.cbTotal.colBars
-                cbTmp.ButtonTextColor = btnColorButtonText.BackColor
+            For Each cbTmp As Coolbar In My.Forms.frmMain.Coolbars
+                cbTmp.SetButtonForeColor(btnColorButtonText.BackColor)
             Next
         Else
-            Bar.ButtonTextColor = btnColorButtonText.BackColor
+            Bar.SetButtonForeColor(btnColorButtonText.BackColor)
         End If
     End Sub
 
@@ -157,20 +157,20 @@ Public Class frmColor
             PreviewButtonTextColor()
 
             If bEditAll Then
-                For Each cbTmp As Coolbar In cbMain.cbTotal.colBars
-                    cbTmp.eProperties.SetProperty("CoolbarColor", btnColorCoolbar.BackColor)
-                    cbTmp.eProperties.SetProperty("ButtonColor", btnColorButton.BackColor)
-                    cbTmp.eProperties.SetProperty("ButtonTextColor", btnColorButtonText.BackColor)
-                    cbTmp.eProperties.ClearProperty("")
+                For Each cbTmp As Coolbar In My.Forms.frmMain.Coolbars
+                    cbTmp._settings.SetValue(StringTable.GetString(-2071398637), btnColorCoolbar.BackColor)
+                    cbTmp._settings.SetValue(StringTable.GetString(-2071417789), btnColorButton.BackColor)
+                    cbTmp._settings.SetValue(StringTable.GetString(-2071417766), btnColorButtonText.BackColor)
+                    cbTmp._settings.Save("")
                     ' The bars are reloaded only after all three colours are stored.
-                    cbTmp.ReloadBar()
+                    cbTmp.RestoreControlStates()
                 Next
             Else
-                Bar.eProperties.SetProperty("CoolbarColor", btnColorCoolbar.BackColor)
-                Bar.eProperties.SetProperty("ButtonColor", btnColorButton.BackColor)
-                Bar.eProperties.SetProperty("ButtonTextColor", btnColorButtonText.BackColor)
-                Bar.eProperties.ClearProperty("")
-                Bar.ReloadBar()
+                Bar._settings.SetValue(StringTable.GetString(-2071398637), btnColorCoolbar.BackColor)
+                Bar._settings.SetValue(StringTable.GetString(-2071417789), btnColorButton.BackColor)
+                Bar._settings.SetValue(StringTable.GetString(-2071417766), btnColorButtonText.BackColor)
+                Bar._settings.Save("")
+                Bar.RestoreControlStates()
             End If
         Catch ex As Exception
             MsgBox("Failed to save colors - " & ex.Message, MsgBoxStyle.Critical)
@@ -184,7 +184,7 @@ Public Class frmColor
     End Sub
 
     ''' <summary>
-    ''' This restores the last saved colours from eProperties, and is also called by FormClosing for
+    ''' This restores the last saved colours from the bar settings, and is also called by FormClosing for
     ''' any close other than OK.
     ''' </summary>
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
@@ -192,15 +192,15 @@ Public Class frmColor
             Cursor = Cursors.WaitCursor
 
             If bEditAll Then
-                For Each cbTmp As Coolbar In cbMain.cbTotal.colBars
-                    cbTmp.CoolBarColor = cbTmp.eProperties.GetProperty("CoolbarColor")
-                    cbTmp.ButtonColor = cbTmp.eProperties.GetProperty("ButtonColor")
-                    cbTmp.ButtonTextColor = cbTmp.eProperties.GetProperty("ButtonTextColor")
+                For Each cbTmp As Coolbar In My.Forms.frmMain.Coolbars
+                    cbTmp.SetPanelBackColor(cbTmp._settings.GetValue(StringTable.GetString(-2071398637)))
+                    cbTmp.SetButtonBackColor(cbTmp._settings.GetValue(StringTable.GetString(-2071417789)))
+                    cbTmp.SetButtonForeColor(cbTmp._settings.GetValue(StringTable.GetString(-2071417766)))
                 Next
             Else
-                Bar.CoolBarColor = Bar.eProperties.GetProperty("CoolbarColor")
-                Bar.ButtonColor = Bar.eProperties.GetProperty("ButtonColor")
-                Bar.ButtonTextColor = Bar.eProperties.GetProperty("ButtonTextColor")
+                Bar.SetPanelBackColor(Bar._settings.GetValue(StringTable.GetString(-2071398637)))
+                Bar.SetButtonBackColor(Bar._settings.GetValue(StringTable.GetString(-2071417789)))
+                Bar.SetButtonForeColor(Bar._settings.GetValue(StringTable.GetString(-2071417766)))
             End If
         Catch ex As Exception
             MsgBox("Failed to set default colors - " & ex.Message, MsgBoxStyle.Critical)
@@ -212,38 +212,38 @@ Public Class frmColor
 
     Private Sub btnDefaultCoolbarColor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDefaultCoolbarColor.Click
         ' The swatch takes the first bar's default, while each bar gets its own default.
-        btnColorCoolbar.BackColor = cbMain.cbTotal.colBars(0).eProperties.GetDefaultProperty("CoolbarColor")
+        btnColorCoolbar.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue(StringTable.GetString(-2071398637))
 
         If bEditAll Then
-            For Each cbTmp As Coolbar In cbMain.cbTotal.colBars
-                cbTmp.CoolBarColor = cbTmp.eProperties.GetDefaultProperty("CoolbarColor")
+            For Each cbTmp As Coolbar In My.Forms.frmMain.Coolbars
+                cbTmp.SetPanelBackColor(cbTmp._settings.GetDefaultValue(StringTable.GetString(-2071398637)))
             Next
         Else
-            Bar.CoolBarColor = Bar.eProperties.GetDefaultProperty("CoolbarColor")
+            Bar.SetPanelBackColor(Bar._settings.GetDefaultValue(StringTable.GetString(-2071398637)))
         End If
     End Sub
 
     Private Sub btnDefaultButtonColor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDefaultButtonColor.Click
-        btnColorButton.BackColor = cbMain.cbTotal.colBars(0).eProperties.GetDefaultProperty("ButtonColor")
+        btnColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue(StringTable.GetString(-2071417789))
 
         If bEditAll Then
-            For Each cbTmp As Coolbar In cbMain.cbTotal.colBars
-                cbTmp.ButtonColor = cbTmp.eProperties.GetDefaultProperty("ButtonColor")
+            For Each cbTmp As Coolbar In My.Forms.frmMain.Coolbars
+                cbTmp.SetButtonBackColor(cbTmp._settings.GetDefaultValue(StringTable.GetString(-2071417789)))
             Next
         Else
-            Bar.ButtonColor = Bar.eProperties.GetDefaultProperty("ButtonColor")
+            Bar.SetButtonBackColor(Bar._settings.GetDefaultValue(StringTable.GetString(-2071417789)))
         End If
     End Sub
 
     Private Sub btnDefaultButtonTextColor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDefaultButtonTextColor.Click
-        btnColorButtonText.BackColor = cbMain.cbTotal.colBars(0).eProperties.GetDefaultProperty("ButtonTextColor")
+        btnColorButtonText.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue(StringTable.GetString(-2071417766))
 
         If bEditAll Then
-            For Each cbTmp As Coolbar In cbMain.cbTotal.colBars
-                cbTmp.ButtonTextColor = cbTmp.eProperties.GetDefaultProperty("ButtonTextColor")
+            For Each cbTmp As Coolbar In My.Forms.frmMain.Coolbars
+                cbTmp.SetButtonForeColor(cbTmp._settings.GetDefaultValue(StringTable.GetString(-2071417766)))
             Next
         Else
-            Bar.ButtonTextColor = Bar.eProperties.GetDefaultProperty("ButtonTextColor")
+            Bar.SetButtonForeColor(Bar._settings.GetDefaultValue(StringTable.GetString(-2071417766)))
         End If
     End Sub
 End Class

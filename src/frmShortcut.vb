@@ -340,4 +340,33 @@ Public Class frmShortcut
         Me.tipInput.Active = False
         Me.tmrHideTooltip.Enabled = False
     End Sub
+    '/Fields
+    ''' <summary>
+    ''' The controls that the Coolbar's add and edit handlers fill before showing the dialog and
+    ''' read after OK. The shell-link choice is radShortcut, the target choice radTarget.
+    ''' </summary>
+    Friend Function GetOkButton() As Button
+        Return Me.btnOk
+    End Function
+    Friend Function GetNameTextBox() As TextBox
+        Return Me.txtName
+    End Function
+    Friend Function GetShortcutTextBox() As TextBox
+        Return Me.txtShortcut
+    End Function
+    Friend Function GetTargetTextBox() As TextBox
+        Return Me.txtTarget
+    End Function
+    Friend Function GetArgumentsTextBox() As TextBox
+        Return Me.txtArguments
+    End Function
+    Friend Function GetWorkingDirectoryTextBox() As TextBox
+        Return Me.txtWorkingDirectory
+    End Function
+    Friend Function GetShellLinkRadioButton() As RadioButton
+        Return Me.radShortcut
+    End Function
+    Friend Function GetTargetRadioButton() As RadioButton
+        Return Me.radTarget
+    End Function
 End Class

@@ -21,7 +21,7 @@ Public Class frmStyle
             blEnabledBars = bEditAll
             'check if the group of bars should be settable
             If blEnabledBars Then
-                For Each _childBar As Coolbar In My.Forms.frmMain.Bars
+                For Each _childBar As Coolbar In My.Forms.frmMain.Coolbars
                     If _childBar.Enabled Then
                         ' Set for every enabled bar while the dialog is open and cleared again in
                         ' FormClosing.
@@ -48,15 +48,15 @@ Public Class frmStyle
             If bEditAll Then
                 ' In all-bars mode the swatches show Bars(0)'s values only. Other bars may differ,
                 ' and OK overwrites every bar with these. Bars must hold at least one bar.
-                CoolbarColorButton.BackColor = My.Forms.frmMain.Bars(0)._settings.GetValue("CoolbarColor")
-                ButtonColorButton.BackColor = My.Forms.frmMain.Bars(0)._settings.GetValue("ButtonColor")
-                ButtonTextColorButton.BackColor = My.Forms.frmMain.Bars(0)._settings.GetValue("ButtonTextColor")
-                SeparatorColorButton.BackColor = My.Forms.frmMain.Bars(0)._settings.GetValue("SeparatorColor")
-                SeparatorTextColorButton.BackColor = My.Forms.frmMain.Bars(0)._settings.GetValue("SeparatorTextColor")
+                CoolbarColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue("CoolbarColor")
+                ButtonColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue("ButtonColor")
+                ButtonTextColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue("ButtonTextColor")
+                SeparatorColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue("SeparatorColor")
+                SeparatorTextColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue("SeparatorTextColor")
                 ' Setting Text on a DropDownList selects the matching item among Near, Center and
                 ' Far. A stored value not in the list leaves no selection. A match fires
                 ' SelectedIndexChanged during Load, which previews the same alignment.
-                SeparatorTextAlignComboBox.Text = My.Forms.frmMain.Bars(0)._settings.GetValue("SeparatorTextAlign")
+                SeparatorTextAlignComboBox.Text = My.Forms.frmMain.Coolbars(0)._settings.GetValue("SeparatorTextAlign")
             Else
                 CoolbarColorButton.BackColor = Bar._settings.GetValue("CoolbarColor")
                 ButtonColorButton.BackColor = Bar._settings.GetValue("ButtonColor")
@@ -70,7 +70,7 @@ Public Class frmStyle
 
     Private Sub frmStyle_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If bEditAll Then
-            For Each _c As Coolbar In My.Forms.frmMain.Bars
+            For Each _c As Coolbar In My.Forms.frmMain.Coolbars
                 _c._debugEnabled = False
             Next
         Else
@@ -149,7 +149,7 @@ Public Class frmStyle
             Me.applyColorCoolbar()
             Me.applyColorButtonText()
             If bEditAll Then
-                For Each _bar As Coolbar In My.Forms.frmMain.Bars
+                For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
                     _bar._settings.SetValue("CoolbarColor", CoolbarColorButton.BackColor)
                     _bar._settings.SetValue("ButtonColor", ButtonColorButton.BackColor)
                     _bar._settings.SetValue("ButtonTextColor", ButtonTextColorButton.BackColor)
@@ -193,7 +193,7 @@ Public Class frmStyle
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
             If bEditAll Then
-                For Each _bar As Coolbar In My.Forms.frmMain.Bars
+                For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
                     ' GetValue returns an object, so each stored value is cast back to the type
                     ' its setter expects.
                     _bar.SetPanelBackColor(CType(_bar._settings.GetValue("CoolbarColor"), Color))
@@ -228,9 +228,9 @@ Public Class frmStyle
         ' The swatch takes Bars(0)'s default even in single-bar mode, while the bar itself takes
         ' its own default. The two can differ if defaults differ per bar. Nothing is stored until
         ' OK.
-        Me.CoolbarColorButton.BackColor = CType(My.Forms.frmMain.Bars(0)._settings.GetDefaultValue("CoolbarColor"), Color)
+        Me.CoolbarColorButton.BackColor = CType(My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue("CoolbarColor"), Color)
         If bEditAll Then
-            For Each _bar As Coolbar In My.Forms.frmMain.Bars
+            For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
                 _bar.SetPanelBackColor(CType(_bar._settings.GetDefaultValue("CoolbarColor"), Color))
             Next
         Else
@@ -239,9 +239,9 @@ Public Class frmStyle
     End Sub
 
     Private Sub btnDefaultButtonTextColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultButtonTextColorButton.Click
-        Me.ButtonTextColorButton.BackColor = CType(My.Forms.frmMain.Bars(0)._settings.GetDefaultValue("ButtonTextColor"), Color)
+        Me.ButtonTextColorButton.BackColor = CType(My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue("ButtonTextColor"), Color)
         If bEditAll Then
-            For Each _bar As Coolbar In My.Forms.frmMain.Bars
+            For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
                 _bar.SetButtonForeColor(CType(_bar._settings.GetDefaultValue("ButtonTextColor"), Color))
             Next
         Else
@@ -250,9 +250,9 @@ Public Class frmStyle
     End Sub
 
     Private Sub btnDefaultButtonColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultButtonColorButton.Click
-        Me.ButtonColorButton.BackColor = CType(My.Forms.frmMain.Bars(0)._settings.GetDefaultValue("ButtonColor"), Color)
+        Me.ButtonColorButton.BackColor = CType(My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue("ButtonColor"), Color)
         If bEditAll Then
-            For Each _bar As Coolbar In My.Forms.frmMain.Bars
+            For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
                 _bar.SetButtonBackColor(CType(_bar._settings.GetDefaultValue("ButtonColor"), Color))
             Next
         Else
@@ -260,9 +260,9 @@ Public Class frmStyle
         End If
     End Sub
     Private Sub btnDefaultSeparatorColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultSeparatorColorButton.Click
-        Me.SeparatorColorButton.BackColor = CType(My.Forms.frmMain.Bars(0)._settings.GetDefaultValue("SeparatorColor"), Color)
+        Me.SeparatorColorButton.BackColor = CType(My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue("SeparatorColor"), Color)
         If bEditAll Then
-            For Each _bar As Coolbar In My.Forms.frmMain.Bars
+            For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
                 _bar.SetOtherButtonBackColor(CType(_bar._settings.GetDefaultValue("SeparatorColor"), Color))
             Next
         Else
@@ -271,9 +271,9 @@ Public Class frmStyle
     End Sub
 
     Private Sub btnDefaultSeparatorTextColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultSeparatorTextColorButton.Click
-        Me.SeparatorTextColorButton.BackColor = CType(My.Forms.frmMain.Bars(0)._settings.GetDefaultValue("SeparatorTextColor"), Color)
+        Me.SeparatorTextColorButton.BackColor = CType(My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue("SeparatorTextColor"), Color)
         If bEditAll Then
-            For Each _bar As Coolbar In My.Forms.frmMain.Bars
+            For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
                 _bar.SetOtherButtonForeColor(CType(_bar._settings.GetDefaultValue("SeparatorTextColor"), Color))
             Next
         Else
@@ -285,7 +285,7 @@ Public Class frmStyle
 #Region "Highlight Sub Procedures"
     Private Sub cmbSeparatorTextAlign_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeparatorTextAlignComboBox.SelectedIndexChanged
         If bEditAll Then
-            For Each _bar As Coolbar In My.Forms.frmMain.Bars
+            For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
                 ' Previews only. The alignment is stored on OK and reverted from settings on
                 ' Cancel.
                 _bar.SetTextAlignment(SeparatorTextAlignComboBox.Text)
@@ -299,7 +299,7 @@ Public Class frmStyle
     ''' </summary>
     Private Sub applyColorCoolbar()
         If bEditAll Then
-            For Each _bar As Coolbar In My.Forms.frmMain.Bars
+            For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
                 _bar.SetPanelBackColor(Me.CoolbarColorButton.BackColor)
             Next
         Else
@@ -314,7 +314,7 @@ Public Class frmStyle
     ''' </summary>
     Private Sub applyColorButtonText()
         If bEditAll Then
-            For Each _bar As Coolbar In My.Forms.frmMain.Bars
+            For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
                 _bar.SetButtonForeColor(Me.ButtonTextColorButton.BackColor)
             Next
         Else
@@ -326,7 +326,7 @@ Public Class frmStyle
     ''' </summary>
     Private Sub applyColorSeparatorText()
         If bEditAll Then
-            For Each _bar As Coolbar In My.Forms.frmMain.Bars
+            For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
                 _bar.SetOtherButtonForeColor(Me.SeparatorTextColorButton.BackColor)
             Next
         Else
@@ -338,7 +338,7 @@ Public Class frmStyle
     ''' </summary>
     Private Sub applyColorButton()
         If bEditAll Then
-            For Each _bar As Coolbar In My.Forms.frmMain.Bars
+            For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
                 _bar.SetButtonBackColor(Me.ButtonColorButton.BackColor)
             Next
         Else
@@ -350,7 +350,7 @@ Public Class frmStyle
     ''' </summary>
     Private Sub applyColorSeparator()
         If bEditAll Then
-            For Each _bar As Coolbar In My.Forms.frmMain.Bars
+            For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
                 _bar.SetOtherButtonBackColor(Me.SeparatorColorButton.BackColor)
             Next
         Else
