@@ -6,6 +6,20 @@ Public Class frmUpdater
 
     'Locations that are checked for the update file
     Private Shared arrDontAllowDownload() As String = New String(0) {"test places"}
+    'The update file is location & title & UpdaterSuffix, with each AppState in the title made "_".
+    'Past its first three lines it is split on CRLF, "&&" and "||". Its <dev> section holds lines
+    'that start with the lower-case markers below, its <stable> section VerMarker lines, newest
+    'first, each followed by its release notes. A StarComment line ends either section.
+    Private Const AppState As String = " "
+    Private Const UpdaterSuffix As String = ".txt"
+    Private Const StarComment As String = "*"
+    Private Const ContactMarker As String = "contact="
+    Private Const ExecutableMarker As String = "notify="
+    Private Const ExecutableMD5 As String = "installer="
+    Private Const PatchFileMarker As String = "md5="
+    Private Const PatchFileMD5 As String = "installer-md5="
+    Private Const OnlineHelpMarker As String = "help="
+    Private Const VerMarker As String = "version="
     Public Shared strContactEmail As String = String.Empty
     Public Shared strOnlineDocumentationURL As String = String.Empty
     ''
@@ -27,7 +41,7 @@ Public Class frmUpdater
     Private Shared strActualDownloadMD5 As String
     'MD5 hash of the installer
     Private Shared strActualDownloadMD5_2 As String
-    Private Shared strLocalUserAppDataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\" & Application.CompanyName & "\"
+    Private Shared strLocalUserAppDataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\" & Application.CompanyName & "\" & Application.ProductName & " Updater.exe"
     Private Shared bGotNewVersion As Boolean
     Private Shared bIgnore As Boolean
     Private Shared bVersionOK As Boolean
@@ -42,12 +56,14 @@ Public Class frmUpdater
         'Checks the server for a new version
         If bwUpdater.IsBusy = False Then
             'Running a check, so disable the 'Update' menu item
-            My.Forms.frmMain.mnuHelpCheckForUpdates.Enabled = False
-            My.Forms.frmMain.mnuHelpCheckForUpdates.Text = "C&hecking for updates..."
-            My.Forms.frmMain.mnuHelpOnlineHelp.Enabled = False
-            My.Forms.frmMain.mnuHelpOnlineHelp.Text = "Downloading Online Help..."
-            'Go check the server
-            bwUpdater.RunWorkerAsync()
+            My.Forms.frmMain.EditMenuItem.Enabled = False
+            My.Forms.frmMain.EditMenuItem.Text = "C&hecking for updates..."
+            My.Forms.frmMain.CloseMenuItem.Enabled = False
+            My.Forms.frmMain.CloseMenuItem.Text = "Downloading Online Help..."
+            My.Forms.frmMain.GetFifthMenuItem.Enabled = False
+            My.Forms.frmMain.GetFifthMenuItem.Text = My.Forms.frmMain.CloseMenuItem.Text
+            'Go check the server, at start-up after a delay in ms
+            bwUpdater.RunWorkerAsync(If(bUserAction, 0, 5000))
         Else
             If bUserAction Then MsgBox("I am still checking...please wait", MsgBoxStyle.Information)
         End If
@@ -393,12 +409,14 @@ RunInstaller:
             ErrorLogger.Log(ErrMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(ErrMessage, MsgBoxStyle.Critical)
         Finally
-            My.Forms.frmMain.mnuHelpOnlineDocumentation.Visible = Not strOnlineDocumentationURL = String.Empty
-            My.Forms.frmMain.mnuHelpOnlineDocumentationSeparator.Visible = Not strOnlineDocumentationURL = String.Empty
-            My.Forms.frmMain.mnuHelpCheckForUpdates.Enabled = True
-            My.Forms.frmMain.mnuHelpCheckForUpdates.Text = "Check for &Updates"
-            My.Forms.frmMain.mnuHelpOnlineHelp.Enabled = True
-            My.Forms.frmMain.mnuHelpOnlineHelp.Text = "&Online Help"
+            My.Forms.frmMain.CloseMenuItem.Visible = Not strOnlineDocumentationURL = String.Empty
+            My.Forms.frmMain.GetFifthMenuItem.Visible = Not strOnlineDocumentationURL = String.Empty
+            My.Forms.frmMain.EditMenuItem.Enabled = True
+            My.Forms.frmMain.EditMenuItem.Text = "Check for &Updates"
+            My.Forms.frmMain.CloseMenuItem.Enabled = True
+            My.Forms.frmMain.CloseMenuItem.Text = "&Online Help"
+            My.Forms.frmMain.GetFifthMenuItem.Enabled = True
+            My.Forms.frmMain.GetFifthMenuItem.Text = My.Forms.frmMain.CloseMenuItem.Text
         End Try
     End Sub
 
