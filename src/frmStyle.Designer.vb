@@ -234,7 +234,7 @@ Partial Class frmStyle
         '
         Me.SeparatorTextAlignComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.SeparatorTextAlignComboBox.FormattingEnabled = True
-        Me.SeparatorTextAlignComboBox.Items.AddRange(New Object() {"Near", "Center", "Far"})
+        Me.SeparatorTextAlignComboBox.Items.AddRange(New Object() {StringTable.GetString(-2071414022), StringTable.GetString(-2071417592), StringTable.GetString(-2071414095)})
         Me.SeparatorTextAlignComboBox.Location = New System.Drawing.Point(122, 125)
         Me.SeparatorTextAlignComboBox.Name = "cmbSeparatorTextAlign"
         Me.SeparatorTextAlignComboBox.Size = New System.Drawing.Size(87, 21)

@@ -46,24 +46,24 @@ Public Class frmStyle
             End If
             'set the default to 1 bar (this is so I don't have to track all the bars as they are created.
             If bEditAll Then
-                ' In all-bars mode the swatches show Bars(0)'s values only. Other bars may differ,
-                ' and OK overwrites every bar with these. Bars must hold at least one bar.
-                CoolbarColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue("CoolbarColor")
-                ButtonColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue("ButtonColor")
-                ButtonTextColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue("ButtonTextColor")
-                SeparatorColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue("SeparatorColor")
-                SeparatorTextColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue("SeparatorTextColor")
-                ' Setting Text on a DropDownList selects the matching item among Near, Center and
-                ' Far. A stored value not in the list leaves no selection. A match fires
+                ' In all-bars mode the swatches show Coolbars(0)'s values only. Other bars may differ,
+                ' and OK overwrites every bar with these. Coolbars must hold at least one bar.
+                CoolbarColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue(StringTable.GetString(-2071398637))
+                ButtonColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue(StringTable.GetString(-2071417789))
+                ButtonTextColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue(StringTable.GetString(-2071417766))
+                SeparatorColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue(StringTable.GetString(-2071417731))
+                SeparatorTextColorButton.BackColor = My.Forms.frmMain.Coolbars(0)._settings.GetValue(StringTable.GetString(-2071417839))
+                ' Setting Text on a DropDownList selects the matching item among the left, center
+                ' and right ids. A stored value not in the list leaves no selection. A match fires
                 ' SelectedIndexChanged during Load, which previews the same alignment.
-                SeparatorTextAlignComboBox.Text = My.Forms.frmMain.Coolbars(0)._settings.GetValue("SeparatorTextAlign")
+                SeparatorTextAlignComboBox.Text = My.Forms.frmMain.Coolbars(0)._settings.GetValue(StringTable.GetString(-2071417807))
             Else
-                CoolbarColorButton.BackColor = Bar._settings.GetValue("CoolbarColor")
-                ButtonColorButton.BackColor = Bar._settings.GetValue("ButtonColor")
-                ButtonTextColorButton.BackColor = Bar._settings.GetValue("ButtonTextColor")
-                SeparatorColorButton.BackColor = Bar._settings.GetValue("SeparatorColor")
-                SeparatorTextColorButton.BackColor = Bar._settings.GetValue("SeparatorTextColor")
-                SeparatorTextAlignComboBox.Text = Bar._settings.GetValue("SeparatorTextAlign")
+                CoolbarColorButton.BackColor = Bar._settings.GetValue(StringTable.GetString(-2071398637))
+                ButtonColorButton.BackColor = Bar._settings.GetValue(StringTable.GetString(-2071417789))
+                ButtonTextColorButton.BackColor = Bar._settings.GetValue(StringTable.GetString(-2071417766))
+                SeparatorColorButton.BackColor = Bar._settings.GetValue(StringTable.GetString(-2071417731))
+                SeparatorTextColorButton.BackColor = Bar._settings.GetValue(StringTable.GetString(-2071417839))
+                SeparatorTextAlignComboBox.Text = Bar._settings.GetValue(StringTable.GetString(-2071417807))
             End If
         End If
     End Sub
@@ -150,12 +150,12 @@ Public Class frmStyle
             Me.applyColorButtonText()
             If bEditAll Then
                 For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
-                    _bar._settings.SetValue("CoolbarColor", CoolbarColorButton.BackColor)
-                    _bar._settings.SetValue("ButtonColor", ButtonColorButton.BackColor)
-                    _bar._settings.SetValue("ButtonTextColor", ButtonTextColorButton.BackColor)
-                    _bar._settings.SetValue("SeparatorColor", SeparatorColorButton.BackColor)
-                    _bar._settings.SetValue("SeparatorTextColor", SeparatorTextColorButton.BackColor)
-                    _bar._settings.SetValue("SeparatorTextAlign", SeparatorTextAlignComboBox.Text)
+                    _bar._settings.SetValue(StringTable.GetString(-2071398637), CoolbarColorButton.BackColor)
+                    _bar._settings.SetValue(StringTable.GetString(-2071417789), ButtonColorButton.BackColor)
+                    _bar._settings.SetValue(StringTable.GetString(-2071417766), ButtonTextColorButton.BackColor)
+                    _bar._settings.SetValue(StringTable.GetString(-2071417731), SeparatorColorButton.BackColor)
+                    _bar._settings.SetValue(StringTable.GetString(-2071417839), SeparatorTextColorButton.BackColor)
+                    _bar._settings.SetValue(StringTable.GetString(-2071417807), SeparatorTextAlignComboBox.Text)
                     ' Runs after the individual values are stored, with an empty name, for every
                     ' bar that was written.
                     _bar._settings.Save(String.Empty)
@@ -164,12 +164,12 @@ Public Class frmStyle
                     _bar.RestoreControlStates()
                 Next
             Else
-                Bar._settings.SetValue("CoolbarColor", CoolbarColorButton.BackColor)
-                Bar._settings.SetValue("ButtonColor", ButtonColorButton.BackColor)
-                Bar._settings.SetValue("ButtonTextColor", ButtonTextColorButton.BackColor)
-                Bar._settings.SetValue("SeparatorColor", SeparatorColorButton.BackColor)
-                Bar._settings.SetValue("SeparatorTextColor", SeparatorTextColorButton.BackColor)
-                Bar._settings.SetValue("SeparatorTextAlign", SeparatorTextAlignComboBox.Text)
+                Bar._settings.SetValue(StringTable.GetString(-2071398637), CoolbarColorButton.BackColor)
+                Bar._settings.SetValue(StringTable.GetString(-2071417789), ButtonColorButton.BackColor)
+                Bar._settings.SetValue(StringTable.GetString(-2071417766), ButtonTextColorButton.BackColor)
+                Bar._settings.SetValue(StringTable.GetString(-2071417731), SeparatorColorButton.BackColor)
+                Bar._settings.SetValue(StringTable.GetString(-2071417839), SeparatorTextColorButton.BackColor)
+                Bar._settings.SetValue(StringTable.GetString(-2071417807), SeparatorTextAlignComboBox.Text)
                 Bar._settings.Save(String.Empty)
                 Bar.RestoreControlStates()
             End If
@@ -196,20 +196,20 @@ Public Class frmStyle
                 For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
                     ' GetValue returns an object, so each stored value is cast back to the type
                     ' its setter expects.
-                    _bar.SetPanelBackColor(CType(_bar._settings.GetValue("CoolbarColor"), Color))
-                    _bar.SetButtonBackColor(CType(_bar._settings.GetValue("ButtonColor"), Color))
-                    _bar.SetButtonForeColor(CType(_bar._settings.GetValue("ButtonTextColor"), Color))
-                    _bar.SetOtherButtonBackColor(CType(_bar._settings.GetValue("SeparatorColor"), Color))
-                    _bar.SetOtherButtonForeColor(CType(_bar._settings.GetValue("SeparatorTextColor"), Color))
-                    _bar.SetTextAlignment(CType(_bar._settings.GetValue("SeparatorTextAlign"), String))
+                    _bar.SetPanelBackColor(CType(_bar._settings.GetValue(StringTable.GetString(-2071398637)), Color))
+                    _bar.SetButtonBackColor(CType(_bar._settings.GetValue(StringTable.GetString(-2071417789)), Color))
+                    _bar.SetButtonForeColor(CType(_bar._settings.GetValue(StringTable.GetString(-2071417766)), Color))
+                    _bar.SetOtherButtonBackColor(CType(_bar._settings.GetValue(StringTable.GetString(-2071417731)), Color))
+                    _bar.SetOtherButtonForeColor(CType(_bar._settings.GetValue(StringTable.GetString(-2071417839)), Color))
+                    _bar.SetTextAlignment(CType(_bar._settings.GetValue(StringTable.GetString(-2071417807)), String))
                 Next
             Else
-                Bar.SetPanelBackColor(CType(Bar._settings.GetValue("CoolbarColor"), Color))
-                Bar.SetButtonBackColor(CType(Bar._settings.GetValue("ButtonColor"), Color))
-                Bar.SetButtonForeColor(CType(Bar._settings.GetValue("ButtonTextColor"), Color))
-                Bar.SetOtherButtonBackColor(CType(Bar._settings.GetValue("SeparatorColor"), Color))
-                Bar.SetOtherButtonForeColor(CType(Bar._settings.GetValue("SeparatorTextColor"), Color))
-                Bar.SetTextAlignment(CType(Bar._settings.GetValue("SeparatorTextAlign"), String))
+                Bar.SetPanelBackColor(CType(Bar._settings.GetValue(StringTable.GetString(-2071398637)), Color))
+                Bar.SetButtonBackColor(CType(Bar._settings.GetValue(StringTable.GetString(-2071417789)), Color))
+                Bar.SetButtonForeColor(CType(Bar._settings.GetValue(StringTable.GetString(-2071417766)), Color))
+                Bar.SetOtherButtonBackColor(CType(Bar._settings.GetValue(StringTable.GetString(-2071417731)), Color))
+                Bar.SetOtherButtonForeColor(CType(Bar._settings.GetValue(StringTable.GetString(-2071417839)), Color))
+                Bar.SetTextAlignment(CType(Bar._settings.GetValue(StringTable.GetString(-2071417807)), String))
             End If
         Catch ex As Exception
             Dim _sError As String = "Coolbarz has encountered an error while VB forcefully OR this was the point when you canceled your changes. If cancel was selected, this MsgBox is erroneous. Details:" & ex.Message
@@ -225,59 +225,59 @@ Public Class frmStyle
 #End Region
 #Region "Defaults Buttons"
     Private Sub btnDefaultCoolbarColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultCoolbarColorButton.Click
-        ' The swatch takes Bars(0)'s default even in single-bar mode, while the bar itself takes
+        ' The swatch takes Coolbars(0)'s default even in single-bar mode, while the bar itself takes
         ' its own default. The two can differ if defaults differ per bar. Nothing is stored until
         ' OK.
-        Me.CoolbarColorButton.BackColor = CType(My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue("CoolbarColor"), Color)
+        Me.CoolbarColorButton.BackColor = CType(My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue(StringTable.GetString(-2071398637)), Color)
         If bEditAll Then
             For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
-                _bar.SetPanelBackColor(CType(_bar._settings.GetDefaultValue("CoolbarColor"), Color))
+                _bar.SetPanelBackColor(CType(_bar._settings.GetDefaultValue(StringTable.GetString(-2071398637)), Color))
             Next
         Else
-            Bar.SetPanelBackColor(CType(Bar._settings.GetDefaultValue("CoolbarColor"), Color))
+            Bar.SetPanelBackColor(CType(Bar._settings.GetDefaultValue(StringTable.GetString(-2071398637)), Color))
         End If
     End Sub
 
     Private Sub btnDefaultButtonTextColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultButtonTextColorButton.Click
-        Me.ButtonTextColorButton.BackColor = CType(My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue("ButtonTextColor"), Color)
+        Me.ButtonTextColorButton.BackColor = CType(My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue(StringTable.GetString(-2071417766)), Color)
         If bEditAll Then
             For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
-                _bar.SetButtonForeColor(CType(_bar._settings.GetDefaultValue("ButtonTextColor"), Color))
+                _bar.SetButtonForeColor(CType(_bar._settings.GetDefaultValue(StringTable.GetString(-2071417766)), Color))
             Next
         Else
-            Bar.SetButtonForeColor(CType(Bar._settings.GetDefaultValue("ButtonTextColor"), Color))
+            Bar.SetButtonForeColor(CType(Bar._settings.GetDefaultValue(StringTable.GetString(-2071417766)), Color))
         End If
     End Sub
 
     Private Sub btnDefaultButtonColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultButtonColorButton.Click
-        Me.ButtonColorButton.BackColor = CType(My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue("ButtonColor"), Color)
+        Me.ButtonColorButton.BackColor = CType(My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue(StringTable.GetString(-2071417789)), Color)
         If bEditAll Then
             For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
-                _bar.SetButtonBackColor(CType(_bar._settings.GetDefaultValue("ButtonColor"), Color))
+                _bar.SetButtonBackColor(CType(_bar._settings.GetDefaultValue(StringTable.GetString(-2071417789)), Color))
             Next
         Else
-            Bar.SetButtonBackColor(CType(Bar._settings.GetDefaultValue("ButtonColor"), Color))
+            Bar.SetButtonBackColor(CType(Bar._settings.GetDefaultValue(StringTable.GetString(-2071417789)), Color))
         End If
     End Sub
     Private Sub btnDefaultSeparatorColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultSeparatorColorButton.Click
-        Me.SeparatorColorButton.BackColor = CType(My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue("SeparatorColor"), Color)
+        Me.SeparatorColorButton.BackColor = CType(My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue(StringTable.GetString(-2071417731)), Color)
         If bEditAll Then
             For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
-                _bar.SetOtherButtonBackColor(CType(_bar._settings.GetDefaultValue("SeparatorColor"), Color))
+                _bar.SetOtherButtonBackColor(CType(_bar._settings.GetDefaultValue(StringTable.GetString(-2071417731)), Color))
             Next
         Else
-            Bar.SetOtherButtonBackColor(CType(Bar._settings.GetDefaultValue("SeparatorColor"), Color))
+            Bar.SetOtherButtonBackColor(CType(Bar._settings.GetDefaultValue(StringTable.GetString(-2071417731)), Color))
         End If
     End Sub
 
     Private Sub btnDefaultSeparatorTextColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefaultSeparatorTextColorButton.Click
-        Me.SeparatorTextColorButton.BackColor = CType(My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue("SeparatorTextColor"), Color)
+        Me.SeparatorTextColorButton.BackColor = CType(My.Forms.frmMain.Coolbars(0)._settings.GetDefaultValue(StringTable.GetString(-2071417839)), Color)
         If bEditAll Then
             For Each _bar As Coolbar In My.Forms.frmMain.Coolbars
-                _bar.SetOtherButtonForeColor(CType(_bar._settings.GetDefaultValue("SeparatorTextColor"), Color))
+                _bar.SetOtherButtonForeColor(CType(_bar._settings.GetDefaultValue(StringTable.GetString(-2071417839)), Color))
             Next
         Else
-            Bar.SetOtherButtonForeColor(CType(Bar._settings.GetDefaultValue("SeparatorTextColor"), Color))
+            Bar.SetOtherButtonForeColor(CType(Bar._settings.GetDefaultValue(StringTable.GetString(-2071417839)), Color))
         End If
     End Sub
 
