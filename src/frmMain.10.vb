@@ -305,7 +305,7 @@ Partial Public Class frmMain
 
         Try
             My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413638), DelaySpinner.Value)
-            DelayTimer.Interval = CInt(DelaySpinner.Value)
+            FadeInTimer.Interval = CInt(DelaySpinner.Value)
             ' Every open toolbar gets the same delay as the form's own timer.
             For i As Integer = 0 To Coolbars.Length - 1
                 Coolbars(i).GetFirstTimer.Interval = CInt(DelaySpinner.Value)

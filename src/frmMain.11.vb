@@ -120,7 +120,7 @@ Partial Public Class frmMain
                         Continue For
                     End If
                     My.Application.SettingsStore.SetValue("AlarmIntervalsCount", _
-                    Me.FirstSoundCountNumeric.Value & ":" & _
+                    Me.SetOffsetNumeric.Value & ":" & _
                     Me.GetThresholdNumeric.Value & ":" & _
                     Me.GetOpacityNumeric.Value & ":" & _
                     Me.GetSpacingNumeric.Value)
@@ -149,11 +149,11 @@ Partial Public Class frmMain
                     Me.GetPaddingNumeric.Value & ":" & _
                     Me.GetBorderNumeric.Value & ":" & _
                     Me.GetRadiusNumeric.Value & ":" & _
-                    Me.FourthCheckTimeNumeric.Value)
+                    Me.SetCornerNumeric.Value)
                     ' Zero or a negative value is ignored, so the bar keeps its current offset and
                     ' is not refreshed.
                     If DirectCast(sender, NumericUpDown).Value > 0 Then
-                        bar.DockOffset(Convert.ToInt32(DirectCast(sender, NumericUpDown).Value))
+                        bar.DockOffset = Convert.ToInt32(DirectCast(sender, NumericUpDown).Value)
                         bar.RefreshBar(True)
                     End If
                     Exit For
@@ -178,7 +178,7 @@ Partial Public Class frmMain
                     Me.FourthNumericUpDown.Value & ":" & _
                     Me.FifthNumericUpDown.Value & ":" & _
                     Me.SecondNumericUpDown.Value & ":" & _
-                    Me.FourthFadeNumeric.Value)
+                    Me.ThirdNumericUpDown.Value)
                     ' Zero is accepted for spacing, unlike the timer and offset handlers, which
                     ' need a positive value.
                     If DirectCast(sender, NumericUpDown).Value >= 0 Then
@@ -233,7 +233,7 @@ Partial Public Class frmMain
                 If Not IsNumeric(input) Then
                     Throw New Exception("Please enter a valid number value...only.")
                 End If
-                Me.FirstSoundCountNumeric.Value = Val(input)
+                Me.SetOffsetNumeric.Value = Val(input)
                 Me.GetThresholdNumeric.Value = Val(input)
                 Me.GetOpacityNumeric.Value = Val(input)
                 Me.GetSpacingNumeric.Value = Val(input)
@@ -241,8 +241,8 @@ Partial Public Class frmMain
             Catch ex As Exception
                 MsgBox("Cannot set out of bounds value, please note the following before continuing:" + vbNewLine + _
                 "For sound counting setting." + vbNewLine + _
-                "The minimum possible value is " & Me.FirstSoundCountNumeric.Minimum & "," + vbNewLine + _
-                "and the maximum possible value is " & Me.FirstSoundCountNumeric.Maximum & ", inclusively.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
+                "The minimum possible value is " & Me.SetOffsetNumeric.Minimum & "," + vbNewLine + _
+                "and the maximum possible value is " & Me.SetOffsetNumeric.Maximum & ", inclusively.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
             End Try
         Loop
     End Sub
@@ -261,7 +261,7 @@ Partial Public Class frmMain
                 Me.GetPaddingNumeric.Value = Val(input)
                 Me.GetBorderNumeric.Value = Val(input)
                 Me.GetRadiusNumeric.Value = Val(input)
-                Me.FourthCheckTimeNumeric.Value = Val(input)
+                Me.SetCornerNumeric.Value = Val(input)
                 Exit Do
             Catch ex As Exception
                 MsgBox("Cannot set out of bounds value, please note the following before continuing:" + vbNewLine + _
@@ -289,7 +289,7 @@ Partial Public Class frmMain
                 Me.FourthNumericUpDown.Value = Val(input)
                 Me.FifthNumericUpDown.Value = Val(input)
                 Me.SecondNumericUpDown.Value = Val(input)
-                Me.FourthFadeNumeric.Value = Val(input)
+                Me.ThirdNumericUpDown.Value = Val(input)
                 Exit Do
             Catch ex As Exception
                 MsgBox("Cannot set out of bounds value, please note the following before continuing:" + vbNewLine + _

@@ -183,7 +183,7 @@ Partial Public Class frmMain
                 timeParts(4) = GetString(-2071398872)
                 timeParts(5) = Format(elapsed.Milliseconds, GetString(-2071398864))
                 timeParts(6) = GetString(-2071398458)
-                tb1.Text = String.Concat(timeParts)
+                SetStatusLabel.Text = String.Concat(timeParts)
                 Dim arguments As String = String.Empty
                 For Each argument As String In My.Application.CommandLineArgs
                     ' Each argument is followed by a separator, and TrimEnd at the next step
@@ -194,7 +194,7 @@ Partial Public Class frmMain
                 StatusTimer.Enabled = True
                 UpdateStatusText()
                 GetViewGroup.Visible = True
-                tcr.Visible = True
+                SetHelpMenuItem.Visible = True
             End If
         Catch startupError As Exception
             Dim startupMessage As String = GetString(-2071398434) + Application.ProductName + GetString(-2071413344) + startupError.Message

@@ -130,7 +130,7 @@ Partial Public Class frmMain
                     ' Each list holds one value per edge and is indexed by the edge's numeric
                     ' value. Empty entries are dropped, so later values shift left and a short
                     ' list throws. There is no local Try, so an error ends the whole load.
-                    .DockOffset(CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413629)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition)))
+                    .DockOffset = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413629)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
 
                     Try
                         .Spacing = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413592)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))

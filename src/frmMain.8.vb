@@ -185,17 +185,17 @@ Partial Public Class frmMain
             ' The companion program is looked for in the startup folder under the product name;
             ' when it is missing, its menu item is disabled and the tooltip names the expected
             ' file.
-            PrimaryMenuItem().Enabled = False
-            PrimaryMenuItem().ToolTipText = StringTable.GetString(-2071401433) & Application.ProductName & StringTable.GetString(-2071401454)
+            SaveMenuItem().Enabled = False
+            SaveMenuItem().ToolTipText = StringTable.GetString(-2071401433) & Application.ProductName & StringTable.GetString(-2071401454)
 
             '*** Per Item ***
-            GetFourthMenuItem().ToolTipText = PrimaryMenuItem().ToolTipText
+            GetFourthMenuItem().ToolTipText = SaveMenuItem().ToolTipText
         Else
-            PrimaryMenuItem().Enabled = True
-            PrimaryMenuItem().ToolTipText = StringTable.GetString(-2071396555)
+            SaveMenuItem().Enabled = True
+            SaveMenuItem().ToolTipText = StringTable.GetString(-2071396555)
 
             '*** Per Item ***
-            GetFourthMenuItem().ToolTipText = PrimaryMenuItem().ToolTipText
+            GetFourthMenuItem().ToolTipText = SaveMenuItem().ToolTipText
         End If
 
 
@@ -237,7 +237,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub SyncEnabledWithPrimary(ByVal sender As Object, ByVal e As System.EventArgs)
-        GetFourthMenuItem().Enabled = PrimaryMenuItem().Enabled
+        GetFourthMenuItem().Enabled = SaveMenuItem().Enabled
     End Sub
 
     Private Sub OpenOnlineDocumentation(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -264,11 +264,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub SyncEnabledWithSecondary(ByVal sender As Object, ByVal e As System.EventArgs)
-        SecondaryMenuItem().Enabled = EditMenuItem().Enabled
+        SetSixthMenuItem().Enabled = EditMenuItem().Enabled
     End Sub
 
     Private Sub SyncTextWithSecondary(ByVal sender As Object, ByVal e As System.EventArgs)
-        SecondaryMenuItem().Text = EditMenuItem().Text
+        SetSixthMenuItem().Text = EditMenuItem().Text
     End Sub
 
     Private Sub SendBugReport(ByVal sender As Object, ByVal e As System.EventArgs)

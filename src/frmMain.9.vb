@@ -69,9 +69,9 @@ Partial Public Class frmMain
     Private Sub ApplyDockPositionFirstBar(ByVal sender As Object, ByVal e As System.EventArgs)
         ' The combo's SelectedIndex is cast straight to Coolbar.DockPosition. The combo items must
         ' stay in the same order as the enum values.
-        Dim bChanged As Boolean = If(CInt(Me.Coolbars(0)._dockPosition) <> Me.cmbText.SelectedIndex, True, False)
+        Dim bChanged As Boolean = If(CInt(Me.Coolbars(0)._dockPosition) <> Me.ThemeComboBox.SelectedIndex, True, False)
         ' The position is applied only when it differs, so picking the current edge does nothing.
-        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(0), CType(Me.cmbText.SelectedIndex, Coolbar.DockPosition))
+        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(0), CType(Me.ThemeComboBox.SelectedIndex, Coolbar.DockPosition))
     End Sub
     Private Sub ApplyDockPositionSecondBar(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim bChanged As Boolean = If(CInt(Me.Coolbars(1)._dockPosition) <> Me.SizeComboBox.SelectedIndex, True, False)
