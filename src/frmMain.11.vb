@@ -367,4 +367,41 @@ Partial Public Class frmMain
         End If
     End Sub
 
+    ''' <summary>
+    ''' The reverse of FadeIn: with both store flags true the window fades out and the fade-out
+    ''' timer hides it; otherwise it is hidden at once.
+    ''' </summary>
+    Public Sub FadeOut()
+        If CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413679))) AndAlso CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413651))) Then
+            If FadeInTimer.Enabled Then
+                FadeInTimer.Enabled = False
+            End If
+            ' Read again on each fade, as FadeIn reads its step.
+            SecondaryOpacity = CDbl(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413299)))
+            FadeOutTimer.Enabled = True
+        Else
+            Me.Hide()
+        End If
+    End Sub
+
+    Private Sub FadeInStep(ByVal sender As Object, ByVal e As EventArgs) Handles FadeInTimer.Tick
+        ' Stops at 0.9999, which FadeIn counts as fully shown.
+        If Me.Opacity + FadeStep >= 0.9999 Then
+            Opacity = 0.9999
+            FadeInTimer.Enabled = False
+        Else
+            Opacity = Me.Opacity + FadeStep
+        End If
+    End Sub
+
+    Private Sub FadeOutStep(ByVal sender As Object, ByVal e As EventArgs) Handles FadeOutTimer.Tick
+        If Me.Opacity - SecondaryOpacity <= 0 Then
+            FadeOutTimer.Enabled = False
+            Opacity = 0
+            Me.Hide()
+        Else
+            Opacity = Me.Opacity - SecondaryOpacity
+        End If
+    End Sub
+
 End Class

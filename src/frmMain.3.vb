@@ -802,7 +802,7 @@ Partial Public Class frmMain
         '
         Me.SecondNumericUpDown.Location = New System.Drawing.Point(348, 140)
         Me.SecondNumericUpDown.Maximum = New Decimal(New Integer() {250, 0, 0, 0})
-        Me.SecondNumericUpDown.Name = StringTable.GetString(-2071421303)
+        Me.SecondNumericUpDown.Name = StringTable.GetString(-2071421329) & Coolbar.DockPosition.Right.ToString()
         Me.SecondNumericUpDown.Size = New System.Drawing.Size(45, 20)
         Me.SecondNumericUpDown.TabIndex = 96
         Me.SecondNumericUpDown.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -811,7 +811,7 @@ Partial Public Class frmMain
         '
         Me.ThirdNumericUpDown.Location = New System.Drawing.Point(325, 161)
         Me.ThirdNumericUpDown.Maximum = New Decimal(New Integer() {250, 0, 0, 0})
-        Me.ThirdNumericUpDown.Name = StringTable.GetString(-2071421269)
+        Me.ThirdNumericUpDown.Name = StringTable.GetString(-2071421329) & Coolbar.DockPosition.Bottom.ToString()
         Me.ThirdNumericUpDown.Size = New System.Drawing.Size(45, 20)
         Me.ThirdNumericUpDown.TabIndex = 97
         Me.ThirdNumericUpDown.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -820,7 +820,7 @@ Partial Public Class frmMain
         '
         Me.FourthNumericUpDown.Location = New System.Drawing.Point(302, 140)
         Me.FourthNumericUpDown.Maximum = New Decimal(New Integer() {250, 0, 0, 0})
-        Me.FourthNumericUpDown.Name = StringTable.GetString(-2071421364)
+        Me.FourthNumericUpDown.Name = StringTable.GetString(-2071421329) & Coolbar.DockPosition.Left.ToString()
         Me.FourthNumericUpDown.Size = New System.Drawing.Size(45, 20)
         Me.FourthNumericUpDown.TabIndex = 94
         Me.FourthNumericUpDown.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -829,7 +829,7 @@ Partial Public Class frmMain
         '
         Me.FifthNumericUpDown.Location = New System.Drawing.Point(325, 119)
         Me.FifthNumericUpDown.Maximum = New Decimal(New Integer() {250, 0, 0, 0})
-        Me.FifthNumericUpDown.Name = StringTable.GetString(-2071421329)
+        Me.FifthNumericUpDown.Name = StringTable.GetString(-2071421329) & Coolbar.DockPosition.Top.ToString()
         Me.FifthNumericUpDown.Size = New System.Drawing.Size(45, 20)
         Me.FifthNumericUpDown.TabIndex = 95
         Me.FifthNumericUpDown.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -838,7 +838,7 @@ Partial Public Class frmMain
         '
         Me.FifthCheckBox.AutoSize = True
         Me.FifthCheckBox.Location = New System.Drawing.Point(369, 62)
-        Me.FifthCheckBox.Name = StringTable.GetString(-2071421437)
+        Me.FifthCheckBox.Name = StringTable.GetString(-2071420261) & Coolbar.DockPosition.Right.ToString()
         Me.FifthCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.FifthCheckBox.TabIndex = 80
         Me.FifthCheckBox.UseVisualStyleBackColor = True
@@ -847,7 +847,7 @@ Partial Public Class frmMain
         '
         Me.SixthCheckBox.AutoSize = True
         Me.SixthCheckBox.Location = New System.Drawing.Point(356, 75)
-        Me.SixthCheckBox.Name = StringTable.GetString(-2071421411)
+        Me.SixthCheckBox.Name = StringTable.GetString(-2071420261) & Coolbar.DockPosition.Bottom.ToString()
         Me.SixthCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.SixthCheckBox.TabIndex = 81
         Me.SixthCheckBox.UseVisualStyleBackColor = True
@@ -856,7 +856,7 @@ Partial Public Class frmMain
         '
         Me.SeventhCheckBox.AutoSize = True
         Me.SeventhCheckBox.Location = New System.Drawing.Point(322, 62)
-        Me.SeventhCheckBox.Name = StringTable.GetString(-2071421386)
+        Me.SeventhCheckBox.Name = StringTable.GetString(-2071421054) & Coolbar.DockPosition.Right.ToString()
         Me.SeventhCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.SeventhCheckBox.TabIndex = 76
         Me.SeventhCheckBox.UseVisualStyleBackColor = True
@@ -865,7 +865,7 @@ Partial Public Class frmMain
         '
         Me.EighthCheckBox.AutoSize = True
         Me.EighthCheckBox.Location = New System.Drawing.Point(309, 75)
-        Me.EighthCheckBox.Name = StringTable.GetString(-2071420982)
+        Me.EighthCheckBox.Name = StringTable.GetString(-2071421054) & Coolbar.DockPosition.Bottom.ToString()
         Me.EighthCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.EighthCheckBox.TabIndex = 77
         Me.EighthCheckBox.UseVisualStyleBackColor = True
@@ -874,7 +874,7 @@ Partial Public Class frmMain
         '
         Me.NinthCheckBox.AutoSize = True
         Me.NinthCheckBox.Location = New System.Drawing.Point(296, 62)
-        Me.NinthCheckBox.Name = StringTable.GetString(-2071420947)
+        Me.NinthCheckBox.Name = StringTable.GetString(-2071421054) & Coolbar.DockPosition.Left.ToString()
         Me.NinthCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.NinthCheckBox.TabIndex = 74
         Me.NinthCheckBox.UseVisualStyleBackColor = True
@@ -883,7 +883,7 @@ Partial Public Class frmMain
         '
         Me.TenthCheckBox.AutoSize = True
         Me.TenthCheckBox.Location = New System.Drawing.Point(309, 49)
-        Me.TenthCheckBox.Name = StringTable.GetString(-2071421054)
+        Me.TenthCheckBox.Name = StringTable.GetString(-2071421054) & Coolbar.DockPosition.Top.ToString()
         Me.TenthCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.TenthCheckBox.TabIndex = 75
         Me.TenthCheckBox.UseVisualStyleBackColor = True
@@ -892,7 +892,7 @@ Partial Public Class frmMain
         '
         Me.EleventhCheckBox.AutoSize = True
         Me.EleventhCheckBox.Location = New System.Drawing.Point(343, 62)
-        Me.EleventhCheckBox.Name = StringTable.GetString(-2071421032)
+        Me.EleventhCheckBox.Name = StringTable.GetString(-2071420261) & Coolbar.DockPosition.Left.ToString()
         Me.EleventhCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.EleventhCheckBox.TabIndex = 78
         Me.EleventhCheckBox.UseVisualStyleBackColor = True
@@ -911,7 +911,7 @@ Partial Public Class frmMain
         '
         Me.TwelfthCheckBox.AutoSize = True
         Me.TwelfthCheckBox.Location = New System.Drawing.Point(356, 49)
-        Me.TwelfthCheckBox.Name = StringTable.GetString(-2071424896)
+        Me.TwelfthCheckBox.Name = StringTable.GetString(-2071420261) & Coolbar.DockPosition.Top.ToString()
         Me.TwelfthCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.TwelfthCheckBox.TabIndex = 79
         Me.TwelfthCheckBox.UseVisualStyleBackColor = True
@@ -944,7 +944,7 @@ Partial Public Class frmMain
         Me.GetRadiusNumeric.Location = New System.Drawing.Point(250, 140)
         Me.GetRadiusNumeric.Maximum = New Decimal(New Integer() {500, 0, 0, 0})
         Me.GetRadiusNumeric.Minimum = New Decimal(New Integer() {60, 0, 0, 0})
-        Me.GetRadiusNumeric.Name = StringTable.GetString(-2071424730)
+        Me.GetRadiusNumeric.Name = StringTable.GetString(-2071424280) & Coolbar.DockPosition.Right.ToString()
         Me.GetRadiusNumeric.Size = New System.Drawing.Size(45, 20)
         Me.GetRadiusNumeric.TabIndex = 92
         Me.GetRadiusNumeric.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -956,7 +956,7 @@ Partial Public Class frmMain
         Me.SetCornerNumeric.Location = New System.Drawing.Point(227, 161)
         Me.SetCornerNumeric.Maximum = New Decimal(New Integer() {500, 0, 0, 0})
         Me.SetCornerNumeric.Minimum = New Decimal(New Integer() {60, 0, 0, 0})
-        Me.SetCornerNumeric.Name = StringTable.GetString(-2071424708)
+        Me.SetCornerNumeric.Name = StringTable.GetString(-2071424280) & Coolbar.DockPosition.Bottom.ToString()
         Me.SetCornerNumeric.Size = New System.Drawing.Size(45, 20)
         Me.SetCornerNumeric.TabIndex = 93
         Me.SetCornerNumeric.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -968,7 +968,7 @@ Partial Public Class frmMain
         Me.GetPaddingNumeric.Location = New System.Drawing.Point(204, 140)
         Me.GetPaddingNumeric.Maximum = New Decimal(New Integer() {500, 0, 0, 0})
         Me.GetPaddingNumeric.Minimum = New Decimal(New Integer() {60, 0, 0, 0})
-        Me.GetPaddingNumeric.Name = StringTable.GetString(-2071424303)
+        Me.GetPaddingNumeric.Name = StringTable.GetString(-2071424280) & Coolbar.DockPosition.Left.ToString()
         Me.GetPaddingNumeric.Size = New System.Drawing.Size(45, 20)
         Me.GetPaddingNumeric.TabIndex = 90
         Me.GetPaddingNumeric.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -980,7 +980,7 @@ Partial Public Class frmMain
         Me.GetBorderNumeric.Location = New System.Drawing.Point(227, 119)
         Me.GetBorderNumeric.Maximum = New Decimal(New Integer() {500, 0, 0, 0})
         Me.GetBorderNumeric.Minimum = New Decimal(New Integer() {60, 0, 0, 0})
-        Me.GetBorderNumeric.Name = StringTable.GetString(-2071424280)
+        Me.GetBorderNumeric.Name = StringTable.GetString(-2071424280) & Coolbar.DockPosition.Top.ToString()
         Me.GetBorderNumeric.Size = New System.Drawing.Size(45, 20)
         Me.GetBorderNumeric.TabIndex = 91
         Me.GetBorderNumeric.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -991,7 +991,7 @@ Partial Public Class frmMain
         Me.GetOpacityNumeric.Increment = New Decimal(New Integer() {10, 0, 0, 0})
         Me.GetOpacityNumeric.Location = New System.Drawing.Point(152, 140)
         Me.GetOpacityNumeric.Maximum = New Decimal(New Integer() {2000, 0, 0, 0})
-        Me.GetOpacityNumeric.Name = StringTable.GetString(-2071424384)
+        Me.GetOpacityNumeric.Name = StringTable.GetString(-2071424200) & Coolbar.DockPosition.Right.ToString()
         Me.GetOpacityNumeric.Size = New System.Drawing.Size(45, 20)
         Me.GetOpacityNumeric.TabIndex = 88
         Me.GetOpacityNumeric.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -1013,7 +1013,7 @@ Partial Public Class frmMain
         Me.GetSpacingNumeric.Increment = New Decimal(New Integer() {10, 0, 0, 0})
         Me.GetSpacingNumeric.Location = New System.Drawing.Point(129, 161)
         Me.GetSpacingNumeric.Maximum = New Decimal(New Integer() {2000, 0, 0, 0})
-        Me.GetSpacingNumeric.Name = StringTable.GetString(-2071424050)
+        Me.GetSpacingNumeric.Name = StringTable.GetString(-2071424200) & Coolbar.DockPosition.Bottom.ToString()
         Me.GetSpacingNumeric.Size = New System.Drawing.Size(45, 20)
         Me.GetSpacingNumeric.TabIndex = 89
         Me.GetSpacingNumeric.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -1022,7 +1022,7 @@ Partial Public Class frmMain
         '
         Me.GetEleventhCheckBox.AutoSize = True
         Me.GetEleventhCheckBox.Location = New System.Drawing.Point(275, 62)
-        Me.GetEleventhCheckBox.Name = StringTable.GetString(-2071424027)
+        Me.GetEleventhCheckBox.Name = StringTable.GetString(-2071420867) & Coolbar.DockPosition.Right.ToString()
         Me.GetEleventhCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.GetEleventhCheckBox.TabIndex = 72
         Me.GetEleventhCheckBox.UseVisualStyleBackColor = True
@@ -1032,7 +1032,7 @@ Partial Public Class frmMain
         Me.SetOffsetNumeric.Increment = New Decimal(New Integer() {10, 0, 0, 0})
         Me.SetOffsetNumeric.Location = New System.Drawing.Point(106, 140)
         Me.SetOffsetNumeric.Maximum = New Decimal(New Integer() {2000, 0, 0, 0})
-        Me.SetOffsetNumeric.Name = StringTable.GetString(-2071424006)
+        Me.SetOffsetNumeric.Name = StringTable.GetString(-2071424200) & Coolbar.DockPosition.Left.ToString()
         Me.SetOffsetNumeric.Size = New System.Drawing.Size(45, 20)
         Me.SetOffsetNumeric.TabIndex = 86
         Me.SetOffsetNumeric.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -1054,7 +1054,7 @@ Partial Public Class frmMain
         Me.GetThresholdNumeric.Increment = New Decimal(New Integer() {10, 0, 0, 0})
         Me.GetThresholdNumeric.Location = New System.Drawing.Point(129, 119)
         Me.GetThresholdNumeric.Maximum = New Decimal(New Integer() {2000, 0, 0, 0})
-        Me.GetThresholdNumeric.Name = StringTable.GetString(-2071424200)
+        Me.GetThresholdNumeric.Name = StringTable.GetString(-2071424200) & Coolbar.DockPosition.Top.ToString()
         Me.GetThresholdNumeric.Size = New System.Drawing.Size(45, 20)
         Me.GetThresholdNumeric.TabIndex = 87
         Me.GetThresholdNumeric.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -1063,7 +1063,7 @@ Partial Public Class frmMain
         '
         Me.GetTenthCheckBox.AutoSize = True
         Me.GetTenthCheckBox.Location = New System.Drawing.Point(262, 75)
-        Me.GetTenthCheckBox.Name = StringTable.GetString(-2071423790)
+        Me.GetTenthCheckBox.Name = StringTable.GetString(-2071420867) & Coolbar.DockPosition.Bottom.ToString()
         Me.GetTenthCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.GetTenthCheckBox.TabIndex = 73
         Me.GetTenthCheckBox.UseVisualStyleBackColor = True
@@ -1073,7 +1073,7 @@ Partial Public Class frmMain
         Me.GetWidthNumeric.Increment = New Decimal(New Integer() {10, 0, 0, 0})
         Me.GetWidthNumeric.Location = New System.Drawing.Point(55, 140)
         Me.GetWidthNumeric.Maximum = New Decimal(New Integer() {2000, 0, 0, 0})
-        Me.GetWidthNumeric.Name = StringTable.GetString(-2071423754)
+        Me.GetWidthNumeric.Name = StringTable.GetString(-2071423875) & Coolbar.DockPosition.Right.ToString()
         Me.GetWidthNumeric.Size = New System.Drawing.Size(45, 20)
         Me.GetWidthNumeric.TabIndex = 84
         Me.GetWidthNumeric.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -1082,7 +1082,7 @@ Partial Public Class frmMain
         '
         Me.GetFourthCheckBox.AutoSize = True
         Me.GetFourthCheckBox.Location = New System.Drawing.Point(228, 62)
-        Me.GetFourthCheckBox.Name = StringTable.GetString(-2071423858)
+        Me.GetFourthCheckBox.Name = StringTable.GetString(-2071420925) & Coolbar.DockPosition.Right.ToString()
         Me.GetFourthCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.GetFourthCheckBox.TabIndex = 68
         Me.GetFourthCheckBox.UseVisualStyleBackColor = True
@@ -1092,7 +1092,7 @@ Partial Public Class frmMain
         Me.GetHeightNumeric.Increment = New Decimal(New Integer() {10, 0, 0, 0})
         Me.GetHeightNumeric.Location = New System.Drawing.Point(32, 161)
         Me.GetHeightNumeric.Maximum = New Decimal(New Integer() {2000, 0, 0, 0})
-        Me.GetHeightNumeric.Name = StringTable.GetString(-2071423847)
+        Me.GetHeightNumeric.Name = StringTable.GetString(-2071423875) & Coolbar.DockPosition.Bottom.ToString()
         Me.GetHeightNumeric.Size = New System.Drawing.Size(45, 20)
         Me.GetHeightNumeric.TabIndex = 85
         Me.GetHeightNumeric.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -1101,7 +1101,7 @@ Partial Public Class frmMain
         '
         Me.GetThirdCheckBox.AutoSize = True
         Me.GetThirdCheckBox.Location = New System.Drawing.Point(215, 75)
-        Me.GetThirdCheckBox.Name = StringTable.GetString(-2071423824)
+        Me.GetThirdCheckBox.Name = StringTable.GetString(-2071420925) & Coolbar.DockPosition.Bottom.ToString()
         Me.GetThirdCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.GetThirdCheckBox.TabIndex = 69
         Me.GetThirdCheckBox.UseVisualStyleBackColor = True
@@ -1111,7 +1111,7 @@ Partial Public Class frmMain
         Me.GetDepthNumeric.Increment = New Decimal(New Integer() {10, 0, 0, 0})
         Me.GetDepthNumeric.Location = New System.Drawing.Point(9, 140)
         Me.GetDepthNumeric.Maximum = New Decimal(New Integer() {2000, 0, 0, 0})
-        Me.GetDepthNumeric.Name = StringTable.GetString(-2071423926)
+        Me.GetDepthNumeric.Name = StringTable.GetString(-2071423875) & Coolbar.DockPosition.Left.ToString()
         Me.GetDepthNumeric.Size = New System.Drawing.Size(45, 20)
         Me.GetDepthNumeric.TabIndex = 82
         Me.GetDepthNumeric.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -1120,7 +1120,7 @@ Partial Public Class frmMain
         '
         Me.GetThirdToggle.AutoSize = True
         Me.GetThirdToggle.Location = New System.Drawing.Point(181, 62)
-        Me.GetThirdToggle.Name = StringTable.GetString(-2071423901)
+        Me.GetThirdToggle.Name = StringTable.GetString(-2071420853) & Coolbar.DockPosition.Right.ToString()
         Me.GetThirdToggle.Size = New System.Drawing.Size(15, 14)
         Me.GetThirdToggle.TabIndex = 64
         Me.GetThirdToggle.UseVisualStyleBackColor = True
@@ -1130,7 +1130,7 @@ Partial Public Class frmMain
         Me.GetMarginNumeric.Increment = New Decimal(New Integer() {10, 0, 0, 0})
         Me.GetMarginNumeric.Location = New System.Drawing.Point(32, 119)
         Me.GetMarginNumeric.Maximum = New Decimal(New Integer() {2000, 0, 0, 0})
-        Me.GetMarginNumeric.Name = StringTable.GetString(-2071423875)
+        Me.GetMarginNumeric.Name = StringTable.GetString(-2071423875) & Coolbar.DockPosition.Top.ToString()
         Me.GetMarginNumeric.Size = New System.Drawing.Size(45, 20)
         Me.GetMarginNumeric.TabIndex = 83
         Me.GetMarginNumeric.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -1139,7 +1139,7 @@ Partial Public Class frmMain
         '
         Me.GetSecondToggle.AutoSize = True
         Me.GetSecondToggle.Location = New System.Drawing.Point(168, 75)
-        Me.GetSecondToggle.Name = StringTable.GetString(-2071423977)
+        Me.GetSecondToggle.Name = StringTable.GetString(-2071420853) & Coolbar.DockPosition.Bottom.ToString()
         Me.GetSecondToggle.Size = New System.Drawing.Size(15, 14)
         Me.GetSecondToggle.TabIndex = 65
         Me.GetSecondToggle.UseVisualStyleBackColor = True
@@ -1148,7 +1148,7 @@ Partial Public Class frmMain
         '
         Me.ShowStatusCheck.AutoSize = True
         Me.ShowStatusCheck.Location = New System.Drawing.Point(27, 75)
-        Me.ShowStatusCheck.Name = StringTable.GetString(-2071423968)
+        Me.ShowStatusCheck.Name = StringTable.GetString(-2071420496) & Coolbar.DockPosition.Bottom.ToString()
         Me.ShowStatusCheck.Size = New System.Drawing.Size(15, 14)
         Me.ShowStatusCheck.TabIndex = 53
         Me.ShowStatusCheck.UseVisualStyleBackColor = True
@@ -1157,7 +1157,7 @@ Partial Public Class frmMain
         '
         Me.EnableSoundCheck.AutoSize = True
         Me.EnableSoundCheck.Location = New System.Drawing.Point(40, 62)
-        Me.EnableSoundCheck.Name = StringTable.GetString(-2071423545)
+        Me.EnableSoundCheck.Name = StringTable.GetString(-2071420496) & Coolbar.DockPosition.Right.ToString()
         Me.EnableSoundCheck.Size = New System.Drawing.Size(15, 14)
         Me.EnableSoundCheck.TabIndex = 52
         Me.EnableSoundCheck.UseVisualStyleBackColor = True
@@ -1166,7 +1166,7 @@ Partial Public Class frmMain
         '
         Me.GetSeventhCheckBox.AutoSize = True
         Me.GetSeventhCheckBox.Location = New System.Drawing.Point(87, 62)
-        Me.GetSeventhCheckBox.Name = StringTable.GetString(-2071423521)
+        Me.GetSeventhCheckBox.Name = StringTable.GetString(-2071420558) & Coolbar.DockPosition.Right.ToString()
         Me.GetSeventhCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.GetSeventhCheckBox.TabIndex = 56
         Me.GetSeventhCheckBox.UseVisualStyleBackColor = True
@@ -1175,7 +1175,7 @@ Partial Public Class frmMain
         '
         Me.GetSixthCheckBox.AutoSize = True
         Me.GetSixthCheckBox.Location = New System.Drawing.Point(74, 75)
-        Me.GetSixthCheckBox.Name = StringTable.GetString(-2071423508)
+        Me.GetSixthCheckBox.Name = StringTable.GetString(-2071420558) & Coolbar.DockPosition.Bottom.ToString()
         Me.GetSixthCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.GetSixthCheckBox.TabIndex = 57
         Me.GetSixthCheckBox.UseVisualStyleBackColor = True
@@ -1204,7 +1204,7 @@ Partial Public Class frmMain
         '
         Me.AutoUpdateCheck.AutoSize = True
         Me.AutoUpdateCheck.Location = New System.Drawing.Point(121, 75)
-        Me.AutoUpdateCheck.Name = StringTable.GetString(-2071423297)
+        Me.AutoUpdateCheck.Name = StringTable.GetString(-2071423487) & Coolbar.DockPosition.Bottom.ToString()
         Me.AutoUpdateCheck.Size = New System.Drawing.Size(15, 14)
         Me.AutoUpdateCheck.TabIndex = 61
         Me.AutoUpdateCheck.UseVisualStyleBackColor = True
@@ -1213,7 +1213,7 @@ Partial Public Class frmMain
         '
         Me.GetNinthCheckBox.AutoSize = True
         Me.GetNinthCheckBox.Location = New System.Drawing.Point(61, 62)
-        Me.GetNinthCheckBox.Name = StringTable.GetString(-2071423415)
+        Me.GetNinthCheckBox.Name = StringTable.GetString(-2071420558) & Coolbar.DockPosition.Left.ToString()
         Me.GetNinthCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.GetNinthCheckBox.TabIndex = 54
         Me.GetNinthCheckBox.UseVisualStyleBackColor = True
@@ -1222,7 +1222,7 @@ Partial Public Class frmMain
         '
         Me.CompactCheck.AutoSize = True
         Me.CompactCheck.Location = New System.Drawing.Point(134, 62)
-        Me.CompactCheck.Name = StringTable.GetString(-2071423385)
+        Me.CompactCheck.Name = StringTable.GetString(-2071423487) & Coolbar.DockPosition.Right.ToString()
         Me.CompactCheck.Size = New System.Drawing.Size(15, 14)
         Me.CompactCheck.TabIndex = 60
         Me.CompactCheck.UseVisualStyleBackColor = True
@@ -1231,7 +1231,7 @@ Partial Public Class frmMain
         '
         Me.GetEighthCheckBox.AutoSize = True
         Me.GetEighthCheckBox.Location = New System.Drawing.Point(74, 49)
-        Me.GetEighthCheckBox.Name = StringTable.GetString(-2071423374)
+        Me.GetEighthCheckBox.Name = StringTable.GetString(-2071420558) & Coolbar.DockPosition.Top.ToString()
         Me.GetEighthCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.GetEighthCheckBox.TabIndex = 55
         Me.GetEighthCheckBox.UseVisualStyleBackColor = True
@@ -1240,7 +1240,7 @@ Partial Public Class frmMain
         '
         Me.DarkModeCheck.AutoSize = True
         Me.DarkModeCheck.Location = New System.Drawing.Point(121, 49)
-        Me.DarkModeCheck.Name = StringTable.GetString(-2071423487)
+        Me.DarkModeCheck.Name = StringTable.GetString(-2071423487) & Coolbar.DockPosition.Top.ToString()
         Me.DarkModeCheck.Size = New System.Drawing.Size(15, 14)
         Me.DarkModeCheck.TabIndex = 59
         Me.DarkModeCheck.UseVisualStyleBackColor = True
@@ -1249,7 +1249,7 @@ Partial Public Class frmMain
         '
         Me.NotifyCheck.AutoSize = True
         Me.NotifyCheck.Location = New System.Drawing.Point(108, 62)
-        Me.NotifyCheck.Name = StringTable.GetString(-2071423458)
+        Me.NotifyCheck.Name = StringTable.GetString(-2071423487) & Coolbar.DockPosition.Left.ToString()
         Me.NotifyCheck.Size = New System.Drawing.Size(15, 14)
         Me.NotifyCheck.TabIndex = 58
         Me.NotifyCheck.UseVisualStyleBackColor = True
@@ -1258,7 +1258,7 @@ Partial Public Class frmMain
         '
         Me.GetFifthToggle.AutoSize = True
         Me.GetFifthToggle.Location = New System.Drawing.Point(155, 62)
-        Me.GetFifthToggle.Name = StringTable.GetString(-2071423446)
+        Me.GetFifthToggle.Name = StringTable.GetString(-2071420853) & Coolbar.DockPosition.Left.ToString()
         Me.GetFifthToggle.Size = New System.Drawing.Size(15, 14)
         Me.GetFifthToggle.TabIndex = 62
         Me.GetFifthToggle.UseVisualStyleBackColor = True
@@ -1267,7 +1267,7 @@ Partial Public Class frmMain
         '
         Me.MinimizeCheck.AutoSize = True
         Me.MinimizeCheck.Location = New System.Drawing.Point(14, 62)
-        Me.MinimizeCheck.Name = StringTable.GetString(-2071423035)
+        Me.MinimizeCheck.Name = StringTable.GetString(-2071420496) & Coolbar.DockPosition.Left.ToString()
         Me.MinimizeCheck.Size = New System.Drawing.Size(15, 14)
         Me.MinimizeCheck.TabIndex = 50
         Me.MinimizeCheck.UseVisualStyleBackColor = True
@@ -1276,7 +1276,7 @@ Partial Public Class frmMain
         '
         Me.GetFourthToggle.AutoSize = True
         Me.GetFourthToggle.Location = New System.Drawing.Point(168, 49)
-        Me.GetFourthToggle.Name = StringTable.GetString(-2071423010)
+        Me.GetFourthToggle.Name = StringTable.GetString(-2071420853) & Coolbar.DockPosition.Top.ToString()
         Me.GetFourthToggle.Size = New System.Drawing.Size(15, 14)
         Me.GetFourthToggle.TabIndex = 63
         Me.GetFourthToggle.UseVisualStyleBackColor = True
@@ -1285,7 +1285,7 @@ Partial Public Class frmMain
         '
         Me.StartupCheck.AutoSize = True
         Me.StartupCheck.Location = New System.Drawing.Point(202, 62)
-        Me.StartupCheck.Name = StringTable.GetString(-2071422998)
+        Me.StartupCheck.Name = StringTable.GetString(-2071420925) & Coolbar.DockPosition.Left.ToString()
         Me.StartupCheck.Size = New System.Drawing.Size(15, 14)
         Me.StartupCheck.TabIndex = 66
         Me.StartupCheck.UseVisualStyleBackColor = True
@@ -1294,7 +1294,7 @@ Partial Public Class frmMain
         '
         Me.GetFifthCheckBox.AutoSize = True
         Me.GetFifthCheckBox.Location = New System.Drawing.Point(215, 49)
-        Me.GetFifthCheckBox.Name = StringTable.GetString(-2071423098)
+        Me.GetFifthCheckBox.Name = StringTable.GetString(-2071420925) & Coolbar.DockPosition.Top.ToString()
         Me.GetFifthCheckBox.Size = New System.Drawing.Size(15, 14)
         Me.GetFifthCheckBox.TabIndex = 67
         Me.GetFifthCheckBox.UseVisualStyleBackColor = True
@@ -1303,7 +1303,7 @@ Partial Public Class frmMain
         '
         Me.StatusCheck.AutoSize = True
         Me.StatusCheck.Location = New System.Drawing.Point(249, 62)
-        Me.StatusCheck.Name = StringTable.GetString(-2071423085)
+        Me.StatusCheck.Name = StringTable.GetString(-2071420867) & Coolbar.DockPosition.Left.ToString()
         Me.StatusCheck.Size = New System.Drawing.Size(15, 14)
         Me.StatusCheck.TabIndex = 70
         Me.StatusCheck.UseVisualStyleBackColor = True
@@ -1322,7 +1322,7 @@ Partial Public Class frmMain
         '
         Me.PrimaryCheck.AutoSize = True
         Me.PrimaryCheck.Location = New System.Drawing.Point(262, 49)
-        Me.PrimaryCheck.Name = StringTable.GetString(-2071423214)
+        Me.PrimaryCheck.Name = StringTable.GetString(-2071420867) & Coolbar.DockPosition.Top.ToString()
         Me.PrimaryCheck.Size = New System.Drawing.Size(15, 14)
         Me.PrimaryCheck.TabIndex = 71
         Me.PrimaryCheck.UseVisualStyleBackColor = True
@@ -1361,7 +1361,7 @@ Partial Public Class frmMain
         '
         Me.EnableLogCheck.AutoSize = True
         Me.EnableLogCheck.Location = New System.Drawing.Point(27, 49)
-        Me.EnableLogCheck.Name = StringTable.GetString(-2071426928)
+        Me.EnableLogCheck.Name = StringTable.GetString(-2071420496) & Coolbar.DockPosition.Top.ToString()
         Me.EnableLogCheck.Size = New System.Drawing.Size(15, 14)
         Me.EnableLogCheck.TabIndex = 51
         Me.EnableLogCheck.UseVisualStyleBackColor = True
@@ -1506,7 +1506,7 @@ Partial Public Class frmMain
         Me.GetThemeComboBox.FormattingEnabled = True
         Me.GetThemeComboBox.Items.AddRange(New Object() {StringTable.GetString(-2071417885), StringTable.GetString(-2071426264)})
         Me.GetThemeComboBox.Location = New System.Drawing.Point(82, 86)
-        Me.GetThemeComboBox.Name = StringTable.GetString(-2071425847)
+        Me.GetThemeComboBox.Name = StringTable.GetString(-2071417900) & StringTable.GetString(-2071418343) & "4"
         Me.GetThemeComboBox.Size = New System.Drawing.Size(160, 21)
         Me.GetThemeComboBox.TabIndex = 41
         '
@@ -1517,7 +1517,7 @@ Partial Public Class frmMain
         Me.GetSizeComboBox.FormattingEnabled = True
         Me.GetSizeComboBox.Items.AddRange(New Object() {StringTable.GetString(-2071417885), StringTable.GetString(-2071426264)})
         Me.GetSizeComboBox.Location = New System.Drawing.Point(82, 63)
-        Me.GetSizeComboBox.Name = StringTable.GetString(-2071425824)
+        Me.GetSizeComboBox.Name = StringTable.GetString(-2071417900) & StringTable.GetString(-2071418343) & "3"
         Me.GetSizeComboBox.Size = New System.Drawing.Size(160, 21)
         Me.GetSizeComboBox.TabIndex = 31
         '
@@ -1528,7 +1528,7 @@ Partial Public Class frmMain
         Me.GetColorComboBox.FormattingEnabled = True
         Me.GetColorComboBox.Items.AddRange(New Object() {StringTable.GetString(-2071417885), StringTable.GetString(-2071426264)})
         Me.GetColorComboBox.Location = New System.Drawing.Point(82, 40)
-        Me.GetColorComboBox.Name = StringTable.GetString(-2071425913)
+        Me.GetColorComboBox.Name = StringTable.GetString(-2071417900) & StringTable.GetString(-2071418343) & "2"
         Me.GetColorComboBox.Size = New System.Drawing.Size(160, 21)
         Me.GetColorComboBox.TabIndex = 21
         '
@@ -1539,7 +1539,7 @@ Partial Public Class frmMain
         Me.GetFontComboBox.FormattingEnabled = True
         Me.GetFontComboBox.Items.AddRange(New Object() {StringTable.GetString(-2071417885), StringTable.GetString(-2071426264)})
         Me.GetFontComboBox.Location = New System.Drawing.Point(82, 17)
-        Me.GetFontComboBox.Name = StringTable.GetString(-2071425890)
+        Me.GetFontComboBox.Name = StringTable.GetString(-2071417900) & StringTable.GetString(-2071418343) & "1"
         Me.GetFontComboBox.Size = New System.Drawing.Size(160, 21)
         Me.GetFontComboBox.TabIndex = 11
         '
@@ -1547,7 +1547,7 @@ Partial Public Class frmMain
         '
         Me.GetSixthToggle.AutoSize = True
         Me.GetSixthToggle.Location = New System.Drawing.Point(367, 90)
-        Me.GetSixthToggle.Name = StringTable.GetString(-2071425867)
+        Me.GetSixthToggle.Name = StringTable.GetString(-2071418037) & StringTable.GetString(-2071418343) & "4"
         Me.GetSixthToggle.Size = New System.Drawing.Size(15, 14)
         Me.GetSixthToggle.TabIndex = 44
         Me.GetSixthToggle.UseVisualStyleBackColor = True
@@ -1556,7 +1556,7 @@ Partial Public Class frmMain
         '
         Me.GetSeventhToggle.AutoSize = True
         Me.GetSeventhToggle.Location = New System.Drawing.Point(367, 67)
-        Me.GetSeventhToggle.Name = StringTable.GetString(-2071425971)
+        Me.GetSeventhToggle.Name = StringTable.GetString(-2071418037) & StringTable.GetString(-2071418343) & "3"
         Me.GetSeventhToggle.Size = New System.Drawing.Size(15, 14)
         Me.GetSeventhToggle.TabIndex = 34
         Me.GetSeventhToggle.UseVisualStyleBackColor = True
@@ -1565,7 +1565,7 @@ Partial Public Class frmMain
         '
         Me.GetEighthToggle.AutoSize = True
         Me.GetEighthToggle.Location = New System.Drawing.Point(367, 44)
-        Me.GetEighthToggle.Name = StringTable.GetString(-2071425947)
+        Me.GetEighthToggle.Name = StringTable.GetString(-2071418037) & StringTable.GetString(-2071418343) & "2"
         Me.GetEighthToggle.Size = New System.Drawing.Size(15, 14)
         Me.GetEighthToggle.TabIndex = 24
         Me.GetEighthToggle.UseVisualStyleBackColor = True
@@ -1574,7 +1574,7 @@ Partial Public Class frmMain
         '
         Me.GetNinthToggle.AutoSize = True
         Me.GetNinthToggle.Location = New System.Drawing.Point(367, 21)
-        Me.GetNinthToggle.Name = StringTable.GetString(-2071425923)
+        Me.GetNinthToggle.Name = StringTable.GetString(-2071418037) & StringTable.GetString(-2071418343) & "1"
         Me.GetNinthToggle.Size = New System.Drawing.Size(15, 14)
         Me.GetNinthToggle.TabIndex = 14
         Me.GetNinthToggle.UseVisualStyleBackColor = True
@@ -1582,7 +1582,7 @@ Partial Public Class frmMain
         'GetApplyButton
         '
         Me.GetApplyButton.Location = New System.Drawing.Point(324, 86)
-        Me.GetApplyButton.Name = StringTable.GetString(-2071426027)
+        Me.GetApplyButton.Name = StringTable.GetString(-2071418021) & StringTable.GetString(-2071418343) & "4"
         Me.GetApplyButton.Size = New System.Drawing.Size(21, 21)
         Me.GetApplyButton.TabIndex = 43
         Me.GetApplyButton.UseVisualStyleBackColor = True
@@ -1590,7 +1590,7 @@ Partial Public Class frmMain
         'GetResetButton
         '
         Me.GetResetButton.Location = New System.Drawing.Point(324, 63)
-        Me.GetResetButton.Name = StringTable.GetString(-2071426002)
+        Me.GetResetButton.Name = StringTable.GetString(-2071418021) & StringTable.GetString(-2071418343) & "3"
         Me.GetResetButton.Size = New System.Drawing.Size(21, 21)
         Me.GetResetButton.TabIndex = 33
         Me.GetResetButton.UseVisualStyleBackColor = True
@@ -1598,7 +1598,7 @@ Partial Public Class frmMain
         'SetBrowseButton
         '
         Me.SetBrowseButton.Location = New System.Drawing.Point(324, 40)
-        Me.SetBrowseButton.Name = StringTable.GetString(-2071425593)
+        Me.SetBrowseButton.Name = StringTable.GetString(-2071418021) & StringTable.GetString(-2071418343) & "2"
         Me.SetBrowseButton.Size = New System.Drawing.Size(21, 21)
         Me.SetBrowseButton.TabIndex = 23
         Me.SetBrowseButton.UseVisualStyleBackColor = True
@@ -1606,7 +1606,7 @@ Partial Public Class frmMain
         'SetCancelButton
         '
         Me.SetCancelButton.Location = New System.Drawing.Point(324, 17)
-        Me.SetCancelButton.Name = StringTable.GetString(-2071425584)
+        Me.SetCancelButton.Name = StringTable.GetString(-2071418021) & StringTable.GetString(-2071418343) & "1"
         Me.SetCancelButton.Size = New System.Drawing.Size(21, 21)
         Me.SetCancelButton.TabIndex = 13
         Me.SetCancelButton.UseVisualStyleBackColor = True
@@ -1617,7 +1617,7 @@ Partial Public Class frmMain
         Me.LanguageComboBox.FormattingEnabled = True
         Me.LanguageComboBox.Items.AddRange(New Object() {StringTable.GetString(-2071414022), StringTable.GetString(-2071414114), StringTable.GetString(-2071414095), StringTable.GetString(-2071414191)})
         Me.LanguageComboBox.Location = New System.Drawing.Point(244, 86)
-        Me.LanguageComboBox.Name = StringTable.GetString(-2071425559)
+        Me.LanguageComboBox.Name = StringTable.GetString(-2071417923) & StringTable.GetString(-2071418343) & "4"
         Me.LanguageComboBox.Size = New System.Drawing.Size(70, 21)
         Me.LanguageComboBox.TabIndex = 42
         '
@@ -1627,7 +1627,7 @@ Partial Public Class frmMain
         Me.FontComboBox.FormattingEnabled = True
         Me.FontComboBox.Items.AddRange(New Object() {StringTable.GetString(-2071414022), StringTable.GetString(-2071414114), StringTable.GetString(-2071414095), StringTable.GetString(-2071414191)})
         Me.FontComboBox.Location = New System.Drawing.Point(244, 63)
-        Me.FontComboBox.Name = StringTable.GetString(-2071425649)
+        Me.FontComboBox.Name = StringTable.GetString(-2071417923) & StringTable.GetString(-2071418343) & "3"
         Me.FontComboBox.Size = New System.Drawing.Size(70, 21)
         Me.FontComboBox.TabIndex = 32
         '
@@ -1637,7 +1637,7 @@ Partial Public Class frmMain
         Me.SizeComboBox.FormattingEnabled = True
         Me.SizeComboBox.Items.AddRange(New Object() {StringTable.GetString(-2071414022), StringTable.GetString(-2071414114), StringTable.GetString(-2071414095), StringTable.GetString(-2071414191)})
         Me.SizeComboBox.Location = New System.Drawing.Point(244, 40)
-        Me.SizeComboBox.Name = StringTable.GetString(-2071425627)
+        Me.SizeComboBox.Name = StringTable.GetString(-2071417923) & StringTable.GetString(-2071418343) & "2"
         Me.SizeComboBox.Size = New System.Drawing.Size(70, 21)
         Me.SizeComboBox.TabIndex = 22
         '
@@ -1647,7 +1647,7 @@ Partial Public Class frmMain
         Me.ThemeComboBox.FormattingEnabled = True
         Me.ThemeComboBox.Items.AddRange(New Object() {StringTable.GetString(-2071414022), StringTable.GetString(-2071414114), StringTable.GetString(-2071414095), StringTable.GetString(-2071414191)})
         Me.ThemeComboBox.Location = New System.Drawing.Point(244, 17)
-        Me.ThemeComboBox.Name = StringTable.GetString(-2071425605)
+        Me.ThemeComboBox.Name = StringTable.GetString(-2071417923) & StringTable.GetString(-2071418343) & "1"
         Me.ThemeComboBox.Size = New System.Drawing.Size(70, 21)
         Me.ThemeComboBox.TabIndex = 12
         '
@@ -1655,7 +1655,7 @@ Partial Public Class frmMain
         '
         Me.CompactModeCheckBox.AutoSize = True
         Me.CompactModeCheckBox.Location = New System.Drawing.Point(9, 88)
-        Me.CompactModeCheckBox.Name = StringTable.GetString(-2071425711)
+        Me.CompactModeCheckBox.Name = StringTable.GetString(-2071417929) & StringTable.GetString(-2071418343) & "4"
         Me.CompactModeCheckBox.Size = New System.Drawing.Size(71, 17)
         Me.CompactModeCheckBox.TabIndex = 40
         Me.CompactModeCheckBox.Text = StringTable.GetString(-2071425681)
@@ -1665,7 +1665,7 @@ Partial Public Class frmMain
         '
         Me.ConfirmExitCheckBox.AutoSize = True
         Me.ConfirmExitCheckBox.Location = New System.Drawing.Point(9, 65)
-        Me.ConfirmExitCheckBox.Name = StringTable.GetString(-2071425665)
+        Me.ConfirmExitCheckBox.Name = StringTable.GetString(-2071417929) & StringTable.GetString(-2071418343) & "3"
         Me.ConfirmExitCheckBox.Size = New System.Drawing.Size(71, 17)
         Me.ConfirmExitCheckBox.TabIndex = 30
         Me.ConfirmExitCheckBox.Text = StringTable.GetString(-2071425779)
@@ -1675,7 +1675,7 @@ Partial Public Class frmMain
         '
         Me.ReadOnlyCheckBox.AutoSize = True
         Me.ReadOnlyCheckBox.Location = New System.Drawing.Point(9, 42)
-        Me.ReadOnlyCheckBox.Name = StringTable.GetString(-2071425763)
+        Me.ReadOnlyCheckBox.Name = StringTable.GetString(-2071417929) & StringTable.GetString(-2071418343) & "2"
         Me.ReadOnlyCheckBox.Size = New System.Drawing.Size(71, 17)
         Me.ReadOnlyCheckBox.TabIndex = 20
         Me.ReadOnlyCheckBox.Text = StringTable.GetString(-2071425749)
@@ -1685,7 +1685,7 @@ Partial Public Class frmMain
         '
         Me.EnableLogCheckBox.AutoSize = True
         Me.EnableLogCheckBox.Location = New System.Drawing.Point(9, 19)
-        Me.EnableLogCheckBox.Name = StringTable.GetString(-2071425733)
+        Me.EnableLogCheckBox.Name = StringTable.GetString(-2071417929) & StringTable.GetString(-2071418343) & "1"
         Me.EnableLogCheckBox.Size = New System.Drawing.Size(71, 17)
         Me.EnableLogCheckBox.TabIndex = 10
         Me.EnableLogCheckBox.Text = StringTable.GetString(-2071425335)

@@ -58,15 +58,15 @@ Partial Public Class frmMain
             If ShowLineNumbers Then
                 Log(GetString(-2071399008), True, LogLevel.Info)
             Else
-                If MainTabs.TabPages.Contains(SettingsTab) Then
-                    MainTabs.TabPages.Remove(SettingsTab)
+                If MainTabs.TabPages.Contains(SettingsTab2) Then
+                    MainTabs.TabPages.Remove(SettingsTab2)
                 End If
             End If
             If ShowLineNumbers Then
                 Text = Text + GetString(-2071399098)
             End If
             GetMainTextBox.Visible = False
-            ToolStripSeparator1.Visible = False
+            MenuSeparator2.Visible = False
             SettingsChangedMenuItem.Visible = False
             Try
                 ' Any failure to read or convert the value falls back to 10 ms. This includes a

@@ -103,6 +103,7 @@ Partial Public Class frmMain
                         ' This is a substring test of the edge name against the stored text. A
                         ' missing value gives False.
                         ._autoHide2 = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413767)).ToString().Contains(._dockPosition.ToString())
+                        ._pinnedOnTop = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413867)).ToString().Contains(._dockPosition.ToString())
                     Catch
                         ._autoHide2 = False
                     End Try
@@ -283,6 +284,87 @@ Partial Public Class frmMain
             Dim msgStr As String = StringTable.GetString(-2071402016) & ex.Message
             AppSettings.Log(msgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
             MsgBox(msgStr, MsgBoxStyle.Critical)
+            Return False
+        Finally
+            AppSettings.ConfirmExit = False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Copies the remaining options from Schema into the options controls, the timers and
+    ''' AppSettings, after LoadBars. Per-side controls are found by the names their handlers
+    ''' test. It returns False if any step fails.
+    ''' </summary>
+    Private Function ApplySettings() As Boolean
+        Try
+            ' As in LoadSettings, this keeps the shell-launch option from prompting.
+            AppSettings.ConfirmExit = True
+            With My.Application.SettingsStore
+                LogCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071413946)))
+                ShowHiddenCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071413925)))
+                PreviewCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071414358)))
+                AutoSaveCheckBox2.Checked = CBool(.GetValue(StringTable.GetString(-2071414461)))
+                GetEnableCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071414437)))
+                ShowHintsCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071414677)))
+                GetSecondCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071414780)))
+                EnableCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071414766)))
+                AutoStartCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071414306)))
+                GetHintToolTip.Active = AutoStartCheckBox.Checked
+                GetFirstCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071414335)))
+                ShowIconsCheck.Checked = CBool(.GetValue(StringTable.GetString(-2071414377)))
+                AutoSaveCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071413679)))
+                ToggleDependentControls(Me, Nothing)
+                FadeDialogCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071413651)))
+
+                ' The interval handlers return while SaveWindowState is set, so the timers are
+                ' given their values here.
+                IntervalUpDown.Value = CDec(.GetValue(StringTable.GetString(-2071414278)))
+                RefreshTimer3.Interval = CInt(IntervalUpDown.Value)
+                DelaySpinner.Value = CDec(.GetValue(StringTable.GetString(-2071413638)))
+                LevelSpinner.Value = CDec(.GetValue(StringTable.GetString(-2071413706)))
+
+                ' The slider handlers set the labels, the steps and AppSettings from the sliders.
+                SetSliderPermille(BalanceTrackBar, CDbl(.GetValue(StringTable.GetString(-2071413742))))
+                SetPrimaryOpacity(Me, Nothing)
+                SetSliderPermille(VolumeTrackBar, CDbl(.GetValue(StringTable.GetString(-2071413299))))
+                SetSecondaryOpacity(Me, Nothing)
+                SetSliderPercent(VolumeTrackBar2, CDbl(.GetValue(StringTable.GetString(-2071413280))))
+                ApplyToolbarOpacity(Me, Nothing)
+
+                ' The lists are read before any numeric is set, since a numeric's handler can
+                ' rewrite its list.
+                Dim showDelays() As String = .GetValue(StringTable.GetString(-2071413551)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)
+                Dim hideDelays() As String = .GetValue(StringTable.GetString(-2071413517)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)
+                Dim buttonWidths() As String = .GetValue(StringTable.GetString(-2071413629)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)
+                Dim pointerDistances() As String = .GetValue(StringTable.GetString(-2071413592)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)
+
+                ' Each bar holds its own edge, so its edge's boxes and numerics are set from it.
+                For Each bar As Coolbar In Coolbars
+                    Dim side As String = bar._dockPosition.ToString()
+                    bar.GetFirstTimer.Interval = CInt(DelaySpinner.Value)
+                    bar.GetSecondTimer.Interval = CInt(LevelSpinner.Value)
+                    DirectCast(Controls.Find(StringTable.GetString(-2071420496) & side, True)(0), CheckBox).Checked = (bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon OrElse bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText)
+                    DirectCast(Controls.Find(StringTable.GetString(-2071420558) & side, True)(0), CheckBox).Checked = (bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText OrElse bar._buttonStyle = CoolbarButton.ButtonStyles.SmallIconText)
+                    DirectCast(Controls.Find(StringTable.GetString(-2071423487) & side, True)(0), CheckBox).Checked = CStr(.GetValue(StringTable.GetString(-2071413794))).Contains(side)
+                    DirectCast(Controls.Find(StringTable.GetString(-2071420853) & side, True)(0), CheckBox).Checked = CStr(.GetValue(StringTable.GetString(-2071414075))).Contains(side)
+                    DirectCast(Controls.Find(StringTable.GetString(-2071420925) & side, True)(0), CheckBox).Checked = CStr(.GetValue(StringTable.GetString(-2071414172))).Contains(side)
+                    DirectCast(Controls.Find(StringTable.GetString(-2071420867) & side, True)(0), CheckBox).Checked = CStr(.GetValue(StringTable.GetString(-2071414215))).Contains(side)
+                    Dim alwaysVisible As CheckBox = DirectCast(Controls.Find(StringTable.GetString(-2071421054) & side, True)(0), CheckBox)
+                    alwaysVisible.Checked = CStr(.GetValue(StringTable.GetString(-2071413767))).Contains(side)
+                    Dim pinned As CheckBox = DirectCast(Controls.Find(StringTable.GetString(-2071420261) & side, True)(0), CheckBox)
+                    pinned.Checked = CStr(.GetValue(StringTable.GetString(-2071413867))).Contains(side)
+                    ' As in SyncToolbarSelection, the topmost box is usable only while the edge stays visible.
+                    pinned.Enabled = alwaysVisible.Checked
+                    DirectCast(Controls.Find(StringTable.GetString(-2071423875) & side, True)(0), NumericUpDown).Value = CDec(showDelays(bar._dockPosition))
+                    DirectCast(Controls.Find(StringTable.GetString(-2071424200) & side, True)(0), NumericUpDown).Value = CDec(hideDelays(bar._dockPosition))
+                    DirectCast(Controls.Find(StringTable.GetString(-2071424280) & side, True)(0), NumericUpDown).Value = CDec(buttonWidths(bar._dockPosition))
+                    DirectCast(Controls.Find(StringTable.GetString(-2071421329) & side, True)(0), NumericUpDown).Value = CDec(pointerDistances(bar._dockPosition))
+                Next
+            End With
+            Return True
+        Catch ex As Exception
+            AppSettings.Log(ex.ToString(), True, AppSettings.LogLevel.Err)
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
             Return False
         Finally
             AppSettings.ConfirmExit = False
