@@ -9,7 +9,7 @@ Partial Public Class frmMain
 
 #Region " Alignment & Side Menu checkboxes "
 
-    Private Sub SyncToolbarSelection(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SyncToolbarSelection(ByVal sender As Object, ByVal e As EventArgs) Handles NinthCheckBox.CheckedChanged, TenthCheckBox.CheckedChanged, SeventhCheckBox.CheckedChanged, EighthCheckBox.CheckedChanged
         Try
             Cursor = Cursors.WaitCursor
 
@@ -54,7 +54,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SyncToolbarSelectionByEnd(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SyncToolbarSelectionByEnd(ByVal sender As Object, ByVal e As EventArgs) Handles EleventhCheckBox.CheckedChanged, TwelfthCheckBox.CheckedChanged, FifthCheckBox.CheckedChanged, SixthCheckBox.CheckedChanged
         Try
             Cursor = Cursors.WaitCursor
 
@@ -92,19 +92,19 @@ Partial Public Class frmMain
 
 #Region " Unsorted "
 
-    Private Sub SaveOptionOne(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveOptionOne(ByVal sender As Object, ByVal e As EventArgs) Handles LogCheckBox.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413946), LogCheckBox.Checked)
     End Sub
 
-    Private Sub SaveOptionTwo(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveOptionTwo(ByVal sender As Object, ByVal e As EventArgs) Handles ShowHiddenCheckBox.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413925), ShowHiddenCheckBox.Checked)
     End Sub
 
-    Private Sub SaveOptionThree(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveOptionThree(ByVal sender As Object, ByVal e As EventArgs) Handles PreviewCheckBox.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414358), PreviewCheckBox.Checked)
     End Sub
 
-    Private Sub ConfirmApplyShellLaunch(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ConfirmApplyShellLaunch(ByVal sender As Object, ByVal e As EventArgs) Handles AutoSaveCheckBox2.CheckedChanged
         Try
             Cursor = Cursors.WaitCursor
 
@@ -153,11 +153,11 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SaveOptionFour(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveOptionFour(ByVal sender As Object, ByVal e As EventArgs) Handles GetEnableCheckBox.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414437), GetEnableCheckBox.Checked)
     End Sub
 
-    Private Sub SaveOptionAndReset(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveOptionAndReset(ByVal sender As Object, ByVal e As EventArgs) Handles ShowHintsCheckBox.CheckedChanged
         Cursor = Cursors.WaitCursor
 
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414677), ShowHintsCheckBox.Checked)
@@ -166,19 +166,19 @@ Partial Public Class frmMain
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub SaveOptionFive(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveOptionFive(ByVal sender As Object, ByVal e As EventArgs) Handles GetSecondCheckBox.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414780), GetSecondCheckBox.Checked)
     End Sub
 
-    Private Sub SaveOptionSix(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveOptionSix(ByVal sender As Object, ByVal e As EventArgs) Handles EnableCheckBox.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414766), EnableCheckBox.Checked)
     End Sub
 
-    Private Sub CheckForUpdatesClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckForUpdatesClick(ByVal sender As Object, ByVal e As EventArgs) Handles TitleLabel2.Click
         My.Forms.frmUpdater.CheckUpdates(True, False)
     End Sub
 
-    Private Sub ResetStoredPath(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ResetStoredPath(ByVal sender As Object, ByVal e As EventArgs) Handles InfoLabel2.Click
         Try
             Cursor = Cursors.WaitCursor
 
@@ -206,20 +206,20 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SaveActiveOption(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveActiveOption(ByVal sender As Object, ByVal e As EventArgs) Handles AutoStartCheckBox.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414306), AutoStartCheckBox.Checked)
 
         ' The hint tooltip is active only while this option is checked.
         Me.GetHintToolTip.Active = AutoStartCheckBox.Checked
     End Sub
 
-    Private Sub SaveVisibleOption(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveVisibleOption(ByVal sender As Object, ByVal e As EventArgs) Handles GetFirstCheckBox.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414335), GetFirstCheckBox.Checked)
 
         Me.TrayIcon.Visible = GetFirstCheckBox.Checked
     End Sub
 
-    Private Sub ApplyMainTimerInterval(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ApplyMainTimerInterval(ByVal sender As Object, ByVal e As EventArgs) Handles IntervalUpDown.ValueChanged
         ' While ErrorLogger.SaveWindowState is True, changes to this control are neither saved nor
         ' applied.
         If ErrorLogger.SaveWindowState Then Return
@@ -227,7 +227,7 @@ Partial Public Class frmMain
         Try
             ' The value is stored before it is applied. An interval of zero or less makes the
             ' timer throw, and then the stored value is one that was never applied.
-            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414278), IntervalUpDown.Value)
+            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414278), CInt(IntervalUpDown.Value))
             RefreshTimer3.Interval = CInt(IntervalUpDown.Value)
 
         Catch ex As Exception
@@ -237,14 +237,14 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SaveAndApplyFlagOption(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveAndApplyFlagOption(ByVal sender As Object, ByVal e As EventArgs) Handles ShowIconsCheck.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414377), ShowIconsCheck.Checked)
 
         ErrorLogger.IsCompact = ShowIconsCheck.Checked
         If ErrorLogger.IsCompact Then ErrorLogger.ApplyCompact()
     End Sub
 
-    Private Sub UpdateMemoryTooltip(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub UpdateMemoryTooltip(ByVal sender As Object, ByVal e As EventArgs) Handles GetLimitUpDown.ValueChanged
         ' The limit is shown in three scales. For example, 2097152 shows as 2097152, 2048 and 2.
         Dim tip As String = Format(GetLimitUpDown.Value, StringTable.GetString(-2071403696)) & _
             StringTable.GetString(-2071403666) & _
@@ -258,7 +258,7 @@ Partial Public Class frmMain
         If ErrorLogger.SaveWindowState Then Return
 
         Try
-            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414514), GetLimitUpDown.Value)
+            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414514), CInt(GetLimitUpDown.Value))
             ' CInt throws OverflowException for a value above Integer.MaxValue; the Catch reports
             ' it.
             ErrorLogger.MaxCacheBytes = CInt(GetLimitUpDown.Value)
@@ -269,14 +269,14 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SaveFlagOption(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveFlagOption(ByVal sender As Object, ByVal e As EventArgs) Handles GetShowGridCheckBox.CheckedChanged
         If ErrorLogger.SaveWindowState Then Return
 
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414413), GetShowGridCheckBox.Checked)
         ErrorLogger.IsDirty = GetShowGridCheckBox.Checked
     End Sub
 
-    Private Sub SaveCompactOption(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveCompactOption(ByVal sender As Object, ByVal e As EventArgs) Handles GetRightRadio.CheckedChanged, GetLeftRadio.CheckedChanged
         ' Also skipped while ErrorLogger.StartMinimized is True.
         If ErrorLogger.SaveWindowState OrElse ErrorLogger.StartMinimized Then Return
 
@@ -286,7 +286,7 @@ Partial Public Class frmMain
         ErrorLogger.ShowStatusBar = GetRightRadio.Checked
     End Sub
 
-    Private Sub ToggleDependentControls(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToggleDependentControls(ByVal sender As Object, ByVal e As EventArgs) Handles AutoSaveCheckBox.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413679), AutoSaveCheckBox.Checked)
 
         ' The dependent groups and the fade checkbox are usable only while this option is checked.
@@ -296,15 +296,15 @@ Partial Public Class frmMain
         FadeDialogCheckBox.Enabled = AutoSaveCheckBox.Checked
     End Sub
 
-    Private Sub SaveEnabledOption(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveEnabledOption(ByVal sender As Object, ByVal e As EventArgs) Handles FadeDialogCheckBox.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413651), FadeDialogCheckBox.Checked)
     End Sub
 
-    Private Sub ApplyToolbarTimerInterval(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ApplyToolbarTimerInterval(ByVal sender As Object, ByVal e As EventArgs) Handles DelaySpinner.ValueChanged
         If ErrorLogger.SaveWindowState Then Return
 
         Try
-            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413638), DelaySpinner.Value)
+            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413638), CInt(DelaySpinner.Value))
             FadeInTimer.Interval = CInt(DelaySpinner.Value)
             ' Every open toolbar gets the same delay as the form's own timer.
             For i As Integer = 0 To Coolbars.Length - 1
@@ -317,11 +317,11 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ApplyToolbarAnimationInterval(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ApplyToolbarAnimationInterval(ByVal sender As Object, ByVal e As EventArgs) Handles LevelSpinner.ValueChanged
         If ErrorLogger.SaveWindowState Then Return
 
         Try
-            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413706), LevelSpinner.Value)
+            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413706), CInt(LevelSpinner.Value))
 
             FadeOutTimer.Interval = CInt(LevelSpinner.Value)
 
@@ -336,7 +336,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SetPrimaryOpacity(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SetPrimaryOpacity(ByVal sender As Object, ByVal e As EventArgs) Handles BalanceTrackBar.Scroll
         ' The slider works in permille. For example, 500 gives 0.5, shown as 50.
         ErrorLogger.ScrollSpeed = BalanceTrackBar.Value / 1000
         FadeStep = ErrorLogger.ScrollSpeed
@@ -344,16 +344,16 @@ Partial Public Class frmMain
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413742), ErrorLogger.ScrollSpeed)
     End Sub
 
-    Private Sub SetSecondaryOpacity(ByVal sender As Object, ByVal e As EventArgs)
-        ErrorLogger.ZoomLevel = VolumeTrackBar2.Value / 1000
+    Private Sub SetSecondaryOpacity(ByVal sender As Object, ByVal e As EventArgs) Handles VolumeTrackBar.Scroll
+        ErrorLogger.ZoomLevel = VolumeTrackBar.Value / 1000
         SecondaryOpacity = ErrorLogger.ZoomLevel
         SubtitleLabel.Text = CStr(ErrorLogger.ZoomLevel * 100) & StringTable.GetString(-2071403372)
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413299), ErrorLogger.ZoomLevel)
     End Sub
 
-    Private Sub ApplyToolbarOpacity(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ApplyToolbarOpacity(ByVal sender As Object, ByVal e As EventArgs) Handles VolumeTrackBar2.Scroll
         ' This slider works in percent. For example, 85 gives 0.85.
-        ErrorLogger.OpacityLevel = VolumeTrackBar.Value / 100
+        ErrorLogger.OpacityLevel = VolumeTrackBar2.Value / 100
         SecondGroupBox.Text = StringTable.GetString(-2071403364) & CStr(ErrorLogger.OpacityLevel * 100) & StringTable.GetString(-2071403372)
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413280), ErrorLogger.OpacityLevel)
 

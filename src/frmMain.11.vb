@@ -4,7 +4,7 @@ Partial Public Class frmMain
 
 #Region "For TransColor..."
 
-    Private Sub ApplyCheckedState(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ApplyCheckedState(ByVal sender As Object, ByVal e As EventArgs) Handles DebugCheckBox.CheckedChanged
         For Each bar In Coolbars
             ' This flag follows the checkbox on every bar, whether or not the bar is shown below.
             bar._isRefreshing2 = DebugCheckBox.Checked
@@ -18,7 +18,7 @@ Partial Public Class frmMain
         Next
     End Sub
 
-    Private Sub DisableAndFadeOut(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DisableAndFadeOut(ByVal sender As Object, ByVal e As EventArgs) Handles ApplyButton.Click
         Me.DebugCheckBox.Checked = False
         ' Pending store changes are saved only when something changed, and before the window fades
         ' out.
@@ -42,7 +42,7 @@ Partial Public Class frmMain
         Me.GetValueLabel.Text = "to be completed in " & (AppSettings.DaysLeft + 1)
     End Sub
 
-    Private Sub RefreshWindowInfo(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RefreshWindowInfo(ByVal sender As Object, ByVal e As EventArgs) Handles StatusTimer.Tick
         ' Static locals keep their values between polls, so one CoolbarState is reused instead of
         ' being created on each call.
         Static CursorPoint As NativeMethods.CoolbarState = New NativeMethods.CoolbarState()
@@ -63,11 +63,11 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub StopPollTimer(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub StopPollTimer(ByVal sender As Object, ByVal e As EventArgs) Handles RefreshTimer2.Tick
         Me.RefreshTimer2.Enabled = False
     End Sub
 
-    Private Sub DisableAndRunSafely(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DisableAndRunSafely(ByVal sender As Object, ByVal e As EventArgs) Handles RefreshTimer.Tick
         ' The timer is stopped before hiding, so no further tick runs. Any error from hiding the
         ' bars is ignored.
         Me.RefreshTimer.Enabled = False
@@ -77,7 +77,17 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Friend Sub ApplyUpDownIntervals(ByVal sender As Object, ByVal e As EventArgs)
+    ''' <summary>
+    ''' The main poll: each enabled bar gets the pointer position and shows or hides itself.
+    ''' </summary>
+    Private Sub PollPointerPosition(ByVal sender As Object, ByVal e As EventArgs) Handles RefreshTimer3.Tick
+        Dim location As Point = Windows.Forms.Cursor.Position
+        For Each bar In Coolbars
+            If bar.Enabled Then bar.HandleMouseMove(location)
+        Next
+    End Sub
+
+    Friend Sub ApplyUpDownIntervals(ByVal sender As Object, ByVal e As EventArgs) Handles GetDepthNumeric.ValueChanged, GetMarginNumeric.ValueChanged, GetWidthNumeric.ValueChanged, GetHeightNumeric.ValueChanged
         ' While either setting is on, changes to the numerics are neither stored nor applied.
         If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
             Try
@@ -87,12 +97,12 @@ Partial Public Class frmMain
                     If (Not DirectCast(sender, NumericUpDown).Name.Contains(bar._dockPosition.ToString)) Then
                         Continue For
                     End If
-                    ' The four values are joined with colons, for example 1000, 1000, 900 and 900
-                    ' are stored as "1000:1000:900:900". This is written only when a bar matches.
-                    My.Application.SettingsStore.SetValue("AlarmIntervals", _
-                    Me.GetDepthNumeric.Value & ":" & _
-                    Me.GetMarginNumeric.Value & ":" & _
-                    Me.GetWidthNumeric.Value & ":" & _
+                    ' The four values are joined with the separator LoadBars splits on, in edge
+                    ' order Left, Top, Right, Bottom. This is written only when a bar matches.
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413551), _
+                    Me.GetDepthNumeric.Value & StringTable.GetString(-2071420360) & _
+                    Me.GetMarginNumeric.Value & StringTable.GetString(-2071420360) & _
+                    Me.GetWidthNumeric.Value & StringTable.GetString(-2071420360) & _
                     Me.GetHeightNumeric.Value)
                     ' Timer.Interval rejects values below 1, so zero or negative input is clamped
                     ' to 1. Convert.ToInt32 rounds a decimal to the nearest whole number, with
@@ -112,17 +122,17 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Friend Sub ApplyUpDownIntervalsAlt(ByVal sender As Object, ByVal e As EventArgs)
+    Friend Sub ApplyUpDownIntervalsAlt(ByVal sender As Object, ByVal e As EventArgs) Handles SetOffsetNumeric.ValueChanged, GetThresholdNumeric.ValueChanged, GetOpacityNumeric.ValueChanged, GetSpacingNumeric.ValueChanged
         If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
             Try
                 For Each bar In Coolbars
                     If (Not DirectCast(sender, NumericUpDown).Name.Contains(bar._dockPosition.ToString)) Then
                         Continue For
                     End If
-                    My.Application.SettingsStore.SetValue("AlarmIntervalsCount", _
-                    Me.SetOffsetNumeric.Value & ":" & _
-                    Me.GetThresholdNumeric.Value & ":" & _
-                    Me.GetOpacityNumeric.Value & ":" & _
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413517), _
+                    Me.SetOffsetNumeric.Value & StringTable.GetString(-2071420360) & _
+                    Me.GetThresholdNumeric.Value & StringTable.GetString(-2071420360) & _
+                    Me.GetOpacityNumeric.Value & StringTable.GetString(-2071420360) & _
                     Me.GetSpacingNumeric.Value)
                     If DirectCast(sender, NumericUpDown).Value > 0 Then
                         bar.SecondTimer.Interval = Convert.ToInt32((DirectCast(sender, NumericUpDown).Value))
@@ -137,7 +147,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ApplyUpDownEnabled(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ApplyUpDownEnabled(ByVal sender As Object, ByVal e As EventArgs) Handles GetPaddingNumeric.ValueChanged, GetBorderNumeric.ValueChanged, GetRadiusNumeric.ValueChanged, SetCornerNumeric.ValueChanged
         If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
             Try
                 Me.Cursor = Windows.Forms.Cursors.WaitCursor
@@ -145,10 +155,10 @@ Partial Public Class frmMain
                     If (Not DirectCast(sender, NumericUpDown).Name.Contains(bar._dockPosition.ToString)) Then
                         Continue For
                     End If
-                    My.Application.SettingsStore.SetValue("Alarms", _
-                    Me.GetPaddingNumeric.Value & ":" & _
-                    Me.GetBorderNumeric.Value & ":" & _
-                    Me.GetRadiusNumeric.Value & ":" & _
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413629), _
+                    Me.GetPaddingNumeric.Value & StringTable.GetString(-2071420360) & _
+                    Me.GetBorderNumeric.Value & StringTable.GetString(-2071420360) & _
+                    Me.GetRadiusNumeric.Value & StringTable.GetString(-2071420360) & _
                     Me.SetCornerNumeric.Value)
                     ' Zero or a negative value is ignored, so the bar keeps its current offset and
                     ' is not refreshed.
@@ -167,17 +177,17 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ApplyUpDownIndexValues(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ApplyUpDownIndexValues(ByVal sender As Object, ByVal e As EventArgs) Handles FourthNumericUpDown.ValueChanged, FifthNumericUpDown.ValueChanged, SecondNumericUpDown.ValueChanged, ThirdNumericUpDown.ValueChanged
         If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
             Try
                 For Each bar In Coolbars
                     If (Not DirectCast(sender, NumericUpDown).Name.Contains(bar._dockPosition.ToString)) Then
                         Continue For
                     End If
-                    My.Application.SettingsStore.SetValue("AlarmSounds", _
-                    Me.FourthNumericUpDown.Value & ":" & _
-                    Me.FifthNumericUpDown.Value & ":" & _
-                    Me.SecondNumericUpDown.Value & ":" & _
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413592), _
+                    Me.FourthNumericUpDown.Value & StringTable.GetString(-2071420360) & _
+                    Me.FifthNumericUpDown.Value & StringTable.GetString(-2071420360) & _
+                    Me.SecondNumericUpDown.Value & StringTable.GetString(-2071420360) & _
                     Me.ThirdNumericUpDown.Value)
                     ' Zero is accepted for spacing, unlike the timer and offset handlers, which
                     ' need a positive value.
@@ -192,7 +202,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub PromptForGroupOne(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PromptForGroupOne(ByVal sender As Object, ByVal e As EventArgs) Handles GetSubtitleLabel.Click
         Do
             Try
                 Dim input As String = InputBox("Enter a number value that denotes the number of" + vbNewLine + "counts to set all the alarm count intervals." + vbNewLine + vbNewLine + "Values between 900 - 10000 are recommended.", "Counting Intervals Will Be Set To...", 0)
@@ -223,7 +233,7 @@ Partial Public Class frmMain
         Loop
     End Sub
 
-    Private Sub PromptForGroupTwo(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PromptForGroupTwo(ByVal sender As Object, ByVal e As EventArgs) Handles GetTitleLabel2.Click
         Do
             Try
                 Dim input As String = InputBox("Enter a number value that denotes the number of" + vbNewLine + "counts to set all the alarm sound counts to repeat." + vbNewLine + vbNewLine + "Default value of 3 is recommended.", "Sound Counting Intervals Will Be Set To...", 0)
@@ -247,7 +257,7 @@ Partial Public Class frmMain
         Loop
     End Sub
 
-    Private Sub PromptForGroupThree(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PromptForGroupThree(ByVal sender As Object, ByVal e As EventArgs) Handles GetHintLabel.Click
         Do
             Try
                 Me.Cursor = Windows.Forms.Cursors.WaitCursor
@@ -275,7 +285,7 @@ Partial Public Class frmMain
         Loop
     End Sub
 
-    Private Sub PromptForGroupFour(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PromptForGroupFour(ByVal sender As Object, ByVal e As EventArgs) Handles FifthLabel.Click
         Do
             Try
                 Me.Cursor = Windows.Forms.Cursors.WaitCursor
@@ -309,7 +319,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub SaveComboSelection0(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveComboSelection0(ByVal sender As Object, ByVal e As EventArgs) Handles GetFontComboBox.SelectedIndexChanged
         ' While this setting is on, a combo change is neither saved nor applied.
         If AppSettings.MinimizeToTray Then Return
         ' Each combo box writes to a fixed bar index (0 to 3), so Coolbars must hold at least four
@@ -317,17 +327,17 @@ Partial Public Class frmMain
         Me.Coolbars(0)._settings.SetValue(StringTable.GetString(-2071418312), Me.GetFontComboBox.SelectedIndex)
         Coolbars(0).RefreshBar(False)
     End Sub
-    Private Sub SaveComboSelection1(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveComboSelection1(ByVal sender As Object, ByVal e As EventArgs) Handles GetColorComboBox.SelectedIndexChanged
         If AppSettings.MinimizeToTray Then Return
         Me.Coolbars(1)._settings.SetValue(StringTable.GetString(-2071418312), Me.GetColorComboBox.SelectedIndex)
         Coolbars(1).RefreshBar(False)
     End Sub
-    Private Sub SaveComboSelection2(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveComboSelection2(ByVal sender As Object, ByVal e As EventArgs) Handles GetSizeComboBox.SelectedIndexChanged
         If AppSettings.MinimizeToTray Then Return
         Me.Coolbars(2)._settings.SetValue(StringTable.GetString(-2071418312), Me.GetSizeComboBox.SelectedIndex)
         Coolbars(2).RefreshBar(False)
     End Sub
-    Private Sub SaveComboSelection3(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveComboSelection3(ByVal sender As Object, ByVal e As EventArgs) Handles GetThemeComboBox.SelectedIndexChanged
         If AppSettings.MinimizeToTray Then Return
         Me.Coolbars(3)._settings.SetValue(StringTable.GetString(-2071418312), Me.GetThemeComboBox.SelectedIndex)
         Coolbars(3).RefreshBar(False)

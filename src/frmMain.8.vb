@@ -43,7 +43,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ResetLayout(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ResetLayout(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetOpenMenuItem.Click
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -81,7 +81,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub UninstallApplication(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UninstallApplication(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExportMenuItem.Click
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -145,7 +145,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OpenLogFile(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenLogFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetSaveMenuItem.Click
         Try
             Process.Start(StringTable.GetString(-2071416180), StringTable.GetString(-2071416246) & My.Application.SettingsStore.GetFilePath() & StringTable.GetString(-2071416167))
         Catch ex As Exception
@@ -154,7 +154,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SendSupportEmail(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SendSupportEmail(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetOpenMenuItem2.Click
         Try
             ' Passes the same product data folder that UninstallApplication deletes.
             Process.Start(StringTable.GetString(-2071416180), StringTable.GetString(-2071416167) & System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & StringTable.GetString(-2071414690) & Application.CompanyName & StringTable.GetString(-2071414690) & Application.ProductName & StringTable.GetString(-2071416167))
@@ -163,11 +163,11 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ExitApplication(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ExitApplication(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstMenuItem.Click, GetFirstMenuItem.Click
         Application.Exit()
     End Sub
 
-    Private Sub RefreshCheckedMenuText(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RefreshCheckedMenuText(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetViewMenuItem.DropDownOpening
         ' The base text is set first so the suffix replaces the previous one instead of piling up
         ' on each call.
         SettingsChangedMenuItem().Text = StringTable.GetString(-2071399718)
@@ -178,7 +178,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub UpdateToolStripState(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UpdateToolStripState(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetViewMenuItem.DropDownOpening
 
         'Disable the process if the file does not exist
         If Not System.IO.File.Exists(Application.StartupPath & StringTable.GetString(-2071414690) & Application.ProductName & StringTable.GetString(-2071401454)) Then
@@ -216,7 +216,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub LaunchApplication(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LaunchApplication(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveMenuItem.Click, GetFourthMenuItem.Click
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -236,11 +236,11 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SyncEnabledWithPrimary(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SyncEnabledWithPrimary(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveMenuItem.EnabledChanged
         GetFourthMenuItem().Enabled = SaveMenuItem().Enabled
     End Sub
 
-    Private Sub OpenOnlineDocumentation(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenOnlineDocumentation(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseMenuItem.Click, GetFifthMenuItem.Click
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -259,19 +259,19 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub CheckForUpdates(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckForUpdates(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditMenuItem.Click, SetSixthMenuItem.Click
         My.Forms.frmUpdater.CheckUpdates(True, False)
     End Sub
 
-    Private Sub SyncEnabledWithSecondary(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SyncEnabledWithSecondary(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditMenuItem.EnabledChanged
         SetSixthMenuItem().Enabled = EditMenuItem().Enabled
     End Sub
 
-    Private Sub SyncTextWithSecondary(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SyncTextWithSecondary(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditMenuItem.TextChanged
         SetSixthMenuItem().Text = EditMenuItem().Text
     End Sub
 
-    Private Sub SendBugReport(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SendBugReport(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpMenuItem.Click, GetSeventhMenuItem.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             If IO.File.Exists(AppSettings.AppDataFolder) Then
@@ -336,13 +336,13 @@ Partial Public Class frmMain
     ''' <summary>
     ''' No Try here: if Reload throws, the wait cursor stays set.
     ''' </summary>
-    Private Sub ReloadWithWaitCursor(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ReloadWithWaitCursor(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetActionMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         AppSettings.Reload()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Friend Sub OpenDataFile(ByVal sender As Object, ByVal e As System.EventArgs)
+    Friend Sub OpenDataFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetSaveMenuItem2.Click
         Try
             Process.Start(AppSettings.AppDataFolder)
         Catch ex As Exception
@@ -350,7 +350,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OpenFileWithArguments(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenFileWithArguments(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetExitMenuItem.Click
         Try
             Process.Start(StringTable.GetString(-2071416180), StringTable.GetString(-2071416246) & AppSettings.AppDataFolder & StringTable.GetString(-2071416167))
         Catch ex As Exception
@@ -358,7 +358,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ShowOptionsDialog(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowOptionsDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem.Click, GetThirdMenuItem.Click
         ' ShowDialog on a form that is already visible throws, so a shown dialog is only
         ' activated.
         If My.Forms.frmMain.Visible = True Then
@@ -368,18 +368,18 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnNotifyIconClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnNotifyIconClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TrayIcon.MouseClick
         ' Only the left button restores the window.
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             ActivateMainWindow(Me, Nothing)
         End If
     End Sub
 
-    Private Sub RefreshToolStripState(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RefreshToolStripState(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrayContextMenu.Opening
         UpdateToolStripState(Me, Nothing)
     End Sub
 
-    Private Sub ActivateMainWindow(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ActivateMainWindow(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetSecondMenuItem.Click
         ' FadeIn runs only when the window is hidden; a visible window is just raised.
         If Me.Visible = True Then
             Me.BringToFront()

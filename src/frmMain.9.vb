@@ -4,7 +4,7 @@ Partial Public Class frmMain
 #Region " Fields "
 #End Region
 
-    Private Sub RefreshAllBars(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RefreshAllBars(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetHelpMenuItem.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             ' If one bar throws, the bars after it are not refreshed. The Finally still restores
@@ -26,7 +26,7 @@ Partial Public Class frmMain
     ''' Handles the first bar's enable checkbox. If all four boxes end up cleared, this box is
     ''' checked again, so at least one bar always stays on.
     ''' </summary>
-    Private Sub SyncFirstBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SyncFirstBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles EnableLogCheckBox.CheckedChanged
         If Not EnableLogCheckBox.Checked AndAlso Not ReadOnlyCheckBox.Checked AndAlso Not ConfirmExitCheckBox.Checked AndAlso Not CompactModeCheckBox.Checked Then
             ' This branch never writes Enabled, so the last bar that is still on is never switched
             ' off.
@@ -38,7 +38,7 @@ Partial Public Class frmMain
             If Me.Coolbars(0).Enabled AndAlso Me.Coolbars(0)._isRefreshing2 Then Me.Coolbars(0).ShowBar()
         End If
     End Sub
-    Private Sub SyncSecondBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SyncSecondBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReadOnlyCheckBox.CheckedChanged
         If Not ReadOnlyCheckBox.Checked AndAlso Not ConfirmExitCheckBox.Checked AndAlso Not CompactModeCheckBox.Checked AndAlso Not EnableLogCheckBox.Checked Then
             ' Same rule as the first bar: re-check this box rather than let all four bars go off.
             ReadOnlyCheckBox.Checked = True
@@ -47,7 +47,7 @@ Partial Public Class frmMain
             If Me.Coolbars(1).Enabled AndAlso Me.Coolbars(1)._isRefreshing2 Then Me.Coolbars(1).ShowBar()
         End If
     End Sub
-    Private Sub SyncThirdBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SyncThirdBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfirmExitCheckBox.CheckedChanged
         If Not ConfirmExitCheckBox.Checked AndAlso Not CompactModeCheckBox.Checked AndAlso Not EnableLogCheckBox.Checked AndAlso Not ReadOnlyCheckBox.Checked Then
             ' Same rule as the first bar: re-check this box rather than let all four bars go off.
             ConfirmExitCheckBox.Checked = True
@@ -56,7 +56,7 @@ Partial Public Class frmMain
             If Me.Coolbars(2).Enabled AndAlso Me.Coolbars(2)._isRefreshing2 Then Me.Coolbars(2).ShowBar()
         End If
     End Sub
-    Private Sub SyncFourthBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SyncFourthBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles CompactModeCheckBox.CheckedChanged
         If Not CompactModeCheckBox.Checked AndAlso Not EnableLogCheckBox.Checked AndAlso Not ReadOnlyCheckBox.Checked AndAlso Not ConfirmExitCheckBox.Checked Then
             ' Same rule as the first bar: re-check this box rather than let all four bars go off.
             CompactModeCheckBox.Checked = True
@@ -66,34 +66,34 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ApplyDockPositionFirstBar(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ApplyDockPositionFirstBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThemeComboBox.SelectedIndexChanged
         ' The combo's SelectedIndex is cast straight to Coolbar.DockPosition. The combo items must
         ' stay in the same order as the enum values.
         Dim bChanged As Boolean = If(CInt(Me.Coolbars(0)._dockPosition) <> Me.ThemeComboBox.SelectedIndex, True, False)
         ' The position is applied only when it differs, so picking the current edge does nothing.
         If bChanged Then Me.ApplyDockPosition(Me.Coolbars(0), CType(Me.ThemeComboBox.SelectedIndex, Coolbar.DockPosition))
     End Sub
-    Private Sub ApplyDockPositionSecondBar(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ApplyDockPositionSecondBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles SizeComboBox.SelectedIndexChanged
         Dim bChanged As Boolean = If(CInt(Me.Coolbars(1)._dockPosition) <> Me.SizeComboBox.SelectedIndex, True, False)
         If bChanged Then Me.ApplyDockPosition(Me.Coolbars(1), CType(Me.SizeComboBox.SelectedIndex, Coolbar.DockPosition))
     End Sub
-    Private Sub ApplyDockPositionThirdBar(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ApplyDockPositionThirdBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles FontComboBox.SelectedIndexChanged
         Dim bChanged As Boolean = If(CInt(Me.Coolbars(2)._dockPosition) <> Me.FontComboBox.SelectedIndex, True, False)
         If bChanged Then Me.ApplyDockPosition(Me.Coolbars(2), CType(Me.FontComboBox.SelectedIndex, Coolbar.DockPosition))
     End Sub
-    Private Sub ApplyDockPositionFourthBar(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ApplyDockPositionFourthBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles LanguageComboBox.SelectedIndexChanged
         Dim bChanged As Boolean = If(CInt(Me.Coolbars(3)._dockPosition) <> Me.LanguageComboBox.SelectedIndex, True, False)
         If bChanged Then Me.ApplyDockPosition(Me.Coolbars(3), CType(Me.LanguageComboBox.SelectedIndex, Coolbar.DockPosition))
     End Sub
 
-    Private Sub OpenBarEditorForAll(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenBarEditorForAll(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetTitleLabel.Click
         ' No single bar is passed; bEditAll tells the editor to work on every bar. This handler
         ' does not reset bEditAll afterwards.
         My.Forms.frmStyle.Bar = Nothing
         My.Forms.frmStyle.bEditAll = True
         Dim m_Result As DialogResult = My.Forms.frmStyle.ShowDialog
     End Sub
-    Private Sub OpenBarEditorForButton(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenBarEditorForButton(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetCancelButton.Click, SetBrowseButton.Click, GetResetButton.Click, GetApplyButton.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim clickedButton As System.Windows.Forms.Button = DirectCast(sender, System.Windows.Forms.Button)
@@ -120,7 +120,7 @@ Partial Public Class frmMain
     End Sub
 
 #Region " Other Stuff "
-    Private Sub ToggleSecondaryCheckboxes(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToggleSecondaryCheckboxes(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetLinkLabel.Click
         ' Each of the four toggles is inverted on its own rather than set to match one master.
         ' Boxes that were out of step stay out of step.
         Dim vMaster As CheckBox = Me.GetNinthToggle
@@ -129,7 +129,7 @@ Partial Public Class frmMain
         Me.GetSeventhToggle.Checked = Not Me.GetSeventhToggle.Checked
         Me.GetSixthToggle.Checked = Not Me.GetSixthToggle.Checked
     End Sub
-    Private Sub ApplyBarBorderVisibility(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ApplyBarBorderVisibility(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetNinthToggle.CheckedChanged, GetEighthToggle.CheckedChanged, GetSeventhToggle.CheckedChanged, GetSixthToggle.CheckedChanged
         ' The sender must be a CheckBox. This handler has no Try, so a failed cast or refresh goes
         ' up to the caller.
         Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
@@ -154,7 +154,7 @@ Partial Public Class frmMain
             End If
         Next cr
     End Sub
-    Private Sub ToggleButtonIconSizeStyle(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToggleButtonIconSizeStyle(ByVal sender As Object, ByVal e As System.EventArgs) Handles MinimizeCheck.CheckedChanged, EnableLogCheck.CheckedChanged, EnableSoundCheck.CheckedChanged, ShowStatusCheck.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
@@ -202,7 +202,7 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleButtonLargeIconStyle(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToggleButtonLargeIconStyle(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetNinthCheckBox.CheckedChanged, GetEighthCheckBox.CheckedChanged, GetSeventhCheckBox.CheckedChanged, GetSixthCheckBox.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
@@ -243,7 +243,7 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub UpdateButtonNameList(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UpdateButtonNameList(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotifyCheck.CheckedChanged, DarkModeCheck.CheckedChanged, CompactCheck.CheckedChanged, AutoUpdateCheck.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
@@ -282,7 +282,7 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub UpdateHiddenButtonList(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UpdateHiddenButtonList(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetFifthToggle.CheckedChanged, GetFourthToggle.CheckedChanged, GetThirdToggle.CheckedChanged, GetSecondToggle.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
@@ -324,7 +324,7 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub UpdateHiddenButtonListAlt(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UpdateHiddenButtonListAlt(ByVal sender As Object, ByVal e As System.EventArgs) Handles StartupCheck.CheckedChanged, GetFifthCheckBox.CheckedChanged, GetFourthCheckBox.CheckedChanged, GetThirdCheckBox.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
@@ -359,7 +359,7 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub UpdateHiddenButtonListOther(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UpdateHiddenButtonListOther(ByVal sender As Object, ByVal e As System.EventArgs) Handles StatusCheck.CheckedChanged, PrimaryCheck.CheckedChanged, GetEleventhCheckBox.CheckedChanged, GetTenthCheckBox.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
