@@ -353,7 +353,8 @@ Partial Public Class frmMain
                     alwaysVisible.Checked = CStr(.GetValue(StringTable.GetString(-2071413767))).Contains(side)
                     Dim pinned As CheckBox = DirectCast(Controls.Find(StringTable.GetString(-2071420261) & side, True)(0), CheckBox)
                     pinned.Checked = CStr(.GetValue(StringTable.GetString(-2071413867))).Contains(side)
-                    ' As in SyncToolbarSelection, the topmost box is usable only while the edge stays visible.
+                    ' As in SyncToolbarSelection, the topmost box is usable only while the edge
+                    ' stays visible.
                     pinned.Enabled = alwaysVisible.Checked
                     DirectCast(Controls.Find(StringTable.GetString(-2071423875) & side, True)(0), NumericUpDown).Value = CDec(showDelays(bar._dockPosition))
                     DirectCast(Controls.Find(StringTable.GetString(-2071424200) & side, True)(0), NumericUpDown).Value = CDec(hideDelays(bar._dockPosition))
