@@ -71,7 +71,7 @@ Public Class SettingsStoreTests
 
     <Fact>
     Public Sub GlobalStoreHasEveryDefault()
-        Dim store As SettingsStore = My.MyProject.Application.SettingsStore
+        Dim store As SettingsStore = Coolbarz.My.MyProject.Application.SettingsStore
         Dim sep As String = StringTable.GetString(-2071420360)
         Dim offsets As String() = store.GetValue(StringTable.GetString(-2071413629)).ToString().Split(sep.ToCharArray(), StringSplitOptions.RemoveEmptyEntries)
         Assert.Equal(4, offsets.Length)
