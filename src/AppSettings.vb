@@ -8,7 +8,7 @@ Friend Module AppSettings
     ''' <summary>
     ''' Built once, when the module is first used, under the roaming ApplicationData folder.
     ''' </summary>
-    Friend AppDataFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & StringTable.GetString(-2071414690) & Application.CompanyName & StringTable.GetString(-2071414690) & Application.ProductName & StringTable.GetString(-2071414690) & Application.ProductName & StringTable.GetString(-2071406602)
+    Friend AppDataFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName, Application.ProductName & StringTable.GetString(-2071406602))
     Friend IsDirty As Boolean = False
     ''' <summary>
     ''' 1048576 bytes = 1024 × 1024, one MiB.
@@ -106,7 +106,7 @@ Friend Module AppSettings
     ''' Turns start with Windows on (a shell link to this program in the Startup folder) or off.
     ''' </summary>
     Friend Sub Reset(ByVal startWithWindows As Boolean)
-        Dim fileName As String = Environment.GetFolderPath(Environment.SpecialFolder.Startup) & StringTable.GetString(-2071414690) & Application.ProductName & StringTable.GetString(-2071416912)
+        Dim fileName As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Startup), Application.ProductName & StringTable.GetString(-2071416912))
         Try
             If startWithWindows Then
                 Dim shell As IWshRuntimeLibrary.WshShell = New IWshRuntimeLibrary.WshShellClass

@@ -40,8 +40,8 @@ Partial Public Class frmMain
 
                 With Me.Coolbars(n)
 
-                    Dim specVersionCuPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & StringTable.GetString(-2071414690) & Application.CompanyName & StringTable.GetString(-2071414690) & Application.ProductName & StringTable.GetString(-2071414690) & Me.Coolbars(n).Name & StringTable.GetString(-2071414682)
-                    Dim exeVersionCuFilepath As String = My.Application.Info.DirectoryPath & StringTable.GetString(-2071414690) & Me.Coolbars(n).Name & StringTable.GetString(-2071414682)
+                    Dim specVersionCuPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName, Me.Coolbars(n).Name & StringTable.GetString(-2071414682))
+                    Dim exeVersionCuFilepath As String = IO.Path.Combine(My.Application.Info.DirectoryPath, Me.Coolbars(n).Name & StringTable.GetString(-2071414682))
 
                     ' AutoUpdate forces the profile path and ConfirmDelete forces the program
                     ' folder. Otherwise the program-folder file is used only if it already exists.
@@ -213,8 +213,8 @@ Partial Public Class frmMain
                     ' shortcuts are loaded.
                     .RestoreControlStates()
 
-                    Dim specVersionCcPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & StringTable.GetString(-2071414690) & Application.CompanyName & StringTable.GetString(-2071414690) & Application.ProductName & StringTable.GetString(-2071414690) & Me.Coolbars(n).Name & StringTable.GetString(-2071402397)
-                    Dim exeVersionCcFilepath As String = My.Application.Info.DirectoryPath & StringTable.GetString(-2071414690) & Me.Coolbars(n).Name & StringTable.GetString(-2071402397)
+                    Dim specVersionCcPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName, Me.Coolbars(n).Name & StringTable.GetString(-2071402397))
+                    Dim exeVersionCcFilepath As String = IO.Path.Combine(My.Application.Info.DirectoryPath, Me.Coolbars(n).Name & StringTable.GetString(-2071402397))
 
                     If AppSettings.AutoUpdate Then
                         ._layout = New ShortcutStore(specVersionCcPath)

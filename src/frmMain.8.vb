@@ -93,7 +93,7 @@ Partial Public Class frmMain
             ' Each delete step has its own Try, so one failure is logged and shown without
             ' stopping the later steps.
             Try
-                Dim fileName As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Startup) & StringTable.GetString(-2071414690) & Application.ProductName & StringTable.GetString(-2071416912)
+                Dim fileName As String = IO.Path.Combine(System.Environment.GetFolderPath(Environment.SpecialFolder.Startup), Application.ProductName & StringTable.GetString(-2071416912))
                 If System.IO.File.Exists(fileName) Then System.IO.File.Delete(fileName)
             Catch ex As Exception
                 Dim msg As String = StringTable.GetString(-2071401686) & ex.Message
@@ -117,9 +117,9 @@ Partial Public Class frmMain
             End Try
 
             Try
-                ' ApplicationData, company name and product name joined with the same table
-                ' separator; the recursive delete removes everything below it.
-                Dim dir As String = String.Concat(New String() {Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), StringTable.GetString(-2071414690), Application.CompanyName, StringTable.GetString(-2071414690), Application.ProductName})
+                ' ApplicationData, company name and product name; the recursive delete removes
+                ' everything below it.
+                Dim dir As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName)
                 If System.IO.Directory.Exists(dir) = True Then
                     System.IO.Directory.Delete(dir, True)
                 End If

@@ -23,8 +23,8 @@ Namespace My
         Friend ReadOnly Property SettingsStore As Global.Coolbarz.SettingsStore
             Get
                 If _settings Is Nothing Then
-                    Dim profilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & StringTable.GetString(-2071414690) & Global.System.Windows.Forms.Application.CompanyName & StringTable.GetString(-2071414690) & Global.System.Windows.Forms.Application.ProductName & StringTable.GetString(-2071414690) & Global.System.Windows.Forms.Application.ProductName & StringTable.GetString(-2071414682)
-                    Dim programPath As String = Me.Info.DirectoryPath & StringTable.GetString(-2071414690) & Global.System.Windows.Forms.Application.ProductName & StringTable.GetString(-2071414682)
+                    Dim profilePath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Global.System.Windows.Forms.Application.CompanyName, Global.System.Windows.Forms.Application.ProductName, Global.System.Windows.Forms.Application.ProductName & StringTable.GetString(-2071414682))
+                    Dim programPath As String = IO.Path.Combine(Me.Info.DirectoryPath, Global.System.Windows.Forms.Application.ProductName & StringTable.GetString(-2071414682))
                     If AppSettings.AutoUpdate OrElse (Not AppSettings.ConfirmDelete AndAlso Not IO.File.Exists(programPath)) Then
                         _settings = New Global.Coolbarz.SettingsStore(profilePath)
                     Else
