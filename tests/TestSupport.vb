@@ -53,3 +53,24 @@ Public NotInheritable Class TempFolder
     End Sub
 
 End Class
+
+''' <summary>
+''' The program's own main form, loaded once as the program loads it, shared by the tests that need
+''' the settings window and its bars.
+''' </summary>
+Public NotInheritable Class ProgramFixture
+
+    Public ReadOnly Main As frmMain
+
+    Public Sub New()
+        Main = Coolbarz.My.MyProject.Forms.frmMain
+        Main.Show()
+        Application.DoEvents()
+    End Sub
+
+End Class
+
+<CollectionDefinition("Program")>
+Public NotInheritable Class ProgramCollection
+    Implements ICollectionFixture(Of ProgramFixture)
+End Class
