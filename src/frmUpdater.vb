@@ -152,6 +152,8 @@ Public Class frmUpdater
         If e.Argument > 0 Then
             System.Threading.Thread.Sleep(e.Argument)
         End If
+        'No location has reported the version as current yet
+        bGotNewVersion = False
         For Each URL As String In arrDontAllowDownload
             Try
                 'Convert the URL so we can change spaces to underscores ...
@@ -305,7 +307,8 @@ Public Class frmUpdater
             End If
 
             Try
-                My.Computer.Network.DownloadFile(strURL, strInstallerFile, String.Empty, String.Empty, True, 30000, True)
+                'No progress window (showUI False): Mono's download progress dialog fails to build
+                My.Computer.Network.DownloadFile(strURL, strInstallerFile, String.Empty, String.Empty, False, 30000, True)
             Catch ex As Exception
                 Try
                     File.Delete(strInstallerFile)
@@ -358,7 +361,7 @@ RunInstaller:
                 If Not File.Exists(strLocalUserAppDataPath) OrElse String.Compare(strActualDownloadMD5_2, MD5CalcFile(strLocalUserAppDataPath), True) <> 0 Then
                     Try
                         If Not System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(strLocalUserAppDataPath)) Then System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(strLocalUserAppDataPath))
-                        My.Computer.Network.DownloadFile(strActualDownload2, strLocalUserAppDataPath, String.Empty, String.Empty, True, 30000, True)
+                        My.Computer.Network.DownloadFile(strActualDownload2, strLocalUserAppDataPath, String.Empty, String.Empty, False, 30000, True)
                     Catch ex As Exception
                         Try
                             File.Delete(strLocalUserAppDataPath)
