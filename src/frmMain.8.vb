@@ -360,11 +360,12 @@ Partial Public Class frmMain
 
     Private Sub ShowOptionsDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem.Click, GetThirdMenuItem.Click
         ' ShowDialog on a form that is already visible throws, so a shown dialog is only
-        ' activated.
+        ' activated. A hidden window, faded out to no opacity, is brought back as the tray's
+        ' settings item does.
         If My.Forms.frmMain.Visible = True Then
             My.Forms.frmMain.Activate()
         Else
-            My.Forms.frmMain.ShowDialog()
+            ActivateMainWindow(sender, e)
         End If
     End Sub
 

@@ -1,0 +1,333 @@
+Imports Coolbarz
+
+<Collection("Program")>
+Public Class SettingsMenuTests
+
+    Private ReadOnly _main As frmMain
+    Private ReadOnly _closings As New List(Of CloseReason)
+
+    Public Sub New(ByVal program As ProgramFixture)
+        _main = program.Main
+        ShowAgain()
+    End Sub
+
+    ''' <summary>Brings the window back as the tray's settings item does.</summary>
+    Private Sub ShowAgain()
+        If Not _main.Visible OrElse _main.Opacity < 0.99 Then
+            Run(_main, "ActivateMainWindow", _main, EventArgs.Empty)
+            WaitFor(Function() _main.Opacity >= 0.99)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Lets the window's own closing handler run, then keeps the window open and notes why it was
+    ''' closed, so the program goes on for the other tests.
+    ''' </summary>
+    Private Sub KeepOpen(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+        _closings.Add(e.CloseReason)
+        e.Cancel = True
+    End Sub
+
+    Private Shared Function Reread(ByVal path As String) As SettingsStore
+        Dim file As New SettingsStore(path)
+        file.Load()
+        Return file
+    End Function
+
+    Private Sub Closing(ByVal action As Action)
+        AddHandler _main.FormClosing, AddressOf KeepOpen
+        Try
+            action()
+        Finally
+            RemoveHandler _main.FormClosing, AddressOf KeepOpen
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RestoreDefaultsAsksThenClearsEveryStoreAndReloads()
+        _main.IntervalUpDown.Value = 300
+        _main.GetNinthToggle.Checked = False
+        Using answerer As New MessageAnswerer(DialogResult.No)
+            _main.GetOpenMenuItem.PerformClick()
+            Assert.Contains(S(-2071401521), Assert.Single(answerer.Messages))
+        End Using
+        Assert.Equal(300, Store.GetValue(S(-2071414278)))
+
+        Using answerer As New MessageAnswerer(DialogResult.Yes)
+            _main.GetOpenMenuItem.PerformClick()
+        End Using
+        Assert.Equal(100, Store.GetValue(S(-2071414278)))
+        Assert.Equal({100D, 100D}, {_main.IntervalUpDown.Value, _main.RefreshTimer3.Interval})
+        Assert.Equal(True, _main.Coolbars(0)._settings.GetValue(S(-2071417573)))
+        Assert.True(_main.GetNinthToggle.Checked)
+        Assert.Equal(BorderStyle.FixedSingle, _main.Coolbars(0).GetFlowPanel().BorderStyle)
+        Assert.Equal(100, Reread(Store.GetFilePath()).GetValue(S(-2071414278)))
+    End Sub
+
+    <Fact>
+    Public Sub CleanupRemovesTheLinkTheFilesAndTheFolderLocksTheStoresAndExits()
+        Dim folder As String = IO.Path.GetDirectoryName(Store.GetFilePath())
+        Dim link As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Startup), Coolbarz.My.MyProject.Application.Info.ProductName & S(-2071416912))
+        _main.ShowHintsCheckBox.Checked = True
+        Assert.True(IO.File.Exists(link))
+        Try
+            Using answerer As New MessageAnswerer(DialogResult.Yes)
+                Closing(Sub() _main.ExportMenuItem.PerformClick())
+                Assert.Contains(S(-2071401656), Assert.Single(answerer.Messages))
+            End Using
+            Assert.Equal({CloseReason.ApplicationExitCall}, _closings.ToArray())
+            Assert.False(IO.File.Exists(link))
+            Assert.False(IO.Directory.Exists(folder))
+            ' Locked, so the closing handler's save cannot bring the files back.
+            Assert.False(Store.Save(String.Empty))
+            Assert.False(_main.Coolbars(0)._settings.Save(String.Empty))
+            Assert.False(IO.Directory.Exists(folder))
+        Finally
+            Store.SetWritable(True)
+            Store.Save(String.Empty)
+            For Each bar As Coolbar In _main.Coolbars
+                bar._settings.SetWritable(True)
+                bar._settings.Save(String.Empty)
+                bar._layout.Save(String.Empty)
+            Next
+            _main.ShowHintsCheckBox.Checked = False
+            ShowAgain()
+        End Try
+        Assert.True(IO.File.Exists(_main.Coolbars(3)._layout.GetFilePath()))
+    End Sub
+
+    <Fact>
+    Public Sub BrowseItemsShowTheCodesMessageWithoutTheirProgram()
+        Using answerer As New MessageAnswerer(DialogResult.OK)
+            _main.GetOpenMenuItem2.PerformClick()
+            _main.GetSaveMenuItem.PerformClick()
+            Run(_main, "OpenDataFile", _main.GetSaveMenuItem2, EventArgs.Empty)
+            Run(_main, "OpenFileWithArguments", _main.GetExitMenuItem, EventArgs.Empty)
+            Assert.Equal(4, answerer.Messages.Count)
+            Assert.Contains(S(-2071401407), answerer.Messages(0))
+            Assert.Contains(S(-2071401407), answerer.Messages(1))
+            Assert.Contains(S(-2071400702), answerer.Messages(2))
+            Assert.Contains(S(-2071400649), answerer.Messages(3))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExitAndItsTrayTwinCloseWithoutAsking()
+        Using answerer As New MessageAnswerer(DialogResult.No)
+            Closing(Sub() _main.FirstMenuItem.PerformClick())
+            Closing(Sub() _main.GetFirstMenuItem.PerformClick())
+            Assert.Empty(answerer.Messages)
+        End Using
+        Assert.Equal({CloseReason.ApplicationExitCall, CloseReason.ApplicationExitCall}, _closings.ToArray())
+        ShowAgain()
+    End Sub
+
+    <Fact>
+    Public Sub HelpMenuOpeningRefreshesItsItems()
+        Dim log As String = AppSettings.AppDataFolder
+        Dim hadLog As Boolean = IO.File.Exists(log)
+        Try
+            IO.File.AppendAllText(log, String.Empty)
+            _main.SaveMenuItem.Enabled = True
+            Assert.True(_main.GetFourthMenuItem.Enabled)
+            Store.SetValue(S(-2071414740), "refresh")
+            _main.GetViewMenuItem.ShowDropDown()
+            _main.GetViewMenuItem.HideDropDown()
+            ' The companion program is missing: its item and the tray twin are off and say why.
+            Assert.False(_main.SaveMenuItem.Enabled)
+            Assert.False(_main.GetFourthMenuItem.Enabled)
+            Assert.EndsWith(S(-2071401454), _main.GetFourthMenuItem.ToolTipText)
+            Assert.True(_main.GetSaveMenuItem2.Enabled)
+            Assert.True(_main.GetExitMenuItem.Enabled)
+            Assert.Equal(S(-2071399718) & S(-2071401354), _main.SettingsChangedMenuItem.Text)
+            ' The debug items stay hidden outside debug mode.
+            Assert.False(_main.SettingsChangedMenuItem.Available)
+            Assert.False(_main.SetHelpMenuItem.Available)
+            Assert.False(_main.MenuSeparator2.Available)
+
+            IO.File.Delete(log)
+            Store.SetValue(S(-2071414740), String.Empty)
+            Store.Save(String.Empty)
+            _main.GetViewMenuItem.ShowDropDown()
+            _main.GetViewMenuItem.HideDropDown()
+            Assert.False(_main.GetSaveMenuItem2.Enabled)
+            Assert.False(_main.GetExitMenuItem.Enabled)
+            Assert.Equal(S(-2071399718) & S(-2071401467), _main.SettingsChangedMenuItem.Text)
+        Finally
+            If hadLog Then IO.File.AppendAllText(log, String.Empty)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HelpItemsDoTheirJobOrShowTheCodesMessage()
+        Using answerer As New MessageAnswerer(DialogResult.Yes)
+            ' Documentation: the companion program is looked for first.
+            Run(_main, "LaunchApplication", _main.SaveMenuItem, EventArgs.Empty)
+            Assert.Contains(S(-2071401433), answerer.Messages.Last())
+            ' Online documentation: hidden and only a message until an address is known.
+            Assert.False(_main.CloseMenuItem.Available)
+            _main.CloseMenuItem.PerformClick()
+            Assert.Contains(S(-2071401037), answerer.Messages.Last())
+            frmUpdater.strOnlineDocumentationURL = "http://coolbarz.invalid/help"
+            _main.CloseMenuItem.PerformClick()
+            frmUpdater.strOnlineDocumentationURL = String.Empty
+            Assert.Contains(S(-2071401120), answerer.Messages.Last())
+            ' Feedback: no contact address, so the fallback is offered, which has no program here.
+            Dim before As Integer = answerer.Messages.Count
+            _main.HelpMenuItem.PerformClick()
+            Assert.Equal(before + 2, answerer.Messages.Count)
+            Assert.Contains(S(-2071416788), answerer.Messages.Last())
+        End Using
+
+        ' About: the window, already shown, is only brought forward.
+        Using modal As New ModalAnswerer(Sub(form) form.DialogResult = DialogResult.Cancel)
+            _main.ExitMenuItem.PerformClick()
+            Application.DoEvents()
+            Assert.Empty(modal.Seen)
+        End Using
+        Assert.True(_main.Visible)
+
+        ' The hidden debug item lays every bar out again from the store.
+        Dim bar As Coolbar = BarOn(_main, Coolbar.DockPosition.Bottom)
+        Store.SetValue(S(-2071418325) & "Bottom", CoolbarButton.ButtonStyles.SmallIcon)
+        Run(_main, "RefreshAllBars", _main.SetHelpMenuItem, EventArgs.Empty)
+        Assert.Equal(CoolbarButton.ButtonStyles.SmallIcon, bar._buttonStyle)
+        Store.SetValue(S(-2071418325) & "Bottom", CoolbarButton.ButtonStyles.LargeIcon)
+        Run(_main, "RefreshAllBars", _main.SetHelpMenuItem, EventArgs.Empty)
+        Assert.Equal(CoolbarButton.ButtonStyles.LargeIcon, bar._buttonStyle)
+    End Sub
+
+    <Fact>
+    Public Sub CheckForUpdatesStartsTheCheckFromTheMenuAndTheTray()
+        ' The check's worker reports back through the window thread's context, as under Application.Run.
+        Dim context As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        Using answerer As New MessageAnswerer(DialogResult.OK)
+            For Each item As ToolStripMenuItem In {_main.EditMenuItem, _main.SetSixthMenuItem}
+                Assert.True(WaitFor(Function() _main.EditMenuItem.Enabled, 60))
+                item.PerformClick()
+                Assert.False(_main.EditMenuItem.Enabled)
+                Assert.False(_main.SetSixthMenuItem.Enabled)
+                Assert.Equal(_main.EditMenuItem.Text, _main.SetSixthMenuItem.Text)
+            Next
+            Assert.True(WaitFor(Function() _main.EditMenuItem.Enabled, 60))
+            Assert.True(_main.SetSixthMenuItem.Enabled)
+        End Using
+        Threading.SynchronizationContext.SetSynchronizationContext(context)
+    End Sub
+
+    <Fact>
+    Public Sub TrayIconIsSetAtStartAndALeftClickBringsTheWindowBack()
+        Assert.True(_main.TrayIcon.Visible)
+        Assert.Same(_main.TrayContextMenu, _main.TrayIcon.ContextMenuStrip)
+        Assert.NotNull(_main.TrayIcon.Icon)
+        _main.ApplyButton.PerformClick()
+        Assert.True(WaitFor(Function() Not _main.Visible))
+        Run(_main, "OnNotifyIconClick", _main.TrayIcon, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+        Assert.False(_main.Visible)
+        Run(_main, "OnNotifyIconClick", _main.TrayIcon, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Assert.True(_main.Visible)
+        Assert.True(WaitFor(Function() _main.Opacity >= 0.99))
+    End Sub
+
+    <Fact>
+    Public Sub TrayMenuItemsDoWhatTheirTwinsDoAndOpeningRefreshesThem()
+        ' Opening refreshes the documentation item as the Help menu's opening does.
+        Assert.True(WaitFor(Function() _main.GetFifthMenuItem.Enabled, 60))
+        _main.SaveMenuItem.Enabled = True
+        Using answerer As New MessageAnswerer(DialogResult.Yes)
+            _main.GetFourthMenuItem.PerformClick()
+            Assert.Contains(S(-2071401433), answerer.Messages.Last())
+            _main.GetFifthMenuItem.Visible = True
+            _main.GetFifthMenuItem.PerformClick()
+            _main.GetFifthMenuItem.Visible = False
+            Assert.Contains(S(-2071401037), answerer.Messages.Last())
+            _main.GetSeventhMenuItem.PerformClick()
+            Assert.Contains(S(-2071416788), answerer.Messages.Last())
+        End Using
+        _main.TrayContextMenu.Show(Point.Empty)
+        _main.TrayContextMenu.Close()
+        Assert.False(_main.GetFourthMenuItem.Enabled)
+        Assert.Equal(_main.SaveMenuItem.ToolTipText, _main.GetFourthMenuItem.ToolTipText)
+
+        ' Settings brings a hidden window back; the tray-only item reads the store file again.
+        _main.ApplyButton.PerformClick()
+        Assert.True(WaitFor(Function() Not _main.Visible))
+        _main.SetSecondMenuItem.PerformClick()
+        Assert.True(WaitFor(Function() _main.Visible AndAlso _main.Opacity >= 0.99))
+        AppSettings.MaxCacheBytes = 5
+        _main.GetActionMenuItem.PerformClick()
+        Assert.Equal(1048576, AppSettings.MaxCacheBytes)
+
+        ' About brings a hidden window back too, as its main-menu twin brings a shown one forward.
+        _main.ApplyButton.PerformClick()
+        Assert.True(WaitFor(Function() Not _main.Visible))
+        Using modal As New ModalAnswerer(Sub(form) form.Hide()), answerer As New MessageAnswerer(DialogResult.No)
+            _main.GetThirdMenuItem.PerformClick()
+            Assert.True(WaitFor(Function() _main.Visible AndAlso _main.Opacity >= 0.99))
+            Assert.Empty(modal.Seen)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClosingAsksFirstThenSavesTheSettingsAndTheBarsAndFadesOut()
+        Dim bar As Coolbar = _main.Coolbars(3)
+        Store.SetValue(S(-2071414740), "closing")
+        bar._settings.SetValue(S(-2071418312), 1)
+        Try
+            Using answerer As New MessageAnswerer(DialogResult.No)
+                _main.Close()
+                Assert.Contains(S(-2071398423), Assert.Single(answerer.Messages))
+            End Using
+            Assert.True(_main.Visible)
+            Assert.True(Store.IsDirty())
+
+            Using answerer As New MessageAnswerer(DialogResult.Yes)
+                Closing(Sub() _main.Close())
+            End Using
+            Assert.Equal({CloseReason.UserClosing}, _closings.ToArray())
+            Assert.False(Store.IsDirty())
+            Assert.False(bar._settings.IsDirty())
+            Assert.Equal("closing", Reread(Store.GetFilePath()).GetValue(S(-2071414740)))
+            Assert.Equal(1, Reread(bar._settings.GetFilePath()).GetValue(S(-2071418312)))
+            Assert.False(_main.Visible)
+            Assert.Equal(0.0, _main.Opacity)
+        Finally
+            Store.SetValue(S(-2071414740), String.Empty)
+            Store.Save(String.Empty)
+            bar._settings.SetValue(S(-2071418312), 0)
+            bar._settings.Save(String.Empty)
+            ShowAgain()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MinimisingFadesTheWindowOutInstead()
+        _main.DebugCheckBox.Checked = True
+        Store.SetValue(S(-2071414740), "minimise")
+        Try
+            Run(_main, "WndProc", Message.Create(_main.Handle, 274, New IntPtr(61472), IntPtr.Zero))
+            Assert.False(_main.DebugCheckBox.Checked)
+            Assert.False(Store.IsDirty())
+            Assert.True(_main.FadeOutTimer.Enabled)
+            Assert.True(WaitFor(Function() Not _main.Visible))
+            Assert.Equal(FormWindowState.Normal, _main.WindowState)
+        Finally
+            Store.SetValue(S(-2071414740), String.Empty)
+            Store.Save(String.Empty)
+            ShowAgain()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DisplayChangeResetsTheBars()
+        _main.DebugCheckBox.Checked = True
+        _main.DebugCheckBox.Checked = False
+        Assert.Contains(_main.Coolbars, Function(bar) bar.Visible)
+        Run(_main, "RefreshLayout", Nothing, EventArgs.Empty)
+        Assert.DoesNotContain(_main.Coolbars, Function(bar) bar.Visible)
+        Assert.True(_main.RefreshTimer.Enabled)
+        Assert.True(WaitFor(Function() Not _main.RefreshTimer.Enabled))
+    End Sub
+
+End Class
