@@ -183,7 +183,7 @@ Public Class SettingsMenuTests
         Using modal As New ModalAnswerer(Sub(form) form.DialogResult = DialogResult.Cancel)
             _main.ExitMenuItem.PerformClick()
             Application.DoEvents()
-            Assert.Empty(modal.Seen)
+            Assert.Equal(0, modal.Answered)
         End Using
         Assert.True(_main.Visible)
 
@@ -265,7 +265,7 @@ Public Class SettingsMenuTests
         Using modal As New ModalAnswerer(Sub(form) form.Hide()), answerer As New MessageAnswerer(DialogResult.No)
             _main.GetThirdMenuItem.PerformClick()
             Assert.True(WaitFor(Function() _main.Visible AndAlso _main.Opacity >= 0.99))
-            Assert.Empty(modal.Seen)
+            Assert.Equal(0, modal.Answered)
         End Using
     End Sub
 

@@ -49,14 +49,15 @@ End Module
 
 ''' <summary>
 ''' Handles the program's own modal forms other than message boxes (InputBox, frmStyle, a modal
-''' main form) while a test runs: a WinForms timer hands each new one to the given action once.
+''' main form) while a test runs: a WinForms timer hands each showing to the given action once.
 ''' </summary>
 Public NotInheritable Class ModalAnswerer
     Implements IDisposable
 
     Private WithEvents _timer As New Timer With {.Interval = 50}
     Private ReadOnly _answer As Action(Of Form)
-    Public ReadOnly Seen As New List(Of Form)
+    Private ReadOnly _showing As New List(Of Form)
+    Public Answered As Integer
 
     Public Sub New(ByVal answer As Action(Of Form))
         _answer = answer
@@ -65,9 +66,10 @@ Public NotInheritable Class ModalAnswerer
 
     Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
         For Each form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If form.Modal AndAlso Not form.GetType().Name.Contains("MessageBox") AndAlso Not Seen.Contains(form) Then
-                Seen.Add(form)
+            If form.Modal AndAlso Not form.GetType().Name.Contains("MessageBox") AndAlso Not _showing.Contains(form) Then
+                _showing.Add(form)
                 AddHandler form.VisibleChanged, AddressOf Hidden
+                Answered += 1
                 _answer(form)
             End If
         Next
@@ -75,7 +77,7 @@ Public NotInheritable Class ModalAnswerer
 
     Private Sub Hidden(ByVal sender As Object, ByVal e As EventArgs)
         RemoveHandler DirectCast(sender, Form).VisibleChanged, AddressOf Hidden
-        Seen.Remove(DirectCast(sender, Form))
+        _showing.Remove(DirectCast(sender, Form))
     End Sub
 
     ''' <summary>Types the text into an InputBox and presses its OK button.</summary>
