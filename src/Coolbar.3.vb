@@ -333,6 +333,9 @@ Partial Public Class Coolbar
     End Sub
 
     Private Sub HandleVisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.EnabledChanged
+        ' Mono's ShowDialog disables every open form, the settings window first, and enables them
+        ' again on closing; such a change, or one made from another thread, is not the user's.
+        If Me.InvokeRequired OrElse Not My.Forms.frmMain.Enabled Then Exit Sub
         With Me
             ' The Enabled state is persisted whenever it changes. A disabled bar is hidden at once.
             If .Enabled <> ._settings.GetValue(StringTable.GetString(-2071417632)) Then
