@@ -22,7 +22,8 @@ Public Class frmStyle
             'check if the group of bars should be settable
             If blEnabledBars Then
                 For Each _childBar As Coolbar In My.Forms.frmMain.Coolbars
-                    If _childBar.Enabled Then
+                    ' The stored flag, not Enabled: Mono's ShowDialog disables every open form.
+                    If CBool(_childBar._settings.GetValue(StringTable.GetString(-2071417632))) Then
                         ' Set for every enabled bar while the dialog is open and cleared again in
                         ' FormClosing.
                         _childBar._debugEnabled = True
@@ -36,7 +37,7 @@ Public Class frmStyle
                 Next
             Else
                 'if only 1 is to be styled then make sure it is shown
-                If Bar.Enabled Then
+                If CBool(Bar._settings.GetValue(StringTable.GetString(-2071417632))) Then
                     Bar._debugEnabled = True
                     If Bar.Visible AndAlso Not Bar.GetSecondTimer.Enabled Then
                     Else
@@ -75,12 +76,13 @@ Public Class frmStyle
             Next
         Else
             ' Mirrors Load, which set the flag only on an enabled bar.
-            If Bar.Enabled Then Bar._debugEnabled = False
+            If CBool(Bar._settings.GetValue(StringTable.GetString(-2071417632))) Then Bar._debugEnabled = False
         End If
 
         ' Closing by the title bar, Esc or Cancel all leave DialogResult other than OK, so the
-        ' live preview is reverted here. The Cancel button's own handler has already run by then,
-        ' so the revert runs twice; it reads only stored settings.
+        ' live preview is reverted here. The Cancel button's own handler runs before this (after
+        ' it on Mono, with no bar left in all-bars mode), so the revert runs twice; it reads only
+        ' stored settings.
         If Me.DialogResult <> Windows.Forms.DialogResult.OK Then
             btnCancel_Click(Me, Nothing)
         End If
@@ -203,7 +205,7 @@ Public Class frmStyle
                     _bar.SetOtherButtonForeColor(CType(_bar._settings.GetValue(StringTable.GetString(-2071417839)), Color))
                     _bar.SetTextAlignment(CType(_bar._settings.GetValue(StringTable.GetString(-2071417807)), String))
                 Next
-            Else
+            ElseIf Bar IsNot Nothing Then
                 Bar.SetPanelBackColor(CType(Bar._settings.GetValue(StringTable.GetString(-2071398637)), Color))
                 Bar.SetButtonBackColor(CType(Bar._settings.GetValue(StringTable.GetString(-2071417789)), Color))
                 Bar.SetButtonForeColor(CType(Bar._settings.GetValue(StringTable.GetString(-2071417766)), Color))

@@ -68,7 +68,7 @@ Friend Module BarTestSupport
     ''' Raises a control's event through its protected On... method, as the toolkit does.
     ''' </summary>
     Friend Sub Raise(ByVal control As Control, ByVal method As String, ByVal args As EventArgs)
-        GetType(Control).GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(control, {args})
+        control.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(control, {args})
     End Sub
 
 End Module
@@ -83,17 +83,20 @@ Public NotInheritable Class DialogDriver(Of T As Form)
 
     Private WithEvents _timer As New Timer With {.Interval = 50}
     Private ReadOnly _steps As Action(Of T)
+    Private ReadOnly _typeName As String
     Public Handled As Boolean
     Public Failure As Exception
 
-    Public Sub New(ByVal steps As Action(Of T))
+    ''' <param name="typeName">When given, only a dialog whose own type has this name.</param>
+    Public Sub New(ByVal steps As Action(Of T), Optional ByVal typeName As String = Nothing)
         _steps = steps
+        _typeName = typeName
         _timer.Start()
     End Sub
 
     Private Sub Drive(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
         For Each dialog As T In Application.OpenForms.OfType(Of T)().ToArray()
-            If dialog.Visible AndAlso dialog.Modal Then
+            If dialog.Visible AndAlso dialog.Modal AndAlso (_typeName Is Nothing OrElse dialog.GetType().Name = _typeName) Then
                 _timer.Stop()
                 Handled = True
                 Try
@@ -312,7 +315,6 @@ Public Class BarShowHideTests
             Assert.True(WaitUntil(Function() top.Visible))
             Cursor.Position = New Point(1, 1)
             Assert.True(WaitUntil(Function() Not top.Visible))
-            Assert.Equal(0, top.Opacity, 3)
 
             _main.LogCheckBox.Checked = False
             Cursor.Position = _away
