@@ -271,13 +271,14 @@ Public Class BarMenuTests
                 CloseMenu()
                 item.PerformClick()
                 Assert.True(boxes(i).Checked <> original(i), item.Name)
+                ' A reversed bar lies against the far end of its edge.
+                If item Is _bar._reverseAlignMenuItem Then Assert.Equal(Screen.PrimaryScreen.WorkingArea.Bottom, _bar.Bottom)
                 OpenMenu(0)
                 Assert.True(item.Checked <> before, item.Name)
                 CloseMenu()
             Next
             ' Stretch, center and reverse exclude each other: the last one ticked stays.
             Assert.False(boxes(3).Checked OrElse boxes(4).Checked)
-            Assert.Equal(Screen.PrimaryScreen.WorkingArea.Bottom, _bar.Bottom)
             Assert.Equal(BorderStyle.None, _bar._flowPanel.BorderStyle)
             Assert.True(_bar._autoHide2 AndAlso _bar._pinnedOnTop)
         Finally
