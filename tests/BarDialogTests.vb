@@ -136,10 +136,10 @@ Public Class BarStyleTests
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each bar As Coolbar In _main.Coolbars
             For Each id As Integer In Keys
-                bar._settings.Reset(Key(id))
+                bar._settings.Reset(S(id))
             Next
             bar._settings.Save(String.Empty)
-            bar.SetPanelBackColor(CType(bar._settings.GetValue(Key(-2071398637)), Color))
+            bar.SetPanelBackColor(CType(bar._settings.GetValue(S(-2071398637)), Color))
             SetShortcuts(bar)
             bar.SetBarVisible(True)
         Next
@@ -180,7 +180,7 @@ Public Class BarStyleTests
     <Fact>
     Public Sub SwatchesPreviewOnTheBarOkSavesAndCancelRestores()
         Style(Sub(form)
-                  Assert.Equal(Key(-2071417592), form.SeparatorTextAlignComboBox.Text)
+                  Assert.Equal(S(-2071417592), form.SeparatorTextAlignComboBox.Text)
                   Pick(form, form.ButtonColorButton, Color.Red)
                   Pick(form, form.ButtonTextColorButton, Color.Blue)
                   Pick(form, form.SeparatorColorButton, Color.Yellow)
@@ -195,20 +195,20 @@ Public Class BarStyleTests
                   Assert.Equal(ContentAlignment.BottomRight, Gap(_bar).TextAlign)
                   Assert.True(_bar.Visible)
                   ' Only previewed: nothing is stored before OK.
-                  Assert.Equal(Color.FromKnownColor(KnownColor.Control), _bar._settings.GetValue(Key(-2071417789)))
+                  Assert.Equal(Color.FromKnownColor(KnownColor.Control), _bar._settings.GetValue(S(-2071417789)))
                   form.OkButton.PerformClick()
               End Sub)
         Dim saved As New SettingsStore(_bar._settings.GetFilePath())
         saved.Load()
-        Assert.Equal(Color.Red.ToArgb(), CType(saved.GetValue(Key(-2071417789)), Color).ToArgb())
-        Assert.Equal(Color.Navy.ToArgb(), CType(saved.GetValue(Key(-2071398637)), Color).ToArgb())
-        Assert.Equal(Color.Green.ToArgb(), CType(saved.GetValue(Key(-2071417839)), Color).ToArgb())
-        Assert.Equal(Key(-2071414095), saved.GetValue(Key(-2071417807)))
+        Assert.Equal(Color.Red.ToArgb(), CType(saved.GetValue(S(-2071417789)), Color).ToArgb())
+        Assert.Equal(Color.Navy.ToArgb(), CType(saved.GetValue(S(-2071398637)), Color).ToArgb())
+        Assert.Equal(Color.Green.ToArgb(), CType(saved.GetValue(S(-2071417839)), Color).ToArgb())
+        Assert.Equal(S(-2071414095), saved.GetValue(S(-2071417807)))
         Dim other As Coolbar = BarAt(_main, Coolbar.DockPosition.Top)
-        Assert.Equal(Color.FromKnownColor(KnownColor.Control), other._settings.GetValue(Key(-2071417789)))
+        Assert.Equal(Color.FromKnownColor(KnownColor.Control), other._settings.GetValue(S(-2071417789)))
 
         Style(Sub(form)
-                  Assert.Equal(Key(-2071414095), form.SeparatorTextAlignComboBox.Text)
+                  Assert.Equal(S(-2071414095), form.SeparatorTextAlignComboBox.Text)
                   Pick(form, form.ButtonColorButton, Color.Lime)
                   form.SeparatorTextAlignComboBox.SelectedIndex = 0
                   Assert.Equal(Color.Lime.ToArgb(), Image(_bar).BackColor.ToArgb())
@@ -217,7 +217,7 @@ Public Class BarStyleTests
               End Sub)
         Assert.Equal(Color.Red.ToArgb(), Image(_bar).BackColor.ToArgb())
         Assert.Equal(ContentAlignment.BottomRight, Gap(_bar).TextAlign)
-        Assert.Equal(Color.Red.ToArgb(), CType(_bar._settings.GetValue(Key(-2071417789)), Color).ToArgb())
+        Assert.Equal(Color.Red.ToArgb(), CType(_bar._settings.GetValue(S(-2071417789)), Color).ToArgb())
     End Sub
 
     <Fact>
@@ -238,8 +238,8 @@ Public Class BarStyleTests
             driver.Check()
         End Using
         Assert.True(_messages.Texts.Count = 0, String.Join(" | ", _messages.Texts))
-        Assert.All(_main.Coolbars, Sub(bar) Assert.Equal(Color.Red.ToArgb(), CType(bar._settings.GetValue(Key(-2071417789)), Color).ToArgb()))
-        Assert.All(_main.Coolbars, Sub(bar) Assert.Equal(Color.Navy.ToArgb(), CType(bar._settings.GetValue(Key(-2071398637)), Color).ToArgb()))
+        Assert.All(_main.Coolbars, Sub(bar) Assert.Equal(Color.Red.ToArgb(), CType(bar._settings.GetValue(S(-2071417789)), Color).ToArgb()))
+        Assert.All(_main.Coolbars, Sub(bar) Assert.Equal(Color.Navy.ToArgb(), CType(bar._settings.GetValue(S(-2071398637)), Color).ToArgb()))
 
         Using driver As New DialogDriver(Of frmStyle)(Sub(form)
                                                            Assert.True(form.bEditAll)

@@ -19,7 +19,7 @@ Public Class BarMenuTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Store().SetValue(Key(-2071414437), False)
+        Store().SetValue(S(-2071414437), False)
         For Each bar As Coolbar In _main.Coolbars
             SetShortcuts(bar)
             bar.SetBarVisible(True)
@@ -47,7 +47,7 @@ Public Class BarMenuTests
 
     <Fact>
     Public Sub OpeningTheMenuSetsItsItemsAndClosingClearsTheFlag()
-        Store().SetValue(Key(-2071414437), True)
+        Store().SetValue(S(-2071414437), True)
         OpenMenu(1)
         Try
             Assert.True(_bar._isRefreshing)
@@ -70,7 +70,7 @@ Public Class BarMenuTests
         OpenMenu(0)
         Assert.False(_bar._browsePathMenuItem.Available)
         CloseMenu()
-        Store().SetValue(Key(-2071414437), False)
+        Store().SetValue(S(-2071414437), False)
         OpenMenu(1)
         Assert.False(_bar._browsePathMenuItem.Available)
         CloseMenu()
@@ -78,7 +78,7 @@ Public Class BarMenuTests
 
     <Fact>
     Public Sub AnEntryOfTheFolderListingBecomesAButton()
-        Store().SetValue(Key(-2071414437), True)
+        Store().SetValue(S(-2071414437), True)
         OpenMenu(1)
         Dim entry As ToolStripItem = _bar._browsePathMenuItem.DropDownItems.Cast(Of RecentFileMenuItem)().Single(Function(item) item.GetFullPath() = _folder.File("readme.txt"))
         ClickEntry(entry)
@@ -204,13 +204,13 @@ Public Class BarMenuTests
         _bar.ActiveControl = Button(1)
         Using reader As New MessageReader
             _bar._browseMenuItem.PerformClick()
-            Assert.StartsWith(Key(-2071417559), reader.Texts.Single())
-            Assert.DoesNotContain(Key(-2071417019), reader.Texts.Single())
+            Assert.StartsWith(S(-2071417559), reader.Texts.Single())
+            Assert.DoesNotContain(S(-2071417019), reader.Texts.Single())
         End Using
         Button(1).Link.Target = _folder.File("gone")
         Using reader As New MessageReader
             _bar._browseMenuItem.PerformClick()
-            Assert.Equal(Key(-2071417559) & Key(-2071417019), reader.Texts.Single())
+            Assert.Equal(S(-2071417559) & S(-2071417019), reader.Texts.Single())
         End Using
     End Sub
 
@@ -252,15 +252,15 @@ Public Class BarMenuTests
     Public Sub EachCoolbarSettingTogglesItsSettingsControlAndTheBarFollows()
         Dim side As String = _bar._dockPosition.ToString()
         Dim toggles As New List(Of Tuple(Of ToolStripMenuItem, String)) From {
-            Tuple.Create(_bar._largeIconsMenuItem, Key(-2071420496) & side),
-            Tuple.Create(_bar._showTextMenuItem, Key(-2071420558) & side),
-            Tuple.Create(_bar._scrollableMenuItem, Key(-2071423487) & side),
-            Tuple.Create(_bar._stretchMenuItem, Key(-2071420853) & side),
-            Tuple.Create(_bar._centerMenuItem, Key(-2071420925) & side),
-            Tuple.Create(_bar._reverseAlignMenuItem, Key(-2071420867) & side),
-            Tuple.Create(_bar._showBorderMenuItem, Key(-2071418037) & _bar.Name),
-            Tuple.Create(_bar._alwaysVisibleMenuItem, Key(-2071421054) & side),
-            Tuple.Create(_bar._topmostMenuItem, Key(-2071420261) & side)}
+            Tuple.Create(_bar._largeIconsMenuItem, S(-2071420496) & side),
+            Tuple.Create(_bar._showTextMenuItem, S(-2071420558) & side),
+            Tuple.Create(_bar._scrollableMenuItem, S(-2071423487) & side),
+            Tuple.Create(_bar._stretchMenuItem, S(-2071420853) & side),
+            Tuple.Create(_bar._centerMenuItem, S(-2071420925) & side),
+            Tuple.Create(_bar._reverseAlignMenuItem, S(-2071420867) & side),
+            Tuple.Create(_bar._showBorderMenuItem, S(-2071418037) & _bar.Name),
+            Tuple.Create(_bar._alwaysVisibleMenuItem, S(-2071421054) & side),
+            Tuple.Create(_bar._topmostMenuItem, S(-2071420261) & side)}
         Dim boxes As CheckBox() = toggles.Select(Function(toggle) CType(_main.Controls.Find(toggle.Item2, True).Single(), CheckBox)).ToArray()
         Dim original As Boolean() = boxes.Select(Function(box) box.Checked).ToArray()
         Try
@@ -306,7 +306,7 @@ Public Class BarMenuTests
     <Fact>
     Public Sub DockPositionSwapsTheBarWithTheOneThereAndSavesBoth()
         Dim top As Coolbar = BarAt(_main, Coolbar.DockPosition.Top)
-        Dim dockKey As String = Key(-2071420382)
+        Dim dockKey As String = S(-2071420382)
         Try
             _bar._dockTopMenuItem.PerformClick()
             Assert.Equal(Coolbar.DockPosition.Top, _bar._dockPosition)
@@ -324,7 +324,7 @@ Public Class BarMenuTests
 
     <Fact>
     Public Sub DisableCoolbarAsksFirst()
-        Dim box As CheckBox = CType(_main.Controls.Find(Key(-2071417929) & _bar.Name, True).Single(), CheckBox)
+        Dim box As CheckBox = CType(_main.Controls.Find(S(-2071417929) & _bar.Name, True).Single(), CheckBox)
         Using answerer As New DialogAnswerer(DialogResult.No)
             _bar._disableMenuItem.PerformClick()
             Assert.Single(answerer.Texts)
@@ -337,12 +337,12 @@ Public Class BarMenuTests
             Assert.False(_bar.Enabled)
             Assert.False(_bar.Visible)
             Assert.False(box.Checked)
-            Assert.Equal(False, _bar._settings.GetValue(Key(-2071417632)))
+            Assert.Equal(False, _bar._settings.GetValue(S(-2071417632)))
         Finally
             box.Checked = True
         End Try
         Assert.True(_bar.Enabled)
-        Assert.Equal(True, _bar._settings.GetValue(Key(-2071417632)))
+        Assert.Equal(True, _bar._settings.GetValue(S(-2071417632)))
     End Sub
 
 End Class

@@ -9,7 +9,7 @@ Friend Module BarTestSupport
         Return Coolbarz.My.MyProject.Application.SettingsStore
     End Function
 
-    Friend Function Key(ByVal id As Integer) As String
+    Friend Function S(ByVal id As Integer) As String
         Return StringTable.GetString(id)
     End Function
 
@@ -204,7 +204,7 @@ Public Class BarShowHideTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Cursor.Position = _away
-        Store().SetValue(Key(-2071413679), True)
+        Store().SetValue(S(-2071413679), True)
         _main.RefreshTimer3.Enabled = True
         For Each bar As Coolbar In _main.Coolbars
             bar.FirstTimer.Interval = 1
@@ -216,7 +216,7 @@ Public Class BarShowHideTests
     <Fact>
     Public Sub PointerAtTheEdgeShowsTheBarAfterItsDelayAndLeavingHidesItAfterItsDelay()
         Dim bar As Coolbar = BarAt(_main, Coolbar.DockPosition.Left)
-        Store().SetValue(Key(-2071413679), False)
+        Store().SetValue(S(-2071413679), False)
         bar.FirstTimer.Interval = 700
         bar.SecondTimer.Interval = 700
 
@@ -257,7 +257,7 @@ Public Class BarShowHideTests
     Public Sub WithFadingTheFadeTimersBringTheBarInAndOut()
         _main.RefreshTimer3.Enabled = False
         Dim bar As Coolbar = BarAt(_main, Coolbar.DockPosition.Left)
-        Store().SetValue(Key(-2071413679), True)
+        Store().SetValue(S(-2071413679), True)
 
         bar.ShowBar()
         Assert.True(bar.Visible)
@@ -332,7 +332,7 @@ Public Class BarShowHideTests
         _main.RefreshTimer3.Enabled = False
         Dim left As Coolbar = BarAt(_main, Coolbar.DockPosition.Left)
         Dim top As Coolbar = BarAt(_main, Coolbar.DockPosition.Top)
-        Store().SetValue(Key(-2071413679), True)
+        Store().SetValue(S(-2071413679), True)
         left.ShowBar()
         ' The foreground window (none here, as NativeMethods.GetForegroundWindow answers) lets a
         ' bar show, but another shown bar does not.
@@ -372,10 +372,10 @@ Public Class BarLayoutTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each id As Integer In {-2071414075, -2071414172, -2071414215, -2071413794}
-            Store().SetValue(Key(id), String.Empty)
+            Store().SetValue(S(id), String.Empty)
         Next
         For Each bar As Coolbar In _main.Coolbars
-            Store().SetValue(Key(-2071418325) & bar._dockPosition.ToString(), CoolbarButton.ButtonStyles.LargeIcon)
+            Store().SetValue(S(-2071418325) & bar._dockPosition.ToString(), CoolbarButton.ButtonStyles.LargeIcon)
             bar.DockOffset = 180
             bar.Spacing = 0
             SetShortcuts(bar)
@@ -414,30 +414,30 @@ Public Class BarLayoutTests
         SetShortcuts(bar, _files)
         Dim length As Integer = bar.Width
 
-        Store().SetValue(Key(-2071414075), "LeftTop")
+        Store().SetValue(S(-2071414075), "LeftTop")
         bar.RefreshCoolbar(True)
         Assert.Equal(_area.Width, bar.Width)
         Assert.Equal(_area.Left, bar.Left)
 
-        Store().SetValue(Key(-2071414075), String.Empty)
-        Store().SetValue(Key(-2071414172), "Top")
+        Store().SetValue(S(-2071414075), String.Empty)
+        Store().SetValue(S(-2071414172), "Top")
         bar.RefreshCoolbar(True)
         Assert.Equal(length, bar.Width)
         Assert.Equal(_area.Left + (_area.Width - bar.Width) \ 2, bar.Left)
 
-        Store().SetValue(Key(-2071414172), String.Empty)
-        Store().SetValue(Key(-2071414215), "Top")
+        Store().SetValue(S(-2071414172), String.Empty)
+        Store().SetValue(S(-2071414215), "Top")
         bar.RefreshCoolbar(True)
         Assert.Equal(_area.Right, bar.Right)
         Assert.Equal(FlowDirection.RightToLeft, bar._flowPanel.FlowDirection)
 
         ' A scrollable bar longer than its edge is cut to the edge and scrolls.
-        Store().SetValue(Key(-2071414215), String.Empty)
-        Store().SetValue(Key(-2071413794), "Top")
+        Store().SetValue(S(-2071414215), String.Empty)
+        Store().SetValue(S(-2071413794), "Top")
         SetShortcuts(bar, Enumerable.Repeat(_files, 15).SelectMany(Function(files) files).Select(Function(file, index) If(index < 3, file, _folder.File("missing" & index))).ToArray())
         Assert.Equal(_area.Width, bar.Width)
         Assert.True(bar._flowPanel.AutoScroll)
-        Store().SetValue(Key(-2071413794), String.Empty)
+        Store().SetValue(S(-2071413794), String.Empty)
         bar.RefreshCoolbar(True)
         Assert.False(bar._flowPanel.AutoScroll)
         Assert.True(bar.Width > _area.Width)
@@ -446,7 +446,7 @@ Public Class BarLayoutTests
     <Fact>
     Public Sub IconSizeTextAndButtonWidthFollowTheSide()
         Dim bar As Coolbar = BarAt(_main, Coolbar.DockPosition.Left)
-        Dim side As String = Key(-2071418325) & bar._dockPosition.ToString()
+        Dim side As String = S(-2071418325) & bar._dockPosition.ToString()
         SetShortcuts(bar, _files)
         Dim button As CoolbarButton = bar._flowPanel.Controls.Cast(Of CoolbarButton)().First()
         Assert.Equal(40, button.Height)
@@ -540,9 +540,9 @@ Public Class BarButtonTests
         IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo launched >> '" & log & "'" & vbLf)
         Process.Start("chmod", "+x '" & script & "'").WaitForExit()
         SetShortcuts(bar, script)
-        Store().SetValue(Key(-2071413679), False)
+        Store().SetValue(S(-2071413679), False)
         bar.ShowBar()
-        Store().SetValue(Key(-2071413679), True)
+        Store().SetValue(S(-2071413679), True)
         Dim button As CoolbarButton = bar._flowPanel.Controls.Cast(Of CoolbarButton)().Single()
 
         button.PerformClick()

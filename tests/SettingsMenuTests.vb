@@ -15,7 +15,7 @@ Public Class SettingsMenuTests
     Private Sub ShowAgain()
         If Not _main.Visible OrElse _main.Opacity < 0.99 Then
             Run(_main, "ActivateMainWindow", _main, EventArgs.Empty)
-            WaitFor(Function() _main.Opacity >= 0.99)
+            WaitUntil(Function() _main.Opacity >= 0.99, 20000)
         End If
     End Sub
 
@@ -188,7 +188,7 @@ Public Class SettingsMenuTests
         Assert.True(_main.Visible)
 
         ' The hidden debug item lays every bar out again from the store.
-        Dim bar As Coolbar = BarOn(_main, Coolbar.DockPosition.Bottom)
+        Dim bar As Coolbar = BarAt(_main, Coolbar.DockPosition.Bottom)
         Store.SetValue(S(-2071418325) & "Bottom", CoolbarButton.ButtonStyles.SmallIcon)
         Run(_main, "RefreshAllBars", _main.SetHelpMenuItem, EventArgs.Empty)
         Assert.Equal(CoolbarButton.ButtonStyles.SmallIcon, bar._buttonStyle)
@@ -204,13 +204,13 @@ Public Class SettingsMenuTests
         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Using answerer As New MessageAnswerer(DialogResult.OK)
             For Each item As ToolStripMenuItem In {_main.EditMenuItem, _main.SetSixthMenuItem}
-                Assert.True(WaitFor(Function() _main.EditMenuItem.Enabled, 60))
+                Assert.True(WaitUntil(Function() _main.EditMenuItem.Enabled, 60000))
                 item.PerformClick()
                 Assert.False(_main.EditMenuItem.Enabled)
                 Assert.False(_main.SetSixthMenuItem.Enabled)
                 Assert.Equal(_main.EditMenuItem.Text, _main.SetSixthMenuItem.Text)
             Next
-            Assert.True(WaitFor(Function() _main.EditMenuItem.Enabled, 60))
+            Assert.True(WaitUntil(Function() _main.EditMenuItem.Enabled, 60000))
             Assert.True(_main.SetSixthMenuItem.Enabled)
         End Using
         Threading.SynchronizationContext.SetSynchronizationContext(context)
@@ -222,18 +222,18 @@ Public Class SettingsMenuTests
         Assert.Same(_main.TrayContextMenu, _main.TrayIcon.ContextMenuStrip)
         Assert.NotNull(_main.TrayIcon.Icon)
         _main.ApplyButton.PerformClick()
-        Assert.True(WaitFor(Function() Not _main.Visible))
+        Assert.True(WaitUntil(Function() Not _main.Visible, 20000))
         Run(_main, "OnNotifyIconClick", _main.TrayIcon, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
         Assert.False(_main.Visible)
         Run(_main, "OnNotifyIconClick", _main.TrayIcon, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Assert.True(_main.Visible)
-        Assert.True(WaitFor(Function() _main.Opacity >= 0.99))
+        Assert.True(WaitUntil(Function() _main.Opacity >= 0.99, 20000))
     End Sub
 
     <Fact>
     Public Sub TrayMenuItemsDoWhatTheirTwinsDoAndOpeningRefreshesThem()
         ' Opening refreshes the documentation item as the Help menu's opening does.
-        Assert.True(WaitFor(Function() _main.GetFifthMenuItem.Enabled, 60))
+        Assert.True(WaitUntil(Function() _main.GetFifthMenuItem.Enabled, 60000))
         _main.SaveMenuItem.Enabled = True
         Using answerer As New MessageAnswerer(DialogResult.Yes)
             _main.GetFourthMenuItem.PerformClick()
@@ -252,19 +252,19 @@ Public Class SettingsMenuTests
 
         ' Settings brings a hidden window back; the tray-only item reads the store file again.
         _main.ApplyButton.PerformClick()
-        Assert.True(WaitFor(Function() Not _main.Visible))
+        Assert.True(WaitUntil(Function() Not _main.Visible, 20000))
         _main.SetSecondMenuItem.PerformClick()
-        Assert.True(WaitFor(Function() _main.Visible AndAlso _main.Opacity >= 0.99))
+        Assert.True(WaitUntil(Function() _main.Visible AndAlso _main.Opacity >= 0.99, 20000))
         AppSettings.MaxCacheBytes = 5
         _main.GetActionMenuItem.PerformClick()
         Assert.Equal(1048576, AppSettings.MaxCacheBytes)
 
         ' About brings a hidden window back too, as its main-menu twin brings a shown one forward.
         _main.ApplyButton.PerformClick()
-        Assert.True(WaitFor(Function() Not _main.Visible))
+        Assert.True(WaitUntil(Function() Not _main.Visible, 20000))
         Using modal As New ModalAnswerer(Sub(form) form.Hide()), answerer As New MessageAnswerer(DialogResult.No)
             _main.GetThirdMenuItem.PerformClick()
-            Assert.True(WaitFor(Function() _main.Visible AndAlso _main.Opacity >= 0.99))
+            Assert.True(WaitUntil(Function() _main.Visible AndAlso _main.Opacity >= 0.99, 20000))
             Assert.Equal(0, modal.Answered)
         End Using
     End Sub
@@ -310,7 +310,7 @@ Public Class SettingsMenuTests
             Assert.False(_main.DebugCheckBox.Checked)
             Assert.False(Store.IsDirty())
             Assert.True(_main.FadeOutTimer.Enabled)
-            Assert.True(WaitFor(Function() Not _main.Visible))
+            Assert.True(WaitUntil(Function() Not _main.Visible, 20000))
             Assert.Equal(FormWindowState.Normal, _main.WindowState)
         Finally
             Store.SetValue(S(-2071414740), String.Empty)
@@ -327,7 +327,7 @@ Public Class SettingsMenuTests
         Run(_main, "RefreshLayout", Nothing, EventArgs.Empty)
         Assert.DoesNotContain(_main.Coolbars, Function(bar) bar.Visible)
         Assert.True(_main.RefreshTimer.Enabled)
-        Assert.True(WaitFor(Function() Not _main.RefreshTimer.Enabled))
+        Assert.True(WaitUntil(Function() Not _main.RefreshTimer.Enabled, 20000))
     End Sub
 
 End Class

@@ -5,14 +5,6 @@ Imports Coolbarz
 ''' </summary>
 Friend Module SettingsWindow
 
-    Friend Function S(ByVal id As Integer) As String
-        Return StringTable.GetString(id)
-    End Function
-
-    Friend Function Store() As SettingsStore
-        Return Coolbarz.My.MyProject.Application.SettingsStore
-    End Function
-
     ''' <summary>Runs a private member of the form, as the event it is wired to would.</summary>
     Friend Function Run(ByVal main As frmMain, ByVal name As String, ParamArray args() As Object) As Object
         Return GetType(frmMain).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(main, args)
@@ -20,10 +12,6 @@ Friend Module SettingsWindow
 
     Friend Function Field(ByVal main As frmMain, ByVal name As String) As Object
         Return GetType(frmMain).GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(main)
-    End Function
-
-    Friend Function BarOn(ByVal main As frmMain, ByVal side As Coolbar.DockPosition) As Coolbar
-        Return main.Coolbars.First(Function(bar) bar._dockPosition = side)
     End Function
 
     ''' <summary>The control whose Name is a hidden prefix and a side, as the handlers look it up.</summary>
@@ -35,15 +23,6 @@ Friend Module SettingsWindow
         Return Store.GetValue(S(key)).ToString().Split(S(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)
     End Function
 
-    ''' <summary>Pumps messages until the condition holds or the time is up.</summary>
-    Friend Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20) As Boolean
-        Dim until As Date = Now.AddSeconds(seconds)
-        Do Until condition() OrElse Now > until
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-        Return condition()
-    End Function
 
 End Module
 
@@ -231,7 +210,7 @@ Public Class SettingsWindowTests
     <Fact>
     Public Sub PerEdgeBoxesAndNumbersDriveTheBarOnThatEdgeAndComeBack()
         Dim side As Coolbar.DockPosition = Coolbar.DockPosition.Left
-        Dim bar As Coolbar = BarOn(_main, side)
+        Dim bar As Coolbar = BarAt(_main, side)
         Dim styleKey As String = S(-2071418325) & side.ToString()
 
         ' Large icons and text change the bar's button style.
