@@ -120,7 +120,7 @@ Public Class BarStyleTests
     Private ReadOnly _folder As New TempFolder
     Private ReadOnly _bar As Coolbar
     ' Any message box the dialog shows is an error of its own; it is answered and kept.
-    Private ReadOnly _messages As New MessageReader
+    Private ReadOnly _messages As New DialogAnswerer
 
     Public Sub New(ByVal program As ProgramFixture)
         _main = program.Main

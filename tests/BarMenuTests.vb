@@ -115,7 +115,7 @@ Public Class BarMenuTests
     Public Sub AddItemWithNoPathMakesAGap()
         ' A form always has an icon, so the form's question for an entry without any path never
         ' comes up and the entry is taken as it is.
-        Using reader As New MessageReader(DialogResult.No),
+        Using reader As New DialogAnswerer(DialogResult.No),
               driver As New DialogDriver(Of frmShortcut)(Sub(form)
                                                               form.txtName.Text = "Gap"
                                                               form.btnOk.PerformClick()
@@ -202,13 +202,13 @@ Public Class BarMenuTests
         ' The shell program that opens a location is a hidden name, so opening degrades to the
         ' handler's own message; a target that is gone gets the handler's own error.
         _bar.ActiveControl = Button(1)
-        Using reader As New MessageReader
+        Using reader As New DialogAnswerer
             _bar._browseMenuItem.PerformClick()
             Assert.StartsWith(S(-2071417559), reader.Texts.Single())
             Assert.DoesNotContain(S(-2071417019), reader.Texts.Single())
         End Using
         Button(1).Link.Target = _folder.File("gone")
-        Using reader As New MessageReader
+        Using reader As New DialogAnswerer
             _bar._browseMenuItem.PerformClick()
             Assert.Equal(S(-2071417559) & S(-2071417019), reader.Texts.Single())
         End Using

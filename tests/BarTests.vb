@@ -125,37 +125,6 @@ Public NotInheritable Class DialogDriver(Of T As Form)
 End Class
 
 ''' <summary>
-''' Answers the program's message boxes like DialogAnswerer and keeps their message texts, which
-''' Mono's message box draws itself instead of showing in a control.
-''' </summary>
-Public NotInheritable Class MessageReader
-    Implements IDisposable
-
-    Private WithEvents _timer As New Timer With {.Interval = 50}
-    Private ReadOnly _answer As DialogResult
-    Public ReadOnly Texts As New List(Of String)
-
-    Public Sub New(Optional ByVal answer As DialogResult = DialogResult.OK)
-        _answer = answer
-        _timer.Start()
-    End Sub
-
-    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
-        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If form.Modal AndAlso form.GetType().Name.Contains("MessageBox") Then
-                Texts.Add(CStr(form.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(form)))
-                form.DialogResult = _answer
-            End If
-        Next
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        _timer.Dispose()
-    End Sub
-
-End Class
-
-''' <summary>
 ''' Keeps what a function gives when the first tick after the given time runs, even inside a wait
 ''' loop of the program's own.
 ''' </summary>

@@ -47,13 +47,13 @@ Public Class SettingsMenuTests
     Public Sub RestoreDefaultsAsksThenClearsEveryStoreAndReloads()
         _main.IntervalUpDown.Value = 300
         _main.GetNinthToggle.Checked = False
-        Using answerer As New MessageAnswerer(DialogResult.No)
+        Using answerer As New DialogAnswerer(DialogResult.No)
             _main.GetOpenMenuItem.PerformClick()
-            Assert.Contains(S(-2071401521), Assert.Single(answerer.Messages))
+            Assert.Contains(S(-2071401521), Assert.Single(answerer.Texts))
         End Using
         Assert.Equal(300, Store.GetValue(S(-2071414278)))
 
-        Using answerer As New MessageAnswerer(DialogResult.Yes)
+        Using answerer As New DialogAnswerer(DialogResult.Yes)
             _main.GetOpenMenuItem.PerformClick()
         End Using
         Assert.Equal(100, Store.GetValue(S(-2071414278)))
@@ -71,9 +71,9 @@ Public Class SettingsMenuTests
         _main.ShowHintsCheckBox.Checked = True
         Assert.True(IO.File.Exists(link))
         Try
-            Using answerer As New MessageAnswerer(DialogResult.Yes)
+            Using answerer As New DialogAnswerer(DialogResult.Yes)
                 Closing(Sub() _main.ExportMenuItem.PerformClick())
-                Assert.Contains(S(-2071401656), Assert.Single(answerer.Messages))
+                Assert.Contains(S(-2071401656), Assert.Single(answerer.Texts))
             End Using
             Assert.Equal({CloseReason.ApplicationExitCall}, _closings.ToArray())
             Assert.False(IO.File.Exists(link))
@@ -98,25 +98,25 @@ Public Class SettingsMenuTests
 
     <Fact>
     Public Sub BrowseItemsShowTheCodesMessageWithoutTheirProgram()
-        Using answerer As New MessageAnswerer(DialogResult.OK)
+        Using answerer As New DialogAnswerer(DialogResult.OK)
             _main.GetOpenMenuItem2.PerformClick()
             _main.GetSaveMenuItem.PerformClick()
             Run(_main, "OpenDataFile", _main.GetSaveMenuItem2, EventArgs.Empty)
             Run(_main, "OpenFileWithArguments", _main.GetExitMenuItem, EventArgs.Empty)
-            Assert.Equal(4, answerer.Messages.Count)
-            Assert.Contains(S(-2071401407), answerer.Messages(0))
-            Assert.Contains(S(-2071401407), answerer.Messages(1))
-            Assert.Contains(S(-2071400702), answerer.Messages(2))
-            Assert.Contains(S(-2071400649), answerer.Messages(3))
+            Assert.Equal(4, answerer.Texts.Count)
+            Assert.Contains(S(-2071401407), answerer.Texts(0))
+            Assert.Contains(S(-2071401407), answerer.Texts(1))
+            Assert.Contains(S(-2071400702), answerer.Texts(2))
+            Assert.Contains(S(-2071400649), answerer.Texts(3))
         End Using
     End Sub
 
     <Fact>
     Public Sub ExitAndItsTrayTwinCloseWithoutAsking()
-        Using answerer As New MessageAnswerer(DialogResult.No)
+        Using answerer As New DialogAnswerer(DialogResult.No)
             Closing(Sub() _main.FirstMenuItem.PerformClick())
             Closing(Sub() _main.GetFirstMenuItem.PerformClick())
-            Assert.Empty(answerer.Messages)
+            Assert.Empty(answerer.Texts)
         End Using
         Assert.Equal({CloseReason.ApplicationExitCall, CloseReason.ApplicationExitCall}, _closings.ToArray())
         ShowAgain()
@@ -160,23 +160,23 @@ Public Class SettingsMenuTests
 
     <Fact>
     Public Sub HelpItemsDoTheirJobOrShowTheCodesMessage()
-        Using answerer As New MessageAnswerer(DialogResult.Yes)
+        Using answerer As New DialogAnswerer(DialogResult.Yes)
             ' Documentation: the companion program is looked for first.
             Run(_main, "LaunchApplication", _main.SaveMenuItem, EventArgs.Empty)
-            Assert.Contains(S(-2071401433), answerer.Messages.Last())
+            Assert.Contains(S(-2071401433), answerer.Texts.Last())
             ' Online documentation: hidden and only a message until an address is known.
             Assert.False(_main.CloseMenuItem.Available)
             _main.CloseMenuItem.PerformClick()
-            Assert.Contains(S(-2071401037), answerer.Messages.Last())
+            Assert.Contains(S(-2071401037), answerer.Texts.Last())
             frmUpdater.strOnlineDocumentationURL = "http://coolbarz.invalid/help"
             _main.CloseMenuItem.PerformClick()
             frmUpdater.strOnlineDocumentationURL = String.Empty
-            Assert.Contains(S(-2071401120), answerer.Messages.Last())
+            Assert.Contains(S(-2071401120), answerer.Texts.Last())
             ' Feedback: no contact address, so the fallback is offered, which has no program here.
-            Dim before As Integer = answerer.Messages.Count
+            Dim before As Integer = answerer.Texts.Count
             _main.HelpMenuItem.PerformClick()
-            Assert.Equal(before + 2, answerer.Messages.Count)
-            Assert.Contains(S(-2071416788), answerer.Messages.Last())
+            Assert.Equal(before + 2, answerer.Texts.Count)
+            Assert.Contains(S(-2071416788), answerer.Texts.Last())
         End Using
 
         ' About: the window, already shown, is only brought forward.
@@ -202,7 +202,7 @@ Public Class SettingsMenuTests
         ' The check's worker reports back through the window thread's context, as under Application.Run.
         Dim context As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-        Using answerer As New MessageAnswerer(DialogResult.OK)
+        Using answerer As New DialogAnswerer(DialogResult.OK)
             For Each item As ToolStripMenuItem In {_main.EditMenuItem, _main.SetSixthMenuItem}
                 Assert.True(WaitUntil(Function() _main.EditMenuItem.Enabled, 60000))
                 item.PerformClick()
@@ -235,15 +235,15 @@ Public Class SettingsMenuTests
         ' Opening refreshes the documentation item as the Help menu's opening does.
         Assert.True(WaitUntil(Function() _main.GetFifthMenuItem.Enabled, 60000))
         _main.SaveMenuItem.Enabled = True
-        Using answerer As New MessageAnswerer(DialogResult.Yes)
+        Using answerer As New DialogAnswerer(DialogResult.Yes)
             _main.GetFourthMenuItem.PerformClick()
-            Assert.Contains(S(-2071401433), answerer.Messages.Last())
+            Assert.Contains(S(-2071401433), answerer.Texts.Last())
             _main.GetFifthMenuItem.Visible = True
             _main.GetFifthMenuItem.PerformClick()
             _main.GetFifthMenuItem.Visible = False
-            Assert.Contains(S(-2071401037), answerer.Messages.Last())
+            Assert.Contains(S(-2071401037), answerer.Texts.Last())
             _main.GetSeventhMenuItem.PerformClick()
-            Assert.Contains(S(-2071416788), answerer.Messages.Last())
+            Assert.Contains(S(-2071416788), answerer.Texts.Last())
         End Using
         _main.TrayContextMenu.Show(Point.Empty)
         _main.TrayContextMenu.Close()
@@ -262,7 +262,7 @@ Public Class SettingsMenuTests
         ' About brings a hidden window back too, as its main-menu twin brings a shown one forward.
         _main.ApplyButton.PerformClick()
         Assert.True(WaitUntil(Function() Not _main.Visible, 20000))
-        Using modal As New ModalAnswerer(Sub(form) form.Hide()), answerer As New MessageAnswerer(DialogResult.No)
+        Using modal As New ModalAnswerer(Sub(form) form.Hide()), answerer As New DialogAnswerer(DialogResult.No)
             _main.GetThirdMenuItem.PerformClick()
             Assert.True(WaitUntil(Function() _main.Visible AndAlso _main.Opacity >= 0.99, 20000))
             Assert.Equal(0, modal.Answered)
@@ -275,14 +275,14 @@ Public Class SettingsMenuTests
         Store.SetValue(S(-2071414740), "closing")
         bar._settings.SetValue(S(-2071418312), 1)
         Try
-            Using answerer As New MessageAnswerer(DialogResult.No)
+            Using answerer As New DialogAnswerer(DialogResult.No)
                 _main.Close()
-                Assert.Contains(S(-2071398423), Assert.Single(answerer.Messages))
+                Assert.Contains(S(-2071398423), Assert.Single(answerer.Texts))
             End Using
             Assert.True(_main.Visible)
             Assert.True(Store.IsDirty())
 
-            Using answerer As New MessageAnswerer(DialogResult.Yes)
+            Using answerer As New DialogAnswerer(DialogResult.Yes)
                 Closing(Sub() _main.Close())
             End Using
             Assert.Equal({CloseReason.UserClosing}, _closings.ToArray())

@@ -76,46 +76,6 @@ Public NotInheritable Class ModalAnswerer
 
 End Class
 
-''' <summary>
-''' Answers the program's message boxes like DialogAnswerer, keeping each box's message: Mono's box
-''' draws its message itself, so the text is read from the box's own string fields. The answers
-''' are given in turn; the last one answers every later box.
-''' </summary>
-Public NotInheritable Class MessageAnswerer
-    Implements IDisposable
-
-    Private WithEvents _timer As New Timer With {.Interval = 50}
-    Private ReadOnly _answers As Queue(Of DialogResult)
-    Public ReadOnly Messages As New List(Of String)
-
-    Public Sub New(ParamArray answers() As DialogResult)
-        _answers = New Queue(Of DialogResult)(answers)
-        _timer.Start()
-    End Sub
-
-    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
-        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If form.Modal AndAlso form.GetType().Name.Contains("MessageBox") AndAlso form.DialogResult = DialogResult.None Then
-                Dim type As Type = form.GetType()
-                Dim text As String = String.Empty
-                Do While type IsNot GetType(Form)
-                    For Each member As Reflection.FieldInfo In type.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.DeclaredOnly)
-                        If member.FieldType Is GetType(String) Then text &= CStr(member.GetValue(form)) & " "
-                    Next
-                    type = type.BaseType
-                Loop
-                Messages.Add(text)
-                form.DialogResult = If(_answers.Count > 1, _answers.Dequeue(), If(_answers.Count = 1, _answers.Peek(), DialogResult.OK))
-            End If
-        Next
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        _timer.Dispose()
-    End Sub
-
-End Class
-
 <Collection("Program")>
 Public Class SettingsWindowTests
 
@@ -303,12 +263,12 @@ Public Class SettingsWindowTests
         Dim before As Dictionary(Of Integer, Boolean) = boxes.ToDictionary(Function(pair) pair.Key, Function(pair) pair.Value.Checked)
 
         ' Each box stores its own key; the shell-launch box offers to change existing buttons.
-        Using answerer As New MessageAnswerer(DialogResult.No)
+        Using answerer As New DialogAnswerer(DialogResult.No)
             For Each pair In boxes
                 pair.Value.Checked = Not pair.Value.Checked
                 Assert.Equal(pair.Value.Checked, Store.GetValue(S(pair.Key)))
             Next
-            Assert.Contains(S(-2071404188) & S(-2071403812), Assert.Single(answerer.Messages))
+            Assert.Contains(S(-2071404188) & S(-2071403812), Assert.Single(answerer.Texts))
         End Using
         ' And what each one drives follows at once.
         Assert.True(IO.File.Exists(link))

@@ -1,24 +1,26 @@
 ''' <summary>
 ''' Answers the program's message boxes while a test runs: a WinForms timer on the test's thread
-''' ticks inside the box's modal loop, keeps its text and closes it with the given answer.
+''' ticks inside the box's modal loop, keeps the box's message (Mono's box draws it itself, so it is
+''' read from the box's own field) and closes it. The answers are given in turn; the last one
+''' answers every later box.
 ''' </summary>
 Public NotInheritable Class DialogAnswerer
     Implements IDisposable
 
     Private WithEvents _timer As New Timer With {.Interval = 50}
-    Private ReadOnly _answer As DialogResult
+    Private ReadOnly _answers As Queue(Of DialogResult)
     Public ReadOnly Texts As New List(Of String)
 
-    Public Sub New(Optional ByVal answer As DialogResult = DialogResult.OK)
-        _answer = answer
+    Public Sub New(ParamArray answers() As DialogResult)
+        _answers = New Queue(Of DialogResult)(answers)
         _timer.Start()
     End Sub
 
     Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
         For Each form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If form.Modal AndAlso form.GetType().Name.Contains("MessageBox") Then
-                Texts.Add(String.Join(" ", form.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
-                form.DialogResult = _answer
+            If form.Modal AndAlso form.GetType().Name.Contains("MessageBox") AndAlso form.DialogResult = DialogResult.None Then
+                Texts.Add(CStr(form.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(form)))
+                form.DialogResult = If(_answers.Count > 1, _answers.Dequeue(), If(_answers.Count = 1, _answers.Peek(), DialogResult.OK))
             End If
         Next
     End Sub
