@@ -31,10 +31,23 @@ Public Class BarMenuTests
         Return CType(_bar._flowPanel.Controls(index), CoolbarButton)
     End Function
 
+    Private Declare Function XSync Lib "libX11" (ByVal display As IntPtr, ByVal discard As Boolean) As Integer
+
+    ''' <summary>
+    ''' Waits until the X server has sent its notices of the bar's earlier moves and resizes and
+    ''' handles them: Mono takes a late notice of an older size for the user dragging the window
+    ''' and closes any open menu.
+    ''' </summary>
+    Private Shared Sub SettleWindows()
+        XSync(CType(GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("DisplayHandle", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing), IntPtr), False)
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>
     ''' Opens the bar's menu over the given button, as a right click on it does.
     ''' </summary>
     Private Sub OpenMenu(ByVal index As Integer)
+        SettleWindows()
         _bar.ActiveControl = Button(index)
         _bar._contextMenu.Show(_bar, New Point(1, 1))
         Application.DoEvents()
