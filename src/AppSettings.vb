@@ -49,7 +49,7 @@ Friend Module AppSettings
     ''' Writes one line to the debug output and, when writeLog is set, to the log file AppDataFolder.
     ''' Before a line is appended, a file past MaxCacheBytes is moved to a dated name
     ''' (ShowStatusBar) or cleared. Never throws, and reads no settings store, since the stores log
-    ''' through here.
+    ''' through here. The folder is the stores' to make, so a line after Cleanup is not written.
     ''' </summary>
     Friend Sub Log(ByVal message As String, ByVal writeLog As Boolean, ByVal level As LogLevel)
         Try
@@ -58,7 +58,6 @@ Friend Module AppSettings
             If Not writeLog OrElse (level = LogLevel.Information AndAlso Not IsDirty) Then Return
             SyncLock _logLock
                 Dim logFile As New IO.FileInfo(AppDataFolder)
-                If Not logFile.Directory.Exists Then logFile.Directory.Create()
                 If logFile.Exists AndAlso logFile.Length > MaxCacheBytes Then
                     If ShowStatusBar Then
                         logFile.MoveTo(IO.Path.Combine(logFile.DirectoryName, IO.Path.GetFileNameWithoutExtension(logFile.Name) & Now.ToString("yyyyMMddHHmmss") & logFile.Extension))

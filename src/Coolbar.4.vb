@@ -303,15 +303,6 @@ Partial Public Class Coolbar
     End Sub
 
     ''' <summary>
-    ''' Another name for ResizeCoolbar.
-    ''' </summary>
-    Friend Sub RefreshButtons(ByVal sizeButtons As Boolean)
-
-        ResizeCoolbar(sizeButtons)
-
-    End Sub
-
-    ''' <summary>
     ''' After the displays change, the bar is hidden at once and fitted to its screen again. The
     ''' pointer shows it there the next time it reaches the edge.
     ''' </summary>

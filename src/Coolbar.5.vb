@@ -128,12 +128,11 @@ Partial Public Class Coolbar
                             '-------------------
                             Dim smiCurrent As RecentFileMenuItem
                             Try
-                                ' Folder entries get a single empty child so they show as
-                                ' expandable; file entries get none. This loop shares one Try, so
-                                ' a failure stops setup for the remaining entries.
+                                ' Folder entries get no child, as file entries, so that picking
+                                ' one adds it. This loop shares one Try, so a failure stops setup
+                                ' for the remaining entries.
                                 For Each smiCurrent In DropDownMenuItem().DropDownItems
                                     smiCurrent.DropDownItems.Clear()
-                                    If IO.Directory.Exists(smiCurrent.GetFullPath) Then smiCurrent.DropDownItems.Add(String.Empty)
                                 Next
                             Catch ex As Exception
                                 'Ignore any submenus that can not be set up

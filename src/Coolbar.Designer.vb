@@ -83,6 +83,7 @@ Partial Class Coolbar
         Me._flowPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me._flowPanel.Location = New System.Drawing.Point(0, 0)
         Me._flowPanel.Margin = New System.Windows.Forms.Padding(0)
+        Me._flowPanel.MinimumSize = New System.Drawing.Size(8, 8)
         Me._flowPanel.Name = "pnlFlow"
         Me._flowPanel.Size = New System.Drawing.Size(78, 262)
         Me._flowPanel.TabIndex = 0
@@ -372,7 +373,6 @@ Partial Class Coolbar
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "Coolbar"
         Me.Opacity = 0
-        Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.TopMost = True

@@ -19,7 +19,7 @@ Partial Public NotInheritable Class RecentFileMenuItem
     Public Sub New(ByVal ItemContent As String)
         f_Path_Item(ItemContent)
         If IO.Directory.Exists(ItemContent) = True Then
-            f_NameItem(ItemContent.Substring(ItemContent.LastIndexOf(StringTable.GetString(-2071414690)) + 1))
+            f_NameItem(IO.Path.GetFileName(ItemContent.TrimEnd(IO.Path.DirectorySeparatorChar, IO.Path.AltDirectorySeparatorChar)))
         ElseIf IO.File.Exists(ItemContent) = True Then
             f_NameItem(IO.Path.GetFileName(ItemContent))
         End If

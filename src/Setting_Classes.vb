@@ -236,7 +236,7 @@ End Class
                 .Target = FullPath
                 If System.IO.Directory.Exists(FullPath) Then
                     'Looking at a folder or drive. Use the last part of the path for the text.
-                    .Text = .Target.Substring(.Target.LastIndexOf(StringTable.GetString(-2071414690)) + 1)
+                    .Text = System.IO.Path.GetFileName(.Target.TrimEnd(System.IO.Path.DirectorySeparatorChar, System.IO.Path.AltDirectorySeparatorChar))
                     If .Text = String.Empty Then .Text = FullPath
                     ' Special formatting if user is adding a drive.
                     Try
@@ -288,7 +288,7 @@ End Class
                 Else
                     ' This branch handles a path that is neither an existing folder nor an
                     ' existing file.
-                    .Text = FullPath.Substring(FullPath.LastIndexOf(StringTable.GetString(-2071414690)) + 1)
+                    .Text = System.IO.Path.GetFileName(FullPath.TrimEnd(System.IO.Path.DirectorySeparatorChar, System.IO.Path.AltDirectorySeparatorChar))
                     If .Text = String.Empty Then .Text = FullPath
 
                     ' Special formatting if user is adding a drive.

@@ -16,7 +16,6 @@ Public NotInheritable Class ShortcutStore
     Private _shortcuts As List(Of XmlShortcut)
     Private _path As String
     Private _locked As Boolean
-    Private _modified As Boolean
 
 #End Region
 
@@ -28,7 +27,6 @@ Public NotInheritable Class ShortcutStore
     Public Sub New(ByVal FilePath As String)
         _shortcuts = New List(Of XmlShortcut)
         _locked = False
-        _modified = False
         _path = FilePath
     End Sub
 
@@ -36,38 +34,14 @@ Public NotInheritable Class ShortcutStore
 
 #Region " Class Public Functions "
 
-    Public Function Count() As Integer
-        Return _shortcuts.Count
-    End Function
-
     Public Function GetFilePath() As String
         Return _path
     End Function
 
-    Public Function IsWritable() As Boolean
-        Return Not _locked
-    End Function
-
     ''' <summary>
-    ''' Status is the inverse of the lock, so SetWritable(False) locks the store.
-    ''' </summary>
-    Public Sub SetWritable(ByVal Status As Boolean)
-        _locked = Not Status
-    End Sub
-
-    Public Function IsDirty() As Boolean
-        Return _modified
-    End Function
-
-    Public Sub SetDirty(ByVal Status As Boolean)
-        _modified = Status
-    End Sub
-
-    ''' <summary>
-    ''' The live list. True marks the store changed; False leaves a pending change as it is.
+    ''' The live list.
     ''' </summary>
     Public Function GetShortcuts(ByVal markDirty As Boolean) As List(Of XmlShortcut)
-        If markDirty Then _modified = True
         Return _shortcuts
     End Function
 
@@ -102,7 +76,6 @@ Public NotInheritable Class ShortcutStore
                     readerSettings.XmlResolver = Nothing
                     _shortcuts = CType(xSerial.Deserialize(XmlReader.Create(FS, readerSettings)), List(Of XmlShortcut))
                 End Using
-                _modified = False
                 Return True
             Catch ex As Exception
                 ' As in SettingsStore, only Err.Number 76 is retried, once a second.
@@ -140,7 +113,6 @@ Public NotInheritable Class ShortcutStore
                 Dim xSerial As XmlSerializer = New XmlSerializer(_shortcuts.GetType)
                 xSerial.Serialize(fs, _shortcuts)
             End Using
-            _modified = False
             Return True
 
         Catch ex As Exception
@@ -155,7 +127,6 @@ Public NotInheritable Class ShortcutStore
     Public Function Add(ByVal link As XmlShortcut) As Boolean
         If _locked Then Return False
         _shortcuts.Add(link)
-        _modified = True
         Return True
     End Function
 
@@ -168,7 +139,6 @@ Public NotInheritable Class ShortcutStore
         If index < 0 Then index = _shortcuts.FindIndex(Function(item) item.Equals(link))
         If index < 0 Then Return False
         _shortcuts.RemoveAt(index)
-        _modified = True
         Return True
     End Function
 

@@ -246,6 +246,8 @@ Partial Public Class frmMain
             ' SystemEvents is static and keeps a reference to this form. Removing the handler
             ' before the fade stops RefreshLayout from running while the form closes.
             RemoveHandler SystemEvents.DisplaySettingsChanged, AddressOf RefreshLayout
+            ' A tray icon left to its finalizer stops the process from ending under a tray host.
+            TrayIcon.Dispose()
             FadeOut()
             ' Same message pumping as the fade-in. The form finishes closing only after the
             ' fade-out timer stops.

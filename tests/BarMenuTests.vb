@@ -31,18 +31,6 @@ Public Class BarMenuTests
         Return CType(_bar._flowPanel.Controls(index), CoolbarButton)
     End Function
 
-    Private Declare Function XSync Lib "libX11" (ByVal display As IntPtr, ByVal discard As Boolean) As Integer
-
-    ''' <summary>
-    ''' Waits until the X server has sent its notices of the bar's earlier moves and resizes and
-    ''' handles them: Mono takes a late notice of an older size for the user dragging the window
-    ''' and closes any open menu.
-    ''' </summary>
-    Private Shared Sub SettleWindows()
-        XSync(CType(GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("DisplayHandle", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing), IntPtr), False)
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>
     ''' Opens the bar's menu over the given button, as a right click on it does.
     ''' </summary>
@@ -93,10 +81,11 @@ Public Class BarMenuTests
     Public Sub AnEntryOfTheFolderListingBecomesAButton()
         Store().SetValue(S(-2071414437), True)
         OpenMenu(1)
-        Dim entry As ToolStripItem = _bar._browsePathMenuItem.DropDownItems.Cast(Of RecentFileMenuItem)().Single(Function(item) item.GetFullPath() = _folder.File("readme.txt"))
+        Dim entry As ToolStripItem = _bar._browsePathMenuItem.DropDownItems.Cast(Of RecentFileMenuItem)().Single(Function(item) item.GetFullPath() = _folder.File("inner"))
+        Assert.Equal("inner", entry.Text)
         ClickEntry(entry)
         CloseMenu()
-        Assert.Equal({"notes", "readme"}, ButtonTexts(_bar).Where(Function(text) Not text.Contains(IO.Path.DirectorySeparatorChar)))
+        Assert.Equal({"notes", IO.Path.GetFileName(_folder.Path), "inner"}, ButtonTexts(_bar))
         Assert.Equal(3, SavedTexts(_bar).Length)
     End Sub
 

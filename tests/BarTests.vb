@@ -1,9 +1,38 @@
 ''' <summary>
 ''' What the bar tests share: the global store and its keys, waiting with the message loop
 ''' running, finding a bar by its edge, giving a bar its shortcuts, clicking a menu entry the way
-''' the pointer does.
+''' the pointer does, where the X server has a window.
 ''' </summary>
 Friend Module BarTestSupport
+
+    Private Declare Function XSync Lib "libX11" (ByVal display As IntPtr, ByVal discard As Boolean) As Integer
+    Private Declare Function XQueryTree Lib "libX11" (ByVal display As IntPtr, ByVal window As IntPtr, ByRef root As IntPtr, ByRef parent As IntPtr, ByRef children As IntPtr, ByRef count As Integer) As Integer
+    Private Declare Function XGetGeometry Lib "libX11" (ByVal display As IntPtr, ByVal window As IntPtr, ByRef root As IntPtr, ByRef x As Integer, ByRef y As Integer, ByRef width As Integer, ByRef height As Integer, ByRef border As Integer, ByRef depth As Integer) As Integer
+
+    Private Function XDisplay() As IntPtr
+        Return CType(GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("DisplayHandle", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing), IntPtr)
+    End Function
+
+    ''' <summary>
+    ''' Waits until the X server has sent its notices of the bar's earlier moves and resizes and
+    ''' handles them: Mono takes a late notice of an older size for the user dragging the window
+    ''' and closes any open menu.
+    ''' </summary>
+    Friend Sub SettleWindows()
+        XSync(XDisplay(), False)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' The form's outer X window, which is what the user sees and clicks, on the screen.
+    ''' </summary>
+    Friend Function ScreenBounds(ByVal form As Form) As Rectangle
+        SettleWindows()
+        Dim root, parent, children As IntPtr, count, x, y, width, height, border, depth As Integer
+        XQueryTree(XDisplay(), form.Handle, root, parent, children, count)
+        XGetGeometry(XDisplay(), parent, root, x, y, width, height, border, depth)
+        Return New Rectangle(x, y, width, height)
+    End Function
 
     Friend Function Store() As SettingsStore
         Return Coolbarz.My.MyProject.Application.SettingsStore
@@ -372,6 +401,7 @@ Public Class BarLayoutTests
         Assert.True(left.Height > left.Width)
         Assert.Equal(_area.Right, right.Right)
         Assert.Equal(_area.Top, right.Top)
+        Assert.Equal({right.Bounds, bottom.Bounds}, {ScreenBounds(right), ScreenBounds(bottom)})
         Assert.True(right.Height > right.Width)
         Assert.Equal(FlowDirection.LeftToRight, top._flowPanel.FlowDirection)
         Assert.Equal(FlowDirection.TopDown, right._flowPanel.FlowDirection)
@@ -410,6 +440,16 @@ Public Class BarLayoutTests
         bar.RefreshCoolbar(True)
         Assert.False(bar._flowPanel.AutoScroll)
         Assert.True(bar.Width > _area.Width)
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyStretchedBarKeepsRoomForARightClickAndNoMore()
+        Dim bar As Coolbar = BarAt(_main, Coolbar.DockPosition.Top)
+        SetShortcuts(bar)
+        Store().SetValue(S(-2071414075), "Top")
+        bar.RefreshCoolbar(True)
+        Assert.True(bar._flowPanel.ClientSize.Width > 0 AndAlso bar._flowPanel.ClientSize.Height > 0)
+        Assert.Equal(New Rectangle(_area.Left, _area.Top, _area.Width, bar.Height), ScreenBounds(bar))
     End Sub
 
     <Fact>

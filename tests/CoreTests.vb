@@ -88,6 +88,8 @@ Public Class ShortcutTests
         Using folder As New TempFolder
             Dim fromFolder As New XmlShortcut(folder.Path)
             Assert.Equal(folder.Path, fromFolder.Target)
+            Assert.Equal(IO.Path.GetFileName(folder.Path), fromFolder.Text)
+            Assert.Equal(fromFolder.Text, New XmlShortcut(folder.Path & IO.Path.DirectorySeparatorChar).Text)
             Assert.Equal(String.Empty, fromFolder.WorkingDirectory)
 
             File.WriteAllText(folder.File("notes.txt"), "x")
@@ -97,7 +99,7 @@ Public Class ShortcutTests
 
             Dim missing As New XmlShortcut(folder.File("gone"))
             Assert.Equal(folder.File("gone"), missing.Target)
-            Assert.NotEqual(String.Empty, missing.Text)
+            Assert.Equal("gone", missing.Text)
         End Using
     End Sub
 

@@ -34,14 +34,23 @@ Public Class SettingsMenuTests
         Return file
     End Function
 
-    Private Sub Closing(ByVal action As Action)
+    ''' <summary>
+    ''' True when the closing disposed the tray icon; the program then gets one as its load sets it.
+    ''' </summary>
+    Private Function Closing(ByVal action As Action) As Boolean
+        Dim tray As NotifyIcon = _main.TrayIcon
+        Dim icon As Icon = tray.Icon
+        Dim visible As Boolean = tray.Visible
         AddHandler _main.FormClosing, AddressOf KeepOpen
         Try
             action()
         Finally
             RemoveHandler _main.FormClosing, AddressOf KeepOpen
         End Try
-    End Sub
+        If tray.Icon IsNot Nothing Then Return False
+        _main.TrayIcon = New NotifyIcon With {.Icon = icon, .Text = _main.Text, .ContextMenuStrip = _main.TrayContextMenu, .Visible = visible}
+        Return True
+    End Function
 
     <Fact>
     Public Sub RestoreDefaultsAsksThenClearsEveryStoreAndReloads()
@@ -69,6 +78,8 @@ Public Class SettingsMenuTests
         Dim folder As String = IO.Path.GetDirectoryName(Store.GetFilePath())
         Dim link As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Startup), Coolbarz.My.MyProject.Application.Info.ProductName & S(-2071416912))
         _main.ShowHintsCheckBox.Checked = True
+        ' With the log on, the closing lines must not bring the folder back.
+        _main.GetShowGridCheckBox.Checked = True
         Assert.True(IO.File.Exists(link))
         Try
             Using answerer As New DialogAnswerer(DialogResult.Yes)
@@ -91,6 +102,7 @@ Public Class SettingsMenuTests
                 bar._layout.Save(String.Empty)
             Next
             _main.ShowHintsCheckBox.Checked = False
+            _main.GetShowGridCheckBox.Checked = False
             ShowAgain()
         End Try
         Assert.True(IO.File.Exists(_main.Coolbars(3)._layout.GetFilePath()))
@@ -114,8 +126,8 @@ Public Class SettingsMenuTests
     <Fact>
     Public Sub ExitAndItsTrayTwinCloseWithoutAsking()
         Using answerer As New DialogAnswerer(DialogResult.No)
-            Closing(Sub() _main.FirstMenuItem.PerformClick())
-            Closing(Sub() _main.GetFirstMenuItem.PerformClick())
+            Assert.True(Closing(Sub() _main.FirstMenuItem.PerformClick()))
+            Assert.True(Closing(Sub() _main.GetFirstMenuItem.PerformClick()))
             Assert.Empty(answerer.Texts)
         End Using
         Assert.Equal({CloseReason.ApplicationExitCall, CloseReason.ApplicationExitCall}, _closings.ToArray())
