@@ -20,10 +20,7 @@ Public Class BarMenuTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Store().SetValue(S(-2071414437), False)
-        For Each bar As Coolbar In _main.Coolbars
-            SetShortcuts(bar)
-            bar.SetBarVisible(True)
-        Next
+        EmptyBars(_main)
         _folder.Dispose()
     End Sub
 

@@ -64,6 +64,16 @@ Friend Module BarTestSupport
     End Function
 
     ''' <summary>
+    ''' Leaves every bar without shortcuts, as the tests found it.
+    ''' </summary>
+    Friend Sub EmptyBars(ByVal main As frmMain)
+        For Each bar As Coolbar In main.Coolbars
+            SetShortcuts(bar)
+            bar.SetBarVisible(True)
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Gives the bar exactly these shortcuts, saved in its file, and builds its buttons.
     ''' </summary>
     Friend Sub SetShortcuts(ByVal bar As Coolbar, ParamArray paths As String())
@@ -514,10 +524,7 @@ Public Class BarButtonTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each bar As Coolbar In _main.Coolbars
-            SetShortcuts(bar)
-            bar.SetBarVisible(True)
-        Next
+        EmptyBars(_main)
         _folder.Dispose()
     End Sub
 
