@@ -127,12 +127,12 @@ Partial Public NotInheritable Class CoolbarButton
         Me.Margin = New Padding(0)
         Me.Padding = New Padding(0, 0, 2, 2)
 
-        ' Both paths empty marks the button as having no image. Only this branch sets the flag,
-        ' and nothing shown resets it to False.
+        ' Both paths empty marks the button as having no image; a path clears the mark.
         If Me.Link.Shortcut = String.Empty And Me.Link.Target = String.Empty Then
             changed = True
             Me.Image = Nothing
         Else
+            changed = False
             ' Icon source order is the shortcut file, then the target file or folder, then the
             ' bundled images. The stored icon always uses the True form, whatever the style.
             If File.Exists(Me.Link.Shortcut) Then

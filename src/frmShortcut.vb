@@ -39,8 +39,8 @@ Public Class frmShortcut
                 txtTextBox.SelectAll()
 
                 Me.tipInput.Active = True
-                Me.tipInput.SetToolTip(txtTextBox, "Please enter a valid and existing filename when selecting 'target'.")
-                Me.tipInput.Show("Please enter a valid and existing filename when selecting 'target'.", txtTextBox)
+                Me.tipInput.SetToolTip(txtTextBox, "Please enter a valid and existing filename when selecting 'shortcut'.")
+                Me.tipInput.Show("Please enter a valid and existing filename when selecting 'shortcut'.", txtTextBox)
                 Return False
             End If
             txtTextBox = Me.txtTarget
@@ -55,8 +55,8 @@ Public Class frmShortcut
                 txtTextBox.SelectAll()
 
                 Me.tipInput.Active = True
-                Me.tipInput.SetToolTip(txtTextBox, "Please enter a valid and existing filename when selecting 'shortcut'.")
-                Me.tipInput.Show("Please enter a valid and existing filename when selecting 'shortcut'.", txtTextBox)
+                Me.tipInput.SetToolTip(txtTextBox, "Please enter a valid and existing filename when selecting 'target'.")
+                Me.tipInput.Show("Please enter a valid and existing filename when selecting 'target'.", txtTextBox)
                 Return False
             End If
             '// autocorrect name string
@@ -66,15 +66,14 @@ Public Class frmShortcut
                 If Me.txtName.Text.Trim = String.Empty Then
                     If Me.radShortcut.Checked Then
                         If Directory.Exists(Me.txtShortcut.Text) Then
-                            ' GetDirectoryName gives the parent of a folder, e.g. "C:\Tools\Bin"
-                            ' gives "C:\Tools".
-                            Me.txtName.Text = Path.GetDirectoryName(Me.txtShortcut.Text)
+                            ' A folder gives its own name, e.g. "C:\Tools\Bin" gives "Bin".
+                            Me.txtName.Text = Path.GetFileName(Me.txtShortcut.Text.TrimEnd(Path.DirectorySeparatorChar, Path.AltDirectorySeparatorChar))
                         Else
                             Me.txtName.Text = Path.GetFileNameWithoutExtension(Me.txtShortcut.Text)
                         End If
                     Else
                         If Directory.Exists(Me.txtTarget.Text) Then
-                            Me.txtName.Text = Path.GetDirectoryName(Me.txtTarget.Text)
+                            Me.txtName.Text = Path.GetFileName(Me.txtTarget.Text.TrimEnd(Path.DirectorySeparatorChar, Path.AltDirectorySeparatorChar))
                         Else
                             Try
                                 ' Files without version data give an empty description, and the

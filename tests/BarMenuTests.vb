@@ -97,6 +97,7 @@ Public Class BarMenuTests
                                                               ' A missing target keeps the form open with a balloon on its box.
                                                               Assert.True(form.Visible)
                                                               Assert.True(form.tipInput.Active)
+                                                              Assert.EndsWith("'target'.", form.tipInput.GetToolTip(form.txtTarget))
                                                               form.txtTarget.Text = target
                                                               form.btnOk.PerformClick()
                                                           End Sub)
@@ -125,6 +126,23 @@ Public Class BarMenuTests
         End Using
         Assert.True(Button(2).GetNoImage())
         Assert.Equal("Gap", SavedTexts(_bar)(2))
+
+        ' Given a folder and a blank name, the gap takes the folder's own name and is a gap no more.
+        OpenMenu(2)
+        CloseMenu()
+        Using driver As New DialogDriver(Of frmShortcut)(Sub(form)
+                                                              form.txtName.Text = String.Empty
+                                                              form.radTarget.Checked = True
+                                                              form.txtTarget.Text = _folder.File("inner")
+                                                              form.btnOk.PerformClick()
+                                                          End Sub)
+            _bar._editItemMenuItem.PerformClick()
+            driver.Check()
+        End Using
+        Assert.Equal("Inner", SavedTexts(_bar)(2))
+        OpenMenu(2)
+        Assert.True(_bar._browseMenuItem.Available)
+        CloseMenu()
     End Sub
 
     <Fact>
