@@ -78,8 +78,8 @@ Public NotInheritable Class SettingsStore
         _modified = Status
     End Sub
 
-    Public Function GetSettings(ByVal AllowCustomTypes As Boolean) As List(Of XmlSetting)
-        _modified = AllowCustomTypes
+    Public Function GetSettings(ByVal markDirty As Boolean) As List(Of XmlSetting)
+        If markDirty Then _modified = True
         Return _settings
     End Function
 
@@ -122,14 +122,14 @@ Public NotInheritable Class SettingsStore
         While True
 
             Try
-                Dim FS As New StreamReader(_path)
-                Dim xSerial As XmlSerializer = New XmlSerializer(_settings.GetType)
-                Dim readerSettings As New XmlReaderSettings()
-                ' DTDs are skipped and no external resources are resolved while reading the file.
-                readerSettings.DtdProcessing = DtdProcessing.Ignore
-                readerSettings.XmlResolver = Nothing
-                _settings = CType(xSerial.Deserialize(XmlReader.Create(FS, readerSettings)), List(Of XmlSetting))
-                FS.Close()
+                Using FS As New StreamReader(_path)
+                    Dim xSerial As XmlSerializer = New XmlSerializer(_settings.GetType)
+                    Dim readerSettings As New XmlReaderSettings()
+                    ' DTDs are skipped and no external resources are resolved while reading the file.
+                    readerSettings.DtdProcessing = DtdProcessing.Ignore
+                    readerSettings.XmlResolver = Nothing
+                    _settings = CType(xSerial.Deserialize(XmlReader.Create(FS, readerSettings)), List(Of XmlSetting))
+                End Using
                 _modified = False
                 Return True
             Catch ex As Exception
@@ -176,10 +176,10 @@ Public NotInheritable Class SettingsStore
             End If
 
             ' False overwrites the file rather than appending to it.
-            Dim fs As New StreamWriter(FilePath, False)
-            Dim xSerial As XmlSerializer = New XmlSerializer(_settings.[GetType])
-            xSerial.Serialize(fs, _settings)
-            fs.Close()
+            Using fs As New StreamWriter(FilePath, False)
+                Dim xSerial As XmlSerializer = New XmlSerializer(_settings.[GetType])
+                xSerial.Serialize(fs, _settings)
+            End Using
             _modified = False
             Return True
 

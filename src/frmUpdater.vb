@@ -15,8 +15,8 @@ Public Class frmUpdater
     Private Const StarComment As String = "*"
     Private Const ContactMarker As String = "contact="
     Private Const ExecutableMarker As String = "notify="
-    Private Const ExecutableMD5 As String = "installer="
-    Private Const PatchFileMarker As String = "md5="
+    Private Const ExecutableMD5 As String = "md5="
+    Private Const PatchFileMarker As String = "installer="
     Private Const PatchFileMD5 As String = "installer-md5="
     Private Const OnlineHelpMarker As String = "help="
     Private Const VerMarker As String = "version="
@@ -41,7 +41,7 @@ Public Class frmUpdater
     Private Shared strActualDownloadMD5 As String
     'MD5 hash of the installer
     Private Shared strActualDownloadMD5_2 As String
-    Private Shared strLocalUserAppDataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\" & Application.CompanyName & "\" & Application.ProductName & " Updater.exe"
+    Private Shared strLocalUserAppDataPath As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName & " Updater.exe")
     Private Shared bGotNewVersion As Boolean
     Private Shared bIgnore As Boolean
     Private Shared bVersionOK As Boolean
@@ -191,9 +191,9 @@ Public Class frmUpdater
                                     ElseIf sVersionArray(I).ToLower.StartsWith(ExecutableMarker) Then
                                         strActualDownload = Replace(sVersionArray(I), ExecutableMarker, String.Empty, , , CompareMethod.Text)
                                     ElseIf sVersionArray(I).ToLower.StartsWith(ExecutableMD5) Then
-                                        strActualDownload2 = Replace(sVersionArray(I), ExecutableMD5, String.Empty, , , CompareMethod.Text)
+                                        strActualDownloadMD5 = Replace(sVersionArray(I), ExecutableMD5, String.Empty, , , CompareMethod.Text)
                                     ElseIf sVersionArray(I).ToLower.StartsWith(PatchFileMarker) Then
-                                        strActualDownloadMD5 = Replace(sVersionArray(I), PatchFileMarker, String.Empty, , , CompareMethod.Text)
+                                        strActualDownload2 = Replace(sVersionArray(I), PatchFileMarker, String.Empty, , , CompareMethod.Text)
                                     ElseIf sVersionArray(I).ToLower.StartsWith(PatchFileMD5) Then
                                         strActualDownloadMD5_2 = Replace(sVersionArray(I), PatchFileMD5, String.Empty, , , CompareMethod.Text)
                                     ElseIf sVersionArray(I).ToLower.StartsWith(OnlineHelpMarker) Then

@@ -12,6 +12,8 @@ Public Class SettingsStoreTests
             Assert.False(store.Add("WIDTH", 9))
             Assert.True(store.SetValue("Width", 7))
             Assert.True(store.IsDirty())
+            store.GetSettings(False)
+            Assert.True(store.IsDirty())
             Assert.True(store.Save(String.Empty))
 
             Dim reread As New SettingsStore(folder.File("settings.xml"))

@@ -68,6 +68,18 @@ Public Class UpdaterTests
             Check(folder, True)
             Assert.Equal(2, user.Shown)
             Assert.StartsWith("Error: Server hash is different", user.Messages(1))
+
+            ' With an installer listed and the offer to run it taken, the installer is fetched to the
+            ' updater file in the application data folder; its listed hash does not match, so it is not run.
+            Dim updaterFile As String = GetType(frmUpdater).GetField("strLocalUserAppDataPath", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Static).GetValue(Nothing)
+            File.WriteAllText(folder.File("installer.bin"), "the installer")
+            WriteUpdateFile(folder, _newer, _updater.MD5CalcFile(folder.File("download.bin")), New Uri(folder.File("installer.bin")).AbsoluteUri)
+            user.SaveAs = folder.File("third.exe")
+            user.Reply = DialogResult.Yes
+            Check(folder, True)
+            Assert.EndsWith("Run the installer now?", user.Messages(2))
+            Assert.Equal("the installer", File.ReadAllText(updaterFile))
+            Assert.StartsWith("I can't execute the patch.", user.Messages(3))
         End Using
     End Sub
 
@@ -77,11 +89,11 @@ Public Class UpdaterTests
 
     ''' <summary>
     ''' The update-information file (title, download, newest version, a dev section, release notes
-    ''' newest first), with CRLF line ends.
+    ''' newest first), with CRLF line ends. The installer's listed hash never matches.
     ''' </summary>
-    Private Sub WriteUpdateFile(ByVal folder As TempFolder, ByVal newest As Version, Optional ByVal md5 As String = "")
+    Private Sub WriteUpdateFile(ByVal folder As TempFolder, ByVal newest As Version, Optional ByVal md5 As String = "", Optional ByVal installer As String = "")
         File.WriteAllText(folder.File(UpdateFileName()), String.Join(vbCrLf, {_info.Title, New Uri(folder.File("download.bin")).AbsoluteUri, newest.ToString(),
-            "<dev>", "md5=" & md5, "help=" & New Uri(folder.Path).AbsoluteUri, "*",
+            "<dev>", "md5=" & md5, "installer=" & installer, "installer-md5=" & New String("0"c, 32), "help=" & New Uri(folder.Path).AbsoluteUri, "*",
             "<stable>", "version=" & newest.ToString(), "Notes for " & newest.ToString(), "version=" & _info.Version.ToString(), "Notes for this version", "*"}) & vbCrLf)
     End Sub
 
@@ -125,7 +137,7 @@ Public Class UpdaterTests
     ''' <summary>
     ''' Plays the user: when the update dialog opens, keeps what it shows, sets its ignore box and closes
     ''' it with Cancel, or with Download and the given file in the save dialog; keeps each message box's
-    ''' text (Mono draws it, so it is read from the box) and answers it with No.
+    ''' text (Mono draws it, so it is read from the box) and answers it with Reply.
     ''' </summary>
     Private NotInheritable Class UpdateUser
         Implements IDisposable
@@ -135,6 +147,7 @@ Public Class UpdaterTests
         Private _answered As Boolean
         Public Ignore As Boolean
         Public SaveAs As String
+        Public Reply As DialogResult = DialogResult.No
         Public Shown As Integer
         Public NewVersion, Notes As String
         Public IgnoreOffered As Boolean
@@ -161,7 +174,7 @@ Public Class UpdaterTests
             For Each form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
                 If form.Modal AndAlso form.GetType().Name.Contains("MessageBox") Then
                     Messages.Add(CStr(form.GetType().GetField("msgbox_text", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).GetValue(form)))
-                    form.DialogResult = DialogResult.No
+                    form.DialogResult = Reply
                 ElseIf form.Modal AndAlso form.Text = _updater.dlgSave.Title AndAlso form.AcceptButton IsNot Nothing Then
                     Descendants(form).OfType(Of ComboBox)().First(Function(box) box.Text = _updater.dlgSave.FileName).Text = SaveAs
                     form.AcceptButton.PerformClick()
