@@ -20,6 +20,9 @@ Partial Public Class Coolbar
         ' Layout stays suspended while every button is removed and recreated, and it is resumed
         ' once at the end.
         Me.GetFlowPanel().SuspendLayout()
+        For Each button As Control In Me.GetFlowPanel().Controls.Cast(Of Control)().ToArray()
+            button.Dispose()
+        Next
         Me.GetFlowPanel().Controls.Clear()
 
         Dim MessageArray(4) As String

@@ -409,6 +409,7 @@ Partial Public Class Coolbar
                 ' user answers Yes.
                 _layout.Remove(cbButton.Link)
                 GetFlowPanel().Controls.Remove(Me.ActiveControl)
+                cbButton.Dispose()
                 ResizeButtons()
                 ResizeCoolbar(False)
                 SaveShortcuts()
@@ -448,6 +449,8 @@ Partial Public Class Coolbar
                 ElseIf IO.File.Exists(xsSC.Target) Then
                     'Use the target instead
                     strOpen = xsSC.Target
+                Else
+                    Throw New Exception(StringTable.GetString(-2071417019))
                 End If
 
                 ' The chosen path is passed as an argument between two table strings, not started
@@ -503,6 +506,9 @@ Partial Public Class Coolbar
                 _layout.GetShortcuts(True).Clear()
                 ' Layout is suspended so removing all controls causes a single layout pass.
                 GetFlowPanel().SuspendLayout()
+                For Each button As Control In GetFlowPanel().Controls.Cast(Of Control)().ToArray()
+                    button.Dispose()
+                Next
                 GetFlowPanel().Controls.Clear()
                 GetFlowPanel().ResumeLayout(True)
                 ResizeCoolbar(False)

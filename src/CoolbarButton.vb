@@ -152,8 +152,11 @@ Partial Public NotInheritable Class CoolbarButton
                     Me.Image = AppResources.CoolbarzLarge()
                 End If
 
-                ' The stored icon is built from the mini image even for large styles.
-                Me.SetIcon(Icon.FromHandle(AppResources.CoolbarzMini().GetHicon()))
+                ' The stored icon is built from the mini image even for large styles. It is a copy,
+                ' so the handle it is made from is destroyed at once.
+                Dim iconHandle As IntPtr = AppResources.CoolbarzMini().GetHicon()
+                Me.SetIcon(CType(Icon.FromHandle(iconHandle).Clone(), Icon))
+                ShellNativeMethods.DestroyIcon(iconHandle)
             End If
         End If
         Try

@@ -30,6 +30,7 @@ Partial Public NotInheritable Class RecentFileMenuItem
         If IO.Directory.Exists(f_Path_Item) = True OrElse IO.File.Exists(f_Path_Item) = True Then m_Ico_Item = IconFromFilePath(f_Path_Item, True)
         If IsNothing(m_Ico_Item) = False Then
             Me.Image = m_Ico_Item.ToBitmap
+            m_Ico_Item.Dispose()
         Else
             Me.Image = AppResources.DefaultIcon
         End If

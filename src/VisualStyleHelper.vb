@@ -27,6 +27,7 @@ Friend Module VisualStyleHelper
                             ' Visual styles need comctl32 major version 6 or later, and themes
                             ' active both system-wide and for this application.
                             If dvi.MajorVersion > 5 Then
+                                FreeLibrary(hModule)
                                 IsVisualStyleSupported = True
                                 Exit Function
                             End If

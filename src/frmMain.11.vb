@@ -219,10 +219,10 @@ Partial Public Class frmMain
                 ' Each Value setter throws if the number is outside that control's
                 ' Minimum..Maximum. Controls assigned before the failing one keep the new value.
                 ' The message reports only the first control's bounds.
-                Me.GetDepthNumeric.Value = Val(input)
-                Me.GetMarginNumeric.Value = Val(input)
-                Me.GetWidthNumeric.Value = Val(input)
-                Me.GetHeightNumeric.Value = Val(input)
+                Me.GetDepthNumeric.Value = CDec(input)
+                Me.GetMarginNumeric.Value = CDec(input)
+                Me.GetWidthNumeric.Value = CDec(input)
+                Me.GetHeightNumeric.Value = CDec(input)
                 Exit Do
             Catch ex As Exception
                 MsgBox("Cannot set out of bounds value, please note the following before continuing:" + vbNewLine + _
@@ -243,10 +243,10 @@ Partial Public Class frmMain
                 If Not IsNumeric(input) Then
                     Throw New Exception("Please enter a valid number value...only.")
                 End If
-                Me.SetOffsetNumeric.Value = Val(input)
-                Me.GetThresholdNumeric.Value = Val(input)
-                Me.GetOpacityNumeric.Value = Val(input)
-                Me.GetSpacingNumeric.Value = Val(input)
+                Me.SetOffsetNumeric.Value = CDec(input)
+                Me.GetThresholdNumeric.Value = CDec(input)
+                Me.GetOpacityNumeric.Value = CDec(input)
+                Me.GetSpacingNumeric.Value = CDec(input)
                 Exit Do
             Catch ex As Exception
                 MsgBox("Cannot set out of bounds value, please note the following before continuing:" + vbNewLine + _
@@ -268,10 +268,10 @@ Partial Public Class frmMain
                 If Not IsNumeric(input) Then
                     Throw New Exception("Please enter a valid number value...only.")
                 End If
-                Me.GetPaddingNumeric.Value = Val(input)
-                Me.GetBorderNumeric.Value = Val(input)
-                Me.GetRadiusNumeric.Value = Val(input)
-                Me.SetCornerNumeric.Value = Val(input)
+                Me.GetPaddingNumeric.Value = CDec(input)
+                Me.GetBorderNumeric.Value = CDec(input)
+                Me.GetRadiusNumeric.Value = CDec(input)
+                Me.SetCornerNumeric.Value = CDec(input)
                 Exit Do
             Catch ex As Exception
                 MsgBox("Cannot set out of bounds value, please note the following before continuing:" + vbNewLine + _
@@ -296,10 +296,10 @@ Partial Public Class frmMain
                 If Not IsNumeric(input) Then
                     Throw New Exception("Please enter a valid number value...only.")
                 End If
-                Me.FourthNumericUpDown.Value = Val(input)
-                Me.FifthNumericUpDown.Value = Val(input)
-                Me.SecondNumericUpDown.Value = Val(input)
-                Me.ThirdNumericUpDown.Value = Val(input)
+                Me.FourthNumericUpDown.Value = CDec(input)
+                Me.FifthNumericUpDown.Value = CDec(input)
+                Me.SecondNumericUpDown.Value = CDec(input)
+                Me.ThirdNumericUpDown.Value = CDec(input)
                 Exit Do
             Catch ex As Exception
                 MsgBox("Cannot set out of bounds value, please note the following before continuing:" + vbNewLine + _
