@@ -346,6 +346,7 @@ Public Class frmArrange
 
                     .crThis.GetFlowPanel().Controls.Remove(crButton)
                     .ButtonList.Items.Remove(i)
+                    crButton.Dispose()
                 Next
 
                 .crThis.GetFlowPanel().ResumeLayout(True)
