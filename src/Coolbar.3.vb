@@ -44,11 +44,11 @@ Partial Public Class Coolbar
                     Dim inCorner As Boolean = False
                     Select Case _dockPosition
                         Case DockPosition.Top
-                            If (My.Forms.frmMain.LogCheckBox.Checked AndAlso IsInTopLeftZone(location)) OrElse (My.Forms.frmMain.ShowHiddenCheckBox.Checked AndAlso IsInTopRightZone(location)) Then inCorner = True
+                            If (My.Forms.frmMain.chkProtectTopLeft.Checked AndAlso IsInTopLeftZone(location)) OrElse (My.Forms.frmMain.chkProtectTopRight.Checked AndAlso IsInTopRightZone(location)) Then inCorner = True
                         Case DockPosition.Left
-                            If My.Forms.frmMain.LogCheckBox.Checked AndAlso IsInTopLeftZone(location) Then inCorner = True
+                            If My.Forms.frmMain.chkProtectTopLeft.Checked AndAlso IsInTopLeftZone(location) Then inCorner = True
                         Case DockPosition.Right
-                            If My.Forms.frmMain.ShowHiddenCheckBox.Checked AndAlso IsInTopRightZone(location) Then inCorner = True
+                            If My.Forms.frmMain.chkProtectTopRight.Checked AndAlso IsInTopRightZone(location) Then inCorner = True
                     End Select
                     ' Reaching a checked corner calls SetBarVisible(True), which always hides a
                     ' visible bar at once, with no fade and no delay.
@@ -101,8 +101,8 @@ Partial Public Class Coolbar
                         If location.Y > .Top + .Height Then Return True
                         If (location.X < _barLeft) OrElse (location.X > (_barLeft + _barWidth)) Then Return True
                     End If
-                    If My.Forms.frmMain.LogCheckBox.Checked AndAlso IsInTopLeftZone(location) Then Return Not inside
-                    If My.Forms.frmMain.ShowHiddenCheckBox.Checked AndAlso IsInTopRightZone(location) Then Return Not inside
+                    If My.Forms.frmMain.chkProtectTopLeft.Checked AndAlso IsInTopLeftZone(location) Then Return Not inside
+                    If My.Forms.frmMain.chkProtectTopRight.Checked AndAlso IsInTopRightZone(location) Then Return Not inside
                     Return inside
                 Case DockPosition.Bottom
                     If inside Then
@@ -123,7 +123,7 @@ Partial Public Class Coolbar
                         If location.X > .Left + .Width - 1 OrElse (location.X < .Left) Then Return True
                         If (location.Y < _barTop) OrElse (location.Y > _barTop + _barHeight) Then Return True
                     End If
-                    If My.Forms.frmMain.LogCheckBox.Checked AndAlso IsInTopLeftZone(location) Then
+                    If My.Forms.frmMain.chkProtectTopLeft.Checked AndAlso IsInTopLeftZone(location) Then
                         Return Not inside
                     Else
                         Return inside
@@ -136,7 +136,7 @@ Partial Public Class Coolbar
                         If (location.X < .Left) OrElse location.X > .Left + .Width Then Return True 'Not in X or Y
                         If (location.Y < _barTop) OrElse (location.Y > _barTop + _barHeight) Then Return True
                     End If
-                    If My.Forms.frmMain.ShowHiddenCheckBox.Checked AndAlso IsInTopRightZone(location) Then
+                    If My.Forms.frmMain.chkProtectTopRight.Checked AndAlso IsInTopRightZone(location) Then
                         Return Not inside
                     Else
                         Return inside
@@ -180,7 +180,7 @@ Partial Public Class Coolbar
             Return True
         ElseIf Me.Visible AndAlso Me.GetFirstTimer.Enabled = False Then
             Return True
-        ElseIf Not My.Forms.frmMain.PreviewCheckBox.Checked Then
+        ElseIf Not My.Forms.frmMain.chkAlwaysAccessible.Checked Then
             ' No foreground window counts as focus being outside.
             Dim foreground As Integer = CInt(NativeMethods.GetForegroundWindow()) : If foreground = 0 Then Return True
             If foreground = My.Forms.frmMain.Handle Then Return True

@@ -247,8 +247,8 @@ Partial Public NotInheritable Class CoolbarButton
 
             ' The enabled timer is the repeat-launch guard. It is switched on before StartLaunch,
             ' so a launch that throws still blocks further clicks.
-            If My.Forms.frmMain.RefreshTimer2.Enabled = False Then
-                My.Forms.frmMain.RefreshTimer2.Enabled = True
+            If My.Forms.frmMain.tmrDoubleClick.Enabled = False Then
+                My.Forms.frmMain.tmrDoubleClick.Enabled = True
                 Me.Link.StartLaunch()
             End If
         Catch Ex As Exception

@@ -9,7 +9,7 @@ Partial Public Class frmMain
 
 #Region " Alignment & Side Menu checkboxes "
 
-    Private Sub SyncToolbarSelection(ByVal sender As Object, ByVal e As EventArgs) Handles NinthCheckBox.CheckedChanged, TenthCheckBox.CheckedChanged, SeventhCheckBox.CheckedChanged, EighthCheckBox.CheckedChanged
+    Private Sub SyncToolbarSelection(ByVal sender As Object, ByVal e As EventArgs) Handles chkAlwaysVisibleLeft.CheckedChanged, chkAlwaysVisibleTop.CheckedChanged, chkAlwaysVisibleRight.CheckedChanged, chkAlwaysVisibleBottom.CheckedChanged
         Try
             Cursor = Cursors.WaitCursor
 
@@ -54,7 +54,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SyncToolbarSelectionByEnd(ByVal sender As Object, ByVal e As EventArgs) Handles EleventhCheckBox.CheckedChanged, TwelfthCheckBox.CheckedChanged, FifthCheckBox.CheckedChanged, SixthCheckBox.CheckedChanged
+    Private Sub SyncToolbarSelectionByEnd(ByVal sender As Object, ByVal e As EventArgs) Handles chkTopmostLeft.CheckedChanged, chkTopmostTop.CheckedChanged, chkTopmostRight.CheckedChanged, chkTopmostBottom.CheckedChanged
         Try
             Cursor = Cursors.WaitCursor
 
@@ -92,25 +92,25 @@ Partial Public Class frmMain
 
 #Region " Unsorted "
 
-    Private Sub SaveOptionOne(ByVal sender As Object, ByVal e As EventArgs) Handles LogCheckBox.CheckedChanged
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413946), LogCheckBox.Checked)
+    Private Sub SaveOptionOne(ByVal sender As Object, ByVal e As EventArgs) Handles chkProtectTopLeft.CheckedChanged
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413946), chkProtectTopLeft.Checked)
     End Sub
 
-    Private Sub SaveOptionTwo(ByVal sender As Object, ByVal e As EventArgs) Handles ShowHiddenCheckBox.CheckedChanged
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413925), ShowHiddenCheckBox.Checked)
+    Private Sub SaveOptionTwo(ByVal sender As Object, ByVal e As EventArgs) Handles chkProtectTopRight.CheckedChanged
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413925), chkProtectTopRight.Checked)
     End Sub
 
-    Private Sub SaveOptionThree(ByVal sender As Object, ByVal e As EventArgs) Handles PreviewCheckBox.CheckedChanged
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414358), PreviewCheckBox.Checked)
+    Private Sub SaveOptionThree(ByVal sender As Object, ByVal e As EventArgs) Handles chkAlwaysAccessible.CheckedChanged
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414358), chkAlwaysAccessible.Checked)
     End Sub
 
-    Private Sub ConfirmApplyShellLaunch(ByVal sender As Object, ByVal e As EventArgs) Handles AutoSaveCheckBox2.CheckedChanged
+    Private Sub ConfirmApplyShellLaunch(ByVal sender As Object, ByVal e As EventArgs) Handles chkLaunchShellShortcuts.CheckedChanged
         Try
             Cursor = Cursors.WaitCursor
 
             ' The choice is saved before the prompt. Answering No keeps the new setting but leaves
             ' existing shortcuts unchanged.
-            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414461), AutoSaveCheckBox2.Checked)
+            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414461), chkLaunchShellShortcuts.Checked)
 
             ' When ErrorLogger.ConfirmExit is True, the setting is saved with no prompt and no
             ' shortcut is touched.
@@ -118,7 +118,7 @@ Partial Public Class frmMain
             If Not showWarning Then Return
 
             Dim message As String = String.Empty
-            If AutoSaveCheckBox2.Checked Then
+            If chkLaunchShellShortcuts.Checked Then
                 message = StringTable.GetString(-2071404188)
             Else
                 message = StringTable.GetString(-2071404259)
@@ -133,7 +133,7 @@ Partial Public Class frmMain
                             ' The extension is compared in lower case, and only links whose file
                             ' still exists are changed.
                             If link.Shortcut.ToLower.EndsWith(StringTable.GetString(-2071416912)) AndAlso File.Exists(link.Shortcut) Then
-                                link.LaunchShellShortcut = AutoSaveCheckBox2.Checked
+                                link.LaunchShellShortcut = chkLaunchShellShortcuts.Checked
                             End If
                         Next
                         ' Every toolbar's layout is written back, even when none of its links
@@ -153,32 +153,32 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SaveOptionFour(ByVal sender As Object, ByVal e As EventArgs) Handles GetEnableCheckBox.CheckedChanged
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414437), GetEnableCheckBox.Checked)
+    Private Sub SaveOptionFour(ByVal sender As Object, ByVal e As EventArgs) Handles chkFolderParsingMenu.CheckedChanged
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414437), chkFolderParsingMenu.Checked)
     End Sub
 
-    Private Sub SaveOptionAndReset(ByVal sender As Object, ByVal e As EventArgs) Handles ShowHintsCheckBox.CheckedChanged
+    Private Sub SaveOptionAndReset(ByVal sender As Object, ByVal e As EventArgs) Handles chkStartWithWindows.CheckedChanged
         Cursor = Cursors.WaitCursor
 
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414677), ShowHintsCheckBox.Checked)
-        ErrorLogger.Reset(ShowHintsCheckBox.Checked)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414677), chkStartWithWindows.Checked)
+        ErrorLogger.Reset(chkStartWithWindows.Checked)
 
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub SaveOptionFive(ByVal sender As Object, ByVal e As EventArgs) Handles GetSecondCheckBox.CheckedChanged
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414780), GetSecondCheckBox.Checked)
+    Private Sub SaveOptionFive(ByVal sender As Object, ByVal e As EventArgs) Handles chkStartHidden.CheckedChanged
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414780), chkStartHidden.Checked)
     End Sub
 
-    Private Sub SaveOptionSix(ByVal sender As Object, ByVal e As EventArgs) Handles EnableCheckBox.CheckedChanged
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414766), EnableCheckBox.Checked)
+    Private Sub SaveOptionSix(ByVal sender As Object, ByVal e As EventArgs) Handles chkUpdates.CheckedChanged
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414766), chkUpdates.Checked)
     End Sub
 
-    Private Sub CheckForUpdatesClick(ByVal sender As Object, ByVal e As EventArgs) Handles TitleLabel2.Click
+    Private Sub CheckForUpdatesClick(ByVal sender As Object, ByVal e As EventArgs) Handles lblCheckUpdate.Click
         My.Forms.frmUpdater.CheckUpdates(True, False)
     End Sub
 
-    Private Sub ResetStoredPath(ByVal sender As Object, ByVal e As EventArgs) Handles InfoLabel2.Click
+    Private Sub ResetStoredPath(ByVal sender As Object, ByVal e As EventArgs) Handles lblClearIgnoredVersions.Click
         Try
             Cursor = Cursors.WaitCursor
 
@@ -206,17 +206,17 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SaveActiveOption(ByVal sender As Object, ByVal e As EventArgs) Handles AutoStartCheckBox.CheckedChanged
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414306), AutoStartCheckBox.Checked)
+    Private Sub SaveActiveOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkShowTooltips.CheckedChanged
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414306), chkShowTooltips.Checked)
 
         ' The hint tooltip is active only while this option is checked.
-        Me.GetHintToolTip.Active = AutoStartCheckBox.Checked
+        Me.tipInfo.Active = chkShowTooltips.Checked
     End Sub
 
-    Private Sub SaveVisibleOption(ByVal sender As Object, ByVal e As EventArgs) Handles GetFirstCheckBox.CheckedChanged
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414335), GetFirstCheckBox.Checked)
+    Private Sub SaveVisibleOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkShowTrayIcon.CheckedChanged
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414335), chkShowTrayIcon.Checked)
 
-        Me.TrayIcon.Visible = GetFirstCheckBox.Checked
+        Me.TrayIcon.Visible = chkShowTrayIcon.Checked
     End Sub
 
     Private Sub ApplyMainTimerInterval(ByVal sender As Object, ByVal e As EventArgs) Handles IntervalUpDown.ValueChanged
@@ -228,7 +228,7 @@ Partial Public Class frmMain
             ' The value is stored before it is applied. An interval of zero or less makes the
             ' timer throw, and then the stored value is one that was never applied.
             My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414278), CInt(IntervalUpDown.Value))
-            RefreshTimer3.Interval = CInt(IntervalUpDown.Value)
+            tmrDesktopActive.Interval = CInt(IntervalUpDown.Value)
 
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071403605) & ex.Message
@@ -237,31 +237,31 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SaveAndApplyFlagOption(ByVal sender As Object, ByVal e As EventArgs) Handles ShowIconsCheck.CheckedChanged
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414377), ShowIconsCheck.Checked)
+    Private Sub SaveAndApplyFlagOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkReducePhysicalRam.CheckedChanged
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414377), chkReducePhysicalRam.Checked)
 
-        ErrorLogger.IsCompact = ShowIconsCheck.Checked
+        ErrorLogger.IsCompact = chkReducePhysicalRam.Checked
         If ErrorLogger.IsCompact Then ErrorLogger.ApplyCompact()
     End Sub
 
-    Private Sub UpdateMemoryTooltip(ByVal sender As Object, ByVal e As EventArgs) Handles GetLimitUpDown.ValueChanged
+    Private Sub UpdateMemoryTooltip(ByVal sender As Object, ByVal e As EventArgs) Handles numLogSize.ValueChanged
         ' The limit is shown in three scales. For example, 2097152 shows as 2097152, 2048 and 2.
-        Dim tip As String = Format(GetLimitUpDown.Value, StringTable.GetString(-2071403696)) & _
+        Dim tip As String = Format(numLogSize.Value, StringTable.GetString(-2071403696)) & _
             StringTable.GetString(-2071403666) & _
-            Format(CDbl(GetLimitUpDown.Value) / 1024, StringTable.GetString(-2071403696)) & _
+            Format(CDbl(numLogSize.Value) / 1024, StringTable.GetString(-2071403696)) & _
             StringTable.GetString(-2071403650) & _
-            Format(CDbl(GetLimitUpDown.Value) / 1048576, StringTable.GetString(-2071403696)) & _
+            Format(CDbl(numLogSize.Value) / 1048576, StringTable.GetString(-2071403696)) & _
             StringTable.GetString(-2071403775)
-        GetHintToolTip.SetToolTip(GetHintLabel2, tip)
+        tipInfo.SetToolTip(lblLogSizeUnit, tip)
 
         ' The tooltip above is refreshed even while saving is suspended.
         If ErrorLogger.SaveWindowState Then Return
 
         Try
-            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414514), CInt(GetLimitUpDown.Value))
+            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414514), CInt(numLogSize.Value))
             ' CInt throws OverflowException for a value above Integer.MaxValue; the Catch reports
             ' it.
-            ErrorLogger.MaxCacheBytes = CInt(GetLimitUpDown.Value)
+            ErrorLogger.MaxCacheBytes = CInt(numLogSize.Value)
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071403753) & ex.Message
             ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
@@ -269,46 +269,46 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SaveFlagOption(ByVal sender As Object, ByVal e As EventArgs) Handles GetShowGridCheckBox.CheckedChanged
+    Private Sub SaveFlagOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkLogInfo.CheckedChanged
         If ErrorLogger.SaveWindowState Then Return
 
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414413), GetShowGridCheckBox.Checked)
-        ErrorLogger.IsDirty = GetShowGridCheckBox.Checked
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414413), chkLogInfo.Checked)
+        ErrorLogger.IsDirty = chkLogInfo.Checked
     End Sub
 
-    Private Sub SaveCompactOption(ByVal sender As Object, ByVal e As EventArgs) Handles GetRightRadio.CheckedChanged, GetLeftRadio.CheckedChanged
+    Private Sub SaveCompactOption(ByVal sender As Object, ByVal e As EventArgs) Handles radLogDate.CheckedChanged, radLogClear.CheckedChanged
         ' Also skipped while ErrorLogger.StartMinimized is True.
         If ErrorLogger.SaveWindowState OrElse ErrorLogger.StartMinimized Then Return
 
         ' Both radio states are stored, so the two settings always agree with each other.
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414512), GetRightRadio.Checked)
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414486), GetLeftRadio.Checked)
-        ErrorLogger.ShowStatusBar = GetRightRadio.Checked
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414512), radLogDate.Checked)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414486), radLogClear.Checked)
+        ErrorLogger.ShowStatusBar = radLogDate.Checked
     End Sub
 
-    Private Sub ToggleDependentControls(ByVal sender As Object, ByVal e As EventArgs) Handles AutoSaveCheckBox.CheckedChanged
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413679), AutoSaveCheckBox.Checked)
+    Private Sub ToggleDependentControls(ByVal sender As Object, ByVal e As EventArgs) Handles chkFadeToolbars.CheckedChanged
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413679), chkFadeToolbars.Checked)
 
         ' The dependent groups and the fade checkbox are usable only while this option is checked.
-        Me.GetOptionsGroup.Enabled = AutoSaveCheckBox.Checked
-        GetActionsGroup.Enabled = AutoSaveCheckBox.Checked
-        SecondGroupBox.Enabled = AutoSaveCheckBox.Checked
-        FadeDialogCheckBox.Enabled = AutoSaveCheckBox.Checked
+        Me.gbFadeIn.Enabled = chkFadeToolbars.Checked
+        gbFadeOut.Enabled = chkFadeToolbars.Checked
+        gbTransparency.Enabled = chkFadeToolbars.Checked
+        FadeDialogCheckBox.Enabled = chkFadeToolbars.Checked
     End Sub
 
     Private Sub SaveEnabledOption(ByVal sender As Object, ByVal e As EventArgs) Handles FadeDialogCheckBox.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413651), FadeDialogCheckBox.Checked)
     End Sub
 
-    Private Sub ApplyToolbarTimerInterval(ByVal sender As Object, ByVal e As EventArgs) Handles DelaySpinner.ValueChanged
+    Private Sub ApplyToolbarTimerInterval(ByVal sender As Object, ByVal e As EventArgs) Handles numFadeInTimer.ValueChanged
         If ErrorLogger.SaveWindowState Then Return
 
         Try
-            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413638), CInt(DelaySpinner.Value))
-            FadeInTimer.Interval = CInt(DelaySpinner.Value)
+            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413638), CInt(numFadeInTimer.Value))
+            FadeInTimer.Interval = CInt(numFadeInTimer.Value)
             ' Every open toolbar gets the same delay as the form's own timer.
             For i As Integer = 0 To Coolbars.Length - 1
-                Coolbars(i).GetFirstTimer.Interval = CInt(DelaySpinner.Value)
+                Coolbars(i).GetFirstTimer.Interval = CInt(numFadeInTimer.Value)
             Next
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071403717) & ex.Message
@@ -317,17 +317,17 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ApplyToolbarAnimationInterval(ByVal sender As Object, ByVal e As EventArgs) Handles LevelSpinner.ValueChanged
+    Private Sub ApplyToolbarAnimationInterval(ByVal sender As Object, ByVal e As EventArgs) Handles numFadeOutTimer.ValueChanged
         If ErrorLogger.SaveWindowState Then Return
 
         Try
-            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413706), CInt(LevelSpinner.Value))
+            My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413706), CInt(numFadeOutTimer.Value))
 
-            FadeOutTimer.Interval = CInt(LevelSpinner.Value)
+            FadeOutTimer.Interval = CInt(numFadeOutTimer.Value)
 
             ' Every open toolbar gets the same interval as the form's fade timer.
             For i As Integer = 0 To Coolbars.Length - 1
-                Coolbars(i).GetSecondTimer.Interval = CInt(LevelSpinner.Value)
+                Coolbars(i).GetSecondTimer.Interval = CInt(numFadeOutTimer.Value)
             Next
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071403296) & ex.Message
@@ -336,25 +336,25 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SetPrimaryOpacity(ByVal sender As Object, ByVal e As EventArgs) Handles BalanceTrackBar.Scroll
+    Private Sub SetPrimaryOpacity(ByVal sender As Object, ByVal e As EventArgs) Handles tbFadeInInterval.Scroll
         ' The slider works in permille. For example, 500 gives 0.5, shown as 50.
-        ErrorLogger.ScrollSpeed = BalanceTrackBar.Value / 1000
+        ErrorLogger.ScrollSpeed = tbFadeInInterval.Value / 1000
         FadeStep = ErrorLogger.ScrollSpeed
-        FooterLabel.Text = CStr(ErrorLogger.ScrollSpeed * 100) & StringTable.GetString(-2071403372)
+        lblFadeInInterval.Text = CStr(ErrorLogger.ScrollSpeed * 100) & StringTable.GetString(-2071403372)
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413742), ErrorLogger.ScrollSpeed)
     End Sub
 
-    Private Sub SetSecondaryOpacity(ByVal sender As Object, ByVal e As EventArgs) Handles VolumeTrackBar.Scroll
-        ErrorLogger.ZoomLevel = VolumeTrackBar.Value / 1000
+    Private Sub SetSecondaryOpacity(ByVal sender As Object, ByVal e As EventArgs) Handles tbFadeOutInterval.Scroll
+        ErrorLogger.ZoomLevel = tbFadeOutInterval.Value / 1000
         SecondaryOpacity = ErrorLogger.ZoomLevel
-        SubtitleLabel.Text = CStr(ErrorLogger.ZoomLevel * 100) & StringTable.GetString(-2071403372)
+        lblFadeOutInterval.Text = CStr(ErrorLogger.ZoomLevel * 100) & StringTable.GetString(-2071403372)
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413299), ErrorLogger.ZoomLevel)
     End Sub
 
-    Private Sub ApplyToolbarOpacity(ByVal sender As Object, ByVal e As EventArgs) Handles VolumeTrackBar2.Scroll
+    Private Sub ApplyToolbarOpacity(ByVal sender As Object, ByVal e As EventArgs) Handles tbMaxOpacity.Scroll
         ' This slider works in percent. For example, 85 gives 0.85.
-        ErrorLogger.OpacityLevel = VolumeTrackBar2.Value / 100
-        SecondGroupBox.Text = StringTable.GetString(-2071403364) & CStr(ErrorLogger.OpacityLevel * 100) & StringTable.GetString(-2071403372)
+        ErrorLogger.OpacityLevel = tbMaxOpacity.Value / 100
+        gbTransparency.Text = StringTable.GetString(-2071403364) & CStr(ErrorLogger.OpacityLevel * 100) & StringTable.GetString(-2071403372)
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413280), ErrorLogger.OpacityLevel)
 
         For Each toolbar As Coolbar In Coolbars
@@ -366,7 +366,7 @@ Partial Public Class frmMain
             Then
                 ' The refresh flag is replaced by the checkbox state. Once it is cleared, a
                 ' toolbar is only updated again here while it auto-hides.
-                toolbar._isRefreshing2 = DebugCheckBox.Checked
+                toolbar._isRefreshing2 = chkPreviewCoolbars.Checked
                 ' Subtracting 0.0001 keeps the toolbar just under full opacity, so a slider at 100
                 ' gives 0.9999 rather than 1.0.
                 toolbar.Opacity = ErrorLogger.OpacityLevel - 0.0001

@@ -4,13 +4,13 @@ Partial Public Class frmMain
 
 #Region "For TransColor..."
 
-    Private Sub ApplyCheckedState(ByVal sender As Object, ByVal e As EventArgs) Handles DebugCheckBox.CheckedChanged
+    Private Sub ApplyCheckedState(ByVal sender As Object, ByVal e As EventArgs) Handles chkPreviewCoolbars.CheckedChanged
         For Each bar In Coolbars
             ' This flag follows the checkbox on every bar, whether or not the bar is shown below.
-            bar._isRefreshing2 = DebugCheckBox.Checked
+            bar._isRefreshing2 = chkPreviewCoolbars.Checked
             ' A bar is shown only while the box is checked and the bar is enabled. It must also be
             ' hidden or have its second timer running.
-            If (DebugCheckBox.Checked AndAlso Not (bar.Visible AndAlso Not bar.GetSecondTimer.Enabled)) Then
+            If (chkPreviewCoolbars.Checked AndAlso Not (bar.Visible AndAlso Not bar.GetSecondTimer.Enabled)) Then
                 If (bar.Enabled) Then
                     bar.ShowBar()
                 End If
@@ -18,8 +18,8 @@ Partial Public Class frmMain
         Next
     End Sub
 
-    Private Sub DisableAndFadeOut(ByVal sender As Object, ByVal e As EventArgs) Handles ApplyButton.Click
-        Me.DebugCheckBox.Checked = False
+    Private Sub DisableAndFadeOut(ByVal sender As Object, ByVal e As EventArgs) Handles btnHide.Click
+        Me.chkPreviewCoolbars.Checked = False
         ' Pending store changes are saved only when something changed, and before the window fades
         ' out.
         If (My.Application.SettingsStore.IsDirty()) Then
@@ -37,12 +37,12 @@ Partial Public Class frmMain
     '---- For Texts
 
     Private Sub UpdateStatusText()
-        Me.GetCaptionLabel.Text = "alarm set for " & AppSettings.AlarmTime
+        Me.lblPrimaryDisplay.Text = "alarm set for " & AppSettings.AlarmTime
         ' One is added to DaysLeft before display, so 0 shows as "to be completed in 1".
-        Me.GetValueLabel.Text = "to be completed in " & (AppSettings.DaysLeft + 1)
+        Me.lblDisplayCount.Text = "to be completed in " & (AppSettings.DaysLeft + 1)
     End Sub
 
-    Private Sub RefreshWindowInfo(ByVal sender As Object, ByVal e As EventArgs) Handles StatusTimer.Tick
+    Private Sub RefreshWindowInfo(ByVal sender As Object, ByVal e As EventArgs) Handles tmrGetCursorPos.Tick
         ' Static locals keep their values between polls, so one CoolbarState is reused instead of
         ' being created on each call.
         Static CursorPoint As NativeMethods.CoolbarState = New NativeMethods.CoolbarState()
@@ -54,23 +54,23 @@ Partial Public Class frmMain
         WindowUnderCursor = "Relative to Screen Control: " & Hex(NativeMethods.WindowFromPoint(CursorPoint).ToInt32())
         ' Labels are assigned only when the text differs, so an unchanged label is left alone on
         ' each poll.
-        If ForegroundWindowHandle <> StatusLabel.Text Then
-            StatusLabel.Text = ForegroundWindowHandle
+        If ForegroundWindowHandle <> lblActiveWin.Text Then
+            lblActiveWin.Text = ForegroundWindowHandle
         End If
-        If WindowUnderCursor <> GetInfoLabel.Text Then
-            GetInfoLabel.Text = WindowUnderCursor
+        If WindowUnderCursor <> lblCursorWin.Text Then
+            lblCursorWin.Text = WindowUnderCursor
         End If
     End Sub
 
 
-    Private Sub StopPollTimer(ByVal sender As Object, ByVal e As EventArgs) Handles RefreshTimer2.Tick
-        Me.RefreshTimer2.Enabled = False
+    Private Sub StopPollTimer(ByVal sender As Object, ByVal e As EventArgs) Handles tmrDoubleClick.Tick
+        Me.tmrDoubleClick.Enabled = False
     End Sub
 
-    Private Sub DisableAndRunSafely(ByVal sender As Object, ByVal e As EventArgs) Handles RefreshTimer.Tick
+    Private Sub DisableAndRunSafely(ByVal sender As Object, ByVal e As EventArgs) Handles tmrDisplayChanged.Tick
         ' The timer is stopped before hiding, so no further tick runs. Any error from hiding the
         ' bars is ignored.
-        Me.RefreshTimer.Enabled = False
+        Me.tmrDisplayChanged.Enabled = False
         Try
             Me.HideCoolbars()
         Catch
@@ -80,14 +80,14 @@ Partial Public Class frmMain
     ''' <summary>
     ''' The main poll: each enabled bar gets the pointer position and shows or hides itself.
     ''' </summary>
-    Private Sub PollPointerPosition(ByVal sender As Object, ByVal e As EventArgs) Handles RefreshTimer3.Tick
+    Private Sub PollPointerPosition(ByVal sender As Object, ByVal e As EventArgs) Handles tmrDesktopActive.Tick
         Dim location As Point = Windows.Forms.Cursor.Position
         For Each bar In Coolbars
             If bar.Enabled Then bar.HandleMouseMove(location)
         Next
     End Sub
 
-    Friend Sub ApplyUpDownIntervals(ByVal sender As Object, ByVal e As EventArgs) Handles GetDepthNumeric.ValueChanged, GetMarginNumeric.ValueChanged, GetWidthNumeric.ValueChanged, GetHeightNumeric.ValueChanged
+    Friend Sub ApplyUpDownIntervals(ByVal sender As Object, ByVal e As EventArgs) Handles numShowDelayLeft.ValueChanged, numShowDelayTop.ValueChanged, numShowDelayRight.ValueChanged, numShowDelayBottom.ValueChanged
         ' While either setting is on, changes to the numerics are neither stored nor applied.
         If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
             Try
@@ -100,10 +100,10 @@ Partial Public Class frmMain
                     ' The four values are joined with the separator LoadBars splits on, in edge
                     ' order Left, Top, Right, Bottom. This is written only when a bar matches.
                     My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413551), _
-                    Me.GetDepthNumeric.Value & StringTable.GetString(-2071420360) & _
-                    Me.GetMarginNumeric.Value & StringTable.GetString(-2071420360) & _
-                    Me.GetWidthNumeric.Value & StringTable.GetString(-2071420360) & _
-                    Me.GetHeightNumeric.Value)
+                    Me.numShowDelayLeft.Value & StringTable.GetString(-2071420360) & _
+                    Me.numShowDelayTop.Value & StringTable.GetString(-2071420360) & _
+                    Me.numShowDelayRight.Value & StringTable.GetString(-2071420360) & _
+                    Me.numShowDelayBottom.Value)
                     ' Timer.Interval rejects values below 1, so zero or negative input is clamped
                     ' to 1. Convert.ToInt32 rounds a decimal to the nearest whole number, with
                     ' ties to even (2.5 gives 2).
@@ -122,7 +122,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Friend Sub ApplyUpDownIntervalsAlt(ByVal sender As Object, ByVal e As EventArgs) Handles SetOffsetNumeric.ValueChanged, GetThresholdNumeric.ValueChanged, GetOpacityNumeric.ValueChanged, GetSpacingNumeric.ValueChanged
+    Friend Sub ApplyUpDownIntervalsAlt(ByVal sender As Object, ByVal e As EventArgs) Handles numHideDelayLeft.ValueChanged, numHideDelayTop.ValueChanged, numHideDelayRight.ValueChanged, numHideDelayBottom.ValueChanged
         If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
             Try
                 For Each bar In Coolbars
@@ -130,10 +130,10 @@ Partial Public Class frmMain
                         Continue For
                     End If
                     My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413517), _
-                    Me.SetOffsetNumeric.Value & StringTable.GetString(-2071420360) & _
-                    Me.GetThresholdNumeric.Value & StringTable.GetString(-2071420360) & _
-                    Me.GetOpacityNumeric.Value & StringTable.GetString(-2071420360) & _
-                    Me.GetSpacingNumeric.Value)
+                    Me.numHideDelayLeft.Value & StringTable.GetString(-2071420360) & _
+                    Me.numHideDelayTop.Value & StringTable.GetString(-2071420360) & _
+                    Me.numHideDelayRight.Value & StringTable.GetString(-2071420360) & _
+                    Me.numHideDelayBottom.Value)
                     If DirectCast(sender, NumericUpDown).Value > 0 Then
                         bar.SecondTimer.Interval = Convert.ToInt32((DirectCast(sender, NumericUpDown).Value))
                     Else
@@ -147,7 +147,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ApplyUpDownEnabled(ByVal sender As Object, ByVal e As EventArgs) Handles GetPaddingNumeric.ValueChanged, GetBorderNumeric.ValueChanged, GetRadiusNumeric.ValueChanged, SetCornerNumeric.ValueChanged
+    Private Sub ApplyUpDownEnabled(ByVal sender As Object, ByVal e As EventArgs) Handles numButtonWidthLeft.ValueChanged, numButtonWidthTop.ValueChanged, numButtonWidthRight.ValueChanged, numButtonWidthBottom.ValueChanged
         If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
             Try
                 Me.Cursor = Windows.Forms.Cursors.WaitCursor
@@ -156,10 +156,10 @@ Partial Public Class frmMain
                         Continue For
                     End If
                     My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413629), _
-                    Me.GetPaddingNumeric.Value & StringTable.GetString(-2071420360) & _
-                    Me.GetBorderNumeric.Value & StringTable.GetString(-2071420360) & _
-                    Me.GetRadiusNumeric.Value & StringTable.GetString(-2071420360) & _
-                    Me.SetCornerNumeric.Value)
+                    Me.numButtonWidthLeft.Value & StringTable.GetString(-2071420360) & _
+                    Me.numButtonWidthTop.Value & StringTable.GetString(-2071420360) & _
+                    Me.numButtonWidthRight.Value & StringTable.GetString(-2071420360) & _
+                    Me.numButtonWidthBottom.Value)
                     ' Zero or a negative value is ignored, so the bar keeps its current offset and
                     ' is not refreshed.
                     If DirectCast(sender, NumericUpDown).Value > 0 Then
@@ -177,7 +177,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ApplyUpDownIndexValues(ByVal sender As Object, ByVal e As EventArgs) Handles FourthNumericUpDown.ValueChanged, FifthNumericUpDown.ValueChanged, SecondNumericUpDown.ValueChanged, ThirdNumericUpDown.ValueChanged
+    Private Sub ApplyUpDownIndexValues(ByVal sender As Object, ByVal e As EventArgs) Handles numPointerDistanceLeft.ValueChanged, numPointerDistanceTop.ValueChanged, numPointerDistanceRight.ValueChanged, numPointerDistanceBottom.ValueChanged
         If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
             Try
                 For Each bar In Coolbars
@@ -185,10 +185,10 @@ Partial Public Class frmMain
                         Continue For
                     End If
                     My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413592), _
-                    Me.FourthNumericUpDown.Value & StringTable.GetString(-2071420360) & _
-                    Me.FifthNumericUpDown.Value & StringTable.GetString(-2071420360) & _
-                    Me.SecondNumericUpDown.Value & StringTable.GetString(-2071420360) & _
-                    Me.ThirdNumericUpDown.Value)
+                    Me.numPointerDistanceLeft.Value & StringTable.GetString(-2071420360) & _
+                    Me.numPointerDistanceTop.Value & StringTable.GetString(-2071420360) & _
+                    Me.numPointerDistanceRight.Value & StringTable.GetString(-2071420360) & _
+                    Me.numPointerDistanceBottom.Value)
                     ' Zero is accepted for spacing, unlike the timer and offset handlers, which
                     ' need a positive value.
                     If DirectCast(sender, NumericUpDown).Value >= 0 Then
@@ -202,7 +202,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub PromptForGroupOne(ByVal sender As Object, ByVal e As EventArgs) Handles GetSubtitleLabel.Click
+    Private Sub PromptForGroupOne(ByVal sender As Object, ByVal e As EventArgs) Handles lblShowDelay.Click
         Do
             Try
                 Dim input As String = InputBox("Enter a number value that denotes the number of" + vbNewLine + "counts to set all the alarm count intervals." + vbNewLine + vbNewLine + "Values between 900 - 10000 are recommended.", "Counting Intervals Will Be Set To...", 0)
@@ -219,21 +219,21 @@ Partial Public Class frmMain
                 ' Each Value setter throws if the number is outside that control's
                 ' Minimum..Maximum. Controls assigned before the failing one keep the new value.
                 ' The message reports only the first control's bounds.
-                Me.GetDepthNumeric.Value = CDec(input)
-                Me.GetMarginNumeric.Value = CDec(input)
-                Me.GetWidthNumeric.Value = CDec(input)
-                Me.GetHeightNumeric.Value = CDec(input)
+                Me.numShowDelayLeft.Value = CDec(input)
+                Me.numShowDelayTop.Value = CDec(input)
+                Me.numShowDelayRight.Value = CDec(input)
+                Me.numShowDelayBottom.Value = CDec(input)
                 Exit Do
             Catch ex As Exception
                 MsgBox("Cannot set out of bounds value, please note the following before continuing:" + vbNewLine + _
                 "For counting intervals setting." + vbNewLine + _
-                "The minimum possible value is " & Me.GetDepthNumeric.Minimum & "," + vbNewLine + _
-                "and the maximum possible value is " & Me.GetDepthNumeric.Maximum & ", inclusively.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
+                "The minimum possible value is " & Me.numShowDelayLeft.Minimum & "," + vbNewLine + _
+                "and the maximum possible value is " & Me.numShowDelayLeft.Maximum & ", inclusively.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
             End Try
         Loop
     End Sub
 
-    Private Sub PromptForGroupTwo(ByVal sender As Object, ByVal e As EventArgs) Handles GetTitleLabel2.Click
+    Private Sub PromptForGroupTwo(ByVal sender As Object, ByVal e As EventArgs) Handles lblHideDelay.Click
         Do
             Try
                 Dim input As String = InputBox("Enter a number value that denotes the number of" + vbNewLine + "counts to set all the alarm sound counts to repeat." + vbNewLine + vbNewLine + "Default value of 3 is recommended.", "Sound Counting Intervals Will Be Set To...", 0)
@@ -243,21 +243,21 @@ Partial Public Class frmMain
                 If Not IsNumeric(input) Then
                     Throw New Exception("Please enter a valid number value...only.")
                 End If
-                Me.SetOffsetNumeric.Value = CDec(input)
-                Me.GetThresholdNumeric.Value = CDec(input)
-                Me.GetOpacityNumeric.Value = CDec(input)
-                Me.GetSpacingNumeric.Value = CDec(input)
+                Me.numHideDelayLeft.Value = CDec(input)
+                Me.numHideDelayTop.Value = CDec(input)
+                Me.numHideDelayRight.Value = CDec(input)
+                Me.numHideDelayBottom.Value = CDec(input)
                 Exit Do
             Catch ex As Exception
                 MsgBox("Cannot set out of bounds value, please note the following before continuing:" + vbNewLine + _
                 "For sound counting setting." + vbNewLine + _
-                "The minimum possible value is " & Me.SetOffsetNumeric.Minimum & "," + vbNewLine + _
-                "and the maximum possible value is " & Me.SetOffsetNumeric.Maximum & ", inclusively.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
+                "The minimum possible value is " & Me.numHideDelayLeft.Minimum & "," + vbNewLine + _
+                "and the maximum possible value is " & Me.numHideDelayLeft.Maximum & ", inclusively.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
             End Try
         Loop
     End Sub
 
-    Private Sub PromptForGroupThree(ByVal sender As Object, ByVal e As EventArgs) Handles GetHintLabel.Click
+    Private Sub PromptForGroupThree(ByVal sender As Object, ByVal e As EventArgs) Handles lblButtonWidth.Click
         Do
             Try
                 Me.Cursor = Windows.Forms.Cursors.WaitCursor
@@ -268,16 +268,16 @@ Partial Public Class frmMain
                 If Not IsNumeric(input) Then
                     Throw New Exception("Please enter a valid number value...only.")
                 End If
-                Me.GetPaddingNumeric.Value = CDec(input)
-                Me.GetBorderNumeric.Value = CDec(input)
-                Me.GetRadiusNumeric.Value = CDec(input)
-                Me.SetCornerNumeric.Value = CDec(input)
+                Me.numButtonWidthLeft.Value = CDec(input)
+                Me.numButtonWidthTop.Value = CDec(input)
+                Me.numButtonWidthRight.Value = CDec(input)
+                Me.numButtonWidthBottom.Value = CDec(input)
                 Exit Do
             Catch ex As Exception
                 MsgBox("Cannot set out of bounds value, please note the following before continuing:" + vbNewLine + _
                 "For the next check in time for scheduled alarms." + vbNewLine + _
-                "The minimum possible value is " & Me.GetPaddingNumeric.Minimum & "," + vbNewLine + _
-                "and the maximum possible value is " & Me.GetPaddingNumeric.Maximum & ", inclusively.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
+                "The minimum possible value is " & Me.numButtonWidthLeft.Minimum & "," + vbNewLine + _
+                "and the maximum possible value is " & Me.numButtonWidthLeft.Maximum & ", inclusively.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
             Finally
                 ' This resets the cursor on every pass, including the pass that exits the loop.
                 Me.Cursor = Windows.Forms.Cursors.Default
@@ -285,7 +285,7 @@ Partial Public Class frmMain
         Loop
     End Sub
 
-    Private Sub PromptForGroupFour(ByVal sender As Object, ByVal e As EventArgs) Handles FifthLabel.Click
+    Private Sub PromptForGroupFour(ByVal sender As Object, ByVal e As EventArgs) Handles lblPointerDistance.Click
         Do
             Try
                 Me.Cursor = Windows.Forms.Cursors.WaitCursor
@@ -296,16 +296,16 @@ Partial Public Class frmMain
                 If Not IsNumeric(input) Then
                     Throw New Exception("Please enter a valid number value...only.")
                 End If
-                Me.FourthNumericUpDown.Value = CDec(input)
-                Me.FifthNumericUpDown.Value = CDec(input)
-                Me.SecondNumericUpDown.Value = CDec(input)
-                Me.ThirdNumericUpDown.Value = CDec(input)
+                Me.numPointerDistanceLeft.Value = CDec(input)
+                Me.numPointerDistanceTop.Value = CDec(input)
+                Me.numPointerDistanceRight.Value = CDec(input)
+                Me.numPointerDistanceBottom.Value = CDec(input)
                 Exit Do
             Catch ex As Exception
                 MsgBox("Cannot set out of bounds value, please note the following before continuing:" + vbNewLine + _
                 "For sound volume fade out interval setting." + vbNewLine + _
-                "The minimum possible value is " & Me.FourthNumericUpDown.Minimum & "," + vbNewLine + _
-                "and the maximum possible value is " & Me.FourthNumericUpDown.Maximum & ", inclusively.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
+                "The minimum possible value is " & Me.numPointerDistanceLeft.Minimum & "," + vbNewLine + _
+                "and the maximum possible value is " & Me.numPointerDistanceLeft.Maximum & ", inclusively.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation)
             Finally
                 Me.Cursor = Windows.Forms.Cursors.Default
             End Try
@@ -319,27 +319,27 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub SaveComboSelection0(ByVal sender As Object, ByVal e As EventArgs) Handles GetFontComboBox.SelectedIndexChanged
+    Private Sub SaveComboSelection0(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar1.SelectedIndexChanged
         ' While this setting is on, a combo change is neither saved nor applied.
         If AppSettings.MinimizeToTray Then Return
         ' Each combo box writes to a fixed bar index (0 to 3), so Coolbars must hold at least four
         ' bars.
-        Me.Coolbars(0)._settings.SetValue(StringTable.GetString(-2071418312), Me.GetFontComboBox.SelectedIndex)
+        Me.Coolbars(0)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar1.SelectedIndex)
         Coolbars(0).RefreshBar(False)
     End Sub
-    Private Sub SaveComboSelection1(ByVal sender As Object, ByVal e As EventArgs) Handles GetColorComboBox.SelectedIndexChanged
+    Private Sub SaveComboSelection1(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar2.SelectedIndexChanged
         If AppSettings.MinimizeToTray Then Return
-        Me.Coolbars(1)._settings.SetValue(StringTable.GetString(-2071418312), Me.GetColorComboBox.SelectedIndex)
+        Me.Coolbars(1)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar2.SelectedIndex)
         Coolbars(1).RefreshBar(False)
     End Sub
-    Private Sub SaveComboSelection2(ByVal sender As Object, ByVal e As EventArgs) Handles GetSizeComboBox.SelectedIndexChanged
+    Private Sub SaveComboSelection2(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar3.SelectedIndexChanged
         If AppSettings.MinimizeToTray Then Return
-        Me.Coolbars(2)._settings.SetValue(StringTable.GetString(-2071418312), Me.GetSizeComboBox.SelectedIndex)
+        Me.Coolbars(2)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar3.SelectedIndex)
         Coolbars(2).RefreshBar(False)
     End Sub
-    Private Sub SaveComboSelection3(ByVal sender As Object, ByVal e As EventArgs) Handles GetThemeComboBox.SelectedIndexChanged
+    Private Sub SaveComboSelection3(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar4.SelectedIndexChanged
         If AppSettings.MinimizeToTray Then Return
-        Me.Coolbars(3)._settings.SetValue(StringTable.GetString(-2071418312), Me.GetThemeComboBox.SelectedIndex)
+        Me.Coolbars(3)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar4.SelectedIndex)
         Coolbars(3).RefreshBar(False)
     End Sub
 

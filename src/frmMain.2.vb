@@ -37,7 +37,7 @@ Partial Public Class frmMain
             Me.UpdateStatusText()
         End If
         ' Restarted after the bars are reset, whatever ShowLineNumbers is.
-        RefreshTimer().Enabled = True
+        tmrDisplayChanged().Enabled = True
     End Sub
 
 #Region " Windows Form Designer Code "

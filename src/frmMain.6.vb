@@ -58,15 +58,15 @@ Partial Public Class frmMain
             If ShowLineNumbers Then
                 Log(GetString(-2071399008), True, LogLevel.Info)
             Else
-                If MainTabs.TabPages.Contains(SettingsTab2) Then
-                    MainTabs.TabPages.Remove(SettingsTab2)
+                If MainTabs.TabPages.Contains(tabDebug) Then
+                    MainTabs.TabPages.Remove(tabDebug)
                 End If
             End If
             If ShowLineNumbers Then
                 Text = Text + GetString(-2071399098)
             End If
-            GetMainTextBox.Visible = False
-            MenuSeparator2.Visible = False
+            txtDebug.Visible = False
+            ToolStripSeparator1.Visible = False
             SettingsChangedMenuItem.Visible = False
             Try
                 ' Any failure to read or convert the value falls back to 10 ms. This includes a
@@ -156,9 +156,9 @@ Partial Public Class frmMain
             End If
             ' Started only after the bars are loaded and the settings applied, so it never runs
             ' against bars that are not ready.
-            RefreshTimer3.Enabled = True
+            tmrDesktopActive.Enabled = True
             If UseDarkMode = False AndAlso My.Application.SettingsStore.GetValue(GetString(-2071414780)) = False Then
-                StatusLabel2.Visible = False
+                lblLoading.Visible = False
                 Enabled = True
                 MainTabs.Visible = True
             Else
@@ -183,18 +183,18 @@ Partial Public Class frmMain
                 timeParts(4) = GetString(-2071398872)
                 timeParts(5) = Format(elapsed.Milliseconds, GetString(-2071398864))
                 timeParts(6) = GetString(-2071398458)
-                SetStatusLabel.Text = String.Concat(timeParts)
+                lblStartupTime.Text = String.Concat(timeParts)
                 Dim arguments As String = String.Empty
                 For Each argument As String In My.Application.CommandLineArgs
                     ' Each argument is followed by a separator, and TrimEnd at the next step
                     ' removes trailing white space.
                     arguments = arguments + argument + GetString(-2071398442)
                 Next
-                GetInputTextBox.Text = Application.ExecutablePath + GetString(-2071398442) + arguments.TrimEnd
-                StatusTimer.Enabled = True
+                txtExecutablePath.Text = Application.ExecutablePath + GetString(-2071398442) + arguments.TrimEnd
+                tmrGetCursorPos.Enabled = True
                 UpdateStatusText()
-                GetViewGroup.Visible = True
-                SetHelpMenuItem.Visible = True
+                gbLog.Visible = True
+                mnuRefreshCoolbars.Visible = True
             End If
         Catch startupError As Exception
             Dim startupMessage As String = GetString(-2071398434) + Application.ProductName + GetString(-2071413344) + startupError.Message

@@ -260,7 +260,7 @@ Partial Public Class frmMain
             ' This stays True only while loading. The Finally block resets it on every path.
             AppSettings.ConfirmExit = True
             Try
-                GetLimitUpDown().Value = CDec(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414514)))
+                numLogSize().Value = CDec(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414514)))
             Catch ex As Exception
                 Dim msgStr As String = StringTable.GetString(-2071402447) & ex.Message
                 AppSettings.Log(msgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
@@ -268,17 +268,17 @@ Partial Public Class frmMain
                 ' The value is reset to its default and read again. If that read also fails, the
                 ' outer Catch reports it.
                 My.Application.SettingsStore.Reset(StringTable.GetString(-2071414514))
-                GetLimitUpDown().Value = CDec(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414514)))
+                numLogSize().Value = CDec(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414514)))
             End Try
 
             ' Convert.ToInt32 rounds the decimal to the nearest even integer on halves, so 2.5
             ' becomes 2.
-            AppSettings.MaxCacheBytes = Convert.ToInt32(GetLimitUpDown().Value)
-            GetShowGridCheckBox().Checked = CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414413)))
-            AppSettings.IsDirty = GetShowGridCheckBox().Checked
-            GetRightRadio().Checked = CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414512)))
-            AppSettings.ShowStatusBar = GetRightRadio().Checked
-            GetLeftRadio().Checked = CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414486)))
+            AppSettings.MaxCacheBytes = Convert.ToInt32(numLogSize().Value)
+            chkLogInfo().Checked = CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414413)))
+            AppSettings.IsDirty = chkLogInfo().Checked
+            radLogDate().Checked = CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414512)))
+            AppSettings.ShowStatusBar = radLogDate().Checked
+            radLogClear().Checked = CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414486)))
             Return True
         Catch ex As Exception
             Dim msgStr As String = StringTable.GetString(-2071402016) & ex.Message
@@ -300,35 +300,35 @@ Partial Public Class frmMain
             ' As in LoadSettings, this keeps the shell-launch option from prompting.
             AppSettings.ConfirmExit = True
             With My.Application.SettingsStore
-                LogCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071413946)))
-                ShowHiddenCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071413925)))
-                PreviewCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071414358)))
-                AutoSaveCheckBox2.Checked = CBool(.GetValue(StringTable.GetString(-2071414461)))
-                GetEnableCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071414437)))
-                ShowHintsCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071414677)))
-                GetSecondCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071414780)))
-                EnableCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071414766)))
-                AutoStartCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071414306)))
-                GetHintToolTip.Active = AutoStartCheckBox.Checked
-                GetFirstCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071414335)))
-                ShowIconsCheck.Checked = CBool(.GetValue(StringTable.GetString(-2071414377)))
-                AutoSaveCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071413679)))
+                chkProtectTopLeft.Checked = CBool(.GetValue(StringTable.GetString(-2071413946)))
+                chkProtectTopRight.Checked = CBool(.GetValue(StringTable.GetString(-2071413925)))
+                chkAlwaysAccessible.Checked = CBool(.GetValue(StringTable.GetString(-2071414358)))
+                chkLaunchShellShortcuts.Checked = CBool(.GetValue(StringTable.GetString(-2071414461)))
+                chkFolderParsingMenu.Checked = CBool(.GetValue(StringTable.GetString(-2071414437)))
+                chkStartWithWindows.Checked = CBool(.GetValue(StringTable.GetString(-2071414677)))
+                chkStartHidden.Checked = CBool(.GetValue(StringTable.GetString(-2071414780)))
+                chkUpdates.Checked = CBool(.GetValue(StringTable.GetString(-2071414766)))
+                chkShowTooltips.Checked = CBool(.GetValue(StringTable.GetString(-2071414306)))
+                tipInfo.Active = chkShowTooltips.Checked
+                chkShowTrayIcon.Checked = CBool(.GetValue(StringTable.GetString(-2071414335)))
+                chkReducePhysicalRam.Checked = CBool(.GetValue(StringTable.GetString(-2071414377)))
+                chkFadeToolbars.Checked = CBool(.GetValue(StringTable.GetString(-2071413679)))
                 ToggleDependentControls(Me, Nothing)
                 FadeDialogCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071413651)))
 
                 ' The interval handlers return while SaveWindowState is set, so the timers are
                 ' given their values here.
                 IntervalUpDown.Value = CDec(.GetValue(StringTable.GetString(-2071414278)))
-                RefreshTimer3.Interval = CInt(IntervalUpDown.Value)
-                DelaySpinner.Value = CDec(.GetValue(StringTable.GetString(-2071413638)))
-                LevelSpinner.Value = CDec(.GetValue(StringTable.GetString(-2071413706)))
+                tmrDesktopActive.Interval = CInt(IntervalUpDown.Value)
+                numFadeInTimer.Value = CDec(.GetValue(StringTable.GetString(-2071413638)))
+                numFadeOutTimer.Value = CDec(.GetValue(StringTable.GetString(-2071413706)))
 
                 ' The slider handlers set the labels, the steps and AppSettings from the sliders.
-                SetSliderPermille(BalanceTrackBar, CDbl(.GetValue(StringTable.GetString(-2071413742))))
+                SetSliderPermille(tbFadeInInterval, CDbl(.GetValue(StringTable.GetString(-2071413742))))
                 SetPrimaryOpacity(Me, Nothing)
-                SetSliderPermille(VolumeTrackBar, CDbl(.GetValue(StringTable.GetString(-2071413299))))
+                SetSliderPermille(tbFadeOutInterval, CDbl(.GetValue(StringTable.GetString(-2071413299))))
                 SetSecondaryOpacity(Me, Nothing)
-                SetSliderPercent(VolumeTrackBar2, CDbl(.GetValue(StringTable.GetString(-2071413280))))
+                SetSliderPercent(tbMaxOpacity, CDbl(.GetValue(StringTable.GetString(-2071413280))))
                 ApplyToolbarOpacity(Me, Nothing)
 
                 ' The lists are read before any numeric is set, since a numeric's handler can
@@ -341,8 +341,8 @@ Partial Public Class frmMain
                 ' Each bar holds its own edge, so its edge's boxes and numerics are set from it.
                 For Each bar As Coolbar In Coolbars
                     Dim side As String = bar._dockPosition.ToString()
-                    bar.GetFirstTimer.Interval = CInt(DelaySpinner.Value)
-                    bar.GetSecondTimer.Interval = CInt(LevelSpinner.Value)
+                    bar.GetFirstTimer.Interval = CInt(numFadeInTimer.Value)
+                    bar.GetSecondTimer.Interval = CInt(numFadeOutTimer.Value)
                     DirectCast(Controls.Find(StringTable.GetString(-2071420496) & side, True)(0), CheckBox).Checked = (bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon OrElse bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText)
                     DirectCast(Controls.Find(StringTable.GetString(-2071420558) & side, True)(0), CheckBox).Checked = (bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText OrElse bar._buttonStyle = CoolbarButton.ButtonStyles.SmallIconText)
                     DirectCast(Controls.Find(StringTable.GetString(-2071423487) & side, True)(0), CheckBox).Checked = CStr(.GetValue(StringTable.GetString(-2071413794))).Contains(side)

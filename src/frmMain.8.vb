@@ -43,7 +43,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ResetLayout(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetOpenMenuItem.Click
+    Private Sub ResetLayout(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuRestoreDefaults.Click
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -81,7 +81,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub UninstallApplication(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExportMenuItem.Click
+    Private Sub UninstallApplication(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCleanupProgram.Click
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -145,7 +145,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OpenLogFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetSaveMenuItem.Click
+    Private Sub OpenLogFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuBrowseSettingsFiles.Click
         Try
             Process.Start(StringTable.GetString(-2071416180), StringTable.GetString(-2071416246) & My.Application.SettingsStore.GetFilePath() & StringTable.GetString(-2071416167))
         Catch ex As Exception
@@ -154,7 +154,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SendSupportEmail(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetOpenMenuItem2.Click
+    Private Sub SendSupportEmail(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuBrowseApplicationData.Click
         Try
             ' Passes the same product data folder that UninstallApplication deletes.
             Process.Start(StringTable.GetString(-2071416180), StringTable.GetString(-2071416167) & System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & StringTable.GetString(-2071414690) & Application.CompanyName & StringTable.GetString(-2071414690) & Application.ProductName & StringTable.GetString(-2071416167))
@@ -163,11 +163,11 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ExitApplication(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstMenuItem.Click, GetFirstMenuItem.Click
+    Private Sub ExitApplication(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuExit.Click, mnuExitTray.Click
         Application.Exit()
     End Sub
 
-    Private Sub RefreshCheckedMenuText(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetViewMenuItem.DropDownOpening
+    Private Sub RefreshCheckedMenuText(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelp.DropDownOpening
         ' The base text is set first so the suffix replaces the previous one instead of piling up
         ' on each call.
         SettingsChangedMenuItem().Text = StringTable.GetString(-2071399718)
@@ -178,45 +178,45 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub UpdateToolStripState(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetViewMenuItem.DropDownOpening
+    Private Sub UpdateToolStripState(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelp.DropDownOpening
 
         'Disable the process if the file does not exist
         If Not System.IO.File.Exists(Application.StartupPath & StringTable.GetString(-2071414690) & Application.ProductName & StringTable.GetString(-2071401454)) Then
             ' The companion program is looked for in the startup folder under the product name;
             ' when it is missing, its menu item is disabled and the tooltip names the expected
             ' file.
-            SaveMenuItem().Enabled = False
-            SaveMenuItem().ToolTipText = StringTable.GetString(-2071401433) & Application.ProductName & StringTable.GetString(-2071401454)
+            mnuDocumentation().Enabled = False
+            mnuDocumentation().ToolTipText = StringTable.GetString(-2071401433) & Application.ProductName & StringTable.GetString(-2071401454)
 
             '*** Per Item ***
-            GetFourthMenuItem().ToolTipText = SaveMenuItem().ToolTipText
+            mnuDocumentationTray().ToolTipText = mnuDocumentation().ToolTipText
         Else
-            SaveMenuItem().Enabled = True
-            SaveMenuItem().ToolTipText = StringTable.GetString(-2071396555)
+            mnuDocumentation().Enabled = True
+            mnuDocumentation().ToolTipText = StringTable.GetString(-2071396555)
 
             '*** Per Item ***
-            GetFourthMenuItem().ToolTipText = SaveMenuItem().ToolTipText
+            mnuDocumentationTray().ToolTipText = mnuDocumentation().ToolTipText
         End If
 
 
         ' File.Exists returns False for a directory path as well as for a missing file.
         If Not System.IO.File.Exists(AppSettings.AppDataFolder) Then
-            GetSaveMenuItem2().Enabled = False
-            GetExitMenuItem().Enabled = False
+            mnuViewLog().Enabled = False
+            mnuBrowseLog().Enabled = False
 
-            GetSaveMenuItem2().ToolTipText = StringTable.GetString(-2071401424)
-            GetExitMenuItem().ToolTipText = GetSaveMenuItem2().ToolTipText
+            mnuViewLog().ToolTipText = StringTable.GetString(-2071401424)
+            mnuBrowseLog().ToolTipText = mnuViewLog().ToolTipText
         Else
-            GetSaveMenuItem2().Enabled = True
-            GetExitMenuItem().Enabled = True
+            mnuViewLog().Enabled = True
+            mnuBrowseLog().Enabled = True
 
-            GetSaveMenuItem2().ToolTipText = StringTable.GetString(-2071400991)
-            GetExitMenuItem().ToolTipText = StringTable.GetString(-2071400163)
+            mnuViewLog().ToolTipText = StringTable.GetString(-2071400991)
+            mnuBrowseLog().ToolTipText = StringTable.GetString(-2071400163)
         End If
 
     End Sub
 
-    Private Sub LaunchApplication(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveMenuItem.Click, GetFourthMenuItem.Click
+    Private Sub LaunchApplication(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDocumentation.Click, mnuDocumentationTray.Click
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -236,11 +236,11 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SyncEnabledWithPrimary(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveMenuItem.EnabledChanged
-        GetFourthMenuItem().Enabled = SaveMenuItem().Enabled
+    Private Sub SyncEnabledWithPrimary(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDocumentation.EnabledChanged
+        mnuDocumentationTray().Enabled = mnuDocumentation().Enabled
     End Sub
 
-    Private Sub OpenOnlineDocumentation(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseMenuItem.Click, GetFifthMenuItem.Click
+    Private Sub OpenOnlineDocumentation(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuOnlineDocumentation.Click, mnuOnlineDocumentationTray.Click
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -259,19 +259,19 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub CheckForUpdates(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditMenuItem.Click, SetSixthMenuItem.Click
+    Private Sub CheckForUpdates(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCheckUpdate.Click, mnuCheckUpdateTray.Click
         My.Forms.frmUpdater.CheckUpdates(True, False)
     End Sub
 
-    Private Sub SyncEnabledWithSecondary(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditMenuItem.EnabledChanged
-        SetSixthMenuItem().Enabled = EditMenuItem().Enabled
+    Private Sub SyncEnabledWithSecondary(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCheckUpdate.EnabledChanged
+        mnuCheckUpdateTray().Enabled = mnuCheckUpdate().Enabled
     End Sub
 
-    Private Sub SyncTextWithSecondary(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditMenuItem.TextChanged
-        SetSixthMenuItem().Text = EditMenuItem().Text
+    Private Sub SyncTextWithSecondary(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCheckUpdate.TextChanged
+        mnuCheckUpdateTray().Text = mnuCheckUpdate().Text
     End Sub
 
-    Private Sub SendBugReport(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpMenuItem.Click, GetSeventhMenuItem.Click
+    Private Sub SendBugReport(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFeedback.Click, mnuFeedbackTray.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             If IO.File.Exists(AppSettings.AppDataFolder) Then
@@ -336,13 +336,13 @@ Partial Public Class frmMain
     ''' <summary>
     ''' No Try here: if Reload throws, the wait cursor stays set.
     ''' </summary>
-    Private Sub ReloadWithWaitCursor(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetActionMenuItem.Click
+    Private Sub ReloadWithWaitCursor(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReloadSettingsTray.Click
         Me.Cursor = Cursors.WaitCursor
         AppSettings.Reload()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Friend Sub OpenDataFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetSaveMenuItem2.Click
+    Friend Sub OpenDataFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuViewLog.Click
         Try
             Process.Start(AppSettings.AppDataFolder)
         Catch ex As Exception
@@ -350,7 +350,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OpenFileWithArguments(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetExitMenuItem.Click
+    Private Sub OpenFileWithArguments(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuBrowseLog.Click
         Try
             Process.Start(StringTable.GetString(-2071416180), StringTable.GetString(-2071416246) & AppSettings.AppDataFolder & StringTable.GetString(-2071416167))
         Catch ex As Exception
@@ -358,7 +358,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ShowOptionsDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem.Click, GetThirdMenuItem.Click
+    Private Sub ShowOptionsDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAbout.Click, mnuAboutTray.Click
         ' ShowDialog on a form that is already visible throws, so a shown dialog is only
         ' activated. A hidden window, faded out to no opacity, is brought back as the tray's
         ' settings item does.
@@ -380,7 +380,7 @@ Partial Public Class frmMain
         UpdateToolStripState(Me, Nothing)
     End Sub
 
-    Private Sub ActivateMainWindow(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetSecondMenuItem.Click
+    Private Sub ActivateMainWindow(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSettingsTray.Click
         ' FadeIn runs only when the window is hidden; a visible window is just raised.
         If Me.Visible = True Then
             Me.BringToFront()

@@ -4,7 +4,7 @@ Partial Public Class frmMain
 #Region " Fields "
 #End Region
 
-    Private Sub RefreshAllBars(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetHelpMenuItem.Click
+    Private Sub RefreshAllBars(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuRefreshCoolbars.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             ' If one bar throws, the bars after it are not refreshed. The Finally still restores
@@ -26,79 +26,79 @@ Partial Public Class frmMain
     ''' Handles the first bar's enable checkbox. If all four boxes end up cleared, this box is
     ''' checked again, so at least one bar always stays on.
     ''' </summary>
-    Private Sub SyncFirstBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles EnableLogCheckBox.CheckedChanged
-        If Not EnableLogCheckBox.Checked AndAlso Not ReadOnlyCheckBox.Checked AndAlso Not ConfirmExitCheckBox.Checked AndAlso Not CompactModeCheckBox.Checked Then
+    Private Sub SyncFirstBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCoolbar1.CheckedChanged
+        If Not chkCoolbar1.Checked AndAlso Not chkCoolbar2.Checked AndAlso Not chkCoolbar3.Checked AndAlso Not chkCoolbar4.Checked Then
             ' This branch never writes Enabled, so the last bar that is still on is never switched
             ' off.
-            EnableLogCheckBox.Checked = True
+            chkCoolbar1.Checked = True
         Else
-            Me.Coolbars(0).Enabled = EnableLogCheckBox.Checked
+            Me.Coolbars(0).Enabled = chkCoolbar1.Checked
             ' ShowBar is called only for a bar being switched on while its _isRefreshing2 flag is
             ' set. Switching a bar off only writes Enabled.
             If Me.Coolbars(0).Enabled AndAlso Me.Coolbars(0)._isRefreshing2 Then Me.Coolbars(0).ShowBar()
         End If
     End Sub
-    Private Sub SyncSecondBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReadOnlyCheckBox.CheckedChanged
-        If Not ReadOnlyCheckBox.Checked AndAlso Not ConfirmExitCheckBox.Checked AndAlso Not CompactModeCheckBox.Checked AndAlso Not EnableLogCheckBox.Checked Then
+    Private Sub SyncSecondBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCoolbar2.CheckedChanged
+        If Not chkCoolbar2.Checked AndAlso Not chkCoolbar3.Checked AndAlso Not chkCoolbar4.Checked AndAlso Not chkCoolbar1.Checked Then
             ' Same rule as the first bar: re-check this box rather than let all four bars go off.
-            ReadOnlyCheckBox.Checked = True
+            chkCoolbar2.Checked = True
         Else
-            Me.Coolbars(1).Enabled = ReadOnlyCheckBox.Checked
+            Me.Coolbars(1).Enabled = chkCoolbar2.Checked
             If Me.Coolbars(1).Enabled AndAlso Me.Coolbars(1)._isRefreshing2 Then Me.Coolbars(1).ShowBar()
         End If
     End Sub
-    Private Sub SyncThirdBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfirmExitCheckBox.CheckedChanged
-        If Not ConfirmExitCheckBox.Checked AndAlso Not CompactModeCheckBox.Checked AndAlso Not EnableLogCheckBox.Checked AndAlso Not ReadOnlyCheckBox.Checked Then
+    Private Sub SyncThirdBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCoolbar3.CheckedChanged
+        If Not chkCoolbar3.Checked AndAlso Not chkCoolbar4.Checked AndAlso Not chkCoolbar1.Checked AndAlso Not chkCoolbar2.Checked Then
             ' Same rule as the first bar: re-check this box rather than let all four bars go off.
-            ConfirmExitCheckBox.Checked = True
+            chkCoolbar3.Checked = True
         Else
-            Me.Coolbars(2).Enabled = ConfirmExitCheckBox.Checked
+            Me.Coolbars(2).Enabled = chkCoolbar3.Checked
             If Me.Coolbars(2).Enabled AndAlso Me.Coolbars(2)._isRefreshing2 Then Me.Coolbars(2).ShowBar()
         End If
     End Sub
-    Private Sub SyncFourthBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles CompactModeCheckBox.CheckedChanged
-        If Not CompactModeCheckBox.Checked AndAlso Not EnableLogCheckBox.Checked AndAlso Not ReadOnlyCheckBox.Checked AndAlso Not ConfirmExitCheckBox.Checked Then
+    Private Sub SyncFourthBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCoolbar4.CheckedChanged
+        If Not chkCoolbar4.Checked AndAlso Not chkCoolbar1.Checked AndAlso Not chkCoolbar2.Checked AndAlso Not chkCoolbar3.Checked Then
             ' Same rule as the first bar: re-check this box rather than let all four bars go off.
-            CompactModeCheckBox.Checked = True
+            chkCoolbar4.Checked = True
         Else
-            Me.Coolbars(3).Enabled = CompactModeCheckBox.Checked
+            Me.Coolbars(3).Enabled = chkCoolbar4.Checked
             If Me.Coolbars(3).Enabled AndAlso Me.Coolbars(3)._isRefreshing2 Then Me.Coolbars(3).ShowBar()
         End If
     End Sub
 
-    Private Sub ApplyDockPositionFirstBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThemeComboBox.SelectedIndexChanged
+    Private Sub ApplyDockPositionFirstBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPositionCoolbar1.SelectedIndexChanged
         ' The combo's SelectedIndex is cast straight to Coolbar.DockPosition. The combo items must
         ' stay in the same order as the enum values.
-        Dim bChanged As Boolean = If(CInt(Me.Coolbars(0)._dockPosition) <> Me.ThemeComboBox.SelectedIndex, True, False)
+        Dim bChanged As Boolean = If(CInt(Me.Coolbars(0)._dockPosition) <> Me.cmbPositionCoolbar1.SelectedIndex, True, False)
         ' The position is applied only when it differs, so picking the current edge does nothing.
-        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(0), CType(Me.ThemeComboBox.SelectedIndex, Coolbar.DockPosition))
+        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(0), CType(Me.cmbPositionCoolbar1.SelectedIndex, Coolbar.DockPosition))
     End Sub
-    Private Sub ApplyDockPositionSecondBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles SizeComboBox.SelectedIndexChanged
-        Dim bChanged As Boolean = If(CInt(Me.Coolbars(1)._dockPosition) <> Me.SizeComboBox.SelectedIndex, True, False)
-        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(1), CType(Me.SizeComboBox.SelectedIndex, Coolbar.DockPosition))
+    Private Sub ApplyDockPositionSecondBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPositionCoolbar2.SelectedIndexChanged
+        Dim bChanged As Boolean = If(CInt(Me.Coolbars(1)._dockPosition) <> Me.cmbPositionCoolbar2.SelectedIndex, True, False)
+        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(1), CType(Me.cmbPositionCoolbar2.SelectedIndex, Coolbar.DockPosition))
     End Sub
-    Private Sub ApplyDockPositionThirdBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles FontComboBox.SelectedIndexChanged
-        Dim bChanged As Boolean = If(CInt(Me.Coolbars(2)._dockPosition) <> Me.FontComboBox.SelectedIndex, True, False)
-        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(2), CType(Me.FontComboBox.SelectedIndex, Coolbar.DockPosition))
+    Private Sub ApplyDockPositionThirdBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPositionCoolbar3.SelectedIndexChanged
+        Dim bChanged As Boolean = If(CInt(Me.Coolbars(2)._dockPosition) <> Me.cmbPositionCoolbar3.SelectedIndex, True, False)
+        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(2), CType(Me.cmbPositionCoolbar3.SelectedIndex, Coolbar.DockPosition))
     End Sub
-    Private Sub ApplyDockPositionFourthBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles LanguageComboBox.SelectedIndexChanged
-        Dim bChanged As Boolean = If(CInt(Me.Coolbars(3)._dockPosition) <> Me.LanguageComboBox.SelectedIndex, True, False)
-        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(3), CType(Me.LanguageComboBox.SelectedIndex, Coolbar.DockPosition))
+    Private Sub ApplyDockPositionFourthBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPositionCoolbar4.SelectedIndexChanged
+        Dim bChanged As Boolean = If(CInt(Me.Coolbars(3)._dockPosition) <> Me.cmbPositionCoolbar4.SelectedIndex, True, False)
+        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(3), CType(Me.cmbPositionCoolbar4.SelectedIndex, Coolbar.DockPosition))
     End Sub
 
-    Private Sub OpenBarEditorForAll(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetTitleLabel.Click
+    Private Sub OpenBarEditorForAll(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblColorCoolbar.Click
         ' No single bar is passed; bEditAll tells the editor to work on every bar. This handler
         ' does not reset bEditAll afterwards.
         My.Forms.frmStyle.Bar = Nothing
         My.Forms.frmStyle.bEditAll = True
         Dim m_Result As DialogResult = My.Forms.frmStyle.ShowDialog
     End Sub
-    Private Sub OpenBarEditorForButton(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetCancelButton.Click, SetBrowseButton.Click, GetResetButton.Click, GetApplyButton.Click
+    Private Sub OpenBarEditorForButton(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnColorCoolbar1.Click, btnColorCoolbar2.Click, btnColorCoolbar3.Click, btnColorCoolbar4.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim clickedButton As System.Windows.Forms.Button = DirectCast(sender, System.Windows.Forms.Button)
             ' The colour picker starts from the clicked button's back colour.
-            Me.GetColorPickerDialog.Color = clickedButton.BackColor
+            Me.dlgColor.Color = clickedButton.BackColor
             Dim thisTB As Coolbar = Nothing
             For Each cr As Coolbar In Me.Coolbars
                 ' A bar matches when its Name appears anywhere in the button's name. The loop does
@@ -120,16 +120,16 @@ Partial Public Class frmMain
     End Sub
 
 #Region " Other Stuff "
-    Private Sub ToggleSecondaryCheckboxes(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetLinkLabel.Click
+    Private Sub ToggleSecondaryCheckboxes(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblBorderCoolbar.Click
         ' Each of the four toggles is inverted on its own rather than set to match one master.
         ' Boxes that were out of step stay out of step.
-        Dim vMaster As CheckBox = Me.GetNinthToggle
-        vMaster.Checked = Not Me.GetNinthToggle.Checked
-        Me.GetEighthToggle.Checked = Not Me.GetEighthToggle.Checked
-        Me.GetSeventhToggle.Checked = Not Me.GetSeventhToggle.Checked
-        Me.GetSixthToggle.Checked = Not Me.GetSixthToggle.Checked
+        Dim vMaster As CheckBox = Me.chkBorderCoolbar1
+        vMaster.Checked = Not Me.chkBorderCoolbar1.Checked
+        Me.chkBorderCoolbar2.Checked = Not Me.chkBorderCoolbar2.Checked
+        Me.chkBorderCoolbar3.Checked = Not Me.chkBorderCoolbar3.Checked
+        Me.chkBorderCoolbar4.Checked = Not Me.chkBorderCoolbar4.Checked
     End Sub
-    Private Sub ApplyBarBorderVisibility(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetNinthToggle.CheckedChanged, GetEighthToggle.CheckedChanged, GetSeventhToggle.CheckedChanged, GetSixthToggle.CheckedChanged
+    Private Sub ApplyBarBorderVisibility(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkBorderCoolbar1.CheckedChanged, chkBorderCoolbar2.CheckedChanged, chkBorderCoolbar3.CheckedChanged, chkBorderCoolbar4.CheckedChanged
         ' The sender must be a CheckBox. This handler has no Try, so a failed cast or refresh goes
         ' up to the caller.
         Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
@@ -154,7 +154,7 @@ Partial Public Class frmMain
             End If
         Next cr
     End Sub
-    Private Sub ToggleButtonIconSizeStyle(ByVal sender As Object, ByVal e As System.EventArgs) Handles MinimizeCheck.CheckedChanged, EnableLogCheck.CheckedChanged, EnableSoundCheck.CheckedChanged, ShowStatusCheck.CheckedChanged
+    Private Sub ToggleButtonIconSizeStyle(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkLargeIconLeft.CheckedChanged, chkLargeIconTop.CheckedChanged, chkLargeIconRight.CheckedChanged, chkLargeIconBottom.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
@@ -202,7 +202,7 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleButtonLargeIconStyle(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetNinthCheckBox.CheckedChanged, GetEighthCheckBox.CheckedChanged, GetSeventhCheckBox.CheckedChanged, GetSixthCheckBox.CheckedChanged
+    Private Sub ToggleButtonLargeIconStyle(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkTextLeft.CheckedChanged, chkTextTop.CheckedChanged, chkTextRight.CheckedChanged, chkTextBottom.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
@@ -243,7 +243,7 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub UpdateButtonNameList(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotifyCheck.CheckedChanged, DarkModeCheck.CheckedChanged, CompactCheck.CheckedChanged, AutoUpdateCheck.CheckedChanged
+    Private Sub UpdateButtonNameList(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkScrollLeft.CheckedChanged, chkScrollTop.CheckedChanged, chkScrollRight.CheckedChanged, chkScrollBottom.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
@@ -282,7 +282,7 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub UpdateHiddenButtonList(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetFifthToggle.CheckedChanged, GetFourthToggle.CheckedChanged, GetThirdToggle.CheckedChanged, GetSecondToggle.CheckedChanged
+    Private Sub UpdateHiddenButtonList(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkStretchLeft.CheckedChanged, chkStretchTop.CheckedChanged, chkStretchRight.CheckedChanged, chkStretchBottom.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
@@ -324,7 +324,7 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub UpdateHiddenButtonListAlt(ByVal sender As Object, ByVal e As System.EventArgs) Handles StartupCheck.CheckedChanged, GetFifthCheckBox.CheckedChanged, GetFourthCheckBox.CheckedChanged, GetThirdCheckBox.CheckedChanged
+    Private Sub UpdateHiddenButtonListAlt(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCenterLeft.CheckedChanged, chkCenterTop.CheckedChanged, chkCenterRight.CheckedChanged, chkCenterBottom.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
@@ -359,7 +359,7 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub UpdateHiddenButtonListOther(ByVal sender As Object, ByVal e As System.EventArgs) Handles StatusCheck.CheckedChanged, PrimaryCheck.CheckedChanged, GetEleventhCheckBox.CheckedChanged, GetTenthCheckBox.CheckedChanged
+    Private Sub UpdateHiddenButtonListOther(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkReverseAlignLeft.CheckedChanged, chkReverseAlignTop.CheckedChanged, chkReverseAlignRight.CheckedChanged, chkReverseAlignBottom.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)

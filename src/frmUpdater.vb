@@ -56,12 +56,12 @@ Public Class frmUpdater
         'Checks the server for a new version
         If bwUpdater.IsBusy = False Then
             'Running a check, so disable the 'Update' menu item
-            My.Forms.frmMain.EditMenuItem.Enabled = False
-            My.Forms.frmMain.EditMenuItem.Text = "C&hecking for updates..."
-            My.Forms.frmMain.CloseMenuItem.Enabled = False
-            My.Forms.frmMain.CloseMenuItem.Text = "Downloading Online Help..."
-            My.Forms.frmMain.GetFifthMenuItem.Enabled = False
-            My.Forms.frmMain.GetFifthMenuItem.Text = My.Forms.frmMain.CloseMenuItem.Text
+            My.Forms.frmMain.mnuCheckUpdate.Enabled = False
+            My.Forms.frmMain.mnuCheckUpdate.Text = "C&hecking for updates..."
+            My.Forms.frmMain.mnuOnlineDocumentation.Enabled = False
+            My.Forms.frmMain.mnuOnlineDocumentation.Text = "Downloading Online Help..."
+            My.Forms.frmMain.mnuOnlineDocumentationTray.Enabled = False
+            My.Forms.frmMain.mnuOnlineDocumentationTray.Text = My.Forms.frmMain.mnuOnlineDocumentation.Text
             'Go check the server, at start-up after a delay in ms
             bwUpdater.RunWorkerAsync(If(bUserAction, 0, 5000))
         Else
@@ -412,14 +412,14 @@ RunInstaller:
             ErrorLogger.Log(ErrMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
             MsgBox(ErrMessage, MsgBoxStyle.Critical)
         Finally
-            My.Forms.frmMain.CloseMenuItem.Visible = Not strOnlineDocumentationURL = String.Empty
-            My.Forms.frmMain.GetFifthMenuItem.Visible = Not strOnlineDocumentationURL = String.Empty
-            My.Forms.frmMain.EditMenuItem.Enabled = True
-            My.Forms.frmMain.EditMenuItem.Text = "Check for &Updates"
-            My.Forms.frmMain.CloseMenuItem.Enabled = True
-            My.Forms.frmMain.CloseMenuItem.Text = "&Online Help"
-            My.Forms.frmMain.GetFifthMenuItem.Enabled = True
-            My.Forms.frmMain.GetFifthMenuItem.Text = My.Forms.frmMain.CloseMenuItem.Text
+            My.Forms.frmMain.mnuOnlineDocumentation.Visible = Not strOnlineDocumentationURL = String.Empty
+            My.Forms.frmMain.mnuOnlineDocumentationTray.Visible = Not strOnlineDocumentationURL = String.Empty
+            My.Forms.frmMain.mnuCheckUpdate.Enabled = True
+            My.Forms.frmMain.mnuCheckUpdate.Text = "Check for &Updates"
+            My.Forms.frmMain.mnuOnlineDocumentation.Enabled = True
+            My.Forms.frmMain.mnuOnlineDocumentation.Text = "&Online Help"
+            My.Forms.frmMain.mnuOnlineDocumentationTray.Enabled = True
+            My.Forms.frmMain.mnuOnlineDocumentationTray.Text = My.Forms.frmMain.mnuOnlineDocumentation.Text
         End Try
     End Sub
 

@@ -234,7 +234,7 @@ Public Class BarStyleTests
                                                            Assert.All(_main.Coolbars, Sub(bar) Assert.Equal(Color.Red.ToArgb(), Image(bar).BackColor.ToArgb()))
                                                            form.OkButton.PerformClick()
                                                        End Sub)
-            Raise(_main.GetTitleLabel, "OnClick", EventArgs.Empty)
+            Raise(_main.lblColorCoolbar, "OnClick", EventArgs.Empty)
             driver.Check()
         End Using
         Assert.True(_messages.Texts.Count = 0, String.Join(" | ", _messages.Texts))
@@ -250,7 +250,7 @@ Public Class BarStyleTests
                                                            Assert.All(_main.Coolbars, Sub(bar) Assert.Equal(KnownColor.Control, Image(bar).BackColor.ToKnownColor()))
                                                            form.CancelButton.PerformClick()
                                                        End Sub)
-            Raise(_main.GetTitleLabel, "OnClick", EventArgs.Empty)
+            Raise(_main.lblColorCoolbar, "OnClick", EventArgs.Empty)
             driver.Check()
         End Using
         Assert.True(_messages.Texts.Count = 0, String.Join(" | ", _messages.Texts))

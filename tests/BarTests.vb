@@ -192,7 +192,7 @@ Public NotInheritable Class Probe
 End Class
 
 ''' <summary>
-''' Job 1: the bars show and hide as the pointer, polled by the settings window's RefreshTimer3,
+''' Job 1: the bars show and hide as the pointer, polled by the settings window's tmrDesktopActive,
 ''' reaches and leaves their edge.
 ''' </summary>
 <Collection("Program")>
@@ -213,7 +213,7 @@ Public Class BarShowHideTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Cursor.Position = _away
         Store().SetValue(S(-2071413679), True)
-        _main.RefreshTimer3.Enabled = True
+        _main.tmrDesktopActive.Enabled = True
         For Each bar As Coolbar In _main.Coolbars
             bar.FirstTimer.Interval = 1
             bar.SecondTimer.Interval = 1
@@ -263,7 +263,7 @@ Public Class BarShowHideTests
 
     <Fact>
     Public Sub WithFadingTheFadeTimersBringTheBarInAndOut()
-        _main.RefreshTimer3.Enabled = False
+        _main.tmrDesktopActive.Enabled = False
         Dim bar As Coolbar = BarAt(_main, Coolbar.DockPosition.Left)
         Store().SetValue(S(-2071413679), True)
 
@@ -309,8 +309,8 @@ Public Class BarShowHideTests
         Dim right As Coolbar = BarAt(_main, Coolbar.DockPosition.Right)
         Dim corner As New Point(right._barLeft + right._barWidth - 1, 0)
         Try
-            _main.LogCheckBox.Checked = True
-            _main.ShowHiddenCheckBox.Checked = True
+            _main.chkProtectTopLeft.Checked = True
+            _main.chkProtectTopRight.Checked = True
             Cursor.Position = New Point(0, 0)
             Pump(600)
             Assert.False(top.Visible OrElse left.Visible)
@@ -324,20 +324,20 @@ Public Class BarShowHideTests
             Cursor.Position = New Point(1, 1)
             Assert.True(WaitUntil(Function() Not top.Visible))
 
-            _main.LogCheckBox.Checked = False
+            _main.chkProtectTopLeft.Checked = False
             Cursor.Position = _away
             Pump(300)
             Cursor.Position = New Point(0, 0)
             Assert.True(WaitUntil(Function() top.Visible OrElse left.Visible))
         Finally
-            _main.LogCheckBox.Checked = False
-            _main.ShowHiddenCheckBox.Checked = False
+            _main.chkProtectTopLeft.Checked = False
+            _main.chkProtectTopRight.Checked = False
         End Try
     End Sub
 
     <Fact>
     Public Sub OnlyOneBarShowsAtATimeAndReachingTheBarTurnsAFadeOutBack()
-        _main.RefreshTimer3.Enabled = False
+        _main.tmrDesktopActive.Enabled = False
         Dim left As Coolbar = BarAt(_main, Coolbar.DockPosition.Left)
         Dim top As Coolbar = BarAt(_main, Coolbar.DockPosition.Top)
         Store().SetValue(S(-2071413679), True)
@@ -562,10 +562,10 @@ Public Class BarButtonTests
         Dim button As CoolbarButton = bar._flowPanel.Controls.Cast(Of CoolbarButton)().Single()
 
         button.PerformClick()
-        Assert.True(_main.RefreshTimer2.Enabled)
+        Assert.True(_main.tmrDoubleClick.Enabled)
         button.PerformClick()
         Assert.True(WaitUntil(Function() IO.File.Exists(log)))
-        Assert.True(WaitUntil(Function() Not _main.RefreshTimer2.Enabled))
+        Assert.True(WaitUntil(Function() Not _main.tmrDoubleClick.Enabled))
         Pump(300)
         Assert.Single(IO.File.ReadAllLines(log))
 

@@ -55,20 +55,20 @@ Public Class SettingsMenuTests
     <Fact>
     Public Sub RestoreDefaultsAsksThenClearsEveryStoreAndReloads()
         _main.IntervalUpDown.Value = 300
-        _main.GetNinthToggle.Checked = False
+        _main.chkBorderCoolbar1.Checked = False
         Using answerer As New DialogAnswerer(DialogResult.No)
-            _main.GetOpenMenuItem.PerformClick()
+            _main.mnuRestoreDefaults.PerformClick()
             Assert.Contains(S(-2071401521), Assert.Single(answerer.Texts))
         End Using
         Assert.Equal(300, Store.GetValue(S(-2071414278)))
 
         Using answerer As New DialogAnswerer(DialogResult.Yes)
-            _main.GetOpenMenuItem.PerformClick()
+            _main.mnuRestoreDefaults.PerformClick()
         End Using
         Assert.Equal(100, Store.GetValue(S(-2071414278)))
-        Assert.Equal({100D, 100D}, {_main.IntervalUpDown.Value, _main.RefreshTimer3.Interval})
+        Assert.Equal({100D, 100D}, {_main.IntervalUpDown.Value, _main.tmrDesktopActive.Interval})
         Assert.Equal(True, _main.Coolbars(0)._settings.GetValue(S(-2071417573)))
-        Assert.True(_main.GetNinthToggle.Checked)
+        Assert.True(_main.chkBorderCoolbar1.Checked)
         Assert.Equal(BorderStyle.FixedSingle, _main.Coolbars(0).GetFlowPanel().BorderStyle)
         Assert.Equal(100, Reread(Store.GetFilePath()).GetValue(S(-2071414278)))
     End Sub
@@ -77,13 +77,13 @@ Public Class SettingsMenuTests
     Public Sub CleanupRemovesTheLinkTheFilesAndTheFolderLocksTheStoresAndExits()
         Dim folder As String = IO.Path.GetDirectoryName(Store.GetFilePath())
         Dim link As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Startup), Coolbarz.My.MyProject.Application.Info.ProductName & S(-2071416912))
-        _main.ShowHintsCheckBox.Checked = True
+        _main.chkStartWithWindows.Checked = True
         ' With the log on, the closing lines must not bring the folder back.
-        _main.GetShowGridCheckBox.Checked = True
+        _main.chkLogInfo.Checked = True
         Assert.True(IO.File.Exists(link))
         Try
             Using answerer As New DialogAnswerer(DialogResult.Yes)
-                Closing(Sub() _main.ExportMenuItem.PerformClick())
+                Closing(Sub() _main.mnuCleanupProgram.PerformClick())
                 Assert.Contains(S(-2071401656), Assert.Single(answerer.Texts))
             End Using
             Assert.Equal({CloseReason.ApplicationExitCall}, _closings.ToArray())
@@ -101,8 +101,8 @@ Public Class SettingsMenuTests
                 bar._settings.Save(String.Empty)
                 bar._layout.Save(String.Empty)
             Next
-            _main.ShowHintsCheckBox.Checked = False
-            _main.GetShowGridCheckBox.Checked = False
+            _main.chkStartWithWindows.Checked = False
+            _main.chkLogInfo.Checked = False
             ShowAgain()
         End Try
         Assert.True(IO.File.Exists(_main.Coolbars(3)._layout.GetFilePath()))
@@ -111,10 +111,10 @@ Public Class SettingsMenuTests
     <Fact>
     Public Sub BrowseItemsShowTheCodesMessageWithoutTheirProgram()
         Using answerer As New DialogAnswerer(DialogResult.OK)
-            _main.GetOpenMenuItem2.PerformClick()
-            _main.GetSaveMenuItem.PerformClick()
-            Run(_main, "OpenDataFile", _main.GetSaveMenuItem2, EventArgs.Empty)
-            Run(_main, "OpenFileWithArguments", _main.GetExitMenuItem, EventArgs.Empty)
+            _main.mnuBrowseApplicationData.PerformClick()
+            _main.mnuBrowseSettingsFiles.PerformClick()
+            Run(_main, "OpenDataFile", _main.mnuViewLog, EventArgs.Empty)
+            Run(_main, "OpenFileWithArguments", _main.mnuBrowseLog, EventArgs.Empty)
             Assert.Equal(4, answerer.Texts.Count)
             Assert.Contains(S(-2071401407), answerer.Texts(0))
             Assert.Contains(S(-2071401407), answerer.Texts(1))
@@ -126,8 +126,8 @@ Public Class SettingsMenuTests
     <Fact>
     Public Sub ExitAndItsTrayTwinCloseWithoutAsking()
         Using answerer As New DialogAnswerer(DialogResult.No)
-            Assert.True(Closing(Sub() _main.FirstMenuItem.PerformClick()))
-            Assert.True(Closing(Sub() _main.GetFirstMenuItem.PerformClick()))
+            Assert.True(Closing(Sub() _main.mnuExit.PerformClick()))
+            Assert.True(Closing(Sub() _main.mnuExitTray.PerformClick()))
             Assert.Empty(answerer.Texts)
         End Using
         Assert.Equal({CloseReason.ApplicationExitCall, CloseReason.ApplicationExitCall}, _closings.ToArray())
@@ -140,30 +140,30 @@ Public Class SettingsMenuTests
         Dim hadLog As Boolean = IO.File.Exists(log)
         Try
             IO.File.AppendAllText(log, String.Empty)
-            _main.SaveMenuItem.Enabled = True
-            Assert.True(_main.GetFourthMenuItem.Enabled)
+            _main.mnuDocumentation.Enabled = True
+            Assert.True(_main.mnuDocumentationTray.Enabled)
             Store.SetValue(S(-2071414740), "refresh")
-            _main.GetViewMenuItem.ShowDropDown()
-            _main.GetViewMenuItem.HideDropDown()
+            _main.mnuHelp.ShowDropDown()
+            _main.mnuHelp.HideDropDown()
             ' The companion program is missing: its item and the tray twin are off and say why.
-            Assert.False(_main.SaveMenuItem.Enabled)
-            Assert.False(_main.GetFourthMenuItem.Enabled)
-            Assert.EndsWith(S(-2071401454), _main.GetFourthMenuItem.ToolTipText)
-            Assert.True(_main.GetSaveMenuItem2.Enabled)
-            Assert.True(_main.GetExitMenuItem.Enabled)
+            Assert.False(_main.mnuDocumentation.Enabled)
+            Assert.False(_main.mnuDocumentationTray.Enabled)
+            Assert.EndsWith(S(-2071401454), _main.mnuDocumentationTray.ToolTipText)
+            Assert.True(_main.mnuViewLog.Enabled)
+            Assert.True(_main.mnuBrowseLog.Enabled)
             Assert.Equal(S(-2071399718) & S(-2071401354), _main.SettingsChangedMenuItem.Text)
             ' The debug items stay hidden outside debug mode.
             Assert.False(_main.SettingsChangedMenuItem.Available)
-            Assert.False(_main.SetHelpMenuItem.Available)
-            Assert.False(_main.MenuSeparator2.Available)
+            Assert.False(_main.mnuRefreshCoolbars.Available)
+            Assert.False(_main.ToolStripSeparator1.Available)
 
             IO.File.Delete(log)
             Store.SetValue(S(-2071414740), String.Empty)
             Store.Save(String.Empty)
-            _main.GetViewMenuItem.ShowDropDown()
-            _main.GetViewMenuItem.HideDropDown()
-            Assert.False(_main.GetSaveMenuItem2.Enabled)
-            Assert.False(_main.GetExitMenuItem.Enabled)
+            _main.mnuHelp.ShowDropDown()
+            _main.mnuHelp.HideDropDown()
+            Assert.False(_main.mnuViewLog.Enabled)
+            Assert.False(_main.mnuBrowseLog.Enabled)
             Assert.Equal(S(-2071399718) & S(-2071401467), _main.SettingsChangedMenuItem.Text)
         Finally
             If hadLog Then IO.File.AppendAllText(log, String.Empty)
@@ -174,26 +174,26 @@ Public Class SettingsMenuTests
     Public Sub HelpItemsDoTheirJobOrShowTheCodesMessage()
         Using answerer As New DialogAnswerer(DialogResult.Yes)
             ' Documentation: the companion program is looked for first.
-            Run(_main, "LaunchApplication", _main.SaveMenuItem, EventArgs.Empty)
+            Run(_main, "LaunchApplication", _main.mnuDocumentation, EventArgs.Empty)
             Assert.Contains(S(-2071401433), answerer.Texts.Last())
             ' Online documentation: hidden and only a message until an address is known.
-            Assert.False(_main.CloseMenuItem.Available)
-            _main.CloseMenuItem.PerformClick()
+            Assert.False(_main.mnuOnlineDocumentation.Available)
+            _main.mnuOnlineDocumentation.PerformClick()
             Assert.Contains(S(-2071401037), answerer.Texts.Last())
             frmUpdater.strOnlineDocumentationURL = "http://coolbarz.invalid/help"
-            _main.CloseMenuItem.PerformClick()
+            _main.mnuOnlineDocumentation.PerformClick()
             frmUpdater.strOnlineDocumentationURL = String.Empty
             Assert.Contains(S(-2071401120), answerer.Texts.Last())
             ' Feedback: no contact address, so the fallback is offered, which has no program here.
             Dim before As Integer = answerer.Texts.Count
-            _main.HelpMenuItem.PerformClick()
+            _main.mnuFeedback.PerformClick()
             Assert.Equal(before + 2, answerer.Texts.Count)
             Assert.Contains(S(-2071416788), answerer.Texts.Last())
         End Using
 
         ' About: the window, already shown, is only brought forward.
         Using modal As New ModalAnswerer(Sub(form) form.DialogResult = DialogResult.Cancel)
-            _main.ExitMenuItem.PerformClick()
+            _main.mnuAbout.PerformClick()
             Application.DoEvents()
             Assert.Equal(0, modal.Answered)
         End Using
@@ -202,10 +202,10 @@ Public Class SettingsMenuTests
         ' The hidden debug item lays every bar out again from the store.
         Dim bar As Coolbar = BarAt(_main, Coolbar.DockPosition.Bottom)
         Store.SetValue(S(-2071418325) & "Bottom", CoolbarButton.ButtonStyles.SmallIcon)
-        Run(_main, "RefreshAllBars", _main.SetHelpMenuItem, EventArgs.Empty)
+        Run(_main, "RefreshAllBars", _main.mnuRefreshCoolbars, EventArgs.Empty)
         Assert.Equal(CoolbarButton.ButtonStyles.SmallIcon, bar._buttonStyle)
         Store.SetValue(S(-2071418325) & "Bottom", CoolbarButton.ButtonStyles.LargeIcon)
-        Run(_main, "RefreshAllBars", _main.SetHelpMenuItem, EventArgs.Empty)
+        Run(_main, "RefreshAllBars", _main.mnuRefreshCoolbars, EventArgs.Empty)
         Assert.Equal(CoolbarButton.ButtonStyles.LargeIcon, bar._buttonStyle)
     End Sub
 
@@ -215,15 +215,15 @@ Public Class SettingsMenuTests
         Dim context As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Using answerer As New DialogAnswerer(DialogResult.OK)
-            For Each item As ToolStripMenuItem In {_main.EditMenuItem, _main.SetSixthMenuItem}
-                Assert.True(WaitUntil(Function() _main.EditMenuItem.Enabled, 60000))
+            For Each item As ToolStripMenuItem In {_main.mnuCheckUpdate, _main.mnuCheckUpdateTray}
+                Assert.True(WaitUntil(Function() _main.mnuCheckUpdate.Enabled, 60000))
                 item.PerformClick()
-                Assert.False(_main.EditMenuItem.Enabled)
-                Assert.False(_main.SetSixthMenuItem.Enabled)
-                Assert.Equal(_main.EditMenuItem.Text, _main.SetSixthMenuItem.Text)
+                Assert.False(_main.mnuCheckUpdate.Enabled)
+                Assert.False(_main.mnuCheckUpdateTray.Enabled)
+                Assert.Equal(_main.mnuCheckUpdate.Text, _main.mnuCheckUpdateTray.Text)
             Next
-            Assert.True(WaitUntil(Function() _main.EditMenuItem.Enabled, 60000))
-            Assert.True(_main.SetSixthMenuItem.Enabled)
+            Assert.True(WaitUntil(Function() _main.mnuCheckUpdate.Enabled, 60000))
+            Assert.True(_main.mnuCheckUpdateTray.Enabled)
         End Using
         Threading.SynchronizationContext.SetSynchronizationContext(context)
     End Sub
@@ -233,7 +233,7 @@ Public Class SettingsMenuTests
         Assert.True(_main.TrayIcon.Visible)
         Assert.Same(_main.TrayContextMenu, _main.TrayIcon.ContextMenuStrip)
         Assert.NotNull(_main.TrayIcon.Icon)
-        _main.ApplyButton.PerformClick()
+        _main.btnHide.PerformClick()
         Assert.True(WaitUntil(Function() Not _main.Visible, 20000))
         Run(_main, "OnNotifyIconClick", _main.TrayIcon, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
         Assert.False(_main.Visible)
@@ -245,37 +245,37 @@ Public Class SettingsMenuTests
     <Fact>
     Public Sub TrayMenuItemsDoWhatTheirTwinsDoAndOpeningRefreshesThem()
         ' Opening refreshes the documentation item as the Help menu's opening does.
-        Assert.True(WaitUntil(Function() _main.GetFifthMenuItem.Enabled, 60000))
-        _main.SaveMenuItem.Enabled = True
+        Assert.True(WaitUntil(Function() _main.mnuOnlineDocumentationTray.Enabled, 60000))
+        _main.mnuDocumentation.Enabled = True
         Using answerer As New DialogAnswerer(DialogResult.Yes)
-            _main.GetFourthMenuItem.PerformClick()
+            _main.mnuDocumentationTray.PerformClick()
             Assert.Contains(S(-2071401433), answerer.Texts.Last())
-            _main.GetFifthMenuItem.Visible = True
-            _main.GetFifthMenuItem.PerformClick()
-            _main.GetFifthMenuItem.Visible = False
+            _main.mnuOnlineDocumentationTray.Visible = True
+            _main.mnuOnlineDocumentationTray.PerformClick()
+            _main.mnuOnlineDocumentationTray.Visible = False
             Assert.Contains(S(-2071401037), answerer.Texts.Last())
-            _main.GetSeventhMenuItem.PerformClick()
+            _main.mnuFeedbackTray.PerformClick()
             Assert.Contains(S(-2071416788), answerer.Texts.Last())
         End Using
         _main.TrayContextMenu.Show(Point.Empty)
         _main.TrayContextMenu.Close()
-        Assert.False(_main.GetFourthMenuItem.Enabled)
-        Assert.Equal(_main.SaveMenuItem.ToolTipText, _main.GetFourthMenuItem.ToolTipText)
+        Assert.False(_main.mnuDocumentationTray.Enabled)
+        Assert.Equal(_main.mnuDocumentation.ToolTipText, _main.mnuDocumentationTray.ToolTipText)
 
         ' Settings brings a hidden window back; the tray-only item reads the store file again.
-        _main.ApplyButton.PerformClick()
+        _main.btnHide.PerformClick()
         Assert.True(WaitUntil(Function() Not _main.Visible, 20000))
-        _main.SetSecondMenuItem.PerformClick()
+        _main.mnuSettingsTray.PerformClick()
         Assert.True(WaitUntil(Function() _main.Visible AndAlso _main.Opacity >= 0.99, 20000))
         AppSettings.MaxCacheBytes = 5
-        _main.GetActionMenuItem.PerformClick()
+        _main.mnuReloadSettingsTray.PerformClick()
         Assert.Equal(1048576, AppSettings.MaxCacheBytes)
 
         ' About brings a hidden window back too, as its main-menu twin brings a shown one forward.
-        _main.ApplyButton.PerformClick()
+        _main.btnHide.PerformClick()
         Assert.True(WaitUntil(Function() Not _main.Visible, 20000))
         Using modal As New ModalAnswerer(Sub(form) form.Hide()), answerer As New DialogAnswerer(DialogResult.No)
-            _main.GetThirdMenuItem.PerformClick()
+            _main.mnuAboutTray.PerformClick()
             Assert.True(WaitUntil(Function() _main.Visible AndAlso _main.Opacity >= 0.99, 20000))
             Assert.Equal(0, modal.Answered)
         End Using
@@ -315,11 +315,11 @@ Public Class SettingsMenuTests
 
     <Fact>
     Public Sub MinimisingFadesTheWindowOutInstead()
-        _main.DebugCheckBox.Checked = True
+        _main.chkPreviewCoolbars.Checked = True
         Store.SetValue(S(-2071414740), "minimise")
         Try
             Run(_main, "WndProc", Message.Create(_main.Handle, 274, New IntPtr(61472), IntPtr.Zero))
-            Assert.False(_main.DebugCheckBox.Checked)
+            Assert.False(_main.chkPreviewCoolbars.Checked)
             Assert.False(Store.IsDirty())
             Assert.True(_main.FadeOutTimer.Enabled)
             Assert.True(WaitUntil(Function() Not _main.Visible, 20000))
@@ -333,13 +333,13 @@ Public Class SettingsMenuTests
 
     <Fact>
     Public Sub DisplayChangeResetsTheBars()
-        _main.DebugCheckBox.Checked = True
-        _main.DebugCheckBox.Checked = False
+        _main.chkPreviewCoolbars.Checked = True
+        _main.chkPreviewCoolbars.Checked = False
         Assert.Contains(_main.Coolbars, Function(bar) bar.Visible)
         Run(_main, "RefreshLayout", Nothing, EventArgs.Empty)
         Assert.DoesNotContain(_main.Coolbars, Function(bar) bar.Visible)
-        Assert.True(_main.RefreshTimer.Enabled)
-        Assert.True(WaitUntil(Function() Not _main.RefreshTimer.Enabled, 20000))
+        Assert.True(_main.tmrDisplayChanged.Enabled)
+        Assert.True(WaitUntil(Function() Not _main.tmrDisplayChanged.Enabled, 20000))
     End Sub
 
 End Class

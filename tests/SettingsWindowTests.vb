@@ -90,40 +90,40 @@ Public Class SettingsWindowTests
     Public Sub PerBarRowsDriveTheirBarAndComeBackFromItsFile()
         Dim bars() As Coolbar = _main.Coolbars
         ' Enable: a bar goes off with its box, and the last bar that is on stays on.
-        _main.EnableLogCheckBox.Checked = False
+        _main.chkCoolbar1.Checked = False
         Assert.False(bars(0).Enabled)
         Assert.Equal(False, bars(0)._settings.GetValue(S(-2071417632)))
-        _main.ReadOnlyCheckBox.Checked = False
-        _main.ConfirmExitCheckBox.Checked = False
-        Assert.True(_main.ConfirmExitCheckBox.Checked)
+        _main.chkCoolbar2.Checked = False
+        _main.chkCoolbar3.Checked = False
+        Assert.True(_main.chkCoolbar3.Checked)
         Assert.True(bars(2).Enabled)
-        _main.ReadOnlyCheckBox.Checked = True
-        _main.EnableLogCheckBox.Checked = True
+        _main.chkCoolbar2.Checked = True
+        _main.chkCoolbar1.Checked = True
         Assert.True(bars(0).Enabled)
 
         ' Position: the bar swaps edges with the bar that held the chosen one.
-        _main.ThemeComboBox.SelectedIndex = Coolbar.DockPosition.Top
+        _main.cmbPositionCoolbar1.SelectedIndex = Coolbar.DockPosition.Top
         Assert.Equal(Coolbar.DockPosition.Top, bars(0)._dockPosition)
         Assert.Equal(Coolbar.DockPosition.Left, bars(1)._dockPosition)
-        Assert.Equal(CInt(Coolbar.DockPosition.Left), _main.SizeComboBox.SelectedIndex)
+        Assert.Equal(CInt(Coolbar.DockPosition.Left), _main.cmbPositionCoolbar2.SelectedIndex)
         Assert.Equal(Coolbar.DockPosition.Top, bars(0)._settings.GetValue(S(-2071420382)))
-        _main.ThemeComboBox.SelectedIndex = Coolbar.DockPosition.Left
+        _main.cmbPositionCoolbar1.SelectedIndex = Coolbar.DockPosition.Left
         Assert.Equal(Coolbar.DockPosition.Top, bars(1)._dockPosition)
 
         ' Display: with a second display once seen, the bar keeps the chosen entry.
         Store.SetValue(S(-2071414293), 2)
         _main.ResetCoolbars()
-        _main.GetFontComboBox.SelectedIndex = 2
+        _main.cmbDisplayCoolbar1.SelectedIndex = 2
         Assert.Equal(2, bars(0)._settings.GetValue(S(-2071418312)))
 
         ' Border: the box sets the bar's border; the heading inverts all four boxes.
-        _main.GetNinthToggle.Checked = False
+        _main.chkBorderCoolbar1.Checked = False
         Assert.Equal(BorderStyle.None, bars(0).GetFlowPanel().BorderStyle)
         Assert.Equal(False, bars(0)._settings.GetValue(S(-2071417573)))
-        Run(_main, "ToggleSecondaryCheckboxes", _main.GetLinkLabel, EventArgs.Empty)
-        Assert.Equal({True, False, False, False}, {_main.GetNinthToggle.Checked, _main.GetEighthToggle.Checked, _main.GetSeventhToggle.Checked, _main.GetSixthToggle.Checked})
+        Run(_main, "ToggleSecondaryCheckboxes", _main.lblBorderCoolbar, EventArgs.Empty)
+        Assert.Equal({True, False, False, False}, {_main.chkBorderCoolbar1.Checked, _main.chkBorderCoolbar2.Checked, _main.chkBorderCoolbar3.Checked, _main.chkBorderCoolbar4.Checked})
         Assert.Equal(BorderStyle.None, bars(3).GetFlowPanel().BorderStyle)
-        Run(_main, "ToggleSecondaryCheckboxes", _main.GetLinkLabel, EventArgs.Empty)
+        Run(_main, "ToggleSecondaryCheckboxes", _main.lblBorderCoolbar, EventArgs.Empty)
 
         ' Colour: the bar's button opens the style dialog for that bar, the heading for all bars.
         Dim styled As New List(Of Object)
@@ -132,8 +132,8 @@ Public Class SettingsWindowTests
                                                 styled.Add(If(style.bEditAll, "all", CObj(style.Bar)))
                                                 form.DialogResult = DialogResult.Cancel
                                             End Sub)
-            _main.SetBrowseButton.PerformClick()
-            Run(_main, "OpenBarEditorForAll", _main.GetTitleLabel, EventArgs.Empty)
+            _main.btnColorCoolbar2.PerformClick()
+            Run(_main, "OpenBarEditorForAll", _main.lblColorCoolbar, EventArgs.Empty)
         End Using
         Assert.Equal({bars(1), "all"}, styled.ToArray())
 
@@ -148,20 +148,20 @@ Public Class SettingsWindowTests
         Next
         Assert.True(CBool(Run(_main, "LoadBars")))
         _main.ResetCoolbars()
-        Assert.False(_main.EnableLogCheckBox.Checked)
+        Assert.False(_main.chkCoolbar1.Checked)
         Assert.False(bars(0).Enabled)
-        Assert.Equal(CInt(Coolbar.DockPosition.Top), _main.ThemeComboBox.SelectedIndex)
-        Assert.Equal(CInt(Coolbar.DockPosition.Left), _main.SizeComboBox.SelectedIndex)
-        Assert.False(_main.GetSeventhToggle.Checked)
-        Assert.Equal(1, _main.GetThemeComboBox.SelectedIndex)
+        Assert.Equal(CInt(Coolbar.DockPosition.Top), _main.cmbPositionCoolbar1.SelectedIndex)
+        Assert.Equal(CInt(Coolbar.DockPosition.Left), _main.cmbPositionCoolbar2.SelectedIndex)
+        Assert.False(_main.chkBorderCoolbar3.Checked)
+        Assert.Equal(1, _main.cmbDisplayCoolbar4.SelectedIndex)
 
         ' Back to the defaults for the other tests.
-        _main.EnableLogCheckBox.Checked = True
-        _main.ThemeComboBox.SelectedIndex = Coolbar.DockPosition.Left
-        _main.GetSeventhToggle.Checked = True
-        _main.GetNinthToggle.Checked = True
-        _main.GetFontComboBox.SelectedIndex = 0
-        _main.GetThemeComboBox.SelectedIndex = 0
+        _main.chkCoolbar1.Checked = True
+        _main.cmbPositionCoolbar1.SelectedIndex = Coolbar.DockPosition.Left
+        _main.chkBorderCoolbar3.Checked = True
+        _main.chkBorderCoolbar1.Checked = True
+        _main.cmbDisplayCoolbar1.SelectedIndex = 0
+        _main.cmbDisplayCoolbar4.SelectedIndex = 0
         Store.SetValue(S(-2071414293), 1)
         _main.ResetCoolbars()
         Assert.Equal(Coolbar.DockPosition.Left, bars(0)._dockPosition)
@@ -174,51 +174,51 @@ Public Class SettingsWindowTests
         Dim styleKey As String = S(-2071418325) & side.ToString()
 
         ' Large icons and text change the bar's button style.
-        _main.MinimizeCheck.Checked = False
+        _main.chkLargeIconLeft.Checked = False
         Assert.Equal(CoolbarButton.ButtonStyles.SmallIcon, bar._buttonStyle)
-        _main.GetNinthCheckBox.Checked = True
+        _main.chkTextLeft.Checked = True
         Assert.Equal(CoolbarButton.ButtonStyles.SmallIconText, bar._buttonStyle)
         Assert.Equal(CoolbarButton.ButtonStyles.SmallIconText, Store.GetValue(styleKey))
 
         ' Scrollable; stretch, center and reverse exclude each other.
-        _main.NotifyCheck.Checked = True
+        _main.chkScrollLeft.Checked = True
         Assert.Contains(side.ToString(), Store.GetValue(S(-2071413794)).ToString())
-        _main.GetFifthToggle.Checked = True
-        _main.StartupCheck.Checked = True
-        Assert.False(_main.GetFifthToggle.Checked)
-        _main.StatusCheck.Checked = True
-        Assert.False(_main.StartupCheck.Checked)
+        _main.chkStretchLeft.Checked = True
+        _main.chkCenterLeft.Checked = True
+        Assert.False(_main.chkStretchLeft.Checked)
+        _main.chkReverseAlignLeft.Checked = True
+        Assert.False(_main.chkCenterLeft.Checked)
         Assert.Equal({"", "", "Left"}, {Store.GetValue(S(-2071414075)), Store.GetValue(S(-2071414172)), Store.GetValue(S(-2071414215))})
 
         ' Always visible enables always on top of the same edge; both reach the bar at once.
-        Assert.False(_main.EleventhCheckBox.Enabled)
-        _main.NinthCheckBox.Checked = True
-        Assert.True(_main.EleventhCheckBox.Enabled)
+        Assert.False(_main.chkTopmostLeft.Enabled)
+        _main.chkAlwaysVisibleLeft.Checked = True
+        Assert.True(_main.chkTopmostLeft.Enabled)
         Assert.True(bar._autoHide2)
         Assert.False(bar.TopMost)
-        _main.EleventhCheckBox.Checked = True
+        _main.chkTopmostLeft.Checked = True
         Assert.True(bar._pinnedOnTop)
         Assert.True(bar.TopMost)
 
         ' The four numbers: show and hide delay, button width, pointer distance.
-        _main.GetDepthNumeric.Value = 300
-        _main.SetOffsetNumeric.Value = 400
-        _main.GetPaddingNumeric.Value = 120
-        _main.FourthNumericUpDown.Value = 20
+        _main.numShowDelayLeft.Value = 300
+        _main.numHideDelayLeft.Value = 400
+        _main.numButtonWidthLeft.Value = 120
+        _main.numPointerDistanceLeft.Value = 20
         Assert.Equal({300, 400, 120, 20}, {bar.FirstTimer.Interval, bar.SecondTimer.Interval, bar.DockOffset, bar.Spacing})
         Assert.Equal({"300", "400", "120", "20"}, {List(-2071413551)(0), List(-2071413517)(0), List(-2071413629)(0), List(-2071413592)(0)})
 
         ' A set-all link sets the family's four numbers; a value out of range is refused and asked again.
         Using answerer As New ModalAnswerer(Sub(form) ModalAnswerer.Type(form, "250")), boxes As New DialogAnswerer
-            Run(_main, "PromptForGroupTwo", _main.GetTitleLabel2, EventArgs.Empty)
+            Run(_main, "PromptForGroupTwo", _main.lblHideDelay, EventArgs.Empty)
         End Using
         Assert.Equal({"250", "250", "250", "250"}, List(-2071413517))
         Dim answers As New Queue(Of String)({"10", ""})
         Using answerer As New ModalAnswerer(Sub(form) ModalAnswerer.Type(form, answers.Dequeue())), boxes As New DialogAnswerer
-            Run(_main, "PromptForGroupThree", _main.GetHintLabel, EventArgs.Empty)
+            Run(_main, "PromptForGroupThree", _main.lblButtonWidth, EventArgs.Empty)
             Assert.Single(boxes.Texts)
         End Using
-        Assert.Equal(120D, _main.GetPaddingNumeric.Value)
+        Assert.Equal(120D, _main.numButtonWidthLeft.Value)
 
         ' ApplySettings puts what the store and the bar hold back into the controls.
         bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText
@@ -229,24 +229,24 @@ Public Class SettingsWindowTests
         Store.SetValue(S(-2071413551), String.Join(S(-2071420360), {"500", "0", "0", "0"}))
         Store.SetValue(S(-2071413629), String.Join(S(-2071420360), {"200", "180", "180", "180"}))
         Assert.True(CBool(Run(_main, "ApplySettings")))
-        Assert.True(_main.MinimizeCheck.Checked)
-        Assert.True(_main.GetNinthCheckBox.Checked)
-        Assert.True(_main.GetFifthToggle.Checked)
-        Assert.False(_main.StatusCheck.Checked)
-        Assert.False(_main.NinthCheckBox.Checked)
-        Assert.False(_main.EleventhCheckBox.Enabled)
-        Assert.Equal(500D, _main.GetDepthNumeric.Value)
-        Assert.Equal(200D, _main.GetPaddingNumeric.Value)
+        Assert.True(_main.chkLargeIconLeft.Checked)
+        Assert.True(_main.chkTextLeft.Checked)
+        Assert.True(_main.chkStretchLeft.Checked)
+        Assert.False(_main.chkReverseAlignLeft.Checked)
+        Assert.False(_main.chkAlwaysVisibleLeft.Checked)
+        Assert.False(_main.chkTopmostLeft.Enabled)
+        Assert.Equal(500D, _main.numShowDelayLeft.Value)
+        Assert.Equal(200D, _main.numButtonWidthLeft.Value)
 
         ' Back to the defaults for the other tests.
-        _main.GetNinthCheckBox.Checked = False
-        _main.NotifyCheck.Checked = False
-        _main.GetFifthToggle.Checked = False
-        _main.EleventhCheckBox.Checked = False
-        For Each box As NumericUpDown In New NumericUpDown() {_main.GetDepthNumeric, _main.GetMarginNumeric, _main.GetWidthNumeric, _main.GetHeightNumeric, _main.SetOffsetNumeric, _main.GetThresholdNumeric, _main.GetOpacityNumeric, _main.GetSpacingNumeric, _main.FourthNumericUpDown, _main.FifthNumericUpDown, _main.SecondNumericUpDown, _main.ThirdNumericUpDown}
+        _main.chkTextLeft.Checked = False
+        _main.chkScrollLeft.Checked = False
+        _main.chkStretchLeft.Checked = False
+        _main.chkTopmostLeft.Checked = False
+        For Each box As NumericUpDown In New NumericUpDown() {_main.numShowDelayLeft, _main.numShowDelayTop, _main.numShowDelayRight, _main.numShowDelayBottom, _main.numHideDelayLeft, _main.numHideDelayTop, _main.numHideDelayRight, _main.numHideDelayBottom, _main.numPointerDistanceLeft, _main.numPointerDistanceTop, _main.numPointerDistanceRight, _main.numPointerDistanceBottom}
             box.Value = 0
         Next
-        _main.GetPaddingNumeric.Value = 180
+        _main.numButtonWidthLeft.Value = 180
         Assert.Equal(CoolbarButton.ButtonStyles.LargeIcon, bar._buttonStyle)
         Assert.Equal({"0", "0", "0", "0"}, List(-2071413517))
     End Sub
@@ -254,11 +254,11 @@ Public Class SettingsWindowTests
     <Fact>
     Public Sub GeneralOptionsAreStoredAppliedAndComeBack()
         Dim boxes As New Dictionary(Of Integer, CheckBox) From {
-            {-2071414780, _main.GetSecondCheckBox}, {-2071414766, _main.EnableCheckBox}, {-2071414677, _main.ShowHintsCheckBox},
-            {-2071414335, _main.GetFirstCheckBox}, {-2071414306, _main.AutoStartCheckBox}, {-2071414461, _main.AutoSaveCheckBox2},
-            {-2071414437, _main.GetEnableCheckBox}, {-2071414358, _main.PreviewCheckBox}, {-2071413946, _main.LogCheckBox},
-            {-2071413925, _main.ShowHiddenCheckBox}, {-2071414377, _main.ShowIconsCheck}, {-2071414413, _main.GetShowGridCheckBox},
-            {-2071413679, _main.AutoSaveCheckBox}, {-2071413651, _main.FadeDialogCheckBox}}
+            {-2071414780, _main.chkStartHidden}, {-2071414766, _main.chkUpdates}, {-2071414677, _main.chkStartWithWindows},
+            {-2071414335, _main.chkShowTrayIcon}, {-2071414306, _main.chkShowTooltips}, {-2071414461, _main.chkLaunchShellShortcuts},
+            {-2071414437, _main.chkFolderParsingMenu}, {-2071414358, _main.chkAlwaysAccessible}, {-2071413946, _main.chkProtectTopLeft},
+            {-2071413925, _main.chkProtectTopRight}, {-2071414377, _main.chkReducePhysicalRam}, {-2071414413, _main.chkLogInfo},
+            {-2071413679, _main.chkFadeToolbars}, {-2071413651, _main.FadeDialogCheckBox}}
         Dim link As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Startup), Coolbarz.My.MyProject.Application.Info.ProductName & S(-2071416912))
         Dim before As Dictionary(Of Integer, Boolean) = boxes.ToDictionary(Function(pair) pair.Key, Function(pair) pair.Value.Checked)
 
@@ -273,33 +273,33 @@ Public Class SettingsWindowTests
         ' And what each one drives follows at once.
         Assert.True(IO.File.Exists(link))
         Assert.False(_main.TrayIcon.Visible)
-        Assert.False(_main.GetHintToolTip.Active)
+        Assert.False(_main.tipInfo.Active)
         Assert.True(AppSettings.IsCompact)
         Assert.True(AppSettings.IsDirty)
-        Assert.False(_main.GetOptionsGroup.Enabled)
+        Assert.False(_main.gbFadeIn.Enabled)
         Assert.False(_main.FadeDialogCheckBox.Enabled)
-        _main.GetLeftRadio.Checked = True
+        _main.radLogClear.Checked = True
         Assert.False(AppSettings.ShowStatusBar)
         Assert.Equal(True, Store.GetValue(S(-2071414486)))
 
         _main.IntervalUpDown.Value = 250
-        _main.GetLimitUpDown.Value = 2048
-        _main.DelaySpinner.Value = 20
-        _main.LevelSpinner.Value = 30
-        Assert.Equal({250, 2048, 20, 30, 20}, {_main.RefreshTimer3.Interval, AppSettings.MaxCacheBytes, _main.FadeInTimer.Interval, _main.FadeOutTimer.Interval, _main.Coolbars(0).GetFirstTimer.Interval})
+        _main.numLogSize.Value = 2048
+        _main.numFadeInTimer.Value = 20
+        _main.numFadeOutTimer.Value = 30
+        Assert.Equal({250, 2048, 20, 30, 20}, {_main.tmrDesktopActive.Interval, AppSettings.MaxCacheBytes, _main.FadeInTimer.Interval, _main.FadeOutTimer.Interval, _main.Coolbars(0).GetFirstTimer.Interval})
         Assert.Equal({250, 2048, 20, 30}, {Store.GetValue(S(-2071414278)), Store.GetValue(S(-2071414514)), Store.GetValue(S(-2071413638)), Store.GetValue(S(-2071413706))})
 
         ' The sliders: fade-in step, fade-out step and the bars' opacity, each with its own label.
-        _main.BalanceTrackBar.Value = 30
-        Run(_main, "SetPrimaryOpacity", _main.BalanceTrackBar, EventArgs.Empty)
-        _main.VolumeTrackBar.Value = 40
-        Run(_main, "SetSecondaryOpacity", _main.VolumeTrackBar, EventArgs.Empty)
-        _main.DebugCheckBox.Checked = True
-        _main.VolumeTrackBar2.Value = 80
-        Run(_main, "ApplyToolbarOpacity", _main.VolumeTrackBar2, EventArgs.Empty)
+        _main.tbFadeInInterval.Value = 30
+        Run(_main, "SetPrimaryOpacity", _main.tbFadeInInterval, EventArgs.Empty)
+        _main.tbFadeOutInterval.Value = 40
+        Run(_main, "SetSecondaryOpacity", _main.tbFadeOutInterval, EventArgs.Empty)
+        _main.chkPreviewCoolbars.Checked = True
+        _main.tbMaxOpacity.Value = 80
+        Run(_main, "ApplyToolbarOpacity", _main.tbMaxOpacity, EventArgs.Empty)
         Assert.Equal({0.03, 0.04, 0.8}, {Store.GetValue(S(-2071413742)), Store.GetValue(S(-2071413299)), Store.GetValue(S(-2071413280))})
         Assert.Equal({0.03, 0.04}, {Field(_main, "FadeStep"), Field(_main, "SecondaryOpacity")})
-        Assert.Equal({"3" & S(-2071403372), "4" & S(-2071403372), S(-2071403364) & "80" & S(-2071403372)}, {_main.FooterLabel.Text, _main.SubtitleLabel.Text, _main.SecondGroupBox.Text})
+        Assert.Equal({"3" & S(-2071403372), "4" & S(-2071403372), S(-2071403364) & "80" & S(-2071403372)}, {_main.lblFadeInInterval.Text, _main.lblFadeOutInterval.Text, _main.gbTransparency.Text})
 
         ' Showing all bars shows every bar that is on, at the chosen opacity.
         For Each bar As Coolbar In _main.Coolbars
@@ -307,7 +307,7 @@ Public Class SettingsWindowTests
             Assert.True(bar._isRefreshing2)
         Next
         Assert.Equal(0.8 - 0.0001, _main.Coolbars(0).Opacity, 3)
-        _main.DebugCheckBox.Checked = False
+        _main.chkPreviewCoolbars.Checked = False
 
         ' ApplySettings puts each stored value back into its control.
         For Each pair In before
@@ -326,21 +326,21 @@ Public Class SettingsWindowTests
         Next
         Assert.False(IO.File.Exists(link))
         Assert.True(_main.TrayIcon.Visible)
-        Assert.Equal({100D, 10D, 10D}, {_main.IntervalUpDown.Value, _main.DelaySpinner.Value, _main.LevelSpinner.Value})
-        Assert.Equal({25, 25, 100}, {_main.BalanceTrackBar.Value, _main.VolumeTrackBar.Value, _main.VolumeTrackBar2.Value})
+        Assert.Equal({100D, 10D, 10D}, {_main.IntervalUpDown.Value, _main.numFadeInTimer.Value, _main.numFadeOutTimer.Value})
+        Assert.Equal({25, 25, 100}, {_main.tbFadeInInterval.Value, _main.tbFadeOutInterval.Value, _main.tbMaxOpacity.Value})
         Assert.Equal(0.025, AppSettings.ZoomLevel)
 
         ' The log options are LoadSettings' part.
         Store.SetValue(S(-2071414514), 1048576)
         Store.SetValue(S(-2071414486), False)
         Assert.True(CBool(Run(_main, "LoadSettings")))
-        Assert.Equal({False, True, False}, {_main.GetShowGridCheckBox.Checked, _main.GetRightRadio.Checked, _main.GetLeftRadio.Checked})
-        Assert.Equal(1048576D, _main.GetLimitUpDown.Value)
-        _main.GetShowGridCheckBox.Checked = False
-        _main.GetRightRadio.Checked = True
+        Assert.Equal({False, True, False}, {_main.chkLogInfo.Checked, _main.radLogDate.Checked, _main.radLogClear.Checked})
+        Assert.Equal(1048576D, _main.numLogSize.Value)
+        _main.chkLogInfo.Checked = False
+        _main.radLogDate.Checked = True
         Assert.True(AppSettings.ShowStatusBar)
         Assert.False(AppSettings.IsDirty)
-        _main.ShowIconsCheck.Checked = False
+        _main.chkReducePhysicalRam.Checked = False
         Assert.False(AppSettings.IsCompact)
     End Sub
 

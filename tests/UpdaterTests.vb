@@ -32,7 +32,7 @@ Public Class UpdaterTests
                 Assert.Contains("Notes for " & _newer.ToString(), user.Notes)
                 Assert.DoesNotContain("Notes for this version", user.Notes)
                 Assert.Contains(_newer.ToString(), Coolbarz.My.MyProject.Application.SettingsStore.GetValue(ignoredKey).ToString())
-                Assert.True(_main.CloseMenuItem.Available AndAlso _main.GetFifthMenuItem.Available)
+                Assert.True(_main.mnuOnlineDocumentation.Available AndAlso _main.mnuOnlineDocumentationTray.Available)
                 ' The next start-up check skips the ignored version silently.
                 Check(folder, False)
                 Assert.Equal(1, user.Shown)
@@ -114,8 +114,8 @@ Public Class UpdaterTests
             locations(0) = New Uri(folder.Path & "/").AbsoluteUri
             System.Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
             AddHandler _updater.bwUpdater.RunWorkerCompleted, completed
-            If userAction Then _main.EditMenuItem.PerformClick() Else _updater.CheckUpdates(False, False)
-            Assert.False(_main.SetSixthMenuItem.Enabled)
+            If userAction Then _main.mnuCheckUpdate.PerformClick() Else _updater.CheckUpdates(False, False)
+            Assert.False(_main.mnuCheckUpdateTray.Enabled)
             Pump(Function() completedOn <> -1)
         Finally
             RemoveHandler _updater.bwUpdater.RunWorkerCompleted, completed
@@ -123,7 +123,7 @@ Public Class UpdaterTests
             locations(0) = previousLocation
         End Try
         Assert.Equal(System.Threading.Thread.CurrentThread.ManagedThreadId, completedOn)
-        Assert.True(_main.SetSixthMenuItem.Enabled)
+        Assert.True(_main.mnuCheckUpdateTray.Enabled)
     End Sub
 
     Private Shared Sub Pump(ByVal done As Func(Of Boolean))
