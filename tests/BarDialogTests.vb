@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 5: frmArrange, opened from the bar's Position item, moves, sorts and deletes the bar's
+''' frmArrange, opened from the bar's Position item, moves, sorts and deletes the bar's
 ''' buttons; OK saves the new order, Cancel and Reset put the bar back.
 ''' </summary>
 <Collection("Program")>
@@ -108,7 +108,7 @@ Public Class BarArrangeTests
 End Class
 
 ''' <summary>
-''' Job 6: frmStyle previews its colours on the bar, its Default buttons bring the defaults back,
+''' frmStyle previews its colours on the bar, its Default buttons bring the defaults back,
 ''' OK saves to the bar's settings and Cancel restores them, for one bar and for all bars.
 ''' </summary>
 <Collection("Program")>

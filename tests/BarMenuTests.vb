@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 3: every item of the bar's menu, clicked as the user clicks it.
+''' Every item of the bar's menu, clicked as the user clicks it.
 ''' </summary>
 <Collection("Program")>
 Public Class BarMenuTests

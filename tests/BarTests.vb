@@ -192,7 +192,7 @@ Public NotInheritable Class Probe
 End Class
 
 ''' <summary>
-''' Job 1: the bars show and hide as the pointer, polled by the settings window's tmrDesktopActive,
+''' The bars show and hide as the pointer, polled by the settings window's tmrDesktopActive,
 ''' reaches and leaves their edge.
 ''' </summary>
 <Collection("Program")>
@@ -359,7 +359,7 @@ Public Class BarShowHideTests
 End Class
 
 ''' <summary>
-''' Job 2: each bar lies along its edge of its screen and follows the options of its side.
+''' Each bar lies along its edge of its screen and follows the options of its side.
 ''' </summary>
 <Collection("Program")>
 Public Class BarLayoutTests
@@ -509,7 +509,7 @@ Public Class BarLayoutTests
 End Class
 
 ''' <summary>
-''' Job 4: the buttons come from the shortcut file, launch once per click and come from files
+''' The buttons come from the shortcut file, launch once per click and come from files
 ''' dropped on the bar.
 ''' </summary>
 <Collection("Program")>
