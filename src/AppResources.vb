@@ -19,14 +19,14 @@ Friend Module AppResources
     ''' <summary>
     ''' The window icon.
     ''' </summary>
-    Friend Function aiz() As Icon
+    Friend Function WindowIcon() As Icon
         Return Icon.FromHandle(Blank(32).GetHicon())
     End Function
 
     ''' <summary>
     ''' The tray icon's image.
     ''' </summary>
-    Friend ReadOnly Property dl As Bitmap
+    Friend ReadOnly Property TrayImage As Bitmap
         Get
             Return Blank(16)
         End Get

@@ -3,37 +3,37 @@
 ''' </summary>
 Friend Module AppSettings
 
-    Friend SaveWindowState As Boolean = True
-    Friend ShowTooltips As Boolean = False
+    Friend IsStartingUp As Boolean = True
+    Friend IsWindowLoading As Boolean = False
     ''' <summary>
     ''' Built once, when the module is first used, under the roaming ApplicationData folder.
     ''' </summary>
-    Friend AppDataFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName, Application.ProductName & StringTable.GetString(-2071406602))
-    Friend IsDirty As Boolean = False
+    Friend LogFilePath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName, Application.ProductName & StringTable.GetString(-2071406602))
+    Friend LogInfoEntries As Boolean = False
     ''' <summary>
     ''' 1048576 bytes = 1024 × 1024, one MiB.
     ''' </summary>
-    Friend MaxCacheBytes As Integer = 1048576
-    Friend ShowStatusBar As Boolean = True
-    Friend UseDarkMode As Boolean = False
-    Friend AutoUpdate As Boolean = False
-    Friend ConfirmDelete As Boolean = False
-    Friend ConfirmExit As Boolean = False
+    Friend MaxLogBytes As Integer = 1048576
+    Friend RollLogByDate As Boolean = True
+    Friend StartedMinimized As Boolean = False
+    Friend UseProfileFolder As Boolean = False
+    Friend UseProgramFolder As Boolean = False
+    Friend IsApplyingSettings As Boolean = False
     ''' <summary>
     ''' These three have no initializer, so they start at 0.
     ''' </summary>
-    Friend ZoomLevel As Double
-    Friend ScrollSpeed As Double
+    Friend FadeOutAmount As Double
+    Friend FadeInAmount As Double
     Friend OpacityLevel As Double
     Friend IsCompact As Boolean = False
-    Friend ShowLineNumbers As Boolean = False
-    Friend ShowHiddenFiles As Boolean = False
-    Friend CheckUpdatesOnStart As Boolean = True
-    Friend MinimizeToTray As Boolean = False
-    Friend StartMinimized As Boolean = False
+    Friend DebugMode As Boolean = False
+    Friend StartupFailed As Boolean = False
+    Friend AlignImageTopLeft As Boolean = True
+    Friend IsFillingScreenList As Boolean = False
+    Friend IsRestoringDefaults As Boolean = False
 
     ''' <summary>
-    ''' Information entries reach the file only when IsDirty is on; errors and critical ones always do.
+    ''' Information entries reach the file only when LogInfoEntries is on; errors and critical ones always do.
     ''' </summary>
     Friend Enum LogLevel
         Information
@@ -46,26 +46,26 @@ Friend Module AppSettings
     Private ReadOnly _logLock As New Object
 
     ''' <summary>
-    ''' Writes one line to the debug output and, when writeLog is set, to the log file AppDataFolder.
-    ''' Before a line is appended, a file past MaxCacheBytes is moved to a dated name
-    ''' (ShowStatusBar) or cleared. Never throws, and reads no settings store, since the stores log
+    ''' Writes one line to the debug output and, when writeLog is set, to the log file LogFilePath.
+    ''' Before a line is appended, a file past MaxLogBytes is moved to a dated name
+    ''' (RollLogByDate) or cleared. Never throws, and reads no settings store, since the stores log
     ''' through here. The folder is the stores' to make, so a line after Cleanup is not written.
     ''' </summary>
     Friend Sub Log(ByVal message As String, ByVal writeLog As Boolean, ByVal level As LogLevel)
         Try
             Dim line As String = Now.ToString("yyyy-MM-dd HH:mm:ss") & ControlChars.Tab & level.ToString() & ControlChars.Tab & message
             Debug.WriteLine(line)
-            If Not writeLog OrElse (level = LogLevel.Information AndAlso Not IsDirty) Then Return
+            If Not writeLog OrElse (level = LogLevel.Information AndAlso Not LogInfoEntries) Then Return
             SyncLock _logLock
-                Dim logFile As New IO.FileInfo(AppDataFolder)
-                If logFile.Exists AndAlso logFile.Length > MaxCacheBytes Then
-                    If ShowStatusBar Then
+                Dim logFile As New IO.FileInfo(LogFilePath)
+                If logFile.Exists AndAlso logFile.Length > MaxLogBytes Then
+                    If RollLogByDate Then
                         logFile.MoveTo(IO.Path.Combine(logFile.DirectoryName, IO.Path.GetFileNameWithoutExtension(logFile.Name) & Now.ToString("yyyyMMddHHmmss") & logFile.Extension))
                     Else
-                        IO.File.WriteAllText(AppDataFolder, String.Empty, System.Text.Encoding.Default)
+                        IO.File.WriteAllText(LogFilePath, String.Empty, System.Text.Encoding.Default)
                     End If
                 End If
-                IO.File.AppendAllText(AppDataFolder, line & vbCrLf, System.Text.Encoding.Default)
+                IO.File.AppendAllText(LogFilePath, line & vbCrLf, System.Text.Encoding.Default)
             End SyncLock
         Catch ex As Exception
             Debug.WriteLine(ex.ToString())
@@ -91,12 +91,12 @@ Friend Module AppSettings
     Friend Sub Reload()
         With My.Application.SettingsStore
             .Load()
-            MaxCacheBytes = CInt(.GetValue(StringTable.GetString(-2071414514)))
-            IsDirty = CBool(.GetValue(StringTable.GetString(-2071414413)))
-            ShowStatusBar = CBool(.GetValue(StringTable.GetString(-2071414512)))
+            MaxLogBytes = CInt(.GetValue(StringTable.GetString(-2071414514)))
+            LogInfoEntries = CBool(.GetValue(StringTable.GetString(-2071414413)))
+            RollLogByDate = CBool(.GetValue(StringTable.GetString(-2071414512)))
             IsCompact = CBool(.GetValue(StringTable.GetString(-2071414377)))
-            ScrollSpeed = CDbl(.GetValue(StringTable.GetString(-2071413742)))
-            ZoomLevel = CDbl(.GetValue(StringTable.GetString(-2071413299)))
+            FadeInAmount = CDbl(.GetValue(StringTable.GetString(-2071413742)))
+            FadeOutAmount = CDbl(.GetValue(StringTable.GetString(-2071413299)))
             OpacityLevel = CDbl(.GetValue(StringTable.GetString(-2071413280)))
         End With
     End Sub
@@ -104,7 +104,7 @@ Friend Module AppSettings
     ''' <summary>
     ''' Turns start with Windows on (a shell link to this program in the Startup folder) or off.
     ''' </summary>
-    Friend Sub Reset(ByVal startWithWindows As Boolean)
+    Friend Sub SetStartWithWindows(ByVal startWithWindows As Boolean)
         Dim fileName As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Startup), Application.ProductName & StringTable.GetString(-2071416912))
         Try
             If startWithWindows Then
@@ -137,23 +137,23 @@ Friend Module AppSettings
     ''' <summary>
     ''' Index of the primary display in Screen.AllScreens.
     ''' </summary>
-    Friend Function CurrentScreen() As Integer
+    Friend Function PrimaryScreenIndex() As Integer
         Return Array.IndexOf(Screen.AllScreens, Screen.PrimaryScreen)
     End Function
 
     ''' <summary>
     ''' Number of the primary display, counted from 1.
     ''' </summary>
-    Friend ReadOnly Property AlarmTime As Integer
+    Friend ReadOnly Property PrimaryDisplayNumber As Integer
         Get
-            Return CurrentScreen() + 1
+            Return PrimaryScreenIndex() + 1
         End Get
     End Property
 
     ''' <summary>
     ''' Displays beyond the first; shown plus one as the display count.
     ''' </summary>
-    Friend ReadOnly Property DaysLeft As Integer
+    Friend ReadOnly Property ExtraDisplayCount As Integer
         Get
             Return Screen.AllScreens.Length - 1
         End Get

@@ -64,11 +64,11 @@ Partial Public Class Coolbar
     End Sub
 
     Friend Sub PopulateScreenList()
-        AppSettings.MinimizeToTray = True
+        AppSettings.IsFillingScreenList = True
         Dim count = Screen.AllScreens.Length
         Dim prevScreenCount = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414293)))
         Dim orientation = CInt(_settings.GetValue(StringTable.GetString(-2071418312)))
-        Dim currentScreen = AppSettings.CurrentScreen()
+        Dim primaryIndex = AppSettings.PrimaryScreenIndex()
 
         ' The stored screen count only ever grows, so screens seen before stay listed after being
         ' unplugged.
@@ -84,7 +84,7 @@ Partial Public Class Coolbar
         For i = 0 To prevScreenCount - 1
             ' With one known screen, the list holds only the first fixed entry.
             If prevScreenCount > 1 Then
-                If i = currentScreen Then
+                If i = primaryIndex Then
                     ddScreen.Items.Add(StringTable.GetString(-2071417859) & CStr(i + 1) & StringTable.GetString(-2071417970))
                 Else
                     ' Indexes at or beyond the live screen count get an extra suffix, marking
@@ -96,7 +96,7 @@ Partial Public Class Coolbar
 
         ' A stored index past the end of the list falls back to the first entry.
         ddScreen.SelectedIndex = CInt(IIf(orientation <= ddScreen.Items.Count - 1, orientation, 0))
-        AppSettings.MinimizeToTray = False
+        AppSettings.IsFillingScreenList = False
     End Sub
 
     Friend Sub RestoreControlStates()

@@ -31,7 +31,7 @@ Partial Public Class Coolbar
         MessageArray(2) = StringTable.GetString(-2071412790)
         MessageArray(3) = Me._dockPosition.ToString
         MessageArray(4) = StringTable.GetString(-2071417674)
-        ErrorLogger.Log(String.Concat(MessageArray), False, ErrorLogger.LogLevel.Information)
+        AppSettings.Log(String.Concat(MessageArray), False, AppSettings.LogLevel.Information)
 
         ' Buttons are added in the order GetShortcuts returns, which sets the on-screen order.
         For Each _XmlShortcut As XmlShortcut In XmlShortcuts
@@ -156,7 +156,7 @@ Partial Public Class Coolbar
                 Next
             Catch ex As Exception
                 Dim message As String = String.Concat(StringTable.GetString(-2071417391), ex.Message)
-                ErrorLogger.Log(String.Concat(message, StringTable.GetString(-2071413321), ex.ToString()), True, ErrorLogger.LogLevel.Error)
+                AppSettings.Log(String.Concat(message, StringTable.GetString(-2071413321), ex.ToString()), True, AppSettings.LogLevel.Error)
                 MsgBox(message, MsgBoxStyle.Critical)
             Finally
                 .ResumeLayout(True)
@@ -187,7 +187,7 @@ Partial Public Class Coolbar
             ' that is no longer attached falls back to entry 0.
             Dim screens() As Screen = Screen.AllScreens
             Dim screenIndex As Integer = CInt(_settings.GetValue(StringTable.GetString(-2071418312)))
-            If screenIndex < 1 OrElse screenIndex > screens.Length Then screenIndex = AppSettings.CurrentScreen() + 1
+            If screenIndex < 1 OrElse screenIndex > screens.Length Then screenIndex = AppSettings.PrimaryScreenIndex() + 1
             ApplyWorkingArea(screens(screenIndex - 1))
 
             ' Top and Bottom bars run left to right, Left and Right bars top down. Reverse runs
@@ -232,7 +232,7 @@ Partial Public Class Coolbar
             End Select
         Catch ex As Exception
             Dim message As String = String.Concat(StringTable.GetString(-2071417391), ex.Message)
-            ErrorLogger.Log(String.Concat(message, StringTable.GetString(-2071413321), ex.ToString()), True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(String.Concat(message, StringTable.GetString(-2071413321), ex.ToString()), True, AppSettings.LogLevel.Error)
             MsgBox(message, MsgBoxStyle.Critical)
         End Try
 
@@ -350,7 +350,7 @@ Partial Public Class Coolbar
                     Application.DoEvents()
                 Catch ex As Exception
                     Dim message As String = StringTable.GetString(-2071417466) & ex.Message
-                    ErrorLogger.Log(message & StringTable.GetString(-2071413321) & ex.ToString(), True, ErrorLogger.LogLevel.Error)
+                    AppSettings.Log(message & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Error)
                     MsgBox(message, MsgBoxStyle.Critical)
                 End Try
             Next
@@ -368,7 +368,7 @@ Partial Public Class Coolbar
             Return anyAdded
         Catch ex As Exception
             Dim message As String = StringTable.GetString(-2071417444) & ex.Message
-            ErrorLogger.Log(message & StringTable.GetString(-2071413321) & ex.ToString(), True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(message & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Error)
             MsgBox(message, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
@@ -395,7 +395,7 @@ Partial Public Class Coolbar
             MessageArray(2) = StringTable.GetString(-2071412790)
             MessageArray(3) = _dockPosition.ToString
             MessageArray(4) = StringTable.GetString(-2071417533)
-            ErrorLogger.Log(String.Concat(MessageArray), True, ErrorLogger.LogLevel.Information)
+            AppSettings.Log(String.Concat(MessageArray), True, AppSettings.LogLevel.Information)
             _layout.Save(String.Empty)
             ' Cleared only after Save returns without throwing.
             _canArrange = False
@@ -408,7 +408,7 @@ Partial Public Class Coolbar
             MessageArray(4) = StringTable.GetString(-2071417484)
             MessageArray(5) = ex.Message
             Dim message As String = String.Concat(MessageArray)
-            ErrorLogger.Log(message & StringTable.GetString(-2071413321) & ex.ToString(), True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(message & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Error)
             MsgBox(message, MsgBoxStyle.Critical)
         End Try
 

@@ -145,7 +145,7 @@ Partial Public Class Coolbar
                         xsSC = Nothing
                     Catch ex As Exception
                         Dim s As String = StringTable.GetString(-2071417559) & ex.Message
-                        ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                        AppSettings.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
                         MsgBox(s, MsgBoxStyle.Critical)
                     Finally
                         Me.Cursor = Cursors.Default
@@ -171,7 +171,7 @@ Partial Public Class Coolbar
 
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071417123) & ex.Message
-            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
 
         End Try
@@ -311,7 +311,7 @@ Partial Public Class Coolbar
             frmEdit = Nothing
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071417179) & ex.Message
-            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
         Finally
             _isAdding = False
@@ -380,7 +380,7 @@ Partial Public Class Coolbar
 
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071417272) & ex.Message
-            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
         Finally
             _isEditing = False
@@ -418,7 +418,7 @@ Partial Public Class Coolbar
 
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071416940) & ex.Message
-            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
         Finally
             IsUpdating = False
@@ -517,7 +517,7 @@ Partial Public Class Coolbar
 
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071417027) & ex.Message
-            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
         Finally
             IsUpdating = False
@@ -533,7 +533,7 @@ Partial Public Class Coolbar
             ResizeCoolbar(True)
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071420712) & ex.Message
-            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
         Finally
             IsUpdating = False
@@ -562,7 +562,7 @@ Partial Public Class Coolbar
 
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071420775) & _dockPosition.ToString & StringTable.GetString(-2071420750) & ex.Message
-            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
         Finally
             _isArranging = False
@@ -581,7 +581,7 @@ Partial Public Class Coolbar
 
         Catch ex As Exception
             Dim s As String = StringTable.GetString(-2071420838) & ex.Message
-            ErrorLogger.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(s & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(s, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default

@@ -235,25 +235,25 @@ Partial Public Class Coolbar
 
     Private Sub FadeInTimerTick(ByVal sender As Object, ByVal e As EventArgs) Handles _fadeInTimer.Tick
         ' While the bar is hidden this branch is never taken, so the timer keeps running and
-        ' adding ScrollSpeed.
-        If (Opacity + ScrollSpeed >= OpacityLevel) AndAlso Visible Then
+        ' adding FadeInAmount.
+        If (Opacity + FadeInAmount >= OpacityLevel) AndAlso Visible Then
             ' The fade ends just below OpacityLevel rather than exactly on it.
             Opacity = OpacityLevel - 0.0001
             GetFirstTimer().Enabled = False
         Else
-            Opacity += ScrollSpeed
+            Opacity += FadeInAmount
         End If
     End Sub
 
     Private Sub FadeOutTimerTick(ByVal sender As Object, ByVal e As EventArgs) Handles _fadeOutTimer.Tick
         ' The stop check runs on the tick after opacity reaches zero. The bar is hidden only if it
-        ' is still visible, otherwise ZoomLevel keeps being subtracted.
+        ' is still visible, otherwise FadeOutAmount keeps being subtracted.
         If (Opacity <= 0) AndAlso Visible Then
             Opacity = 0
             Me.Hide()
             GetSecondTimer().Enabled = False
         Else
-            Opacity -= ZoomLevel
+            Opacity -= FadeOutAmount
         End If
     End Sub
 

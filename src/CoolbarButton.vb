@@ -163,7 +163,7 @@ Partial Public NotInheritable Class CoolbarButton
             Select Case value
                 Case ButtonStyles.SmallIcon
                     Me.Text = String.Empty
-                    If AppSettings.CheckUpdatesOnStart Then
+                    If AppSettings.AlignImageTopLeft Then
                         Me.ImageAlign = ContentAlignment.TopLeft
                     Else
                         Me.ImageAlign = ContentAlignment.MiddleCenter
@@ -194,7 +194,7 @@ Partial Public NotInheritable Class CoolbarButton
                 Case ButtonStyles.LargeIcon
                     Me.Text = String.Empty
 
-                    If AppSettings.CheckUpdatesOnStart Then
+                    If AppSettings.AlignImageTopLeft Then
                         Me.ImageAlign = ContentAlignment.TopLeft
                     Else
                         Me.ImageAlign = ContentAlignment.MiddleCenter

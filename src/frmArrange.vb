@@ -69,7 +69,7 @@ Public Class frmArrange
             End With
         Catch ex As System.Exception
             Dim crError As String = StringTable.GetString(-2071419074) & ex.Message
-            ErrorLogger.Log(crError & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(crError & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(crError, MsgBoxStyle.Critical)
             Return False
         Finally
@@ -90,7 +90,7 @@ Public Class frmArrange
             End With
         Catch ex As System.Exception
             Dim crError As String = StringTable.GetString(-2071422744) & Me.crThis._dockPosition.ToString() & StringTable.GetString(-2071422827) & ex.Message
-            ErrorLogger.Log(crError & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(crError & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(crError, MsgBoxStyle.Critical)
         End Try
     End Function
@@ -214,7 +214,7 @@ Public Class frmArrange
             End With
         Catch ex As System.Exception
             Dim crError As String = StringTable.GetString(-2071422812) & Me.crThis._dockPosition.ToString() & StringTable.GetString(-2071422827) & ex.Message
-            ErrorLogger.Log(crError & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(crError & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(crError, MsgBoxStyle.Critical)
         Finally
             Me.crThis.GetFlowPanel().ResumeLayout(True)
@@ -259,7 +259,7 @@ Public Class frmArrange
             End With
         Catch ex As System.Exception
             Dim crError As String = StringTable.GetString(-2071422896) & Me.crThis._dockPosition.ToString() & StringTable.GetString(-2071422827) & ex.Message
-            ErrorLogger.Log(crError & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(crError & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(crError, MsgBoxStyle.Critical)
         Finally
             Me.crThis.GetFlowPanel().ResumeLayout(True)
@@ -310,7 +310,7 @@ Public Class frmArrange
             End With
         Catch ex As System.Exception
             Dim crError As String = StringTable.GetString(-2071422974) & Me.crThis._dockPosition.ToString() & StringTable.GetString(-2071422827) & ex.Message
-            ErrorLogger.Log(crError & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(crError & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(crError, MsgBoxStyle.Critical)
         Finally
             Me.crThis.GetFlowPanel().ResumeLayout(True)
@@ -357,7 +357,7 @@ Public Class frmArrange
         Catch ex As System.Exception
             Me.crThis.GetFlowPanel().ResumeLayout(True)
             Dim crError As String = StringTable.GetString(-2071416940) & ex.Message
-            ErrorLogger.Log(crError & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(crError & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(crError, MsgBoxStyle.Critical)
         Finally
             Me.blnBusy = False
@@ -385,7 +385,7 @@ Public Class frmArrange
             Activate()
         Catch ex As System.Exception
             Dim crError As String = StringTable.GetString(-2071422497) & Me.crThis._dockPosition.ToString() & StringTable.GetString(-2071422827) & ex.Message
-            ErrorLogger.Log(crError & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(crError & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(crError, MsgBoxStyle.Critical)
         End Try
 

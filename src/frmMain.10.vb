@@ -47,7 +47,7 @@ Partial Public Class frmMain
             Next
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071404053) & ex.Message
-            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(errMsg, vbCritical)
         Finally
             Cursor = Cursors.Default
@@ -81,7 +81,7 @@ Partial Public Class frmMain
             Next
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071404123) & ex.Message
-            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(errMsg, vbCritical)
         Finally
             Cursor = Cursors.Default
@@ -112,9 +112,9 @@ Partial Public Class frmMain
             ' existing shortcuts unchanged.
             My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414461), chkLaunchShellShortcuts.Checked)
 
-            ' When ErrorLogger.ConfirmExit is True, the setting is saved with no prompt and no
+            ' When AppSettings.IsApplyingSettings is True, the setting is saved with no prompt and no
             ' shortcut is touched.
-            Dim showWarning As Boolean = Not ErrorLogger.ConfirmExit
+            Dim showWarning As Boolean = Not AppSettings.IsApplyingSettings
             If Not showWarning Then Return
 
             Dim message As String = String.Empty
@@ -146,7 +146,7 @@ Partial Public Class frmMain
 
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071403879) & ex.Message
-            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(errMsg, vbCritical)
         Finally
             Cursor = Cursors.Default
@@ -161,7 +161,7 @@ Partial Public Class frmMain
         Cursor = Cursors.WaitCursor
 
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414677), chkStartWithWindows.Checked)
-        ErrorLogger.Reset(chkStartWithWindows.Checked)
+        AppSettings.SetStartWithWindows(chkStartWithWindows.Checked)
 
         Cursor = Cursors.Default
     End Sub
@@ -199,7 +199,7 @@ Partial Public Class frmMain
 
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071403645) & ex.Message
-            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(errMsg, vbCritical)
         Finally
             Cursor = Cursors.Default
@@ -220,9 +220,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ApplyMainTimerInterval(ByVal sender As Object, ByVal e As EventArgs) Handles IntervalUpDown.ValueChanged
-        ' While ErrorLogger.SaveWindowState is True, changes to this control are neither saved nor
+        ' While AppSettings.IsStartingUp is True, changes to this control are neither saved nor
         ' applied.
-        If ErrorLogger.SaveWindowState Then Return
+        If AppSettings.IsStartingUp Then Return
 
         Try
             ' The value is stored before it is applied. An interval of zero or less makes the
@@ -232,7 +232,7 @@ Partial Public Class frmMain
 
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071403605) & ex.Message
-            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(errMsg, vbCritical)
         End Try
     End Sub
@@ -240,8 +240,8 @@ Partial Public Class frmMain
     Private Sub SaveAndApplyFlagOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkReducePhysicalRam.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414377), chkReducePhysicalRam.Checked)
 
-        ErrorLogger.IsCompact = chkReducePhysicalRam.Checked
-        If ErrorLogger.IsCompact Then ErrorLogger.ApplyCompact()
+        AppSettings.IsCompact = chkReducePhysicalRam.Checked
+        If AppSettings.IsCompact Then AppSettings.ApplyCompact()
     End Sub
 
     Private Sub UpdateMemoryTooltip(ByVal sender As Object, ByVal e As EventArgs) Handles numLogSize.ValueChanged
@@ -255,35 +255,35 @@ Partial Public Class frmMain
         tipInfo.SetToolTip(lblLogSizeUnit, tip)
 
         ' The tooltip above is refreshed even while saving is suspended.
-        If ErrorLogger.SaveWindowState Then Return
+        If AppSettings.IsStartingUp Then Return
 
         Try
             My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414514), CInt(numLogSize.Value))
             ' CInt throws OverflowException for a value above Integer.MaxValue; the Catch reports
             ' it.
-            ErrorLogger.MaxCacheBytes = CInt(numLogSize.Value)
+            AppSettings.MaxLogBytes = CInt(numLogSize.Value)
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071403753) & ex.Message
-            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(errMsg, vbCritical)
         End Try
     End Sub
 
     Private Sub SaveFlagOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkLogInfo.CheckedChanged
-        If ErrorLogger.SaveWindowState Then Return
+        If AppSettings.IsStartingUp Then Return
 
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414413), chkLogInfo.Checked)
-        ErrorLogger.IsDirty = chkLogInfo.Checked
+        AppSettings.LogInfoEntries = chkLogInfo.Checked
     End Sub
 
     Private Sub SaveCompactOption(ByVal sender As Object, ByVal e As EventArgs) Handles radLogDate.CheckedChanged, radLogClear.CheckedChanged
-        ' Also skipped while ErrorLogger.StartMinimized is True.
-        If ErrorLogger.SaveWindowState OrElse ErrorLogger.StartMinimized Then Return
+        ' Also skipped while AppSettings.IsRestoringDefaults is True.
+        If AppSettings.IsStartingUp OrElse AppSettings.IsRestoringDefaults Then Return
 
         ' Both radio states are stored, so the two settings always agree with each other.
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414512), radLogDate.Checked)
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414486), radLogClear.Checked)
-        ErrorLogger.ShowStatusBar = radLogDate.Checked
+        AppSettings.RollLogByDate = radLogDate.Checked
     End Sub
 
     Private Sub ToggleDependentControls(ByVal sender As Object, ByVal e As EventArgs) Handles chkFadeToolbars.CheckedChanged
@@ -301,7 +301,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ApplyToolbarTimerInterval(ByVal sender As Object, ByVal e As EventArgs) Handles numFadeInTimer.ValueChanged
-        If ErrorLogger.SaveWindowState Then Return
+        If AppSettings.IsStartingUp Then Return
 
         Try
             My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413638), CInt(numFadeInTimer.Value))
@@ -312,13 +312,13 @@ Partial Public Class frmMain
             Next
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071403717) & ex.Message
-            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(errMsg, vbCritical)
         End Try
     End Sub
 
     Private Sub ApplyToolbarAnimationInterval(ByVal sender As Object, ByVal e As EventArgs) Handles numFadeOutTimer.ValueChanged
-        If ErrorLogger.SaveWindowState Then Return
+        If AppSettings.IsStartingUp Then Return
 
         Try
             My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413706), CInt(numFadeOutTimer.Value))
@@ -331,31 +331,31 @@ Partial Public Class frmMain
             Next
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071403296) & ex.Message
-            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(errMsg, vbCritical)
         End Try
     End Sub
 
     Private Sub SetPrimaryOpacity(ByVal sender As Object, ByVal e As EventArgs) Handles tbFadeInInterval.Scroll
         ' The slider works in permille. For example, 500 gives 0.5, shown as 50.
-        ErrorLogger.ScrollSpeed = tbFadeInInterval.Value / 1000
-        FadeStep = ErrorLogger.ScrollSpeed
-        lblFadeInInterval.Text = CStr(ErrorLogger.ScrollSpeed * 100) & StringTable.GetString(-2071403372)
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413742), ErrorLogger.ScrollSpeed)
+        AppSettings.FadeInAmount = tbFadeInInterval.Value / 1000
+        FadeStep = AppSettings.FadeInAmount
+        lblFadeInInterval.Text = CStr(AppSettings.FadeInAmount * 100) & StringTable.GetString(-2071403372)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413742), AppSettings.FadeInAmount)
     End Sub
 
     Private Sub SetSecondaryOpacity(ByVal sender As Object, ByVal e As EventArgs) Handles tbFadeOutInterval.Scroll
-        ErrorLogger.ZoomLevel = tbFadeOutInterval.Value / 1000
-        SecondaryOpacity = ErrorLogger.ZoomLevel
-        lblFadeOutInterval.Text = CStr(ErrorLogger.ZoomLevel * 100) & StringTable.GetString(-2071403372)
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413299), ErrorLogger.ZoomLevel)
+        AppSettings.FadeOutAmount = tbFadeOutInterval.Value / 1000
+        SecondaryOpacity = AppSettings.FadeOutAmount
+        lblFadeOutInterval.Text = CStr(AppSettings.FadeOutAmount * 100) & StringTable.GetString(-2071403372)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413299), AppSettings.FadeOutAmount)
     End Sub
 
     Private Sub ApplyToolbarOpacity(ByVal sender As Object, ByVal e As EventArgs) Handles tbMaxOpacity.Scroll
         ' This slider works in percent. For example, 85 gives 0.85.
-        ErrorLogger.OpacityLevel = tbMaxOpacity.Value / 100
-        gbTransparency.Text = StringTable.GetString(-2071403364) & CStr(ErrorLogger.OpacityLevel * 100) & StringTable.GetString(-2071403372)
-        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413280), ErrorLogger.OpacityLevel)
+        AppSettings.OpacityLevel = tbMaxOpacity.Value / 100
+        gbTransparency.Text = StringTable.GetString(-2071403364) & CStr(AppSettings.OpacityLevel * 100) & StringTable.GetString(-2071403372)
+        My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413280), AppSettings.OpacityLevel)
 
         For Each toolbar As Coolbar In Coolbars
             ' Only enabled, visible toolbars that are refreshing or auto-hiding take the new
@@ -369,7 +369,7 @@ Partial Public Class frmMain
                 toolbar._isRefreshing2 = chkPreviewCoolbars.Checked
                 ' Subtracting 0.0001 keeps the toolbar just under full opacity, so a slider at 100
                 ' gives 0.9999 rather than 1.0.
-                toolbar.Opacity = ErrorLogger.OpacityLevel - 0.0001
+                toolbar.Opacity = AppSettings.OpacityLevel - 0.0001
             End If
         Next
     End Sub
@@ -381,7 +381,7 @@ Partial Public Class frmMain
             slider.Value = CInt(value * 1000)
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071403337) & ex.Message
-            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(errMsg, vbCritical)
             ' The fallback is 50 permille, which is 0.05. It must lie within the slider's range,
             ' or this line throws out of the Catch.
@@ -396,7 +396,7 @@ Partial Public Class frmMain
             slider.Value = CInt(value * 100)
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071403417) & ex.Message
-            ErrorLogger.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(errMsg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(errMsg, vbCritical)
             ' The fallback is 100 percent, which is 1.0. It must lie within the slider's range.
             slider.Value = 100

@@ -37,9 +37,9 @@ Partial Public Class frmMain
     '---- For Texts
 
     Private Sub UpdateStatusText()
-        Me.lblPrimaryDisplay.Text = "alarm set for " & AppSettings.AlarmTime
-        ' One is added to DaysLeft before display, so 0 shows as "to be completed in 1".
-        Me.lblDisplayCount.Text = "to be completed in " & (AppSettings.DaysLeft + 1)
+        Me.lblPrimaryDisplay.Text = "alarm set for " & AppSettings.PrimaryDisplayNumber
+        ' One is added to ExtraDisplayCount before display, so 0 shows as "to be completed in 1".
+        Me.lblDisplayCount.Text = "to be completed in " & (AppSettings.ExtraDisplayCount + 1)
     End Sub
 
     Private Sub RefreshWindowInfo(ByVal sender As Object, ByVal e As EventArgs) Handles tmrGetCursorPos.Tick
@@ -89,7 +89,7 @@ Partial Public Class frmMain
 
     Friend Sub ApplyUpDownIntervals(ByVal sender As Object, ByVal e As EventArgs) Handles numShowDelayLeft.ValueChanged, numShowDelayTop.ValueChanged, numShowDelayRight.ValueChanged, numShowDelayBottom.ValueChanged
         ' While either setting is on, changes to the numerics are neither stored nor applied.
-        If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
+        If Not (AppSettings.IsStartingUp OrElse AppSettings.IsWindowLoading) Then
             Try
                 For Each bar In Coolbars
                     ' Only a bar whose dock position text is part of the sender's Name is changed.
@@ -123,7 +123,7 @@ Partial Public Class frmMain
     End Sub
 
     Friend Sub ApplyUpDownIntervalsAlt(ByVal sender As Object, ByVal e As EventArgs) Handles numHideDelayLeft.ValueChanged, numHideDelayTop.ValueChanged, numHideDelayRight.ValueChanged, numHideDelayBottom.ValueChanged
-        If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
+        If Not (AppSettings.IsStartingUp OrElse AppSettings.IsWindowLoading) Then
             Try
                 For Each bar In Coolbars
                     If (Not DirectCast(sender, NumericUpDown).Name.Contains(bar._dockPosition.ToString)) Then
@@ -148,7 +148,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ApplyUpDownEnabled(ByVal sender As Object, ByVal e As EventArgs) Handles numButtonWidthLeft.ValueChanged, numButtonWidthTop.ValueChanged, numButtonWidthRight.ValueChanged, numButtonWidthBottom.ValueChanged
-        If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
+        If Not (AppSettings.IsStartingUp OrElse AppSettings.IsWindowLoading) Then
             Try
                 Me.Cursor = Windows.Forms.Cursors.WaitCursor
                 For Each bar In Coolbars
@@ -178,7 +178,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ApplyUpDownIndexValues(ByVal sender As Object, ByVal e As EventArgs) Handles numPointerDistanceLeft.ValueChanged, numPointerDistanceTop.ValueChanged, numPointerDistanceRight.ValueChanged, numPointerDistanceBottom.ValueChanged
-        If Not (AppSettings.SaveWindowState OrElse AppSettings.ShowTooltips) Then
+        If Not (AppSettings.IsStartingUp OrElse AppSettings.IsWindowLoading) Then
             Try
                 For Each bar In Coolbars
                     If (Not DirectCast(sender, NumericUpDown).Name.Contains(bar._dockPosition.ToString)) Then
@@ -321,24 +321,24 @@ Partial Public Class frmMain
 
     Private Sub SaveComboSelection0(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar1.SelectedIndexChanged
         ' While this setting is on, a combo change is neither saved nor applied.
-        If AppSettings.MinimizeToTray Then Return
+        If AppSettings.IsFillingScreenList Then Return
         ' Each combo box writes to a fixed bar index (0 to 3), so Coolbars must hold at least four
         ' bars.
         Me.Coolbars(0)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar1.SelectedIndex)
         Coolbars(0).RefreshBar(False)
     End Sub
     Private Sub SaveComboSelection1(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar2.SelectedIndexChanged
-        If AppSettings.MinimizeToTray Then Return
+        If AppSettings.IsFillingScreenList Then Return
         Me.Coolbars(1)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar2.SelectedIndex)
         Coolbars(1).RefreshBar(False)
     End Sub
     Private Sub SaveComboSelection2(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar3.SelectedIndexChanged
-        If AppSettings.MinimizeToTray Then Return
+        If AppSettings.IsFillingScreenList Then Return
         Me.Coolbars(2)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar3.SelectedIndex)
         Coolbars(2).RefreshBar(False)
     End Sub
     Private Sub SaveComboSelection3(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar4.SelectedIndexChanged
-        If AppSettings.MinimizeToTray Then Return
+        If AppSettings.IsFillingScreenList Then Return
         Me.Coolbars(3)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar4.SelectedIndex)
         Coolbars(3).RefreshBar(False)
     End Sub

@@ -33,10 +33,10 @@ Partial Public Class frmMain
     Private Sub RefreshLayout(ByVal sender As Object, ByVal e As EventArgs)
         'forces the screen to reload our bounds
         Me.ResetCoolbars()
-        If AppSettings.ShowLineNumbers Then
+        If AppSettings.DebugMode Then
             Me.UpdateStatusText()
         End If
-        ' Restarted after the bars are reset, whatever ShowLineNumbers is.
+        ' Restarted after the bars are reset, whatever DebugMode is.
         tmrDisplayChanged().Enabled = True
     End Sub
 

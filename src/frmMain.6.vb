@@ -8,7 +8,7 @@ Partial Public Class frmMain
 
     Private Sub InitializeWindow(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Try
-            ShowTooltips = True
+            IsWindowLoading = True
             Dim startMessage As String = GetString(-2071399626)
             Dim writeLog As Boolean = True
             Log(startMessage, writeLog, LogLevel.Info)
@@ -44,25 +44,25 @@ Partial Public Class frmMain
                         Log(errorMessage + GetString(-2071413321) + deleteError.ToString, True, LogLevel.Err)
                         MsgBox(errorMessage, MsgBoxStyle.Critical, Nothing)
                     End Try
-                    ' Every exit path during startup sets ShowHiddenFiles first, so ConfirmClose
+                    ' Every exit path during startup sets StartupFailed first, so ConfirmClose
                     ' skips saving the settings and the bars. Application.Exit closes with a
                     ' reason other than UserClosing, so no confirmation is asked.
-                    ShowHiddenFiles = True
+                    StartupFailed = True
                     Application.Exit()
                     Return
                 End If
             End If
             Text = Application.ProductName + GetString(-2071412885) + Application.ProductVersion
-            Icon = AppResources.aiz()
+            Icon = AppResources.WindowIcon()
             Cursor = Cursors.WaitCursor
-            If ShowLineNumbers Then
+            If DebugMode Then
                 Log(GetString(-2071399008), True, LogLevel.Info)
             Else
                 If MainTabs.TabPages.Contains(tabDebug) Then
                     MainTabs.TabPages.Remove(tabDebug)
                 End If
             End If
-            If ShowLineNumbers Then
+            If DebugMode Then
                 Text = Text + GetString(-2071399098)
             End If
             txtDebug.Visible = False
@@ -82,12 +82,12 @@ Partial Public Class frmMain
                 Dim fadeOutMessage As String = GetString(-2071399168) + fadeOutError.Message
                 FadeOutTimer.Interval = 10
             End Try
-            ' A window that starts minimized sets UseDarkMode. That skips the fade-in and keeps
+            ' A window that starts minimized sets StartedMinimized. That skips the fade-in and keeps
             ' the window minimized.
             If WindowState = FormWindowState.Minimized Then
-                UseDarkMode = True
+                StartedMinimized = True
             End If
-            If UseDarkMode = False AndAlso My.Application.SettingsStore.GetValue(GetString(-2071414780)) = False Then
+            If StartedMinimized = False AndAlso My.Application.SettingsStore.GetValue(GetString(-2071414780)) = False Then
                 ' The window stays disabled, with its tabs hidden, while the bars load. It is
                 ' enabled again only when startup reaches the end successfully.
                 Enabled = False
@@ -103,13 +103,13 @@ Partial Public Class frmMain
                 Loop
                 Application.DoEvents()
             End If
-            TrayIcon.Icon = Icon.FromHandle(AppResources.dl.GetHicon)
+            TrayIcon.Icon = Icon.FromHandle(AppResources.TrayImage.GetHicon)
             TrayIcon.Text = Text + GetString(-2071399112)
             TrayIcon.Visible = CBool(My.Application.SettingsStore.GetValue(GetString(-2071414335)))
             Application.DoEvents()
             Log(GetString(-2071398698), True, LogLevel.Info)
             If LoadBars() = False Then
-                ShowHiddenFiles = True
+                StartupFailed = True
                 Application.Exit()
                 Return
             End If
@@ -149,7 +149,7 @@ Partial Public Class frmMain
                         Log(applyMessage + GetString(-2071413321) + applyError.ToString, True, LogLevel.Err)
                         MsgBox(applyMessage, MsgBoxStyle.Critical, Nothing)
                     End Try
-                    ShowHiddenFiles = True
+                    StartupFailed = True
                     Application.Exit()
                     Return
                 End If
@@ -157,7 +157,7 @@ Partial Public Class frmMain
             ' Started only after the bars are loaded and the settings applied, so it never runs
             ' against bars that are not ready.
             tmrDesktopActive.Enabled = True
-            If UseDarkMode = False AndAlso My.Application.SettingsStore.GetValue(GetString(-2071414780)) = False Then
+            If StartedMinimized = False AndAlso My.Application.SettingsStore.GetValue(GetString(-2071414780)) = False Then
                 lblLoading.Visible = False
                 Enabled = True
                 MainTabs.Visible = True
@@ -170,9 +170,9 @@ Partial Public Class frmMain
             My.Forms.frmUpdater.CheckUpdates(False, CBool(Not My.Application.SettingsStore.GetValue(GetString(-2071414766))))
             If IsCompact Then ApplyCompact()
             Log(GetString(-2071398794), True, LogLevel.Info)
-            My.Application._shutdownTime = Now
-            If ShowLineNumbers Then
-                Dim elapsed As TimeSpan = My.Application.aio
+            My.Application._startupEndTime = Now
+            If DebugMode Then
+                Dim elapsed As TimeSpan = My.Application.StartupDuration
                 Dim timeParts(6) As String
                 timeParts(0) = GetString(-2071398898)
                 ' Minutes, Seconds and Milliseconds are the components of the TimeSpan, not
@@ -200,13 +200,13 @@ Partial Public Class frmMain
             Dim startupMessage As String = GetString(-2071398434) + Application.ProductName + GetString(-2071413344) + startupError.Message
             Log(startupMessage + GetString(-2071413321) + startupError.ToString, True, LogLevel.Err)
             MsgBox(startupMessage, MsgBoxStyle.Critical, Nothing)
-            ShowHiddenFiles = True
+            StartupFailed = True
             Application.Exit()
         Finally
             ' Runs on every path, including the early Returns and the exception handler, so these
             ' flags are always cleared.
-            SaveWindowState = False
-            ShowTooltips = False
+            IsStartingUp = False
+            IsWindowLoading = False
         End Try
     End Sub
 
@@ -223,14 +223,14 @@ Partial Public Class frmMain
         End If
         ' The startup failure paths set this flag, so a half-started program never writes settings
         ' or touches a possibly empty Coolbars array.
-        If ShowHiddenFiles Then
+        If StartupFailed Then
             Log(GetString(-2071398508) + Application.ProductName + GetString(-2071398491), True, LogLevel.Info)
         Else
             If My.Application.SettingsStore.IsDirty() Then
                 Log(GetString(-2071398480), True, LogLevel.Info)
                 My.Application.SettingsStore.Save(String.Empty)
             End If
-            ' Each bar saves its settings only when its dx flag is set. Its shortcuts are saved
+            ' Each bar saves its settings only when its store is dirty. Its shortcuts are saved
             ' only when _canArrange is set.
             For barIndex As Integer = 0 To Coolbars.Length - 1
                 If Coolbars(barIndex)._settings.IsDirty() Then
@@ -262,9 +262,9 @@ Partial Public Class frmMain
         ' event only.
         Static firstShow As Boolean = True
         If firstShow Then
-            ' This is true when UseDarkMode is set or the ajd setting is true. It is the same case
+            ' This is true when StartedMinimized is set or the start-hidden setting is on. It is the same case
             ' in which startup skipped the fade-in and minimized the window.
-            If Not (Not UseDarkMode AndAlso Not CBool(My.Application.SettingsStore.GetValue(GetString(-2071414780)))) Then
+            If Not (Not StartedMinimized AndAlso Not CBool(My.Application.SettingsStore.GetValue(GetString(-2071414780)))) Then
                 Hide()
             End If
             firstShow = False

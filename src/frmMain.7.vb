@@ -43,11 +43,11 @@ Partial Public Class frmMain
                     Dim specVersionCuPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName, Me.Coolbars(n).Name & StringTable.GetString(-2071414682))
                     Dim exeVersionCuFilepath As String = IO.Path.Combine(My.Application.Info.DirectoryPath, Me.Coolbars(n).Name & StringTable.GetString(-2071414682))
 
-                    ' AutoUpdate forces the profile path and ConfirmDelete forces the program
+                    ' UseProfileFolder forces the profile path and UseProgramFolder forces the program
                     ' folder. Otherwise the program-folder file is used only if it already exists.
-                    If AppSettings.AutoUpdate Then
+                    If AppSettings.UseProfileFolder Then
                         ._settings = New SettingsStore(specVersionCuPath)
-                    ElseIf AppSettings.ConfirmDelete Then
+                    ElseIf AppSettings.UseProgramFolder Then
                         ._settings = New SettingsStore(exeVersionCuFilepath)
                     Else
                         If System.IO.File.Exists(exeVersionCuFilepath) Then
@@ -216,9 +216,9 @@ Partial Public Class frmMain
                     Dim specVersionCcPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName, Me.Coolbars(n).Name & StringTable.GetString(-2071402397))
                     Dim exeVersionCcFilepath As String = IO.Path.Combine(My.Application.Info.DirectoryPath, Me.Coolbars(n).Name & StringTable.GetString(-2071402397))
 
-                    If AppSettings.AutoUpdate Then
+                    If AppSettings.UseProfileFolder Then
                         ._layout = New ShortcutStore(specVersionCcPath)
-                    ElseIf AppSettings.ConfirmDelete Then
+                    ElseIf AppSettings.UseProgramFolder Then
                         ._layout = New ShortcutStore(exeVersionCcFilepath)
                     Else
                         If System.IO.File.Exists(exeVersionCcFilepath) Then
@@ -258,7 +258,7 @@ Partial Public Class frmMain
     Private Function LoadSettings() As Boolean
         Try
             ' This stays True only while loading. The Finally block resets it on every path.
-            AppSettings.ConfirmExit = True
+            AppSettings.IsApplyingSettings = True
             Try
                 numLogSize().Value = CDec(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414514)))
             Catch ex As Exception
@@ -273,11 +273,11 @@ Partial Public Class frmMain
 
             ' Convert.ToInt32 rounds the decimal to the nearest even integer on halves, so 2.5
             ' becomes 2.
-            AppSettings.MaxCacheBytes = Convert.ToInt32(numLogSize().Value)
+            AppSettings.MaxLogBytes = Convert.ToInt32(numLogSize().Value)
             chkLogInfo().Checked = CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414413)))
-            AppSettings.IsDirty = chkLogInfo().Checked
+            AppSettings.LogInfoEntries = chkLogInfo().Checked
             radLogDate().Checked = CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414512)))
-            AppSettings.ShowStatusBar = radLogDate().Checked
+            AppSettings.RollLogByDate = radLogDate().Checked
             radLogClear().Checked = CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414486)))
             Return True
         Catch ex As Exception
@@ -286,7 +286,7 @@ Partial Public Class frmMain
             MsgBox(msgStr, MsgBoxStyle.Critical)
             Return False
         Finally
-            AppSettings.ConfirmExit = False
+            AppSettings.IsApplyingSettings = False
         End Try
     End Function
 
@@ -298,7 +298,7 @@ Partial Public Class frmMain
     Private Function ApplySettings() As Boolean
         Try
             ' As in LoadSettings, this keeps the shell-launch option from prompting.
-            AppSettings.ConfirmExit = True
+            AppSettings.IsApplyingSettings = True
             With My.Application.SettingsStore
                 chkProtectTopLeft.Checked = CBool(.GetValue(StringTable.GetString(-2071413946)))
                 chkProtectTopRight.Checked = CBool(.GetValue(StringTable.GetString(-2071413925)))
@@ -316,7 +316,7 @@ Partial Public Class frmMain
                 ToggleDependentControls(Me, Nothing)
                 FadeDialogCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071413651)))
 
-                ' The interval handlers return while SaveWindowState is set, so the timers are
+                ' The interval handlers return while IsStartingUp is set, so the timers are
                 ' given their values here.
                 IntervalUpDown.Value = CDec(.GetValue(StringTable.GetString(-2071414278)))
                 tmrDesktopActive.Interval = CInt(IntervalUpDown.Value)
@@ -368,7 +368,7 @@ Partial Public Class frmMain
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             Return False
         Finally
-            AppSettings.ConfirmExit = False
+            AppSettings.IsApplyingSettings = False
         End Try
     End Function
 

@@ -48,14 +48,14 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.WaitCursor
 
             Dim canceled As Boolean = MsgBox(StringTable.GetString(-2071401521), MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) <> MsgBoxResult.Yes
-            ' Exit Sub inside Try still runs Finally, so the cursor and StartMinimized are reset
+            ' Exit Sub inside Try still runs Finally, so the cursor and IsRestoringDefaults are reset
             ' on cancel too.
             If canceled = True Then Exit Sub
 
             Me.Cursor = Cursors.WaitCursor
             ' Stays True only while the bars reload; Finally sets it back even if the reload
             ' throws.
-            AppSettings.StartMinimized = True
+            AppSettings.IsRestoringDefaults = True
 
             My.Application.SettingsStore.GetSettings(True).Clear()
             My.Application.AddDefaultSettings()
@@ -76,7 +76,7 @@ Partial Public Class frmMain
             AppSettings.Log(msg & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(msg, MsgBoxStyle.Critical)
         Finally
-            AppSettings.StartMinimized = False
+            AppSettings.IsRestoringDefaults = False
             Me.Cursor = Cursors.Default
         End Try
     End Sub
@@ -200,7 +200,7 @@ Partial Public Class frmMain
 
 
         ' File.Exists returns False for a directory path as well as for a missing file.
-        If Not System.IO.File.Exists(AppSettings.AppDataFolder) Then
+        If Not System.IO.File.Exists(AppSettings.LogFilePath) Then
             mnuViewLog().Enabled = False
             mnuBrowseLog().Enabled = False
 
@@ -274,10 +274,10 @@ Partial Public Class frmMain
     Private Sub SendBugReport(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFeedback.Click, mnuFeedbackTray.Click
         Try
             Me.Cursor = Cursors.WaitCursor
-            If IO.File.Exists(AppSettings.AppDataFolder) Then
+            If IO.File.Exists(AppSettings.LogFilePath) Then
                 ' Clipboard.SetText throws on an empty string, so an empty file ends in the outer
                 ' Catch and its Yes/No prompt. Encoding.Default is the system ANSI code page.
-                My.Computer.Clipboard.SetText(IO.File.ReadAllText(AppSettings.AppDataFolder, System.Text.Encoding.Default))
+                My.Computer.Clipboard.SetText(IO.File.ReadAllText(AppSettings.LogFilePath, System.Text.Encoding.Default))
             End If
             ' The contact address is used only if it contains this table string; otherwise the
             ' user is offered the fallback target instead of a mail.
@@ -344,7 +344,7 @@ Partial Public Class frmMain
 
     Friend Sub OpenDataFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuViewLog.Click
         Try
-            Process.Start(AppSettings.AppDataFolder)
+            Process.Start(AppSettings.LogFilePath)
         Catch ex As Exception
             MsgBox(StringTable.GetString(-2071400702) & ex.Message, MsgBoxStyle.Exclamation)
         End Try
@@ -352,7 +352,7 @@ Partial Public Class frmMain
 
     Private Sub OpenFileWithArguments(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuBrowseLog.Click
         Try
-            Process.Start(StringTable.GetString(-2071416180), StringTable.GetString(-2071416246) & AppSettings.AppDataFolder & StringTable.GetString(-2071416167))
+            Process.Start(StringTable.GetString(-2071416180), StringTable.GetString(-2071416246) & AppSettings.LogFilePath & StringTable.GetString(-2071416167))
         Catch ex As Exception
             MsgBox(StringTable.GetString(-2071400649) & ex.Message, MsgBoxStyle.Exclamation)
         End Try

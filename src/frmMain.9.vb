@@ -16,7 +16,7 @@ Partial Public Class frmMain
             ' The dialog shows only the short message. The log adds the full exception text after
             ' a separator string.
             Dim Errz As String = StringTable.GetString(-2071404328) & ex.Message
-            ErrorLogger.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(Errz, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
@@ -112,7 +112,7 @@ Partial Public Class frmMain
             My.Forms.frmStyle.ShowDialog()
         Catch ex As Exception
             Dim aErr As String = StringTable.GetString(-2071404410) & ex.Message
-            ErrorLogger.Log(aErr & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(aErr & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(aErr, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
@@ -196,7 +196,7 @@ Partial Public Class frmMain
             Next cr
         Catch ex As Exception
             Dim Errz As String = StringTable.GetString(-2071404382) & ex.Message
-            ErrorLogger.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(Errz, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
@@ -237,7 +237,7 @@ Partial Public Class frmMain
             Next cr
         Catch ex As Exception
             Dim Errz As String = StringTable.GetString(-2071404464) & ex.Message
-            ErrorLogger.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(Errz, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
@@ -276,7 +276,7 @@ Partial Public Class frmMain
             Next cr
         Catch ex As Exception
             Dim Errz As String = StringTable.GetString(-2071420534) & ex.Message
-            ErrorLogger.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(Errz, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
@@ -318,7 +318,7 @@ Partial Public Class frmMain
             Next cr
         Catch ex As Exception
             Dim Errz As String = StringTable.GetString(-2071404464) & ex.Message
-            ErrorLogger.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(Errz, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
@@ -353,7 +353,7 @@ Partial Public Class frmMain
             Next cr
         Catch ex As Exception
             Dim Errz As String = StringTable.GetString(-2071404530) & ex.Message
-            ErrorLogger.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(Errz, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
@@ -388,7 +388,7 @@ Partial Public Class frmMain
             Next cr
         Catch ex As Exception
             Dim Errz As String = StringTable.GetString(-2071404496) & ex.Message
-            ErrorLogger.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(Errz, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default

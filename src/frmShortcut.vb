@@ -46,7 +46,7 @@ Public Class frmShortcut
             txtTextBox = Me.txtTarget
             ' The filtered text is written back only when both it and the original are non-empty,
             ' so an empty result never clears the box.
-            Dim strFilteredTarget As String = ErrorLogger.ReplaceSeparatorSlashes(txtTextBox.Text)
+            Dim strFilteredTarget As String = AppSettings.ReplaceSeparatorSlashes(txtTextBox.Text)
             If strFilteredTarget <> String.Empty AndAlso txtTextBox.Text <> String.Empty Then
                 txtTextBox.Text = strFilteredTarget
             End If
@@ -186,7 +186,7 @@ Public Class frmShortcut
             Catch ex As Exception
                 Dim strError As String
                 strError = "Error setting starting path for opening search dialog: " & ex.Message
-                ErrorLogger.Log(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                AppSettings.Log(strError & ControlChars.NewLine & ex.ToString, True, AppSettings.LogLevel.Error)
                 MsgBox(strError, MsgBoxStyle.Critical)
             End Try
 
@@ -202,7 +202,7 @@ Public Class frmShortcut
         Catch ex As Exception
             Dim strError As String
             strError = "Error retrieving information from shortcut xml: " & ex.Message
-            ErrorLogger.Log(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(strError & ControlChars.NewLine & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(strError, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
@@ -236,7 +236,7 @@ Public Class frmShortcut
             Catch ex As Exception
                 Dim strError As String
                 strError = "Error setting starting path for opening search dialog: " & ex.Message
-                ErrorLogger.Log(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                AppSettings.Log(strError & ControlChars.NewLine & ex.ToString, True, AppSettings.LogLevel.Error)
                 MsgBox(strError, MsgBoxStyle.Critical)
             End Try
 
@@ -275,7 +275,7 @@ Public Class frmShortcut
         Catch ex As Exception
             Dim strError As String
             strError = "Error retrieving information from file: " & ex.Message
-            ErrorLogger.Log(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(strError & ControlChars.NewLine & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(strError, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
@@ -303,7 +303,7 @@ Public Class frmShortcut
             Catch ex As Exception
                 Dim strError As String
                 strError = "Error setting starting path for opening folder dialog: " & ex.Message
-                ErrorLogger.Log(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                AppSettings.Log(strError & ControlChars.NewLine & ex.ToString, True, AppSettings.LogLevel.Error)
                 MsgBox(strError, MsgBoxStyle.Critical)
             End Try
 
@@ -313,7 +313,7 @@ Public Class frmShortcut
         Catch ex As Exception
             Dim strError As String
             strError = "Error when opening folder dialog: " & ex.Message
-            ErrorLogger.Log(strError & ControlChars.NewLine & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(strError & ControlChars.NewLine & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(strError, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default

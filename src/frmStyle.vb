@@ -178,7 +178,7 @@ Public Class frmStyle
 
         Catch ex As Exception
             Dim _sError As String = "Coolbarz has encountered an error while VB forcefully applied your style change. Details:" & ex.Message
-            ErrorLogger.Log(_sError & vbNewLine & ex.ToString, True, ErrorLogger.LogLevel.Critical)
+            AppSettings.Log(_sError & vbNewLine & ex.ToString, True, AppSettings.LogLevel.Critical)
             MsgBox(_sError, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
@@ -215,7 +215,7 @@ Public Class frmStyle
             End If
         Catch ex As Exception
             Dim _sError As String = "Coolbarz has encountered an error while VB forcefully OR this was the point when you canceled your changes. If cancel was selected, this MsgBox is erroneous. Details:" & ex.Message
-            ErrorLogger.Log(_sError & vbNewLine & ex.ToString, True, ErrorLogger.LogLevel.Critical)
+            AppSettings.Log(_sError & vbNewLine & ex.ToString, True, AppSettings.LogLevel.Critical)
             MsgBox(_sError, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default

@@ -137,7 +137,7 @@ Public Class frmUpdater
             End If
         Catch ex As Exception
             Dim ErrMessage As String = "Error: " & ex.Message
-            ErrorLogger.Log(ErrMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(ErrMessage & vbCrLf & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(ErrMessage, MsgBoxStyle.Critical)
         End Try
     End Sub
@@ -232,7 +232,7 @@ Public Class frmUpdater
                     Next
                 Catch ex As Exception
                     Dim ErrMessage As String = "Error: " & ex.Message
-                    ErrorLogger.Log(ErrMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                    AppSettings.Log(ErrMessage & vbCrLf & ex.ToString, True, AppSettings.LogLevel.Error)
                     MsgBox(ErrMessage, MsgBoxStyle.Critical)
                 Finally
                     Try
@@ -319,7 +319,7 @@ Public Class frmUpdater
                     Exit Sub
                 End If
                 Dim sExceptionMessage As String = "Unexpected error downloading OK." & vbCrLf & ex.Message
-                ErrorLogger.Log(sExceptionMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                AppSettings.Log(sExceptionMessage & vbCrLf & ex.ToString, True, AppSettings.LogLevel.Error)
                 MsgBox(sExceptionMessage, MsgBoxStyle.Critical)
                 Exit Sub
             End Try
@@ -333,7 +333,7 @@ Public Class frmUpdater
                 End If
             Catch ex As Exception
                 Dim ErrMessage As String = "Error: " & ex.Message
-                ErrorLogger.Log(ErrMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                AppSettings.Log(ErrMessage & vbCrLf & ex.ToString, True, AppSettings.LogLevel.Error)
                 MsgBox(ErrMessage, MsgBoxStyle.Critical)
                 Exit Sub
             End Try
@@ -371,7 +371,7 @@ RunInstaller:
                             MsgBox("Web server is offline. Try again soon." & vbCrLf & sManualDownloadHint, MsgBoxStyle.Exclamation)
                         Else
                             Dim sExceptionMessage As String = "Unexpected error downloading OK." & vbCrLf & ex.Message
-                            ErrorLogger.Log(sExceptionMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                            AppSettings.Log(sExceptionMessage & vbCrLf & ex.ToString, True, AppSettings.LogLevel.Error)
                             MsgBox(sExceptionMessage, MsgBoxStyle.Critical)
                         End If
                         LaunchExecutable()
@@ -400,7 +400,7 @@ RunInstaller:
                     Application.Exit()
                 Catch ex As Exception
                     Dim sExceptionMessage As String = "I can't execute the patch." & vbCrLf & ex.Message & vbCrLf & sManualDownloadHint
-                    ErrorLogger.Log(sExceptionMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+                    AppSettings.Log(sExceptionMessage & vbCrLf & ex.ToString, True, AppSettings.LogLevel.Error)
                     MsgBox(sExceptionMessage, MsgBoxStyle.Critical)
                     'Show the downloaded file instead ...
                     LaunchExecutable()
@@ -409,7 +409,7 @@ RunInstaller:
             End If
         Catch ex As Exception
             Dim ErrMessage As String = "Error: " & ex.Message
-            ErrorLogger.Log(ErrMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(ErrMessage & vbCrLf & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(ErrMessage, MsgBoxStyle.Critical)
         Finally
             My.Forms.frmMain.mnuOnlineDocumentation.Visible = Not strOnlineDocumentationURL = String.Empty
@@ -434,7 +434,7 @@ RunInstaller:
             End If
         Catch ex As Exception
             Dim sExceptionMessage As String = "I couldn't launch the executable...sorry." & vbCrLf & ex.Message
-            ErrorLogger.Log(sExceptionMessage & vbCrLf & ex.ToString, True, ErrorLogger.LogLevel.Error)
+            AppSettings.Log(sExceptionMessage & vbCrLf & ex.ToString, True, AppSettings.LogLevel.Error)
             MsgBox(sExceptionMessage, MsgBoxStyle.Critical)
         End Try
     End Sub

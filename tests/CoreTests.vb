@@ -165,31 +165,31 @@ Public Class LogTests
     <Fact>
     Public Sub FullLogRollsOverOrIsCleared()
         Using folder As New TempFolder
-            Dim saved As String = AppSettings.AppDataFolder
+            Dim saved As String = AppSettings.LogFilePath
             Try
-                AppSettings.AppDataFolder = folder.File("app.log")
-                AppSettings.MaxCacheBytes = 100
-                AppSettings.IsDirty = False
+                AppSettings.LogFilePath = folder.File("app.log")
+                AppSettings.MaxLogBytes = 100
+                AppSettings.LogInfoEntries = False
                 AppSettings.Log("hidden", True, AppSettings.LogLevel.Information)
                 Assert.False(File.Exists(folder.File("app.log")))
                 AppSettings.Log(New String("x"c, 150), True, AppSettings.LogLevel.Error)
 
-                AppSettings.ShowStatusBar = True
+                AppSettings.RollLogByDate = True
                 AppSettings.Log("after roll-over", True, AppSettings.LogLevel.Error)
                 Assert.Equal(2, Directory.GetFiles(folder.Path).Length)
                 Assert.DoesNotContain("xxx", File.ReadAllText(folder.File("app.log")))
 
                 AppSettings.Log(New String("y"c, 150), True, AppSettings.LogLevel.Critical)
-                AppSettings.ShowStatusBar = False
+                AppSettings.RollLogByDate = False
                 AppSettings.Log("after clearing", True, AppSettings.LogLevel.Error)
                 Assert.Equal(2, Directory.GetFiles(folder.Path).Length)
                 Dim text As String = File.ReadAllText(folder.File("app.log"))
                 Assert.DoesNotContain("yyy", text)
                 Assert.Contains("after clearing", text)
             Finally
-                AppSettings.AppDataFolder = saved
-                AppSettings.MaxCacheBytes = 1048576
-                AppSettings.ShowStatusBar = True
+                AppSettings.LogFilePath = saved
+                AppSettings.MaxLogBytes = 1048576
+                AppSettings.RollLogByDate = True
             End Try
         End Using
     End Sub

@@ -136,7 +136,7 @@ Public Class SettingsMenuTests
 
     <Fact>
     Public Sub HelpMenuOpeningRefreshesItsItems()
-        Dim log As String = AppSettings.AppDataFolder
+        Dim log As String = AppSettings.LogFilePath
         Dim hadLog As Boolean = IO.File.Exists(log)
         Try
             IO.File.AppendAllText(log, String.Empty)
@@ -267,9 +267,9 @@ Public Class SettingsMenuTests
         Assert.True(WaitUntil(Function() Not _main.Visible, 20000))
         _main.mnuSettingsTray.PerformClick()
         Assert.True(WaitUntil(Function() _main.Visible AndAlso _main.Opacity >= 0.99, 20000))
-        AppSettings.MaxCacheBytes = 5
+        AppSettings.MaxLogBytes = 5
         _main.mnuReloadSettingsTray.PerformClick()
-        Assert.Equal(1048576, AppSettings.MaxCacheBytes)
+        Assert.Equal(1048576, AppSettings.MaxLogBytes)
 
         ' About brings a hidden window back too, as its main-menu twin brings a shown one forward.
         _main.btnHide.PerformClick()

@@ -275,18 +275,18 @@ Public Class SettingsWindowTests
         Assert.False(_main.TrayIcon.Visible)
         Assert.False(_main.tipInfo.Active)
         Assert.True(AppSettings.IsCompact)
-        Assert.True(AppSettings.IsDirty)
+        Assert.True(AppSettings.LogInfoEntries)
         Assert.False(_main.gbFadeIn.Enabled)
         Assert.False(_main.FadeDialogCheckBox.Enabled)
         _main.radLogClear.Checked = True
-        Assert.False(AppSettings.ShowStatusBar)
+        Assert.False(AppSettings.RollLogByDate)
         Assert.Equal(True, Store.GetValue(S(-2071414486)))
 
         _main.IntervalUpDown.Value = 250
         _main.numLogSize.Value = 2048
         _main.numFadeInTimer.Value = 20
         _main.numFadeOutTimer.Value = 30
-        Assert.Equal({250, 2048, 20, 30, 20}, {_main.tmrDesktopActive.Interval, AppSettings.MaxCacheBytes, _main.FadeInTimer.Interval, _main.FadeOutTimer.Interval, _main.Coolbars(0).GetFirstTimer.Interval})
+        Assert.Equal({250, 2048, 20, 30, 20}, {_main.tmrDesktopActive.Interval, AppSettings.MaxLogBytes, _main.FadeInTimer.Interval, _main.FadeOutTimer.Interval, _main.Coolbars(0).GetFirstTimer.Interval})
         Assert.Equal({250, 2048, 20, 30}, {Store.GetValue(S(-2071414278)), Store.GetValue(S(-2071414514)), Store.GetValue(S(-2071413638)), Store.GetValue(S(-2071413706))})
 
         ' The sliders: fade-in step, fade-out step and the bars' opacity, each with its own label.
@@ -328,7 +328,7 @@ Public Class SettingsWindowTests
         Assert.True(_main.TrayIcon.Visible)
         Assert.Equal({100D, 10D, 10D}, {_main.IntervalUpDown.Value, _main.numFadeInTimer.Value, _main.numFadeOutTimer.Value})
         Assert.Equal({25, 25, 100}, {_main.tbFadeInInterval.Value, _main.tbFadeOutInterval.Value, _main.tbMaxOpacity.Value})
-        Assert.Equal(0.025, AppSettings.ZoomLevel)
+        Assert.Equal(0.025, AppSettings.FadeOutAmount)
 
         ' The log options are LoadSettings' part.
         Store.SetValue(S(-2071414514), 1048576)
@@ -338,8 +338,8 @@ Public Class SettingsWindowTests
         Assert.Equal(1048576D, _main.numLogSize.Value)
         _main.chkLogInfo.Checked = False
         _main.radLogDate.Checked = True
-        Assert.True(AppSettings.ShowStatusBar)
-        Assert.False(AppSettings.IsDirty)
+        Assert.True(AppSettings.RollLogByDate)
+        Assert.False(AppSettings.LogInfoEntries)
         _main.chkReducePhysicalRam.Checked = False
         Assert.False(AppSettings.IsCompact)
     End Sub

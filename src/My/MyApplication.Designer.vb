@@ -4,7 +4,7 @@ Namespace My
 
         Private _settings As SettingsStore
         Friend _startTime As DateTime = Now
-        Friend _shutdownTime As DateTime
+        Friend _startupEndTime As DateTime
 
         Public Sub New()
             MyBase.New(Global.Microsoft.VisualBasic.ApplicationServices.AuthenticationMode.Windows)
@@ -16,8 +16,8 @@ Namespace My
 
         ''' <summary>
         ''' The one global settings store, created, loaded and given every key's default on first
-        ''' use. Its file follows the bar files' rule: AutoUpdate forces the profile folder,
-        ''' ConfirmDelete the program folder; otherwise the program-folder file is used only if it
+        ''' use. Its file follows the bar files' rule: UseProfileFolder forces the profile folder,
+        ''' UseProgramFolder the program folder; otherwise the program-folder file is used only if it
         ''' exists.
         ''' </summary>
         Friend ReadOnly Property SettingsStore As Global.Coolbarz.SettingsStore
@@ -25,7 +25,7 @@ Namespace My
                 If _settings Is Nothing Then
                     Dim profilePath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Global.System.Windows.Forms.Application.CompanyName, Global.System.Windows.Forms.Application.ProductName, Global.System.Windows.Forms.Application.ProductName & StringTable.GetString(-2071414682))
                     Dim programPath As String = IO.Path.Combine(Me.Info.DirectoryPath, Global.System.Windows.Forms.Application.ProductName & StringTable.GetString(-2071414682))
-                    If AppSettings.AutoUpdate OrElse (Not AppSettings.ConfirmDelete AndAlso Not IO.File.Exists(programPath)) Then
+                    If AppSettings.UseProfileFolder OrElse (Not AppSettings.UseProgramFolder AndAlso Not IO.File.Exists(programPath)) Then
                         _settings = New Global.Coolbarz.SettingsStore(profilePath)
                     Else
                         _settings = New Global.Coolbarz.SettingsStore(programPath)
@@ -74,9 +74,9 @@ Namespace My
         ''' <summary>
         ''' How long the start took, from the process start to the end of the main form's load.
         ''' </summary>
-        Friend ReadOnly Property aio As TimeSpan
+        Friend ReadOnly Property StartupDuration As TimeSpan
             Get
-                Return _shutdownTime - _startTime
+                Return _startupEndTime - _startTime
             End Get
         End Property
 
