@@ -1,38 +1,17 @@
 Partial Public Class Coolbar
     Inherits Form
 
-    ' The delay and fade timers, the folder submenu and the button panel under the names the
-    ' rest of the code uses for them.
-    Friend Function FirstTimer() As Timer
-        Return _showDelayTimer
-    End Function
-
-    Friend Function SecondTimer() As Timer
-        Return _hideDelayTimer
-    End Function
-
-    Friend Function DropDownMenuItem() As ToolStripMenuItem
-        Return _browsePathMenuItem
-    End Function
-
+    ' The button panel under the name the rest of the code uses for it.
     Friend Function GetFlowPanel() As FlowLayoutPanel
         Return _flowPanel
     End Function
 
-    Friend Function GetFirstTimer() As Timer
-        Return _fadeInTimer
-    End Function
-
-    Friend Function GetSecondTimer() As Timer
-        Return _fadeOutTimer
-    End Function
-
-    Friend Property DockOffset As Integer
+    Friend Property MaxButtonWidth As Integer
         Get
-            Return _hoverIndex
+            Return _maxButtonWidth
         End Get
         Set(value As Integer)
-            _hoverIndex = value
+            _maxButtonWidth = value
         End Set
     End Property
 
@@ -41,15 +20,15 @@ Partial Public Class Coolbar
             Dim isVertical As Boolean = _dockPosition = DockPosition.Left OrElse _dockPosition = DockPosition.Right
             If isVertical Then
                 ' Thickness is capped one pixel below the bar's own size on the docked axis, e.g.
-                ' Spacing 40 on a 30-wide left bar gives 29. Spacing below the size is returned as
-                ' is.
-                Return CInt(IIf(Spacing >= Me.Width, Me.Width - 1, Spacing))
+                ' PointerDistance 40 on a 30-wide left bar gives 29. PointerDistance below the size
+                ' is returned as is.
+                Return CInt(IIf(PointerDistance >= Me.Width, Me.Width - 1, PointerDistance))
             Else
-                Return CInt(IIf(Spacing >= Me.Height, Me.Height - 1, Spacing))
+                Return CInt(IIf(PointerDistance >= Me.Height, Me.Height - 1, PointerDistance))
             End If
         End Get
         Set(value As Integer)
-            Spacing = value
+            PointerDistance = value
         End Set
     End Property
 
@@ -57,17 +36,17 @@ Partial Public Class Coolbar
         ' WorkingArea leaves out the taskbar and docked toolbars, so the bar bounds start from the
         ' usable desktop.
         Dim screenArea = scrn.WorkingArea
-        _barWidth = screenArea.Width
-        _barHeight = screenArea.Height
-        _barLeft = screenArea.Left
-        _barTop = screenArea.Top
+        _areaWidth = screenArea.Width
+        _areaHeight = screenArea.Height
+        _areaLeft = screenArea.Left
+        _areaTop = screenArea.Top
     End Sub
 
     Friend Sub PopulateScreenList()
         AppSettings.IsFillingScreenList = True
         Dim count = Screen.AllScreens.Length
         Dim prevScreenCount = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414293)))
-        Dim orientation = CInt(_settings.GetValue(StringTable.GetString(-2071418312)))
+        Dim screenIndex = CInt(_settings.GetValue(StringTable.GetString(-2071418312)))
         Dim primaryIndex = AppSettings.PrimaryScreenIndex()
 
         ' The stored screen count only ever grows, so screens seen before stay listed after being
@@ -95,7 +74,7 @@ Partial Public Class Coolbar
         Next
 
         ' A stored index past the end of the list falls back to the first entry.
-        ddScreen.SelectedIndex = CInt(IIf(orientation <= ddScreen.Items.Count - 1, orientation, 0))
+        ddScreen.SelectedIndex = CInt(IIf(screenIndex <= ddScreen.Items.Count - 1, screenIndex, 0))
         AppSettings.IsFillingScreenList = False
     End Sub
 

@@ -8,32 +8,32 @@ Partial Public Class Coolbar
     Friend Sub HandleMouseMove(ByVal location As Point)
         ' DoEvents in the wait loops below can raise this handler again. The flag makes such
         ' nested calls return at once instead of starting a second loop.
-        Static _isBusy2 As Boolean = False
-        If _isBusy2 Then Exit Sub
+        Static _isHandling As Boolean = False
+        If _isHandling Then Exit Sub
         Try
-            _isBusy2 = True
+            _isHandling = True
             If Not _isBusy Then
                 If Me.Visible = False Then
                     Dim canShow As Boolean
-                    ' While _autoHide2 is set, the bar shows without any zone or focus test.
-                    If _autoHide2 Then
+                    ' While _isAlwaysVisible is set, the bar shows without any zone or focus test.
+                    If _isAlwaysVisible Then
                         ShowBar()
-                    ElseIf IsPointInDockZone(location, _dockPosition, True) AndAlso IsFocusOutsideBars() Then
+                    ElseIf IsPointInDockZone(location, _dockPosition, True) AndAlso IsShowAllowed() Then
                         canShow = True
                     End If
                     If canShow Then
                         ' An interval of 0 or 1 counts as no delay.
-                        If FirstTimer.Interval <= 1 Then
+                        If _showDelayTimer.Interval <= 1 Then
                             ShowBar()
                         Else
-                            FirstTimer.Enabled = True
-                            ' Waits out FirstTimer's delay before showing. DoEvents lets the
+                            _showDelayTimer.Enabled = True
+                            ' Waits out _showDelayTimer's delay before showing. DoEvents lets the
                             ' timer's tick run and clear Enabled. The pointer and focus are
                             ' rechecked on every pass, so leaving the zone early cancels the show.
-                            Do While FirstTimer.Enabled
+                            Do While _showDelayTimer.Enabled
                                 Threading.Thread.Sleep(1) : Application.DoEvents()
-                                If Not (IsPointInDockZone(Cursor.Position, _dockPosition, True) AndAlso IsFocusOutsideBars()) Then
-                                    FirstTimer.Enabled = False
+                                If Not (IsPointInDockZone(Cursor.Position, _dockPosition, True) AndAlso IsShowAllowed()) Then
+                                    _showDelayTimer.Enabled = False
                                     Exit Sub
                                 End If
                             Loop
@@ -50,35 +50,35 @@ Partial Public Class Coolbar
                         Case DockPosition.Right
                             If My.Forms.frmMain.chkProtectTopRight.Checked AndAlso IsInTopRightZone(location) Then inCorner = True
                     End Select
-                    ' Reaching a checked corner calls SetBarVisible(True), which always hides a
+                    ' Reaching a checked corner calls HideBar(True), which always hides a
                     ' visible bar at once, with no fade and no delay.
                     If inCorner Then
-                        SetBarVisible(True)
+                        HideBar(True)
                     End If
-                ElseIf Me.Visible AndAlso Not GetSecondTimer.Enabled Then
+                ElseIf Me.Visible AndAlso Not _fadeOutTimer.Enabled Then
                     If CanAutoShow() AndAlso IsPointInDockZone(location, _dockPosition, False) Then
-                        If SecondTimer.Interval <= 1 Then
-                            SetBarVisible(False)
+                        If _hideDelayTimer.Interval <= 1 Then
+                            HideBar(False)
                         Else
-                            SecondTimer.Enabled = True
+                            _hideDelayTimer.Enabled = True
                             ' This is the same pattern as the show loop, but for hiding. If the
                             ' pointer comes back into the bar, or auto-show is blocked, the hide
                             ' is cancelled.
-                            Do While SecondTimer.Enabled
+                            Do While _hideDelayTimer.Enabled
                                 Threading.Thread.Sleep(1) : Application.DoEvents()
                                 If Not (IsPointInDockZone(Cursor.Position, _dockPosition, False) AndAlso CanAutoShow()) Then
-                                    SecondTimer.Enabled = False
+                                    _hideDelayTimer.Enabled = False
                                     Exit Sub
                                 End If
                             Loop
-                            SetBarVisible(False)
+                            HideBar(False)
                         End If
                     End If
                 End If
             End If
         Catch
         Finally
-            _isBusy2 = False
+            _isHandling = False
         End Try
     End Sub
 
@@ -96,10 +96,10 @@ Partial Public Class Coolbar
                         ' Top dock example: with Top 0 and DockThickness 2, Y from 0 to 2
                         ' triggers, but only within the bar's horizontal span.
                         If location.Y > .Top + .DockThickness Then Return False 'Not in X or Y
-                        If (location.X < _barLeft) OrElse (location.X > (_barLeft + _barWidth)) Then Return False 'Not in X or Y
+                        If (location.X < _areaLeft) OrElse (location.X > (_areaLeft + _areaWidth)) Then Return False 'Not in X or Y
                     Else
                         If location.Y > .Top + .Height Then Return True
-                        If (location.X < _barLeft) OrElse (location.X > (_barLeft + _barWidth)) Then Return True
+                        If (location.X < _areaLeft) OrElse (location.X > (_areaLeft + _areaWidth)) Then Return True
                     End If
                     If My.Forms.frmMain.chkProtectTopLeft.Checked AndAlso IsInTopLeftZone(location) Then Return Not inside
                     If My.Forms.frmMain.chkProtectTopRight.Checked AndAlso IsInTopRightZone(location) Then Return Not inside
@@ -109,19 +109,19 @@ Partial Public Class Coolbar
                         ' Bottom and Right measure the strip back from the far edge, with an extra
                         ' 1-pixel offset.
                         If location.Y < .Top + .Height - .DockThickness - 1 Then Return False 'Not in X or Y
-                        If (location.X < _barLeft) OrElse (location.X > (_barLeft + _barWidth)) Then Return False 'Not in X or Y
+                        If (location.X < _areaLeft) OrElse (location.X > (_areaLeft + _areaWidth)) Then Return False 'Not in X or Y
                     Else
                         If location.Y < .Top Then Return True
-                        If (location.X < _barLeft) OrElse (location.X > (_barLeft + _barWidth)) Then Return True
+                        If (location.X < _areaLeft) OrElse (location.X > (_areaLeft + _areaWidth)) Then Return True
                     End If
                     Return inside
                 Case DockPosition.Left
                     If inside Then
                         If (location.X > .Left + .DockThickness) OrElse (location.X < .Left) Then Return False
-                        If (location.Y < _barTop) OrElse (location.Y > _barTop + _barHeight) Then Return False
+                        If (location.Y < _areaTop) OrElse (location.Y > _areaTop + _areaHeight) Then Return False
                     Else
                         If location.X > .Left + .Width - 1 OrElse (location.X < .Left) Then Return True
-                        If (location.Y < _barTop) OrElse (location.Y > _barTop + _barHeight) Then Return True
+                        If (location.Y < _areaTop) OrElse (location.Y > _areaTop + _areaHeight) Then Return True
                     End If
                     If My.Forms.frmMain.chkProtectTopLeft.Checked AndAlso IsInTopLeftZone(location) Then
                         Return Not inside
@@ -131,10 +131,10 @@ Partial Public Class Coolbar
                 Case DockPosition.Right
                     If inside Then
                         If (location.X < .Left + .Width - .DockThickness - 1 OrElse location.X > .Left + .Width) Then Return False 'Not in X or Y
-                        If (location.Y < _barTop) OrElse (location.Y > _barTop + _barHeight) Then Return False
+                        If (location.Y < _areaTop) OrElse (location.Y > _areaTop + _areaHeight) Then Return False
                     Else
                         If (location.X < .Left) OrElse location.X > .Left + .Width Then Return True 'Not in X or Y
-                        If (location.Y < _barTop) OrElse (location.Y > _barTop + _barHeight) Then Return True
+                        If (location.Y < _areaTop) OrElse (location.Y > _areaTop + _areaHeight) Then Return True
                     End If
                     If My.Forms.frmMain.chkProtectTopRight.Checked AndAlso IsInTopRightZone(location) Then
                         Return Not inside
@@ -147,9 +147,9 @@ Partial Public Class Coolbar
 
     Friend Function IsInTopLeftZone(ByVal location As Point) As Boolean
         With Me
-            ' The corner zone is a 5-pixel square at the bar's origin. With _barLeft and _barTop
+            ' The corner zone is a 5-pixel square at the bar's origin. With _areaLeft and _areaTop
             ' at 0, X < 5 and Y < 5 is the corner.
-            If (location.Y < ._barTop + 5) AndAlso (location.X < ._barLeft + 5) Then
+            If (location.Y < ._areaTop + 5) AndAlso (location.X < ._areaLeft + 5) Then
                 Return True
             Else
                 Return False
@@ -159,8 +159,8 @@ Partial Public Class Coolbar
 
     Friend Function IsInTopRightZone(ByVal location As Point) As Boolean
         With Me
-            ' With _barLeft 0 and _barWidth 800, X > 795 and Y < _barTop + 5 is the corner.
-            If (location.Y < ._barTop + 5) AndAlso (location.X > ._barLeft + ._barWidth - 5) Then
+            ' With _areaLeft 0 and _areaWidth 800, X > 795 and Y < _areaTop + 5 is the corner.
+            If (location.Y < ._areaTop + 5) AndAlso (location.X > ._areaLeft + ._areaWidth - 5) Then
                 Return True
             Else
                 Return False
@@ -168,17 +168,17 @@ Partial Public Class Coolbar
         End With
     End Function
 
-    Friend Function IsFocusOutsideBars() As Boolean
+    Friend Function IsShowAllowed() As Boolean
         For Each bar As Coolbar In My.Forms.frmMain.Coolbars
-            ' If another bar is visible, not in _autoHide2 mode and not fading out, this bar must
+            ' If another bar is visible, not in _isAlwaysVisible mode and not fading out, this bar must
             ' not show. This keeps at most one such bar on screen.
-            If Not bar Is Me AndAlso Not bar._autoHide2 AndAlso bar.Visible AndAlso bar.GetSecondTimer.Enabled = False AndAlso bar.SecondTimer.Enabled = False Then
+            If Not bar Is Me AndAlso Not bar._isAlwaysVisible AndAlso bar.Visible AndAlso bar._fadeOutTimer.Enabled = False AndAlso bar._hideDelayTimer.Enabled = False Then
                 Return False
             End If
         Next
-        If _autoHide2 AndAlso Not Me.Visible AndAlso GetFirstTimer.Enabled = False Then
+        If _isAlwaysVisible AndAlso Not Me.Visible AndAlso _fadeInTimer.Enabled = False Then
             Return True
-        ElseIf Me.Visible AndAlso Me.GetFirstTimer.Enabled = False Then
+        ElseIf Me.Visible AndAlso Me._fadeInTimer.Enabled = False Then
             Return True
         ElseIf Not My.Forms.frmMain.chkAlwaysAccessible.Checked Then
             ' No foreground window counts as focus being outside.
@@ -203,7 +203,7 @@ Partial Public Class Coolbar
         With Me
             ' Auto show and auto hide stay off during every editing, arranging, refresh or update
             ' state.
-            If ._autoHide2 OrElse .IsUpdating OrElse ._isAdding OrElse _isEditing OrElse _alwaysVisible OrElse _isArranging OrElse _debugEnabled OrElse _isRefreshing2 OrElse _isRefreshing Then
+            If ._isAlwaysVisible OrElse .IsUpdating OrElse ._isAdding OrElse _isEditing OrElse _alwaysVisible OrElse _isArranging OrElse _isStyling OrElse _isPreviewing OrElse _isMenuOpen Then
                 Return False
             Else
                 Return True
@@ -211,23 +211,23 @@ Partial Public Class Coolbar
         End With
     End Function
 
-    Friend Sub SetBarVisible(ByVal shown As Boolean)
+    Friend Sub HideBar(ByVal immediately As Boolean)
         Dim fade = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413679))
-        ' shown True always hides at once. shown False starts a fade-out on GetSecondTimer when
-        ' fading is enabled, and otherwise hides at once.
-        Dim startFade As Boolean = fade And (Not shown)
+        ' immediately True always hides at once. immediately False starts a fade-out on
+        ' _fadeOutTimer when fading is enabled, and otherwise hides at once.
+        Dim startFade As Boolean = fade And (Not immediately)
         With Me
             If startFade Then
-                If .GetFirstTimer.Enabled Then .GetFirstTimer.Enabled = False
-                .GetSecondTimer.Enabled = True
+                If ._fadeInTimer.Enabled Then ._fadeInTimer.Enabled = False
+                ._fadeOutTimer.Enabled = True
             Else
-                If .GetSecondTimer.Enabled Then .GetSecondTimer.Enabled = False
+                If ._fadeOutTimer.Enabled Then ._fadeOutTimer.Enabled = False
                 .Hide()
                 ' Opacity is left at 0 so the next fade-in starts from transparent.
                 .Opacity = 0
             End If
-            ' Shortcuts are saved on every hide while _canArrange is set.
-            If ._canArrange Then SaveShortcuts()
+            ' Shortcuts are saved on every hide while _shortcutsDirty is set.
+            If ._shortcutsDirty Then SaveShortcuts()
             If AppSettings.IsCompact Then AppSettings.ApplyCompact()
         End With
     End Sub
@@ -235,8 +235,8 @@ Partial Public Class Coolbar
     Friend Sub ShowBar()
         Static _activeWindowHandle As IntPtr
         With Me
-            If ._isCentered Then
-                ._isCentered = False
+            If ._layoutPending Then
+                ._layoutPending = False
                 .UpdateLayout(False)
             End If
             If CBool(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413679))) Then
@@ -248,19 +248,19 @@ Partial Public Class Coolbar
                 .Show()
                 ' TopMost is cleared first, so the assignment below is always a change of value.
                 .TopMost = False
-                If Not ._autoHide2 OrElse ._pinnedOnTop Then
+                If Not ._isAlwaysVisible OrElse ._pinnedOnTop Then
                     .TopMost = True
                 Else
                     .TopMost = False
                 End If
-                If .GetSecondTimer.Enabled Then .GetSecondTimer.Enabled = False
-                .GetFirstTimer.Enabled = True
+                If ._fadeOutTimer.Enabled Then ._fadeOutTimer.Enabled = False
+                ._fadeInTimer.Enabled = True
             Else
-                If .GetFirstTimer.Enabled Then .GetFirstTimer.Enabled = False
+                If ._fadeInTimer.Enabled Then ._fadeInTimer.Enabled = False
                 ' The first show paints the window while it is nearly transparent, then raises it
                 ' to full opacity.
-                If .IsInitialized Then
-                    .IsInitialized = False
+                If .NeedsRepaint Then
+                    .NeedsRepaint = False
                     .Opacity = 0.01
                     .Show()
                     .Refresh()
@@ -270,7 +270,7 @@ Partial Public Class Coolbar
                     .Show()
                 End If
                 .TopMost = False
-                If Not ._autoHide2 OrElse ._pinnedOnTop Then
+                If Not ._isAlwaysVisible OrElse ._pinnedOnTop Then
                     .TopMost = True
                 Else
                     .TopMost = False
@@ -332,7 +332,7 @@ Partial Public Class Coolbar
         If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True
     End Sub
 
-    Private Sub HandleVisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.EnabledChanged
+    Private Sub HandleEnabledChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.EnabledChanged
         ' Mono's ShowDialog disables every open form, the settings window first, and enables them
         ' again on closing; such a change, or one made from another thread, is not the user's.
         If Me.InvokeRequired OrElse Not My.Forms.frmMain.Enabled Then Exit Sub
@@ -342,7 +342,7 @@ Partial Public Class Coolbar
                 _settings.SetValue(StringTable.GetString(-2071417632), Me.Enabled)
             End If
             If Not Me.Enabled Then
-                SetBarVisible(True)
+                HideBar(True)
             End If
             RestoreControlStates()
         End With
@@ -375,22 +375,22 @@ Partial Public Class Coolbar
     End Sub
 
     Friend Sub HandleActivate(ByVal sender As Object, ByVal e As EventArgs) Handles _flowPanel.MouseEnter
-        Static _hookHandle As IntPtr
+        Static _foregroundHandle As IntPtr
         With Me
-            ' Activation during a fade-out reverses it, but only when IsFocusOutsideBars allows
+            ' Activation during a fade-out reverses it, but only when IsShowAllowed allows
             ' showing.
-            If .GetSecondTimer.Enabled Then
-                If .IsFocusOutsideBars() Then
-                    .GetSecondTimer.Enabled = False
-                    GetFirstTimer.Enabled = True
+            If ._fadeOutTimer.Enabled Then
+                If .IsShowAllowed() Then
+                    ._fadeOutTimer.Enabled = False
+                    _fadeInTimer.Enabled = True
                 End If
             End If
             If _autoHide AndAlso GetFlowPanel.AutoScroll Then
-                _hookHandle = NativeMethods.GetForegroundWindow()
-                If _hookHandle = .Handle Then Exit Sub
+                _foregroundHandle = NativeMethods.GetForegroundWindow()
+                If _foregroundHandle = .Handle Then Exit Sub
                 For Each bar As Coolbar In My.Forms.frmMain.Coolbars
                     If Not bar.Equals(Me) Then
-                        If _hookHandle = bar.Handle OrElse _hookHandle = My.Forms.frmMain.Handle Then
+                        If _foregroundHandle = bar.Handle OrElse _foregroundHandle = My.Forms.frmMain.Handle Then
                             Me.Activate()
                             Me.Focus()
                             GetFlowPanel.Select()
@@ -399,7 +399,7 @@ Partial Public Class Coolbar
                     End If
                 Next
                 ' This follows the same attach, activate, detach order as ShowBar.
-                If NativeMethods.AttachThreadInput(NativeMethods.GetWindowThreadProcessId(CInt(_hookHandle), 0), NativeMethods.GetCurrentThreadId, -1) Then
+                If NativeMethods.AttachThreadInput(NativeMethods.GetWindowThreadProcessId(CInt(_foregroundHandle), 0), NativeMethods.GetCurrentThreadId, -1) Then
                     AppSettings.Log(StringTable.GetString(-2071418004), False, AppSettings.LogLevel.Information)
                 Else
                     AppSettings.Log(StringTable.GetString(-2071418103), False, AppSettings.LogLevel.Information)
@@ -407,7 +407,7 @@ Partial Public Class Coolbar
                 Me.Activate()
                 Me.Focus()
                 GetFlowPanel.Select()
-                If NativeMethods.AttachThreadInput(NativeMethods.GetWindowThreadProcessId(CInt(_hookHandle), 0), NativeMethods.GetCurrentThreadId, 0) Then
+                If NativeMethods.AttachThreadInput(NativeMethods.GetWindowThreadProcessId(CInt(_foregroundHandle), 0), NativeMethods.GetCurrentThreadId, 0) Then
                     AppSettings.Log(StringTable.GetString(-2071418066), False, AppSettings.LogLevel.Information)
                 Else
                     AppSettings.Log(StringTable.GetString(-2071417653), False, AppSettings.LogLevel.Information)
@@ -416,7 +416,7 @@ Partial Public Class Coolbar
         End With
     End Sub
 
-    Friend Sub HandleMouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Friend Sub HandleButtonMouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
 
     End Sub
 
@@ -426,7 +426,7 @@ Partial Public Class Coolbar
 
             With button
                 .Link = shortcut
-                .SetMaximumWidth(DockOffset)
+                .SetMaximumWidth(MaxButtonWidth)
                 button.ApplyStyle(_buttonStyle)
                 _infoToolTip.SetToolTip(button, shortcut.Text)
                 Return button

@@ -204,7 +204,7 @@ Partial Public Class Coolbar
             ' The bar is as long as its buttons. Stretch makes it as long as the edge. A scrollable
             ' bar longer than the edge is cut to it and gets room for its scroll bar.
             Dim barSize As Size = Me.GetFlowPanel().GetPreferredSize(Size.Empty)
-            Dim edgeLength As Integer = If(isVertical, _barHeight, _barWidth)
+            Dim edgeLength As Integer = If(isVertical, _areaHeight, _areaWidth)
             Dim barLength As Integer = If(isVertical, barSize.Height, barSize.Width)
             Dim isCut As Boolean = scrollable AndAlso barLength > edgeLength
             If stretch OrElse isCut Then barLength = edgeLength
@@ -217,7 +217,7 @@ Partial Public Class Coolbar
 
             ' The bar starts at the near end of the edge, in its middle when centered, or at its
             ' far end when reversed, and lies against the edge itself.
-            Dim edgeStart As Integer = If(isVertical, _barTop, _barLeft)
+            Dim edgeStart As Integer = If(isVertical, _areaTop, _areaLeft)
             Dim barStart As Integer = edgeStart
             If center Then
                 barStart = edgeStart + (edgeLength - If(isVertical, Me.Height, Me.Width)) \ 2
@@ -225,10 +225,10 @@ Partial Public Class Coolbar
                 barStart = edgeStart + edgeLength - If(isVertical, Me.Height, Me.Width)
             End If
             Select Case _dockPosition
-                Case DockPosition.Top : Me.Location = New Point(barStart, _barTop)
-                Case DockPosition.Bottom : Me.Location = New Point(barStart, _barTop + _barHeight - Me.Height)
-                Case DockPosition.Left : Me.Location = New Point(_barLeft, barStart)
-                Case DockPosition.Right : Me.Location = New Point(_barLeft + _barWidth - Me.Width, barStart)
+                Case DockPosition.Top : Me.Location = New Point(barStart, _areaTop)
+                Case DockPosition.Bottom : Me.Location = New Point(barStart, _areaTop + _areaHeight - Me.Height)
+                Case DockPosition.Left : Me.Location = New Point(_areaLeft, barStart)
+                Case DockPosition.Right : Me.Location = New Point(_areaLeft + _areaWidth - Me.Width, barStart)
             End Select
         Catch ex As Exception
             Dim message As String = String.Concat(StringTable.GetString(-2071417391), ex.Message)
@@ -257,9 +257,9 @@ Partial Public Class Coolbar
 
         ' A list that cannot be read counts as not naming the side, as in LoadBars.
         Try
-            _autoHide2 = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413767)).ToString().Contains(_dockPosition.ToString())
+            _isAlwaysVisible = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413767)).ToString().Contains(_dockPosition.ToString())
         Catch
-            _autoHide2 = False
+            _isAlwaysVisible = False
         End Try
 
         Try
@@ -287,7 +287,7 @@ Partial Public Class Coolbar
 
         If restyle Then
             For Each button As CoolbarButton In Me.GetFlowPanel().Controls
-                button.SetMaximumWidth(DockOffset)
+                button.SetMaximumWidth(MaxButtonWidth)
                 button.ApplyStyle(_buttonStyle)
             Next
         End If
@@ -297,21 +297,12 @@ Partial Public Class Coolbar
     End Sub
 
     ''' <summary>
-    ''' Another name for RefreshCoolbar.
-    ''' </summary>
-    Friend Sub RefreshBar(ByVal restyle As Boolean)
-
-        RefreshCoolbar(restyle)
-
-    End Sub
-
-    ''' <summary>
     ''' After the displays change, the bar is hidden at once and fitted to its screen again. The
     ''' pointer shows it there the next time it reaches the edge.
     ''' </summary>
-    Friend Sub iv(ByVal sizeButtons As Boolean)
+    Friend Sub HideAndRefit(ByVal sizeButtons As Boolean)
 
-        SetBarVisible(True)
+        HideBar(True)
         UpdateLayout(sizeButtons)
 
     End Sub
@@ -398,7 +389,7 @@ Partial Public Class Coolbar
             AppSettings.Log(String.Concat(MessageArray), True, AppSettings.LogLevel.Information)
             _layout.Save(String.Empty)
             ' Cleared only after Save returns without throwing.
-            _canArrange = False
+            _shortcutsDirty = False
         Catch ex As Exception
             Dim MessageArray(5) As String
             MessageArray(0) = StringTable.GetString(-2071417512)

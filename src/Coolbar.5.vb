@@ -26,7 +26,7 @@ Partial Public Class Coolbar
     Private Sub UpdateMenuState(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles _contextMenu.Opening
         ' This flag is not cleared at the end of this method, even on error. It stays set while
         ' the menu is open and is reset only in OnMenuClosed.
-        _isRefreshing = True
+        _isMenuOpen = True
         Try
             ' All four dock items are unchecked first so the Select below leaves at most one
             ' checked. If _dockPosition matches no case, none is checked.
@@ -46,10 +46,10 @@ Partial Public Class Coolbar
             _largeIconsMenuItem.Checked = (_buttonStyle = CoolbarButton.ButtonStyles.LargeIconText) OrElse (_buttonStyle = CoolbarButton.ButtonStyles.LargeIcon)
             _showTextMenuItem.Checked = (_buttonStyle = CoolbarButton.ButtonStyles.LargeIconText) OrElse (_buttonStyle = CoolbarButton.ButtonStyles.SmallIconText)
             _showBorderMenuItem.Checked = CBool(_settings.GetValue(StringTable.GetString(-2071417573)))
-            _alwaysVisibleMenuItem.Checked = _autoHide2
+            _alwaysVisibleMenuItem.Checked = _isAlwaysVisible
             _topmostMenuItem.Checked = _pinnedOnTop
             ' Pinned-on-top can be changed only while autohide is on.
-            _topmostMenuItem.Enabled = _autoHide2
+            _topmostMenuItem.Enabled = _isAlwaysVisible
             ' Disabled while the theme editor form is visible.
             _changeColorsMenuItem.Enabled = Not My.Forms.frmStyle.Visible
 
@@ -62,7 +62,7 @@ Partial Public Class Coolbar
             End Select
 
             'Clear the add item menu options
-            DropDownMenuItem().DropDownItems.Clear()
+            _browsePathMenuItem.DropDownItems.Clear()
 
             ' The folder submenu was cleared just above, so its contents are read from disk again
             ' on every opening.
@@ -91,9 +91,9 @@ Partial Public Class Coolbar
                         Dim xsSC As XmlShortcut = cbButton.Link
                         If IO.Directory.Exists(xsSC.Target) Then
                             'Enable the add files from disk context menus
-                            DropDownMenuItem().Visible = True
+                            _browsePathMenuItem.Visible = True
                             ' Tag keeps the folder path behind the submenu.
-                            DropDownMenuItem().Tag = xsSC.Target
+                            _browsePathMenuItem.Tag = xsSC.Target
 
                             'Fill them with items from disk
                             Try
@@ -102,7 +102,7 @@ Partial Public Class Coolbar
                                 ' listing that fails, such as access denied.
                                 For Each strFolder As String In IO.Directory.GetDirectories(xsSC.Target)
                                     Try
-                                        DropDownMenuItem().DropDownItems.Add(New RecentFileMenuItem(strFolder))
+                                        _browsePathMenuItem.DropDownItems.Add(New RecentFileMenuItem(strFolder))
                                     Catch ex As Exception
                                         'Ignore any shortcuts that can not be added
                                     End Try
@@ -115,7 +115,7 @@ Partial Public Class Coolbar
                                 ' still added when listing subfolders fails.
                                 For Each strFile As String In IO.Directory.GetFiles(xsSC.Target)
                                     Try
-                                        DropDownMenuItem().DropDownItems.Add(New RecentFileMenuItem(strFile))
+                                        _browsePathMenuItem.DropDownItems.Add(New RecentFileMenuItem(strFile))
                                     Catch ex As Exception
                                         'Ignore any shortcuts that can not be added
                                     End Try
@@ -131,7 +131,7 @@ Partial Public Class Coolbar
                                 ' Folder entries get no child, as file entries, so that picking
                                 ' one adds it. This loop shares one Try, so a failure stops setup
                                 ' for the remaining entries.
-                                For Each smiCurrent In DropDownMenuItem().DropDownItems
+                                For Each smiCurrent In _browsePathMenuItem.DropDownItems
                                     smiCurrent.DropDownItems.Clear()
                                 Next
                             Catch ex As Exception
@@ -140,7 +140,7 @@ Partial Public Class Coolbar
 
                         Else    'When the shortcut is not a folder...
                             'Disable the add files from disk menu item
-                            DropDownMenuItem().Visible = False
+                            _browsePathMenuItem.Visible = False
                         End If
                         xsSC = Nothing
                     Catch ex As Exception
@@ -151,7 +151,7 @@ Partial Public Class Coolbar
                         Me.Cursor = Cursors.Default
                     End Try
                 Else
-                    DropDownMenuItem().Visible = False
+                    _browsePathMenuItem.Visible = False
                 End If
 
             Else    'When the active control is NOT a valid button...
@@ -159,7 +159,7 @@ Partial Public Class Coolbar
                 _editItemMenuItem.Enabled = False
                 _removeItemMenuItem.Enabled = False
                 _browseMenuItem.Visible = False
-                DropDownMenuItem().Visible = False
+                _browsePathMenuItem.Visible = False
                 _itemSeparator.Visible = False
             End If
 
@@ -180,7 +180,7 @@ Partial Public Class Coolbar
     '***********************************************************************************
     ' Method:	        OnMenuClosed
     ' 
-    ' Description:	    Clears the refreshing flag when the dropdown menu is closed
+    ' Description:	    Clears the menu-open flag when the dropdown menu is closed
     '
     ' Accepts:          sender      - sender object (ContextMenuStrip)
     '                   e           - System.Windows.Forms.ToolStripDropDownClosedEventArgs
@@ -188,7 +188,7 @@ Partial Public Class Coolbar
     ' Returns:	        Nothing
     '***********************************************************************************
     Private Sub OnMenuClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripDropDownClosedEventArgs) Handles _contextMenu.Closed
-        _isRefreshing = False
+        _isMenuOpen = False
     End Sub
 
 #End Region
@@ -240,23 +240,23 @@ Partial Public Class Coolbar
                 'If the form returns OK:
 
                 Me.Cursor = Cursors.WaitCursor
-                Dim o As New XmlShortcut
-                o.Text = frmEdit.GetNameTextBox().Text.Trim
-                o.Shortcut = frmEdit.GetShortcutTextBox().Text.Trim
-                o.Target = frmEdit.GetTargetTextBox().Text.Trim
-                o.Arguments = frmEdit.GetArgumentsTextBox().Text     'Don't trim - arguments is allowed to have whitespace on both sides
-                o.WorkingDirectory = frmEdit.GetWorkingDirectoryTextBox().Text.Trim
-                o.LaunchShellShortcut = frmEdit.GetShellLinkRadioButton().Checked
+                Dim shortcut As New XmlShortcut
+                shortcut.Text = frmEdit.GetNameTextBox().Text.Trim
+                shortcut.Shortcut = frmEdit.GetShortcutTextBox().Text.Trim
+                shortcut.Target = frmEdit.GetTargetTextBox().Text.Trim
+                shortcut.Arguments = frmEdit.GetArgumentsTextBox().Text     'Don't trim - arguments is allowed to have whitespace on both sides
+                shortcut.WorkingDirectory = frmEdit.GetWorkingDirectoryTextBox().Text.Trim
+                shortcut.LaunchShellShortcut = frmEdit.GetShellLinkRadioButton().Checked
 
                 'Check to see if the shortcut already exists in the list
-                If Not _layout.Contains(o) Then
+                If Not _layout.Contains(shortcut) Then
                     'When it doesn't:
 
                     'Add the shortcut
-                    _layout.Add(o)
+                    _layout.Add(shortcut)
 
                     'Create the button
-                    cbNew = CreateButton(o)
+                    cbNew = CreateButton(shortcut)
 
                     ' Buttons without an image use one color setting pair plus a text alignment.
                     ' Buttons with an image use another pair and keep their alignment.
@@ -270,14 +270,14 @@ Partial Public Class Coolbar
                            (tmpColor.ToKnownColor = KnownColor.Control)
                         cbNew.ForeColor = CType(_settings.GetValue(StringTable.GetString(-2071417839)), Color)
 
-                        Dim s As Object = _settings.GetValue(StringTable.GetString(-2071417807))
+                        Dim alignment As Object = _settings.GetValue(StringTable.GetString(-2071417807))
                         ' The setting is compared as an Object. If it matches none of the three
                         ' strings, TextAlign keeps the button's existing value.
-                        If s = StringTable.GetString(-2071414022) Then
+                        If alignment = StringTable.GetString(-2071414022) Then
                             cbNew.TextAlign = ContentAlignment.BottomLeft
-                        ElseIf s = StringTable.GetString(-2071417592) Then
+                        ElseIf alignment = StringTable.GetString(-2071417592) Then
                             cbNew.TextAlign = ContentAlignment.BottomCenter
-                        ElseIf s = StringTable.GetString(-2071414095) Then
+                        ElseIf alignment = StringTable.GetString(-2071414095) Then
                             cbNew.TextAlign = ContentAlignment.BottomRight
                         End If
 
@@ -548,8 +548,8 @@ Partial Public Class Coolbar
         Try
             Me.Cursor = Cursors.WaitCursor
             ' The current shortcuts are saved before the arrange dialog opens, but only when
-            ' _canArrange is set.
-            If _canArrange Then SaveShortcuts()
+            ' _shortcutsDirty is set.
+            If _shortcutsDirty Then SaveShortcuts()
             _isArranging = True
 
             Dim frmArr As frmArrange = My.Forms.frmArrange
@@ -570,7 +570,7 @@ Partial Public Class Coolbar
         End Try
     End Sub
 
-    Private Sub ToggleCheckBox(ByVal sender As Object, ByVal e As EventArgs) Handles _stretchMenuItem.Click
+    Private Sub ToggleStretch(ByVal sender As Object, ByVal e As EventArgs) Handles _stretchMenuItem.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             ' The checkbox is found by a name built from a table prefix plus the dock position,

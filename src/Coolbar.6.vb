@@ -4,7 +4,7 @@ Partial Public Class Coolbar
 #Region "Methods"
 
 #Region "Events"
-    Private Sub ToggleDockAlignOption(ByVal sender As Object, ByVal e As EventArgs) Handles _largeIconsMenuItem.Click
+    Private Sub ToggleLargeIcons(ByVal sender As Object, ByVal e As EventArgs) Handles _largeIconsMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
             ' The target name is a table prefix plus the side's name, the Name the main form gives
@@ -15,13 +15,13 @@ Partial Public Class Coolbar
             End With
         Catch Exep As Exception
             Dim MyMsg As String = "The follow error was occur: " + Exep.Message
-            LoG(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
+            Log(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
             MsgBox(MyMsg, MsgBoxStyle.Critical)
         Finally
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleDockSizeOption(ByVal sender As Object, ByVal e As EventArgs) Handles _showTextMenuItem.Click
+    Private Sub ToggleShowText(ByVal sender As Object, ByVal e As EventArgs) Handles _showTextMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
             With DirectCast(frmMain.Controls.Find(StringTable.GetString(-2071420558) & _dockPosition.ToString, True)(0), CheckBox)
@@ -29,13 +29,13 @@ Partial Public Class Coolbar
             End With
         Catch Exep As Exception
             Dim MyMsg As String = "The follow error was occur: " + Exep.Message
-            LoG(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
+            Log(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
             MsgBox(MyMsg, MsgBoxStyle.Critical)
         Finally
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleDockFlagOption(ByVal sender As Object, ByVal e As EventArgs) Handles _scrollableMenuItem.Click
+    Private Sub ToggleScrollable(ByVal sender As Object, ByVal e As EventArgs) Handles _scrollableMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
             With DirectCast(frmMain.Controls.Find(StringTable.GetString(-2071423487) & _dockPosition.ToString, True)(0), CheckBox)
@@ -43,13 +43,13 @@ Partial Public Class Coolbar
             End With
         Catch Exep As Exception
             Dim MyMsg As String = "The follow error was occur: " + Exep.Message
-            LoG(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
+            Log(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
             MsgBox(MyMsg, MsgBoxStyle.Critical)
         Finally
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleDockStyleOption(ByVal sender As Object, ByVal e As EventArgs) Handles _centerMenuItem.Click
+    Private Sub ToggleCenter(ByVal sender As Object, ByVal e As EventArgs) Handles _centerMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
             With DirectCast(frmMain.Controls.Find(StringTable.GetString(-2071420925) & _dockPosition.ToString, True)(0), CheckBox)
@@ -57,13 +57,13 @@ Partial Public Class Coolbar
             End With
         Catch Exep As Exception
             Dim MyMsg As String = "The follow error was occur: " + Exep.Message
-            LoG(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
+            Log(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
             MsgBox(MyMsg, MsgBoxStyle.Critical)
         Finally
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleDockModeOption(ByVal sender As Object, ByVal e As EventArgs) Handles _reverseAlignMenuItem.Click
+    Private Sub ToggleReverseAlign(ByVal sender As Object, ByVal e As EventArgs) Handles _reverseAlignMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
             With DirectCast(frmMain.Controls.Find(StringTable.GetString(-2071420867) & _dockPosition.ToString, True)(0), CheckBox)
@@ -71,13 +71,13 @@ Partial Public Class Coolbar
             End With
         Catch Exep As Exception
             Dim MyMsg As String = "The follow error was occur: " + Exep.Message
-            LoG(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
+            Log(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
             MsgBox(MyMsg, MsgBoxStyle.Critical)
         Finally
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleNamedCheckBox(ByVal sender As Object, ByVal e As EventArgs) Handles _showBorderMenuItem.Click
+    Private Sub ToggleShowBorder(ByVal sender As Object, ByVal e As EventArgs) Handles _showBorderMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
             ' This name uses the form's Name, not the dock side.
@@ -86,13 +86,13 @@ Partial Public Class Coolbar
             End With
         Catch Exep As Exception
             Dim MyMsg As String = "The follow error was occur: " + Exep.Message
-            LoG(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
+            Log(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
             MsgBox(MyMsg, MsgBoxStyle.Critical)
         Finally
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleDockGripOption(ByVal sender As Object, ByVal e As EventArgs) Handles _alwaysVisibleMenuItem.Click
+    Private Sub ToggleAlwaysVisible(ByVal sender As Object, ByVal e As EventArgs) Handles _alwaysVisibleMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
             With DirectCast(frmMain.Controls.Find(StringTable.GetString(-2071421054) & _dockPosition.ToString, True)(0), CheckBox)
@@ -100,13 +100,13 @@ Partial Public Class Coolbar
             End With
         Catch Exep As Exception
             Dim MyMsg As String = "The follow error was occur: " + Exep.Message
-            LoG(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
+            Log(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
             MsgBox(MyMsg, MsgBoxStyle.Critical)
         Finally
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleDockLockOption(ByVal sender As Object, ByVal e As EventArgs) Handles _topmostMenuItem.Click
+    Private Sub ToggleTopmost(ByVal sender As Object, ByVal e As EventArgs) Handles _topmostMenuItem.Click
         Try
             Cursor = Cursors.WaitCursor
             With DirectCast(frmMain.Controls.Find(StringTable.GetString(-2071420261) & _dockPosition.ToString, True)(0), CheckBox)
@@ -114,7 +114,7 @@ Partial Public Class Coolbar
             End With
         Catch Exep As Exception
             Dim MyMsg As String = "The follow error was occur: " + Exep.Message
-            LoG(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
+            Log(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
             MsgBox(MyMsg, MsgBoxStyle.Critical)
         Finally
             Cursor = Cursors.Default
@@ -125,20 +125,20 @@ Partial Public Class Coolbar
             Cursor = Cursors.WaitCursor
             ' ShowDialog throws on a form that is already visible, so the dialog opens only when
             ' it is hidden. Bar is assigned before it opens.
-            Dim hideMe As Boolean = Not frmStyle.Visible
-            If hideMe Then
+            Dim isDialogHidden As Boolean = Not frmStyle.Visible
+            If isDialogHidden Then
                 frmStyle.Bar = Me
                 frmStyle.ShowDialog()
             End If
         Catch Exep As Exception
             Dim MyMsg As String = "The follow error was occur: " + Exep.Message
-            LoG(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
+            Log(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
             MsgBox(MyMsg, MsgBoxStyle.Critical)
         Finally
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ConfirmAndResetBar(ByVal sender As Object, ByVal e As EventArgs) Handles _disableMenuItem.Click
+    Private Sub ConfirmAndDisableBar(ByVal sender As Object, ByVal e As EventArgs) Handles _disableMenuItem.Click
         Try
             ' IsUpdating is raised before the prompt, so it stays set while the question is open.
             IsUpdating = True
@@ -151,7 +151,7 @@ Partial Public Class Coolbar
             End With
         Catch Exep As Exception
             Dim MyMsg As String = "The follow error was occur: " + Exep.Message
-            LoG(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
+            Log(MyMsg + vbCrLf + Exep.ToString, True, LogLevel.Error)
             MsgBox(MyMsg, MsgBoxStyle.Critical)
         Finally
             ' Exit Sub on a declined prompt still runs this Finally block, so IsUpdating and the
@@ -160,9 +160,9 @@ Partial Public Class Coolbar
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleMainWindow(ByVal sender As Object, ByVal e As EventArgs) Handles _settingsMenuItem.Click
-        Dim OldShow As Boolean = frmMain.Visible
-        If OldShow Then
+    Private Sub ShowMainWindow(ByVal sender As Object, ByVal e As EventArgs) Handles _settingsMenuItem.Click
+        Dim wasVisible As Boolean = frmMain.Visible
+        If wasVisible Then
             frmMain.BringToFront()
             frmMain.Activate()
         Else
@@ -172,8 +172,8 @@ Partial Public Class Coolbar
         End If
         ' A minimized or maximized main window is put back to Normal after it is shown and
         ' activated.
-        Dim HideMe As Boolean = frmMain.WindowState <> FormWindowState.Normal
-        If HideMe Then frmMain.WindowState = FormWindowState.Normal
+        Dim needsRestore As Boolean = frmMain.WindowState <> FormWindowState.Normal
+        If needsRestore Then frmMain.WindowState = FormWindowState.Normal
         frmMain.Refresh()
     End Sub
     Private Sub ExitApplication(ByVal sender As Object, ByVal e As EventArgs) Handles _exitMenuItem.Click
@@ -181,39 +181,39 @@ Partial Public Class Coolbar
     End Sub
 #End Region
 
-    Friend Sub ApplyDockPosition(ByVal CurrentAlign As DockPosition)
+    Friend Sub ApplyDockPosition(ByVal newPosition As DockPosition)
         ' Choosing the current side again returns before the setting is rewritten or the layout is
         ' redone.
-        If _dockPosition = CurrentAlign Then Exit Sub
-        _dockPosition = CurrentAlign
+        If _dockPosition = newPosition Then Exit Sub
+        _dockPosition = newPosition
         _settings.SetValue(StringTable.GetString(-2071420382), _dockPosition)
-        Dim beforeOp As Double = Opacity
-        ' The bar stays fully transparent while offset, spacing and sizing are reapplied, and gets
-        ' its previous opacity back afterwards.
+        Dim previousOpacity As Double = Opacity
+        ' The bar stays fully transparent while width, pointer distance and sizing are reapplied,
+        ' and gets its previous opacity back afterwards.
         Opacity = 0
         ' The button width, pointer distance, show delay and hide delay lists each hold one value
         ' per side, split on the table separator and indexed by the DockPosition value. With 4, 8,
         ' 4, 8 and Top (1), the offset is 8. Empty entries are dropped, so an empty entry shifts
         ' the later sides down one slot. A list shorter than four, or a non-numeric entry, throws
         ' here with no handler.
-        DockOffset = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413629)).ToString.Split(StringTable.GetString(-2071420360).ToCharArray, StringSplitOptions.RemoveEmptyEntries)(_dockPosition))
-        Spacing = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413592)).ToString.Split(StringTable.GetString(-2071420360).ToCharArray, StringSplitOptions.RemoveEmptyEntries)(_dockPosition))
+        MaxButtonWidth = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413629)).ToString.Split(StringTable.GetString(-2071420360).ToCharArray, StringSplitOptions.RemoveEmptyEntries)(_dockPosition))
+        PointerDistance = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413592)).ToString.Split(StringTable.GetString(-2071420360).ToCharArray, StringSplitOptions.RemoveEmptyEntries)(_dockPosition))
         ' Sizing is turned on first and turned off again only when the flow panel scrolls.
         SetSizable(True)
         If GetFlowPanel().AutoScroll Then SetSizable(False)
-        Dim fadeIn() As String = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413551)).ToString.Split(StringTable.GetString(-2071420360).ToCharArray, StringSplitOptions.RemoveEmptyEntries)
-        Dim hideOut() As String = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413517)).ToString.Split(StringTable.GetString(-2071420360).ToCharArray, StringSplitOptions.RemoveEmptyEntries)
-        Dim _tmpIncFadein As Integer = CInt(fadeIn(_dockPosition))
-        Dim _tmpIncHideOut As Integer = CInt(hideOut(_dockPosition))
+        Dim showDelays() As String = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413551)).ToString.Split(StringTable.GetString(-2071420360).ToCharArray, StringSplitOptions.RemoveEmptyEntries)
+        Dim hideDelays() As String = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413517)).ToString.Split(StringTable.GetString(-2071420360).ToCharArray, StringSplitOptions.RemoveEmptyEntries)
+        Dim showDelay As Integer = CInt(showDelays(_dockPosition))
+        Dim hideDelay As Integer = CInt(hideDelays(_dockPosition))
         ' A Windows Forms Timer rejects an Interval below 1, so a zero or negative speed becomes 1
         ' ms.
-        If _tmpIncFadein > 0 Then FirstTimer().Interval = _tmpIncFadein Else FirstTimer().Interval = 1
-        If _tmpIncHideOut > 0 Then SecondTimer().Interval = _tmpIncHideOut Else SecondTimer().Interval = 1
+        If showDelay > 0 Then _showDelayTimer.Interval = showDelay Else _showDelayTimer.Interval = 1
+        If hideDelay > 0 Then _hideDelayTimer.Interval = hideDelay Else _hideDelayTimer.Interval = 1
         ' The style and flags kept for the new side are read again, and the bar is laid out there.
         RefreshCoolbar(True)
-        Opacity = beforeOp
+        Opacity = previousOpacity
         ' This flag is set before control states are restored.
-        IsInitialized = True
+        NeedsRepaint = True
         RestoreControlStates()
     End Sub
 
@@ -239,7 +239,7 @@ Partial Public Class Coolbar
         If (Opacity + FadeInAmount >= OpacityLevel) AndAlso Visible Then
             ' The fade ends just below OpacityLevel rather than exactly on it.
             Opacity = OpacityLevel - 0.0001
-            GetFirstTimer().Enabled = False
+            _fadeInTimer.Enabled = False
         Else
             Opacity += FadeInAmount
         End If
@@ -251,18 +251,18 @@ Partial Public Class Coolbar
         If (Opacity <= 0) AndAlso Visible Then
             Opacity = 0
             Me.Hide()
-            GetSecondTimer().Enabled = False
+            _fadeOutTimer.Enabled = False
         Else
             Opacity -= FadeOutAmount
         End If
     End Sub
 
     Private Sub StopShowTimer(ByVal sender As Object, ByVal e As EventArgs) Handles _showDelayTimer.Tick
-        FirstTimer().Enabled = False
+        _showDelayTimer.Enabled = False
     End Sub
 
     Private Sub StopHideTimer(ByVal sender As Object, ByVal e As EventArgs) Handles _hideDelayTimer.Tick
-        SecondTimer().Enabled = False
+        _hideDelayTimer.Enabled = False
     End Sub
 
 #End Region

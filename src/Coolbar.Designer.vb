@@ -430,32 +430,32 @@ Partial Class Coolbar
 
     Friend _settings As SettingsStore
     Friend _layout As ShortcutStore
-    Friend _barWidth As Integer
-    Friend _barHeight As Integer
-    Friend _barLeft As Integer
-    Friend _barTop As Integer
+    Friend _areaWidth As Integer
+    Friend _areaHeight As Integer
+    Friend _areaLeft As Integer
+    Friend _areaTop As Integer
     Private _dragIndex As Integer
     Private _isBusy As Boolean
-    Private _hoverIndex As Integer
+    Private _maxButtonWidth As Integer
     Friend _dockPosition As Coolbar.DockPosition
     Friend _buttonStyle As CoolbarButton.ButtonStyles
     Friend _buttonSize As Size
     Friend _autoHide As Boolean
-    Friend _autoHide2 As Boolean
+    Friend _isAlwaysVisible As Boolean
     Friend _pinnedOnTop As Boolean
-    Friend Spacing As Integer
-    Friend IsInitialized As Boolean
-    Friend _isCentered As Boolean
+    Friend PointerDistance As Integer
+    Friend NeedsRepaint As Boolean
+    Friend _layoutPending As Boolean
     Friend IsUpdating As Boolean
-    Friend _isRefreshing As Boolean
+    Friend _isMenuOpen As Boolean
     Friend _isEditing As Boolean
     Friend _isAdding As Boolean
     Friend _alwaysVisible As Boolean
     Friend _isArranging As Boolean
-    Friend _debugEnabled As Boolean
-    Friend _canArrange As Boolean
-    Friend _isRefreshing2 As Boolean
+    Friend _isStyling As Boolean
+    Friend _shortcutsDirty As Boolean
+    Friend _isPreviewing As Boolean
     Private Shared _coolbars As ArrayList = New ArrayList()
-    Friend Shared _initialized As Boolean = False
+    Friend Shared _isClearingAlignBoxes As Boolean = False
 
 End Class

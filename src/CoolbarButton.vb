@@ -10,9 +10,9 @@ Partial Public NotInheritable Class CoolbarButton
     ''' </summary>
     Private Shared allButtons As New ArrayList
     Friend Link As XmlShortcut
-    Private previousWidth As Integer = 180
+    Private maximumWidth As Integer = 180
     Friend WithEvents WorkerGetIcon As BackgroundWorker
-    Private changed As Boolean = False
+    Private noImage As Boolean = False
     Private buttonIcon As Icon = Nothing
     Private workerIcon As Icon = Nothing
     Private style As ButtonStyles
@@ -89,7 +89,7 @@ Partial Public NotInheritable Class CoolbarButton
     End Function
 
     ''' <summary>
-    ''' Assumes the grandparent is a Coolbar and caches its DockOffset. Without a parent or
+    ''' Assumes the grandparent is a Coolbar and caches its MaxButtonWidth. Without a parent or
     ''' grandparent it returns the last cached value, 180 at first. A failed cast returns 0.
     ''' </summary>
     Public Function GetMaximumWidth() As Integer
@@ -100,23 +100,23 @@ Partial Public NotInheritable Class CoolbarButton
                 Dim parentCoolbar As Coolbar
 
                 parentCoolbar = CType(Me.Parent.Parent, Coolbar)
-                If parentCoolbar.DockOffset <> previousWidth Then
-                    previousWidth = parentCoolbar.DockOffset
+                If parentCoolbar.MaxButtonWidth <> maximumWidth Then
+                    maximumWidth = parentCoolbar.MaxButtonWidth
                 End If
-                Return previousWidth
+                Return maximumWidth
             End If
 
-            Return previousWidth
+            Return maximumWidth
         Catch Ex As Exception
         End Try
     End Function
 
     Public Sub SetMaximumWidth(ByVal value As Integer)
-        previousWidth = value
+        maximumWidth = value
     End Sub
 
     Public Function GetNoImage() As Boolean
-        Return changed
+        Return noImage
     End Function
 
     Friend Sub ApplyStyle(ByVal value As ButtonStyles)
@@ -129,10 +129,10 @@ Partial Public NotInheritable Class CoolbarButton
 
         ' Both paths empty marks the button as having no image; a path clears the mark.
         If Me.Link.Shortcut = String.Empty And Me.Link.Target = String.Empty Then
-            changed = True
+            noImage = True
             Me.Image = Nothing
         Else
-            changed = False
+            noImage = False
             ' Icon source order is the shortcut file, then the target file or folder, then the
             ' bundled images. The stored icon always uses the True form, whatever the style.
             If File.Exists(Me.Link.Shortcut) Then
@@ -261,17 +261,17 @@ Partial Public NotInheritable Class CoolbarButton
     End Sub
 
     Private Sub toolStripButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyClass.MouseDown
-        Static activeCoolbar As Coolbar = Nothing
+        Static parentBar As Coolbar = Nothing
 
-        activeCoolbar = CType(Me.Parent.Parent, Coolbar)
-        activeCoolbar.ActiveControl = Me
+        parentBar = CType(Me.Parent.Parent, Coolbar)
+        parentBar.ActiveControl = Me
     End Sub
 
     Private Sub toolStripButton_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyClass.MouseEnter
-        Static lastOverItem As Coolbar = Nothing
+        Static parentBar As Coolbar = Nothing
 
-        lastOverItem = CType(Me.Parent.Parent, Coolbar)
-        lastOverItem.HandleActivate(sender, e)
+        parentBar = CType(Me.Parent.Parent, Coolbar)
+        parentBar.HandleActivate(sender, e)
 
     End Sub
 
@@ -279,18 +279,18 @@ Partial Public NotInheritable Class CoolbarButton
     ''' Keys go to the toolbar's HandleKeyDown, where Delete removes this button.
     ''' </summary>
     Private Sub toolStripButton_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        Static lastKeyItem As Coolbar = Nothing
-        lastKeyItem = CType(Me.Parent.Parent, Coolbar)
-        lastKeyItem.HandleKeyDown(sender, e)
+        Static parentBar As Coolbar = Nothing
+        parentBar = CType(Me.Parent.Parent, Coolbar)
+        parentBar.HandleKeyDown(sender, e)
     End Sub
 
     ''' <summary>
-    ''' Mouse moves are passed to the toolbar's HandleMouseDown, not to a move handler.
+    ''' Mouse moves are passed to the toolbar's HandleButtonMouseMove, not to a move handler.
     ''' </summary>
     Private Sub toolStripButton_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles MyClass.MouseMove
-        Static lastMouseDownItem As Coolbar = Nothing
-        lastMouseDownItem = CType(Me.Parent.Parent, Coolbar)
-        lastMouseDownItem.HandleMouseDown(sender, e)
+        Static parentBar As Coolbar = Nothing
+        parentBar = CType(Me.Parent.Parent, Coolbar)
+        parentBar.HandleButtonMouseMove(sender, e)
     End Sub
 
     ''' <summary>

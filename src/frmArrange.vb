@@ -81,7 +81,7 @@ Public Class frmArrange
     Friend Function SaveChanges() As Boolean
         Try
             With Me
-                .crThis._canArrange = False
+                .crThis._shortcutsDirty = False
                 ' The toolbar is hidden while it rebuilds and is shown again only if
                 ' RebuildToolbar returns without throwing.
                 .crThis.Visible = False

@@ -21,7 +21,7 @@ Public Class frmColor
         If bEditAll Then
             For Each cbTmp As Coolbar In My.Forms.frmMain.Coolbars
                 If cbTmp.Enabled Then
-                    cbTmp._debugEnabled = True
+                    cbTmp._isStyling = True
                     ' Visible bars whose fade-out timer is stopped are marked for preview but not
                     ' shown again.
                     If Not (cbTmp.Visible AndAlso cbTmp._fadeOutTimer.Enabled = False) Then
@@ -31,7 +31,7 @@ Public Class frmColor
             Next
         Else
             If Bar.Enabled Then
-                Bar._debugEnabled = True
+                Bar._isStyling = True
                 If Not (Bar.Visible AndAlso Bar._fadeOutTimer.Enabled = False) Then
                     Bar.ShowBar()
                 End If
@@ -57,11 +57,11 @@ Public Class frmColor
         ' is cleared only if enabled.
         If bEditAll Then
             For Each cbTmp As Coolbar In My.Forms.frmMain.Coolbars
-                cbTmp._debugEnabled = False
+                cbTmp._isStyling = False
             Next
         Else
             If Bar.Enabled Then
-                Bar._debugEnabled = False
+                Bar._isStyling = False
             End If
         End If
 

@@ -40,7 +40,7 @@ Partial Public Class frmMain
                 toolbar.UpdateLayout(False)
 
                 ' The toolbar stays on top unless it auto-hides and is not pinned.
-                toolbar.TopMost = Not toolbar._autoHide2 OrElse toolbar._pinnedOnTop
+                toolbar.TopMost = Not toolbar._isAlwaysVisible OrElse toolbar._pinnedOnTop
                 ' Only the first toolbar whose dock position matches the sender's name is updated
                 ' and saved.
                 Exit For
@@ -76,7 +76,7 @@ Partial Public Class frmMain
 
                 toolbar.UpdateLayout(False)
 
-                toolbar.TopMost = Not toolbar._autoHide2 OrElse toolbar._pinnedOnTop
+                toolbar.TopMost = Not toolbar._isAlwaysVisible OrElse toolbar._pinnedOnTop
                 Exit For
             Next
         Catch ex As Exception
@@ -308,7 +308,7 @@ Partial Public Class frmMain
             FadeInTimer.Interval = CInt(numFadeInTimer.Value)
             ' Every open toolbar gets the same delay as the form's own timer.
             For i As Integer = 0 To Coolbars.Length - 1
-                Coolbars(i).GetFirstTimer.Interval = CInt(numFadeInTimer.Value)
+                Coolbars(i)._fadeInTimer.Interval = CInt(numFadeInTimer.Value)
             Next
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071403717) & ex.Message
@@ -327,7 +327,7 @@ Partial Public Class frmMain
 
             ' Every open toolbar gets the same interval as the form's fade timer.
             For i As Integer = 0 To Coolbars.Length - 1
-                Coolbars(i).GetSecondTimer.Interval = CInt(numFadeOutTimer.Value)
+                Coolbars(i)._fadeOutTimer.Interval = CInt(numFadeOutTimer.Value)
             Next
         Catch ex As Exception
             Dim errMsg As String = StringTable.GetString(-2071403296) & ex.Message
@@ -358,15 +358,15 @@ Partial Public Class frmMain
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413280), AppSettings.OpacityLevel)
 
         For Each toolbar As Coolbar In Coolbars
-            ' Only enabled, visible toolbars that are refreshing or auto-hiding take the new
+            ' Only enabled, visible toolbars that are previewed or always visible take the new
             ' opacity.
             If toolbar.Enabled AndAlso _
                 toolbar.Visible AndAlso _
-                (toolbar._isRefreshing2 OrElse toolbar._autoHide2) _
+                (toolbar._isPreviewing OrElse toolbar._isAlwaysVisible) _
             Then
                 ' The refresh flag is replaced by the checkbox state. Once it is cleared, a
                 ' toolbar is only updated again here while it auto-hides.
-                toolbar._isRefreshing2 = chkPreviewCoolbars.Checked
+                toolbar._isPreviewing = chkPreviewCoolbars.Checked
                 ' Subtracting 0.0001 keeps the toolbar just under full opacity, so a slider at 100
                 ' gives 0.9999 rather than 1.0.
                 toolbar.Opacity = AppSettings.OpacityLevel - 0.0001

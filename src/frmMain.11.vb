@@ -7,10 +7,10 @@ Partial Public Class frmMain
     Private Sub ApplyCheckedState(ByVal sender As Object, ByVal e As EventArgs) Handles chkPreviewCoolbars.CheckedChanged
         For Each bar In Coolbars
             ' This flag follows the checkbox on every bar, whether or not the bar is shown below.
-            bar._isRefreshing2 = chkPreviewCoolbars.Checked
+            bar._isPreviewing = chkPreviewCoolbars.Checked
             ' A bar is shown only while the box is checked and the bar is enabled. It must also be
-            ' hidden or have its second timer running.
-            If (chkPreviewCoolbars.Checked AndAlso Not (bar.Visible AndAlso Not bar.GetSecondTimer.Enabled)) Then
+            ' hidden or have its fade-out timer running.
+            If (chkPreviewCoolbars.Checked AndAlso Not (bar.Visible AndAlso Not bar._fadeOutTimer.Enabled)) Then
                 If (bar.Enabled) Then
                     bar.ShowBar()
                 End If
@@ -108,9 +108,9 @@ Partial Public Class frmMain
                     ' to 1. Convert.ToInt32 rounds a decimal to the nearest whole number, with
                     ' ties to even (2.5 gives 2).
                     If DirectCast(sender, NumericUpDown).Value > 0 Then
-                        bar.FirstTimer.Interval = Convert.ToInt32(DirectCast(sender, NumericUpDown).Value)
+                        bar._showDelayTimer.Interval = Convert.ToInt32(DirectCast(sender, NumericUpDown).Value)
                     Else
-                        bar.FirstTimer.Interval = 1
+                        bar._showDelayTimer.Interval = 1
                     End If
                     ' Only the first matching bar is updated.
                     Exit For
@@ -135,9 +135,9 @@ Partial Public Class frmMain
                     Me.numHideDelayRight.Value & StringTable.GetString(-2071420360) & _
                     Me.numHideDelayBottom.Value)
                     If DirectCast(sender, NumericUpDown).Value > 0 Then
-                        bar.SecondTimer.Interval = Convert.ToInt32((DirectCast(sender, NumericUpDown).Value))
+                        bar._hideDelayTimer.Interval = Convert.ToInt32((DirectCast(sender, NumericUpDown).Value))
                     Else
-                        bar.SecondTimer.Interval = 1
+                        bar._hideDelayTimer.Interval = 1
                     End If
                     Exit For
                 Next
@@ -160,11 +160,11 @@ Partial Public Class frmMain
                     Me.numButtonWidthTop.Value & StringTable.GetString(-2071420360) & _
                     Me.numButtonWidthRight.Value & StringTable.GetString(-2071420360) & _
                     Me.numButtonWidthBottom.Value)
-                    ' Zero or a negative value is ignored, so the bar keeps its current offset and
+                    ' Zero or a negative value is ignored, so the bar keeps its current button width and
                     ' is not refreshed.
                     If DirectCast(sender, NumericUpDown).Value > 0 Then
-                        bar.DockOffset = Convert.ToInt32(DirectCast(sender, NumericUpDown).Value)
-                        bar.RefreshBar(True)
+                        bar.MaxButtonWidth = Convert.ToInt32(DirectCast(sender, NumericUpDown).Value)
+                        bar.RefreshCoolbar(True)
                     End If
                     Exit For
                 Next
@@ -189,10 +189,10 @@ Partial Public Class frmMain
                     Me.numPointerDistanceTop.Value & StringTable.GetString(-2071420360) & _
                     Me.numPointerDistanceRight.Value & StringTable.GetString(-2071420360) & _
                     Me.numPointerDistanceBottom.Value)
-                    ' Zero is accepted for spacing, unlike the timer and offset handlers, which
-                    ' need a positive value.
+                    ' Zero is accepted for the pointer distance, unlike the timer and width handlers,
+                    ' which need a positive value.
                     If DirectCast(sender, NumericUpDown).Value >= 0 Then
-                        bar.Spacing = Convert.ToInt32((DirectCast(sender, NumericUpDown).Value))
+                        bar.PointerDistance = Convert.ToInt32((DirectCast(sender, NumericUpDown).Value))
                     End If
                     Exit For
                 Next
@@ -325,22 +325,22 @@ Partial Public Class frmMain
         ' Each combo box writes to a fixed bar index (0 to 3), so Coolbars must hold at least four
         ' bars.
         Me.Coolbars(0)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar1.SelectedIndex)
-        Coolbars(0).RefreshBar(False)
+        Coolbars(0).RefreshCoolbar(False)
     End Sub
     Private Sub SaveComboSelection1(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar2.SelectedIndexChanged
         If AppSettings.IsFillingScreenList Then Return
         Me.Coolbars(1)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar2.SelectedIndex)
-        Coolbars(1).RefreshBar(False)
+        Coolbars(1).RefreshCoolbar(False)
     End Sub
     Private Sub SaveComboSelection2(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar3.SelectedIndexChanged
         If AppSettings.IsFillingScreenList Then Return
         Me.Coolbars(2)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar3.SelectedIndex)
-        Coolbars(2).RefreshBar(False)
+        Coolbars(2).RefreshCoolbar(False)
     End Sub
     Private Sub SaveComboSelection3(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar4.SelectedIndexChanged
         If AppSettings.IsFillingScreenList Then Return
         Me.Coolbars(3)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar4.SelectedIndex)
-        Coolbars(3).RefreshBar(False)
+        Coolbars(3).RefreshCoolbar(False)
     End Sub
 
     Public Sub FadeIn()

@@ -231,14 +231,14 @@ Partial Public Class frmMain
                 My.Application.SettingsStore.Save(String.Empty)
             End If
             ' Each bar saves its settings only when its store is dirty. Its shortcuts are saved
-            ' only when _canArrange is set.
+            ' only when _shortcutsDirty is set.
             For barIndex As Integer = 0 To Coolbars.Length - 1
                 If Coolbars(barIndex)._settings.IsDirty() Then
                     Log(GetString(-2071417423) + Coolbars(barIndex).Name + GetString(-2071412790) + _
                             Coolbars(barIndex)._dockPosition.ToString + GetString(-2071398563), True, LogLevel.Info)
                     Coolbars(barIndex)._settings.Save(String.Empty)
                 End If
-                If Coolbars(barIndex)._canArrange Then
+                If Coolbars(barIndex)._shortcutsDirty Then
                     Coolbars(barIndex).SaveShortcuts()
                 End If
             Next
@@ -299,8 +299,8 @@ Partial Public Class frmMain
             With bars(barIndex)
                 .PopulateScreenList()
                 ' ResetCoolbars first refreshes each bar's screen list, while HideCoolbars only
-                ' calls iv(False).
-                .iv(False)
+                ' calls HideAndRefit(False).
+                .HideAndRefit(False)
             End With
         Next
     End Sub
@@ -309,7 +309,7 @@ Partial Public Class frmMain
         Dim bars() As Coolbar = Coolbars
         For barIndex As Integer = 0 To bars.Length - 1
             With bars(barIndex)
-                .iv(False)
+                .HideAndRefit(False)
             End With
         Next
     End Sub

@@ -102,10 +102,10 @@ Partial Public Class frmMain
                     Try
                         ' This is a substring test of the edge name against the stored text. A
                         ' missing value gives False.
-                        ._autoHide2 = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413767)).ToString().Contains(._dockPosition.ToString())
+                        ._isAlwaysVisible = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413767)).ToString().Contains(._dockPosition.ToString())
                         ._pinnedOnTop = My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413867)).ToString().Contains(._dockPosition.ToString())
                     Catch
-                        ._autoHide2 = False
+                        ._isAlwaysVisible = False
                     End Try
 
                     ._settings.Add(StringTable.GetString(-2071418312), 0)
@@ -131,36 +131,36 @@ Partial Public Class frmMain
                     ' Each list holds one value per edge and is indexed by the edge's numeric
                     ' value. Empty entries are dropped, so later values shift left and a short
                     ' list throws. There is no local Try, so an error ends the whole load.
-                    .DockOffset = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413629)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
+                    .MaxButtonWidth = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413629)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
 
                     Try
-                        .Spacing = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413592)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
+                        .PointerDistance = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413592)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
                     Catch ex As Exception
                         Dim MsgStr As String = StringTable.GetString(-2071398616) & Me.Coolbars(n).Name & StringTable.GetString(-2071412790) & Me.Coolbars(n)._dockPosition.ToString() & StringTable.GetString(-2071402261) & ex.Message
                         AppSettings.Log(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
                         MsgBox(MsgStr, MsgBoxStyle.Critical)
-                        .Spacing = 0
+                        .PointerDistance = 0
                     End Try
 
                     Try
                         Dim delayValue As Integer = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413551)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
                         ' Values below 1 become 1. For example, 0 or -5 gives an interval of 1.
-                        .FirstTimer.Interval = CInt(IIf(delayValue > 0, delayValue, 1))
+                        ._showDelayTimer.Interval = CInt(IIf(delayValue > 0, delayValue, 1))
                     Catch ex As Exception
                         Dim MsgStr As String = StringTable.GetString(-2071402255) & Me.Coolbars(n).Name & StringTable.GetString(-2071412790) & Me.Coolbars(n)._dockPosition.ToString() & StringTable.GetString(-2071402261) & ex.Message
                         AppSettings.Log(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
                         MsgBox(MsgStr, MsgBoxStyle.Critical)
-                        .FirstTimer.Interval = 1
+                        ._showDelayTimer.Interval = 1
                     End Try
 
                     Try
                         Dim rateValue As Integer = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413517)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
-                        .SecondTimer.Interval = CInt(IIf(rateValue > 0, rateValue, 1))
+                        ._hideDelayTimer.Interval = CInt(IIf(rateValue > 0, rateValue, 1))
                     Catch ex As Exception
                         Dim MsgStr As String = StringTable.GetString(-2071402326) & Me.Coolbars(n).Name & StringTable.GetString(-2071412790) & Me.Coolbars(n)._dockPosition.ToString() & StringTable.GetString(-2071402261) & ex.Message
                         AppSettings.Log(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
                         MsgBox(MsgStr, MsgBoxStyle.Critical)
-                        .SecondTimer.Interval = 1
+                        ._hideDelayTimer.Interval = 1
                     End Try
 
                     ' A button style kept in the bar settings is moved into Schema under key plus
@@ -341,8 +341,8 @@ Partial Public Class frmMain
                 ' Each bar holds its own edge, so its edge's boxes and numerics are set from it.
                 For Each bar As Coolbar In Coolbars
                     Dim side As String = bar._dockPosition.ToString()
-                    bar.GetFirstTimer.Interval = CInt(numFadeInTimer.Value)
-                    bar.GetSecondTimer.Interval = CInt(numFadeOutTimer.Value)
+                    bar._fadeInTimer.Interval = CInt(numFadeInTimer.Value)
+                    bar._fadeOutTimer.Interval = CInt(numFadeOutTimer.Value)
                     DirectCast(Controls.Find(StringTable.GetString(-2071420496) & side, True)(0), CheckBox).Checked = (bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon OrElse bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText)
                     DirectCast(Controls.Find(StringTable.GetString(-2071420558) & side, True)(0), CheckBox).Checked = (bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText OrElse bar._buttonStyle = CoolbarButton.ButtonStyles.SmallIconText)
                     DirectCast(Controls.Find(StringTable.GetString(-2071423487) & side, True)(0), CheckBox).Checked = CStr(.GetValue(StringTable.GetString(-2071413794))).Contains(side)

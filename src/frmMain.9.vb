@@ -33,9 +33,9 @@ Partial Public Class frmMain
             chkCoolbar1.Checked = True
         Else
             Me.Coolbars(0).Enabled = chkCoolbar1.Checked
-            ' ShowBar is called only for a bar being switched on while its _isRefreshing2 flag is
+            ' ShowBar is called only for a bar being switched on while its _isPreviewing flag is
             ' set. Switching a bar off only writes Enabled.
-            If Me.Coolbars(0).Enabled AndAlso Me.Coolbars(0)._isRefreshing2 Then Me.Coolbars(0).ShowBar()
+            If Me.Coolbars(0).Enabled AndAlso Me.Coolbars(0)._isPreviewing Then Me.Coolbars(0).ShowBar()
         End If
     End Sub
     Private Sub SyncSecondBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCoolbar2.CheckedChanged
@@ -44,7 +44,7 @@ Partial Public Class frmMain
             chkCoolbar2.Checked = True
         Else
             Me.Coolbars(1).Enabled = chkCoolbar2.Checked
-            If Me.Coolbars(1).Enabled AndAlso Me.Coolbars(1)._isRefreshing2 Then Me.Coolbars(1).ShowBar()
+            If Me.Coolbars(1).Enabled AndAlso Me.Coolbars(1)._isPreviewing Then Me.Coolbars(1).ShowBar()
         End If
     End Sub
     Private Sub SyncThirdBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCoolbar3.CheckedChanged
@@ -53,7 +53,7 @@ Partial Public Class frmMain
             chkCoolbar3.Checked = True
         Else
             Me.Coolbars(2).Enabled = chkCoolbar3.Checked
-            If Me.Coolbars(2).Enabled AndAlso Me.Coolbars(2)._isRefreshing2 Then Me.Coolbars(2).ShowBar()
+            If Me.Coolbars(2).Enabled AndAlso Me.Coolbars(2)._isPreviewing Then Me.Coolbars(2).ShowBar()
         End If
     End Sub
     Private Sub SyncFourthBarEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCoolbar4.CheckedChanged
@@ -62,7 +62,7 @@ Partial Public Class frmMain
             chkCoolbar4.Checked = True
         Else
             Me.Coolbars(3).Enabled = chkCoolbar4.Checked
-            If Me.Coolbars(3).Enabled AndAlso Me.Coolbars(3)._isRefreshing2 Then Me.Coolbars(3).ShowBar()
+            If Me.Coolbars(3).Enabled AndAlso Me.Coolbars(3)._isPreviewing Then Me.Coolbars(3).ShowBar()
         End If
     End Sub
 
@@ -149,7 +149,7 @@ Partial Public Class frmMain
                 End If
 
                 cr.RefreshCoolbar(False)
-                cr.IsInitialized = True
+                cr.NeedsRepaint = True
                 Exit For
             End If
         Next cr
@@ -189,7 +189,7 @@ Partial Public Class frmMain
                     Dim sStateVar As String = StringTable.GetString(-2071418325) & cr._dockPosition.ToString
                     My.Application.SettingsStore.SetValue(sStateVar, cr._buttonStyle)
                     cr.RefreshCoolbar(True)
-                    cr.IsInitialized = True
+                    cr.NeedsRepaint = True
                     cr.Opacity = iOpacity
                     Exit For
                 End If
@@ -231,7 +231,7 @@ Partial Public Class frmMain
                     My.Application.SettingsStore.SetValue(sStateVar, cr._buttonStyle)
                     cr.RefreshCoolbar(True)
                     cr.Opacity = iOpacity
-                    cr.IsInitialized = True
+                    cr.NeedsRepaint = True
                     Exit For
                 End If
             Next cr
@@ -270,7 +270,7 @@ Partial Public Class frmMain
                     My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413794), sTextEnableds)
                     cr.RefreshCoolbar(False)
                     cr.Opacity = iOpacity
-                    cr.IsInitialized = True
+                    cr.NeedsRepaint = True
                     Exit For
                 End If
             Next cr
@@ -294,9 +294,9 @@ Partial Public Class frmMain
                 Else
                     If vMaster.Checked Then
                         If Not sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds & cr._dockPosition.ToString
-                        ' The shared Coolbar._initialized flag is True only while the two other
+                        ' The shared Coolbar._isClearingAlignBoxes flag is True only while the two other
                         ' boxes are being cleared from code, and is set back to False right after.
-                        Coolbar._initialized = True
+                        Coolbar._isClearingAlignBoxes = True
                         ' Controls.Find searches nested containers too. If no box has that name,
                         ' index 0 throws, and the Catch below reports it.
                         Dim m_One As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420925) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
@@ -306,7 +306,7 @@ Partial Public Class frmMain
                         m_One.Checked = False
                         Dim m_Two As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420867) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
                         m_Two.Checked = False
-                        Coolbar._initialized = False
+                        Coolbar._isClearingAlignBoxes = False
                     Else
                         If sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds.Replace(cr._dockPosition.ToString, String.Empty)
                     End If
@@ -336,12 +336,12 @@ Partial Public Class frmMain
                 Else
                     If vMaster.Checked Then
                         If Not sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds & cr._dockPosition.ToString
-                        Coolbar._initialized = True
+                        Coolbar._isClearingAlignBoxes = True
                         Dim m_One As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420853) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
                         m_One.Checked = False
                         Dim m_Two As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420867) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
                         m_Two.Checked = False
-                        Coolbar._initialized = False
+                        Coolbar._isClearingAlignBoxes = False
                     Else
                         If sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds.Replace(cr._dockPosition.ToString, String.Empty)
                     End If
@@ -371,12 +371,12 @@ Partial Public Class frmMain
                 Else
                     If vMaster.Checked Then
                         If Not sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds & cr._dockPosition.ToString
-                        Coolbar._initialized = True
+                        Coolbar._isClearingAlignBoxes = True
                         Dim m_One As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420853) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
                         m_One.Checked = False
                         Dim m_Two As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420925) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
                         m_Two.Checked = False
-                        Coolbar._initialized = False
+                        Coolbar._isClearingAlignBoxes = False
                     Else
                         If sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds.Replace(cr._dockPosition.ToString, String.Empty)
                     End If

@@ -26,10 +26,10 @@ Public Class frmStyle
                     If CBool(_childBar._settings.GetValue(StringTable.GetString(-2071417632))) Then
                         ' Set for every enabled bar while the dialog is open and cleared again in
                         ' FormClosing.
-                        _childBar._debugEnabled = True
-                        ' ShowBar runs when the bar is hidden or its second timer is running. A
+                        _childBar._isStyling = True
+                        ' ShowBar runs when the bar is hidden or its fade-out timer is running. A
                         ' visible bar with the timer stopped is left as is.
-                        If _childBar.Visible AndAlso Not _childBar.GetSecondTimer.Enabled Then
+                        If _childBar.Visible AndAlso Not _childBar._fadeOutTimer.Enabled Then
                         Else
                             _childBar.ShowBar()
                         End If
@@ -38,8 +38,8 @@ Public Class frmStyle
             Else
                 'if only 1 is to be styled then make sure it is shown
                 If CBool(Bar._settings.GetValue(StringTable.GetString(-2071417632))) Then
-                    Bar._debugEnabled = True
-                    If Bar.Visible AndAlso Not Bar.GetSecondTimer.Enabled Then
+                    Bar._isStyling = True
+                    If Bar.Visible AndAlso Not Bar._fadeOutTimer.Enabled Then
                     Else
                         Bar.ShowBar()
                     End If
@@ -72,11 +72,11 @@ Public Class frmStyle
     Private Sub frmStyle_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If bEditAll Then
             For Each _c As Coolbar In My.Forms.frmMain.Coolbars
-                _c._debugEnabled = False
+                _c._isStyling = False
             Next
         Else
             ' Mirrors Load, which set the flag only on an enabled bar.
-            If CBool(Bar._settings.GetValue(StringTable.GetString(-2071417632))) Then Bar._debugEnabled = False
+            If CBool(Bar._settings.GetValue(StringTable.GetString(-2071417632))) Then Bar._isStyling = False
         End If
 
         ' Closing by the title bar, Esc or Cancel all leave DialogResult other than OK, so the

@@ -141,7 +141,7 @@ Public Class BarStyleTests
             bar._settings.Save(String.Empty)
             bar.SetPanelBackColor(CType(bar._settings.GetValue(S(-2071398637)), Color))
             SetShortcuts(bar)
-            bar.SetBarVisible(True)
+            bar.HideBar(True)
         Next
         _messages.Dispose()
         _folder.Dispose()
@@ -224,7 +224,7 @@ Public Class BarStyleTests
     Public Sub ForAllBarsTheDialogPreviewsAndSavesOnEveryBarAndDefaultsComeBack()
         Dim bars As Coolbar() = _main.Coolbars.Where(Function(bar) bar.Enabled).ToArray()
         For Each bar As Coolbar In bars
-            bar.SetBarVisible(True)
+            bar.HideBar(True)
         Next
         Using driver As New DialogDriver(Of frmStyle)(Sub(form)
                                                            Assert.True(form.bEditAll)
@@ -257,7 +257,7 @@ Public Class BarStyleTests
         ' Cancel brings back what is stored.
         Assert.All(_main.Coolbars, Sub(bar) Assert.Equal(Color.Red.ToArgb(), Image(bar).BackColor.ToArgb()))
         Assert.All(_main.Coolbars, Sub(bar) Assert.Equal(Color.Navy.ToArgb(), bar._flowPanel.BackColor.ToArgb()))
-        Assert.All(bars, Sub(bar) Assert.False(bar._debugEnabled))
+        Assert.All(bars, Sub(bar) Assert.False(bar._isStyling))
     End Sub
 
 End Class

@@ -48,7 +48,7 @@ Public Class BarMenuTests
         Store().SetValue(S(-2071414437), True)
         OpenMenu(1)
         Try
-            Assert.True(_bar._isRefreshing)
+            Assert.True(_bar._isMenuOpen)
             Assert.True(_bar._editItemMenuItem.Enabled AndAlso _bar._removeItemMenuItem.Enabled)
             Assert.True(_bar._browseMenuItem.Available)
             Assert.True(_bar._clearItemsMenuItem.Enabled AndAlso _bar._arrangeItemsMenuItem.Enabled)
@@ -62,7 +62,7 @@ Public Class BarMenuTests
         Finally
             CloseMenu()
         End Try
-        Assert.False(_bar._isRefreshing)
+        Assert.False(_bar._isMenuOpen)
 
         ' A file button has no folder listing; with the option off no button has one.
         OpenMenu(0)
@@ -297,7 +297,7 @@ Public Class BarMenuTests
             ' Stretch, center and reverse exclude each other: the last one ticked stays.
             Assert.False(boxes(3).Checked OrElse boxes(4).Checked)
             Assert.Equal(BorderStyle.None, _bar._flowPanel.BorderStyle)
-            Assert.True(_bar._autoHide2 AndAlso _bar._pinnedOnTop)
+            Assert.True(_bar._isAlwaysVisible AndAlso _bar._pinnedOnTop)
         Finally
             For i As Integer = toggles.Count - 1 To 0 Step -1
                 If boxes(i).Checked <> original(i) Then toggles(i).Item1.PerformClick()
@@ -305,7 +305,7 @@ Public Class BarMenuTests
         End Try
         Assert.Equal(original, boxes.Select(Function(box) box.Checked))
         Assert.Equal(BorderStyle.FixedSingle, _bar._flowPanel.BorderStyle)
-        Assert.False(_bar._autoHide2)
+        Assert.False(_bar._isAlwaysVisible)
     End Sub
 
     <Fact>

@@ -69,7 +69,7 @@ Friend Module BarTestSupport
     Friend Sub EmptyBars(ByVal main As frmMain)
         For Each bar As Coolbar In main.Coolbars
             SetShortcuts(bar)
-            bar.SetBarVisible(True)
+            bar.HideBar(True)
         Next
     End Sub
 
@@ -206,7 +206,7 @@ Public Class BarShowHideTests
         _main = program.Main
         Cursor.Position = _away
         For Each bar As Coolbar In _main.Coolbars
-            bar.SetBarVisible(True)
+            bar.HideBar(True)
         Next
     End Sub
 
@@ -215,9 +215,9 @@ Public Class BarShowHideTests
         Store().SetValue(S(-2071413679), True)
         _main.tmrDesktopActive.Enabled = True
         For Each bar As Coolbar In _main.Coolbars
-            bar.FirstTimer.Interval = 1
-            bar.SecondTimer.Interval = 1
-            bar.SetBarVisible(True)
+            bar._showDelayTimer.Interval = 1
+            bar._hideDelayTimer.Interval = 1
+            bar.HideBar(True)
         Next
     End Sub
 
@@ -225,8 +225,8 @@ Public Class BarShowHideTests
     Public Sub PointerAtTheEdgeShowsTheBarAfterItsDelayAndLeavingHidesItAfterItsDelay()
         Dim bar As Coolbar = BarAt(_main, Coolbar.DockPosition.Left)
         Store().SetValue(S(-2071413679), False)
-        bar.FirstTimer.Interval = 700
-        bar.SecondTimer.Interval = 700
+        bar._showDelayTimer.Interval = 700
+        bar._hideDelayTimer.Interval = 700
 
         Using early As New Probe(300, Function() bar.Visible)
             Cursor.Position = New Point(0, 500)
@@ -234,7 +234,7 @@ Public Class BarShowHideTests
             Assert.False(early.Value)
         End Using
         ' Without fading the bar is fully shown at once.
-        Assert.False(bar.GetFirstTimer.Enabled)
+        Assert.False(bar._fadeInTimer.Enabled)
         Assert.Equal(0.9999, bar.Opacity, 3)
         Assert.False(BarAt(_main, Coolbar.DockPosition.Top).Visible)
 
@@ -248,7 +248,7 @@ Public Class BarShowHideTests
     <Fact>
     Public Sub LeavingTheStripBeforeTheDelayEndsShowsNothing()
         Dim bar As Coolbar = BarAt(_main, Coolbar.DockPosition.Top)
-        bar.FirstTimer.Interval = 700
+        bar._showDelayTimer.Interval = 700
         Using leave As New Probe(250, Function()
                                           Cursor.Position = _away
                                           Return True
@@ -258,7 +258,7 @@ Public Class BarShowHideTests
             Assert.True(leave.Value)
         End Using
         Assert.False(bar.Visible)
-        Assert.False(bar.FirstTimer.Enabled)
+        Assert.False(bar._showDelayTimer.Enabled)
     End Sub
 
     <Fact>
@@ -269,16 +269,16 @@ Public Class BarShowHideTests
 
         bar.ShowBar()
         Assert.True(bar.Visible)
-        Assert.True(bar.GetFirstTimer.Enabled)
+        Assert.True(bar._fadeInTimer.Enabled)
         Assert.True(bar.Opacity < 0.5)
-        Assert.True(WaitUntil(Function() Not bar.GetFirstTimer.Enabled))
+        Assert.True(WaitUntil(Function() Not bar._fadeInTimer.Enabled))
         Assert.Equal(AppSettings.OpacityLevel - 0.0001, bar.Opacity, 3)
 
-        bar.SetBarVisible(False)
-        Assert.True(bar.GetSecondTimer.Enabled)
+        bar.HideBar(False)
+        Assert.True(bar._fadeOutTimer.Enabled)
         Assert.True(bar.Visible)
         Assert.True(WaitUntil(Function() Not bar.Visible))
-        Assert.False(bar.GetSecondTimer.Enabled)
+        Assert.False(bar._fadeOutTimer.Enabled)
         Assert.Equal(0, bar.Opacity, 3)
     End Sub
 
@@ -287,7 +287,7 @@ Public Class BarShowHideTests
         Dim bar As Coolbar = BarAt(_main, Coolbar.DockPosition.Right)
         Try
             bar._alwaysVisibleMenuItem.PerformClick()
-            Assert.True(bar._autoHide2)
+            Assert.True(bar._isAlwaysVisible)
             Assert.True(WaitUntil(Function() bar.Visible))
             Pump(600)
             Assert.True(bar.Visible)
@@ -297,7 +297,7 @@ Public Class BarShowHideTests
         Finally
             bar._alwaysVisibleMenuItem.PerformClick()
         End Try
-        Assert.False(bar._autoHide2)
+        Assert.False(bar._isAlwaysVisible)
         Cursor.Position = _away
         Assert.True(WaitUntil(Function() Not bar.Visible))
     End Sub
@@ -307,7 +307,7 @@ Public Class BarShowHideTests
         Dim top As Coolbar = BarAt(_main, Coolbar.DockPosition.Top)
         Dim left As Coolbar = BarAt(_main, Coolbar.DockPosition.Left)
         Dim right As Coolbar = BarAt(_main, Coolbar.DockPosition.Right)
-        Dim corner As New Point(right._barLeft + right._barWidth - 1, 0)
+        Dim corner As New Point(right._areaLeft + right._areaWidth - 1, 0)
         Try
             _main.chkProtectTopLeft.Checked = True
             _main.chkProtectTopRight.Checked = True
@@ -344,15 +344,15 @@ Public Class BarShowHideTests
         left.ShowBar()
         ' The foreground window (none here, as NativeMethods.GetForegroundWindow answers) lets a
         ' bar show, but another shown bar does not.
-        Assert.False(top.IsFocusOutsideBars())
-        left.SetBarVisible(False)
-        Assert.True(left.GetSecondTimer.Enabled)
-        Assert.True(top.IsFocusOutsideBars())
+        Assert.False(top.IsShowAllowed())
+        left.HideBar(False)
+        Assert.True(left._fadeOutTimer.Enabled)
+        Assert.True(top.IsShowAllowed())
 
         Raise(left._flowPanel, "OnMouseEnter", EventArgs.Empty)
-        Assert.False(left.GetSecondTimer.Enabled)
-        Assert.True(left.GetFirstTimer.Enabled)
-        Assert.True(WaitUntil(Function() Not left.GetFirstTimer.Enabled))
+        Assert.False(left._fadeOutTimer.Enabled)
+        Assert.True(left._fadeInTimer.Enabled)
+        Assert.True(WaitUntil(Function() Not left._fadeInTimer.Enabled))
         Assert.True(left.Visible)
     End Sub
 
@@ -384,8 +384,8 @@ Public Class BarLayoutTests
         Next
         For Each bar As Coolbar In _main.Coolbars
             Store().SetValue(S(-2071418325) & bar._dockPosition.ToString(), CoolbarButton.ButtonStyles.LargeIcon)
-            bar.DockOffset = 180
-            bar.Spacing = 0
+            bar.MaxButtonWidth = 180
+            bar.PointerDistance = 0
             SetShortcuts(bar)
             bar.RefreshCoolbar(True)
         Next
@@ -483,7 +483,7 @@ Public Class BarLayoutTests
         Assert.Single(bar._flowPanel.Controls.Cast(Of Control)().Select(Function(c) c.Width).Distinct())
         Dim wide As Integer = button.Width
 
-        bar.DockOffset = 60
+        bar.MaxButtonWidth = 60
         bar.RefreshCoolbar(True)
         Assert.True(button.Width <= 60)
         Assert.True(button.Width < wide)
@@ -493,12 +493,12 @@ Public Class BarLayoutTests
     Public Sub ThePointerDistanceWidensTheStripThatShowsTheBar()
         Dim bar As Coolbar = BarAt(_main, Coolbar.DockPosition.Top)
         SetShortcuts(bar, _files)
-        bar.SetBarVisible(True)
+        bar.HideBar(True)
         Try
             Cursor.Position = New Point(500, 10)
             Pump(500)
             Assert.False(bar.Visible)
-            bar.Spacing = 20
+            bar.PointerDistance = 20
             Assert.True(WaitUntil(Function() bar.Visible))
         Finally
             Cursor.Position = New Point(640, 900)

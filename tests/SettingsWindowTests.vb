@@ -194,7 +194,7 @@ Public Class SettingsWindowTests
         Assert.False(_main.chkTopmostLeft.Enabled)
         _main.chkAlwaysVisibleLeft.Checked = True
         Assert.True(_main.chkTopmostLeft.Enabled)
-        Assert.True(bar._autoHide2)
+        Assert.True(bar._isAlwaysVisible)
         Assert.False(bar.TopMost)
         _main.chkTopmostLeft.Checked = True
         Assert.True(bar._pinnedOnTop)
@@ -205,7 +205,7 @@ Public Class SettingsWindowTests
         _main.numHideDelayLeft.Value = 400
         _main.numButtonWidthLeft.Value = 120
         _main.numPointerDistanceLeft.Value = 20
-        Assert.Equal({300, 400, 120, 20}, {bar.FirstTimer.Interval, bar.SecondTimer.Interval, bar.DockOffset, bar.Spacing})
+        Assert.Equal({300, 400, 120, 20}, {bar._showDelayTimer.Interval, bar._hideDelayTimer.Interval, bar.MaxButtonWidth, bar.PointerDistance})
         Assert.Equal({"300", "400", "120", "20"}, {List(-2071413551)(0), List(-2071413517)(0), List(-2071413629)(0), List(-2071413592)(0)})
 
         ' A set-all link sets the family's four numbers; a value out of range is refused and asked again.
@@ -286,7 +286,7 @@ Public Class SettingsWindowTests
         _main.numLogSize.Value = 2048
         _main.numFadeInTimer.Value = 20
         _main.numFadeOutTimer.Value = 30
-        Assert.Equal({250, 2048, 20, 30, 20}, {_main.tmrDesktopActive.Interval, AppSettings.MaxLogBytes, _main.FadeInTimer.Interval, _main.FadeOutTimer.Interval, _main.Coolbars(0).GetFirstTimer.Interval})
+        Assert.Equal({250, 2048, 20, 30, 20}, {_main.tmrDesktopActive.Interval, AppSettings.MaxLogBytes, _main.FadeInTimer.Interval, _main.FadeOutTimer.Interval, _main.Coolbars(0)._fadeInTimer.Interval})
         Assert.Equal({250, 2048, 20, 30}, {Store.GetValue(S(-2071414278)), Store.GetValue(S(-2071414514)), Store.GetValue(S(-2071413638)), Store.GetValue(S(-2071413706))})
 
         ' The sliders: fade-in step, fade-out step and the bars' opacity, each with its own label.
@@ -304,7 +304,7 @@ Public Class SettingsWindowTests
         ' Showing all bars shows every bar that is on, at the chosen opacity.
         For Each bar As Coolbar In _main.Coolbars
             Assert.Equal(bar.Enabled, bar.Visible)
-            Assert.True(bar._isRefreshing2)
+            Assert.True(bar._isPreviewing)
         Next
         Assert.Equal(0.8 - 0.0001, _main.Coolbars(0).Opacity, 3)
         _main.chkPreviewCoolbars.Checked = False
