@@ -16,15 +16,15 @@ Public Class frmArrange
     ''' Colors 1 and 2 highlight selected buttons with and without an image. Colors 3 and 4,
     ''' read from settings at load, are the normal colors.
     ''' </summary>
-    Dim crBackColor1 As Color = Color.Navy
-    Dim crForeColor1 As Color = Color.White
-    Dim crBackColor2 As Color = Color.White
-    Dim crForeColor2 As Color = Color.Navy
+    Dim crSelectedButtonBackColor As Color = Color.Navy
+    Dim crSelectedButtonForeColor As Color = Color.White
+    Dim crSelectedSeparatorBackColor As Color = Color.White
+    Dim crSelectedSeparatorForeColor As Color = Color.Navy
 
-    Dim crBackColor3 As Color
-    Dim crForeColor3 As Color
-    Dim crBackColor4 As Color
-    Dim crForeColor4 As Color
+    Dim crButtonBackColor As Color
+    Dim crButtonForeColor As Color
+    Dim crSeparatorBackColor As Color
+    Dim crSeparatorForeColor As Color
 
     Dim intColumn As Integer
     Dim intSortOrder As SortOrder
@@ -78,7 +78,7 @@ Public Class frmArrange
         End Try
     End Function
 
-    Friend Function SaveChanges() As Boolean
+    Friend Function RevertChanges() As Boolean
         Try
             With Me
                 .crThis._shortcutsDirty = False
@@ -104,7 +104,7 @@ Public Class frmArrange
         End With
     End Sub
 
-    Private Sub SetButtonVisibility()
+    Private Sub UpdateButtonStates()
         With Me
             If .blnBusy = True Then Exit Sub
 
@@ -129,34 +129,34 @@ Public Class frmArrange
             .intColumn = 0
             .intSortOrder = SortOrder.None
 
-            .crBackColor3 = CType(crThis._settings.GetValue(StringTable.GetString(-2071417789)), Color)
-            .crForeColor3 = CType(crThis._settings.GetValue(StringTable.GetString(-2071417766)), Color)
-            .crBackColor4 = CType(crThis._settings.GetValue(StringTable.GetString(-2071417731)), Color)
-            .crForeColor4 = CType(crThis._settings.GetValue(StringTable.GetString(-2071417839)), Color)
+            .crButtonBackColor = CType(crThis._settings.GetValue(StringTable.GetString(-2071417789)), Color)
+            .crButtonForeColor = CType(crThis._settings.GetValue(StringTable.GetString(-2071417766)), Color)
+            .crSeparatorBackColor = CType(crThis._settings.GetValue(StringTable.GetString(-2071417731)), Color)
+            .crSeparatorForeColor = CType(crThis._settings.GetValue(StringTable.GetString(-2071417839)), Color)
 
             ' Selected colors are picked to differ from the configured normal colors. When the
             ' normal back color is already Navy, selection uses Navy text on White. Buttons
             ' without an image follow the same rule at the second test.
-            If Equals(crBackColor3, Color.Navy) Then
-                crBackColor1 = Color.White
-                crForeColor1 = Color.Navy
+            If Equals(crButtonBackColor, Color.Navy) Then
+                crSelectedButtonBackColor = Color.White
+                crSelectedButtonForeColor = Color.Navy
             Else
-                crBackColor1 = Color.Navy
-                crForeColor1 = Color.White
+                crSelectedButtonBackColor = Color.Navy
+                crSelectedButtonForeColor = Color.White
             End If
 
-            If Equals(crBackColor4, Color.White) Then
-                crBackColor2 = Color.Navy
-                crForeColor2 = Color.White
+            If Equals(crSeparatorBackColor, Color.White) Then
+                crSelectedSeparatorBackColor = Color.Navy
+                crSelectedSeparatorForeColor = Color.White
             Else
-                crBackColor2 = Color.White
-                crForeColor2 = Color.Navy
+                crSelectedSeparatorBackColor = Color.White
+                crSelectedSeparatorForeColor = Color.Navy
             End If
 
             .ButtonList.Select()
             .ResetButton.Enabled = False
 
-            SetButtonVisibility()
+            UpdateButtonStates()
         End With
     End Sub
 
@@ -165,11 +165,11 @@ Public Class frmArrange
         ' toolbar buttons to their normal colors before the dialog closes.
         Me.ButtonList.SelectedItems.Clear()
         ' Moves and deletes act on the live toolbar panel, so Cancel after any change calls
-        ' SaveChanges to rebuild the toolbar. OK saves the shortcuts instead.
+        ' RevertChanges to rebuild the toolbar. OK saves the shortcuts instead.
         If Me.DialogResult = DialogResult.Cancel Then
             If _hasChanges = True Then
                 Me.Cursor = Cursors.WaitCursor
-                SaveChanges()
+                RevertChanges()
                 Me.Cursor = Cursors.Default
             End If
         End If
@@ -184,7 +184,7 @@ Public Class frmArrange
 
         Try
             With Me
-                ' blnBusy blocks SetButtonVisibility while items are removed and reinserted,
+                ' blnBusy blocks UpdateButtonStates while items are removed and reinserted,
                 ' since those steps raise selection events. The Finally block clears it and
                 ' refreshes the buttons once.
                 .blnBusy = True
@@ -221,7 +221,7 @@ Public Class frmArrange
             Me.crThis.GetFlowPanel().ScrollControlIntoView(Me.ButtonList.SelectedItems(0).Tag)
             Me.ButtonList.EndUpdate()
             Me.blnBusy = False
-            Me.SetButtonVisibility()
+            Me.UpdateButtonStates()
         End Try
     End Sub
 
@@ -266,7 +266,7 @@ Public Class frmArrange
             Me.crThis.GetFlowPanel().ScrollControlIntoView(Me.ButtonList.SelectedItems(Me.ButtonList.SelectedItems.Count - 1).Tag)
             Me.ButtonList.EndUpdate()
             Me.blnBusy = False
-            Me.SetButtonVisibility()
+            Me.UpdateButtonStates()
         End Try
     End Sub
 
@@ -322,7 +322,7 @@ Public Class frmArrange
 
             Me.ButtonList.EndUpdate()
             Me.blnBusy = False
-            Me.SetButtonVisibility()
+            Me.UpdateButtonStates()
         End Try
     End Sub
 
@@ -361,7 +361,7 @@ Public Class frmArrange
             MsgBox(crError, MsgBoxStyle.Critical)
         Finally
             Me.blnBusy = False
-            Me.SetButtonVisibility()
+            Me.UpdateButtonStates()
             Me.Cursor = Cursors.Default
         End Try
     End Sub
@@ -375,7 +375,7 @@ Public Class frmArrange
                 ' Lets the disabled Reset button repaint before the rebuild blocks the UI
                 ' thread.
                 Application.DoEvents()
-                .SaveChanges()
+                .RevertChanges()
             End With
 
             ' Reloads the list from the rebuilt panel and reruns the Load handler, which
@@ -399,14 +399,14 @@ Public Class frmArrange
             ' The toolbar name is kept between clicks, so a repeated click on the same column
             ' reverses direction only for the same toolbar. Any other toolbar starts
             ' ascending.
-            Static strConfig As String = String.Empty
+            Static strSortedBarName As String = String.Empty
 
             ' Determine whether the column is the same as the last column clicked.
             If IsNothing(intColumn) Then
                 ' Set the sort order to ascending by default.
                 intSortOrder = SortOrder.Ascending
                 intColumn = e.Column
-            ElseIf intColumn = e.Column AndAlso .crThis.Name = strConfig Then
+            ElseIf intColumn = e.Column AndAlso .crThis.Name = strSortedBarName Then
                 ' Reverse the current sort direction for this column.
                 If intSortOrder = SortOrder.Ascending Then
                     intSortOrder = SortOrder.Descending
@@ -418,7 +418,7 @@ Public Class frmArrange
                 ' selected.
                 intSortOrder = SortOrder.Ascending
                 intColumn = e.Column
-                strConfig = .crThis.Name
+                strSortedBarName = .crThis.Name
             End If
 
             ' Perform the sort with these new sort options
@@ -450,39 +450,39 @@ Public Class frmArrange
                 .crThis.GetFlowPanel().ResumeLayout(True)
             End Try
 
-            .SetButtonVisibility()
+            .UpdateButtonStates()
             Me.Cursor = Cursors.Default
         End With
     End Sub
 
     Private Sub ButtonList_ItemSelectionChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles ButtonList.ItemSelectionChanged
-        Dim crThis As CoolbarButton = CType(e.Item.Tag, CoolbarButton)
+        Dim crButton As CoolbarButton = CType(e.Item.Tag, CoolbarButton)
 
         If e.IsSelected Then
-            If crThis.GetNoImage() = False Then
-                crThis.BackColor = crBackColor1
-                crThis.ForeColor = crForeColor1
+            If crButton.GetNoImage() = False Then
+                crButton.BackColor = crSelectedButtonBackColor
+                crButton.ForeColor = crSelectedButtonForeColor
             Else
-                crThis.BackColor = crBackColor2
-                crThis.ForeColor = crForeColor2
+                crButton.BackColor = crSelectedSeparatorBackColor
+                crButton.ForeColor = crSelectedSeparatorForeColor
             End If
         Else
-            If crThis.GetNoImage() = False Then
-                crThis.BackColor = crBackColor3
-                crThis.ForeColor = crForeColor3
+            If crButton.GetNoImage() = False Then
+                crButton.BackColor = crButtonBackColor
+                crButton.ForeColor = crButtonForeColor
             Else
-                crThis.BackColor = crBackColor4
-                crThis.ForeColor = crForeColor4
+                crButton.BackColor = crSeparatorBackColor
+                crButton.ForeColor = crSeparatorForeColor
             End If
         End If
 
         ' The themed button background is restored only for these two ARGB values or
         ' KnownColor.Control. Every other color is painted as a flat fill.
-        crThis.UseVisualStyleBackColor = crThis.BackColor.ToArgb = -986896 OrElse crThis.BackColor.ToArgb = -1250856 OrElse crThis.BackColor.ToKnownColor = KnownColor.Control
+        crButton.UseVisualStyleBackColor = crButton.BackColor.ToArgb = -986896 OrElse crButton.BackColor.ToArgb = -1250856 OrElse crButton.BackColor.ToKnownColor = KnownColor.Control
 
         Try
-            Me.crThis.ActiveControl = crThis
-            Me.crThis.GetFlowPanel().ScrollControlIntoView(crThis)
+            Me.crThis.ActiveControl = crButton
+            Me.crThis.GetFlowPanel().ScrollControlIntoView(crButton)
         Catch
 
         End Try
@@ -516,26 +516,26 @@ Public Class frmArrange
     End Sub
 
     Private Sub ButtonList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonList.SelectedIndexChanged
-        Me.SetButtonVisibility()
+        Me.UpdateButtonStates()
 
-        Dim intItemAt As ListViewItem
+        Dim lstItemAt As ListViewItem
         Dim crButton As CoolbarButton
 
         ' With several rows selected, toolbar focus follows the row under the mouse pointer. A
         ' row already removed from the list has no ListView and is ignored.
         If Me.ButtonList.SelectedItems.Count > 1 Then
             Dim pntMouse As Point = Me.ButtonList.PointToClient(System.Windows.Forms.Cursor.Position)
-            intItemAt = Me.ButtonList.GetItemAt(pntMouse.X, pntMouse.Y)
-            If Not IsNothing(intItemAt) Then
-                If IsNothing(intItemAt.ListView) Then Exit Sub
-                crButton = CType(intItemAt.Tag, CoolbarButton)
+            lstItemAt = Me.ButtonList.GetItemAt(pntMouse.X, pntMouse.Y)
+            If Not IsNothing(lstItemAt) Then
+                If IsNothing(lstItemAt.ListView) Then Exit Sub
+                crButton = CType(lstItemAt.Tag, CoolbarButton)
                 Me.crThis.ActiveControl = crButton
                 Me.crThis.GetFlowPanel().ScrollControlIntoView(crButton)
             End If
         Else
             If Me.ButtonList.SelectedItems.Count = 1 Then
-                intItemAt = Me.ButtonList.SelectedItems(0)
-                crButton = CType(intItemAt.Tag, CoolbarButton)
+                lstItemAt = Me.ButtonList.SelectedItems(0)
+                crButton = CType(lstItemAt.Tag, CoolbarButton)
                 Me.crThis.ActiveControl = crButton
                 Me.crThis.GetFlowPanel().ScrollControlIntoView(crButton)
             End If

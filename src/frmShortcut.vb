@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Modal dialog that edits one launcher entry. OK closes it only after frmvalid passes, and the
+''' Modal dialog that edits one launcher entry. OK closes it only after IsInputValid passes, and the
 ''' three browse buttons fill the fields from a link, a file or a folder.
 ''' </summary>
 Public Class frmShortcut
@@ -11,7 +11,7 @@ Public Class frmShortcut
     ''' an exception is caught here, the function ends without a value and so returns False, which
     ''' keeps the dialog open.
     ''' </summary>
-    Private Function frmvalid() As Boolean
+    Private Function IsInputValid() As Boolean
         Try
             ' Clears any balloon and timer left from an earlier failed check, so the next Show
             ' starts a fresh 5 second countdown.
@@ -107,12 +107,12 @@ Public Class frmShortcut
     End Function
 
     '//// this and that ////
-    Private Sub frmShortcut_PopUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmShortcut_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.txtName.Select()
         Me.txtName.SelectAll()
     End Sub
     Private Sub btnOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOk.Click
-        If Not Me.frmvalid Then Exit Sub
+        If Not Me.IsInputValid Then Exit Sub
         ' btnOk has no DialogResult of its own, so the dialog closes only on this line, after
         ' validation passes.
         Me.DialogResult = DialogResult.OK
@@ -135,16 +135,16 @@ Public Class frmShortcut
         Me.txtWorkingDirectory.Enabled = radTarget.Checked
     End Sub
 
-    Private Sub txtChanger(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtShortcut.LostFocus, txtShortcut.TextChanged, txtTarget.LostFocus, txtTarget.TextChanged, txtName.LostFocus, txtName.TextChanged, txtArguments.LostFocus, txtArguments.TextChanged, txtWorkingDirectory.LostFocus, txtWorkingDirectory.TextChanged
+    Private Sub HideTipOnEdit(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtShortcut.LostFocus, txtShortcut.TextChanged, txtTarget.LostFocus, txtTarget.TextChanged, txtName.LostFocus, txtName.TextChanged, txtArguments.LostFocus, txtArguments.TextChanged, txtWorkingDirectory.LostFocus, txtWorkingDirectory.TextChanged
         ' Any edit or focus loss in a text box hides the input balloon at once.
         tmrHideTooltip_Tick(Me, Nothing)
     End Sub
-    Private Sub txtTarget_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtShortcut.EnabledChanged
+    Private Sub txtShortcut_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtShortcut.EnabledChanged
         ' Keeps btnGetShortcut's enabled state tied to txtShortcut, whichever radio button set it.
         Me.btnGetShortcut.Enabled = Me.txtShortcut.Enabled
     End Sub
 
-    Private Sub txtShortcut_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTarget.EnabledChanged
+    Private Sub txtTarget_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTarget.EnabledChanged
         Me.btnGetTarget.Enabled = Me.txtTarget.Enabled
     End Sub
 
@@ -246,10 +246,10 @@ Public Class frmShortcut
             ' user never changed it. It must be read before the target box is overwritten below.
             ' If the old target is "C:\A\x.exe" with directory "C:\A", picking "D:\B\y.exe" sets
             ' "D:\B". A directory of "C:\Data" is kept.
-            Dim blnShortcutFirstTime As Boolean
-            blnShortcutFirstTime = False
+            Dim blnWorkingDirFollowsTarget As Boolean
+            blnWorkingDirFollowsTarget = False
             Try
-                blnShortcutFirstTime = Me.txtWorkingDirectory.Text = Path.GetDirectoryName(txtTextBox.Text)
+                blnWorkingDirFollowsTarget = Me.txtWorkingDirectory.Text = Path.GetDirectoryName(txtTextBox.Text)
             Catch
             End Try
             '//// name of target ////
@@ -267,7 +267,7 @@ Public Class frmShortcut
 
             '//// working directory ////
             Try
-                If Me.txtWorkingDirectory.Text = String.Empty OrElse blnShortcutFirstTime Then
+                If Me.txtWorkingDirectory.Text = String.Empty OrElse blnWorkingDirFollowsTarget Then
                     Me.txtWorkingDirectory.Text = Path.GetDirectoryName(txtTextBox.Text)
                 End If
             Catch

@@ -17,10 +17,8 @@ Public Class frmStyle
             Else
                 Me.Text = Bar._dockPosition.ToString() & Global.StringTable.GetString(-2071404614)
             End If
-            Dim blEnabledBars As Boolean
-            blEnabledBars = bEditAll
             'check if the group of bars should be settable
-            If blEnabledBars Then
+            If bEditAll Then
                 For Each _childBar As Coolbar In My.Forms.frmMain.Coolbars
                     ' The stored flag, not Enabled: Mono's ShowDialog disables every open form.
                     If CBool(_childBar._settings.GetValue(StringTable.GetString(-2071417632))) Then
