@@ -5,19 +5,19 @@ Imports System.Security.Cryptography
 Public Class frmUpdater
 
     'Locations that are checked for the update file
-    Private Shared arrDontAllowDownload() As String = New String(0) {"test places"}
-    'The update file is location & title & UpdaterSuffix, with each AppState in the title made "_".
+    Private Shared arrUpdateLocations() As String = New String(0) {"test places"}
+    'The update file is location & title & UpdaterSuffix, with each SpaceChar in the title made "_".
     'Past its first three lines it is split on CRLF, "&&" and "||". Its <dev> section holds lines
     'that start with the lower-case markers below, its <stable> section VerMarker lines, newest
-    'first, each followed by its release notes. A StarComment line ends either section.
-    Private Const AppState As String = " "
+    'first, each followed by its release notes. A SectionEndMarker line ends either section.
+    Private Const SpaceChar As String = " "
     Private Const UpdaterSuffix As String = ".txt"
-    Private Const StarComment As String = "*"
+    Private Const SectionEndMarker As String = "*"
     Private Const ContactMarker As String = "contact="
-    Private Const ExecutableMarker As String = "notify="
-    Private Const ExecutableMD5 As String = "md5="
-    Private Const PatchFileMarker As String = "installer="
-    Private Const PatchFileMD5 As String = "installer-md5="
+    Private Const NotifyMarker As String = "notify="
+    Private Const DownloadMD5Marker As String = "md5="
+    Private Const InstallerMarker As String = "installer="
+    Private Const InstallerMD5Marker As String = "installer-md5="
     Private Const OnlineHelpMarker As String = "help="
     Private Const VerMarker As String = "version="
     Public Shared strContactEmail As String = String.Empty
@@ -28,30 +28,30 @@ Public Class frmUpdater
     '   Second Line = URL of the file to download
     '   Third Line = The current version on the webserver
     Private Shared strAssemblyTitle As String
-    Private Shared strURL As String
-    Private Shared strActualDownload As String
-    Private Shared strCurrentVersion As String
+    Private Shared strDownloadURL As String
+    Private Shared strNotifyURL As String
+    Private Shared strServerVersion As String
     'The file the user chose to save the download to
-    Private Shared strInstallerFile As String
+    Private Shared strDownloadFile As String
     'Release notes of the new version
-    Private Shared strLocalVersion As String
+    Private Shared strReleaseNotes As String
     'URL of the installer
-    Private Shared strActualDownload2 As String
+    Private Shared strInstallerURL As String
     'MD5 hash of the download
-    Private Shared strActualDownloadMD5 As String
+    Private Shared strDownloadMD5 As String
     'MD5 hash of the installer
-    Private Shared strActualDownloadMD5_2 As String
-    Private Shared strLocalUserAppDataPath As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName & " Updater.exe")
-    Private Shared bGotNewVersion As Boolean
-    Private Shared bIgnore As Boolean
-    Private Shared bVersionOK As Boolean
+    Private Shared strInstallerMD5 As String
+    Private Shared strInstallerPath As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName & " Updater.exe")
+    Private Shared bIsUpToDate As Boolean
+    Private Shared bUserRequested As Boolean
+    Private Shared bCheckOnly As Boolean
 
     Private formOriginalSize As Size
     Private bIsWithinSnapCentrePoint As Boolean
 
     Public Sub CheckUpdates(Optional ByVal bUserAction As Boolean = False, Optional ByVal bOnlyInfo As Boolean = False)
-        bIgnore = bUserAction
-        bVersionOK = bOnlyInfo
+        bUserRequested = bUserAction
+        bCheckOnly = bOnlyInfo
 
         'Checks the server for a new version
         If bwUpdater.IsBusy = False Then
@@ -101,25 +101,25 @@ Public Class frmUpdater
         Me.Text = Application.ProductName & " Update"
         ' Set the version information ...
         lblThisVersion.Text = My.Application.Info.Version.ToString(4)
-        lblNewVersion.Text = strCurrentVersion
+        lblNewVersion.Text = strServerVersion
         'Set the message text ...
-        txtInfo.Text = strLocalVersion
+        txtInfo.Text = strReleaseNotes
         'Selecting nothing in the message area ...
         txtInfo.SelectionStart = 0
         txtInfo.SelectionLength = 0
         'Do not ignore this version by default ...
         chkIgnoreVersion.Checked = False
-        chkIgnoreVersion.Visible = Not bIgnore
+        chkIgnoreVersion.Visible = Not bUserRequested
     End Sub
 
     Private Sub frmUpdater_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' If the checkmark box is checked, add the new version number to the list ...
         If chkIgnoreVersion.Checked = True Then
-            If My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)).ToString.Contains(strCurrentVersion) = False Then
+            If My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)).ToString.Contains(strServerVersion) = False Then
                 If My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)) = String.Empty Then
-                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414740), strCurrentVersion)
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414740), strServerVersion)
                 Else 'add the new value with a delimeter
-                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414740), My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)) & "&&" & strCurrentVersion)
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414740), My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)) & "&&" & strServerVersion)
                 End If
             End If
         End If
@@ -128,11 +128,11 @@ Public Class frmUpdater
     Private Sub btnDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDownload.Click
         Try
             'Configures a popup dialog to show to the user 
-            dlgSave.Title = "Save file for " & My.Application.Info.Title & " " & strCurrentVersion
-            dlgSave.FileName = System.Windows.Forms.Application.ProductName & " " & strCurrentVersion & ".exe"
+            dlgSave.Title = "Save file for " & My.Application.Info.Title & " " & strServerVersion
+            dlgSave.FileName = System.Windows.Forms.Application.ProductName & " " & strServerVersion & ".exe"
             dlgSave.Filter = "Executable Files (*.exe)|*.exe|All files (*.*)|*.*"
             If dlgSave.ShowDialog = Windows.Forms.DialogResult.OK Then
-                strInstallerFile = dlgSave.FileName
+                strDownloadFile = dlgSave.FileName
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             End If
         Catch ex As Exception
@@ -153,81 +153,80 @@ Public Class frmUpdater
             System.Threading.Thread.Sleep(e.Argument)
         End If
         'No location has reported the version as current yet
-        bGotNewVersion = False
-        For Each URL As String In arrDontAllowDownload
+        bIsUpToDate = False
+        For Each URL As String In arrUpdateLocations
             Try
                 'Convert the URL so we can change spaces to underscores ...
-                Dim strOldURL As String = URL & My.Application.Info.Title.Replace(AppState, "_") & UpdaterSuffix
-                Dim strNewURL As String = strOldURL
-                Dim objRequest = WebRequest.Create(strNewURL)
+                Dim strInfoURL As String = URL & My.Application.Info.Title.Replace(SpaceChar, "_") & UpdaterSuffix
+                Dim objRequest = WebRequest.Create(strInfoURL)
                 Dim objResponse = objRequest.GetResponse
                 Dim objDataStream = objResponse.GetResponseStream
                 Dim strmReader As StreamReader = New StreamReader(objDataStream)
                 strAssemblyTitle = strmReader.ReadLine().Trim()
-                strURL = strmReader.ReadLine().Trim()
-                strCurrentVersion = strmReader.ReadLine().Trim()
+                strDownloadURL = strmReader.ReadLine().Trim()
+                strServerVersion = strmReader.ReadLine().Trim()
                 'Reset available info to empty whilst we look for new stuff
-                strLocalVersion = String.Empty
-                strActualDownload = String.Empty
-                strActualDownload2 = String.Empty
+                strReleaseNotes = String.Empty
+                strNotifyURL = String.Empty
+                strInstallerURL = String.Empty
                 strOnlineDocumentationURL = String.Empty
                 Try
                     'Version numbers
                     Dim sFullFile As String = strmReader.ReadToEnd()
                     Dim stringSeparators() As String = {vbCrLf, "&&", "||"}
-                    Dim sVersionArray() As String = sFullFile.Split(stringSeparators, StringSplitOptions.None)
-                    For I As Integer = 0 To sVersionArray.Length - 1
-                        Static bListAlreadyExitedOK As Boolean = False
-                        bListAlreadyExitedOK = False
-                        Select Case sVersionArray(I).ToLower
+                    Dim sTokens() As String = sFullFile.Split(stringSeparators, StringSplitOptions.None)
+                    For I As Integer = 0 To sTokens.Length - 1
+                        Static bStepBack As Boolean = False
+                        bStepBack = False
+                        Select Case sTokens(I).ToLower
                             Case "<dev>"
                                 'Development URL/version information
                                 'Get the next value
                                 I = I + 1
-                                If I >= sVersionArray.Length Then Exit For
-                                Do While Not sVersionArray(I).StartsWith(StarComment) And Not sVersionArray(I).EndsWith(StarComment)
-                                    If sVersionArray(I).ToLower.StartsWith(ContactMarker) Then
-                                        strContactEmail = Replace(sVersionArray(I), ContactMarker, String.Empty, , , CompareMethod.Text)
-                                    ElseIf sVersionArray(I).ToLower.StartsWith(ExecutableMarker) Then
-                                        strActualDownload = Replace(sVersionArray(I), ExecutableMarker, String.Empty, , , CompareMethod.Text)
-                                    ElseIf sVersionArray(I).ToLower.StartsWith(ExecutableMD5) Then
-                                        strActualDownloadMD5 = Replace(sVersionArray(I), ExecutableMD5, String.Empty, , , CompareMethod.Text)
-                                    ElseIf sVersionArray(I).ToLower.StartsWith(PatchFileMarker) Then
-                                        strActualDownload2 = Replace(sVersionArray(I), PatchFileMarker, String.Empty, , , CompareMethod.Text)
-                                    ElseIf sVersionArray(I).ToLower.StartsWith(PatchFileMD5) Then
-                                        strActualDownloadMD5_2 = Replace(sVersionArray(I), PatchFileMD5, String.Empty, , , CompareMethod.Text)
-                                    ElseIf sVersionArray(I).ToLower.StartsWith(OnlineHelpMarker) Then
-                                        strOnlineDocumentationURL = Replace(sVersionArray(I), OnlineHelpMarker, String.Empty, , , CompareMethod.Text)
+                                If I >= sTokens.Length Then Exit For
+                                Do While Not sTokens(I).StartsWith(SectionEndMarker) And Not sTokens(I).EndsWith(SectionEndMarker)
+                                    If sTokens(I).ToLower.StartsWith(ContactMarker) Then
+                                        strContactEmail = Replace(sTokens(I), ContactMarker, String.Empty, , , CompareMethod.Text)
+                                    ElseIf sTokens(I).ToLower.StartsWith(NotifyMarker) Then
+                                        strNotifyURL = Replace(sTokens(I), NotifyMarker, String.Empty, , , CompareMethod.Text)
+                                    ElseIf sTokens(I).ToLower.StartsWith(DownloadMD5Marker) Then
+                                        strDownloadMD5 = Replace(sTokens(I), DownloadMD5Marker, String.Empty, , , CompareMethod.Text)
+                                    ElseIf sTokens(I).ToLower.StartsWith(InstallerMarker) Then
+                                        strInstallerURL = Replace(sTokens(I), InstallerMarker, String.Empty, , , CompareMethod.Text)
+                                    ElseIf sTokens(I).ToLower.StartsWith(InstallerMD5Marker) Then
+                                        strInstallerMD5 = Replace(sTokens(I), InstallerMD5Marker, String.Empty, , , CompareMethod.Text)
+                                    ElseIf sTokens(I).ToLower.StartsWith(OnlineHelpMarker) Then
+                                        strOnlineDocumentationURL = Replace(sTokens(I), OnlineHelpMarker, String.Empty, , , CompareMethod.Text)
                                     End If
                                     I = I + 1
-                                    If bListAlreadyExitedOK = False Then bListAlreadyExitedOK = True
-                                    If I >= sVersionArray.Length Then Exit Do
+                                    If bStepBack = False Then bStepBack = True
+                                    If I >= sTokens.Length Then Exit Do
                                 Loop
                                 'Step back so the next section is read by the loop
-                                If bListAlreadyExitedOK Then I = I - 1
+                                If bStepBack Then I = I - 1
                             Case "<stable>"
                                 'Stable URL/version information
                                 'Get the next value
                                 I = I + 1
-                                If I >= sVersionArray.Length Then Exit For
-                                Do While Not sVersionArray(I).StartsWith(StarComment) And Not sVersionArray(I).EndsWith(StarComment)
-                                    If sVersionArray(I).StartsWith(VerMarker) Then
+                                If I >= sTokens.Length Then Exit For
+                                Do While Not sTokens(I).StartsWith(SectionEndMarker) And Not sTokens(I).EndsWith(SectionEndMarker)
+                                    If sTokens(I).StartsWith(VerMarker) Then
                                         Try
-                                            If New Version(sVersionArray(I).Replace(VerMarker, String.Empty)) <= My.Application.Info.Version Then
+                                            If New Version(sTokens(I).Replace(VerMarker, String.Empty)) <= My.Application.Info.Version Then
                                                 'The server version is older or the same as the local version
-                                                bListAlreadyExitedOK = False
+                                                bStepBack = False
                                                 Exit Do
                                             End If
                                         Catch ex As Exception
                                         End Try
                                     End If
-                                    strLocalVersion = strLocalVersion & sVersionArray(I) & vbCrLf
+                                    strReleaseNotes = strReleaseNotes & sTokens(I) & vbCrLf
                                     I = I + 1
-                                    If bListAlreadyExitedOK = False Then bListAlreadyExitedOK = True
-                                    If I >= sVersionArray.Length Then Exit Do
+                                    If bStepBack = False Then bStepBack = True
+                                    If I >= sTokens.Length Then Exit Do
                                 Loop
                                 'Step back so the next section is read by the loop
-                                If bListAlreadyExitedOK Then I = I - 1
+                                If bStepBack Then I = I - 1
                         End Select
                     Next
                 Catch ex As Exception
@@ -252,10 +251,10 @@ Public Class frmUpdater
 
                 If My.Application.Info.Title = strAssemblyTitle Then
                     'Same Title
-                    If My.Application.Info.Version >= New System.Version(strCurrentVersion) Then
+                    If My.Application.Info.Version >= New System.Version(strServerVersion) Then
                         'Same version, or higher
                         'Everything is up to date
-                        bGotNewVersion = True
+                        bIsUpToDate = True
                         Exit For
                     End If
                     'Our application is out of date
@@ -272,8 +271,8 @@ Public Class frmUpdater
         Try
             If Not CBool(e.Result) Then
                 'No new version, tell the user only when the user asked
-                If bIgnore Then
-                    If bGotNewVersion Then
+                If bUserRequested Then
+                    If bIsUpToDate Then
                         MsgBox("You are already running the latest version of " & Application.ProductName & ".", MsgBoxStyle.Information)
                     Else
                         MsgBox("No update information could be found.", MsgBoxStyle.Information)
@@ -282,21 +281,21 @@ Public Class frmUpdater
                 Exit Sub
             End If
             'The user chose to ignore this version earlier
-            If bIgnore = False AndAlso My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)).ToString.Contains(strCurrentVersion) = True Then Exit Sub
+            If bUserRequested = False AndAlso My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)).ToString.Contains(strServerVersion) = True Then Exit Sub
             'We're only checking if the version has changed
-            If bVersionOK Then Exit Sub
+            If bCheckOnly Then Exit Sub
             Beep()
-            If strLocalVersion.Trim = String.Empty Then strLocalVersion = "Your internet connection is probably down."
+            If strReleaseNotes.Trim = String.Empty Then strReleaseNotes = "Your internet connection is probably down."
 
             ' View the updater form ...
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
             gbDetails.Visible = True
             Me.Size = MinimumSize
             If Not (Me.ShowDialog = Windows.Forms.DialogResult.OK) Then Exit Sub
-            Dim cFileMD5Result As String = MD5CalcFile(strInstallerFile)
-            If (File.Exists(strInstallerFile)) AndAlso (String.Compare(strActualDownloadMD5, cFileMD5Result, True) = 0) Then
+            Dim cFileMD5Result As String = MD5CalcFile(strDownloadFile)
+            If (File.Exists(strDownloadFile)) AndAlso (String.Compare(strDownloadMD5, cFileMD5Result, True) = 0) Then
                 'The file has already been downloaded
-                If strActualDownload2 = String.Empty Then
+                If strInstallerURL = String.Empty Then
                     MsgBox("You've already downloaded " & strAssemblyTitle & ".", MsgBoxStyle.Information)
                 Else
                     If MsgBox("You've already downloaded " & strAssemblyTitle & ", do you want to run the installer for the program?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
@@ -308,10 +307,10 @@ Public Class frmUpdater
 
             Try
                 'No progress window (showUI False): Mono's download progress dialog fails to build
-                My.Computer.Network.DownloadFile(strURL, strInstallerFile, String.Empty, String.Empty, False, 30000, True)
+                My.Computer.Network.DownloadFile(strDownloadURL, strDownloadFile, String.Empty, String.Empty, False, 30000, True)
             Catch ex As Exception
                 Try
-                    File.Delete(strInstallerFile)
+                    File.Delete(strDownloadFile)
                 Catch dex As Exception
                 End Try
                 If ex.Message = "Unable to connect to the remote server" Then
@@ -327,8 +326,8 @@ Public Class frmUpdater
             'Check to see if the download went smoothly
             Try
                 'check the MD5 hash
-                cFileMD5Result = MD5CalcFile(strInstallerFile)
-                If String.Compare(strActualDownloadMD5, cFileMD5Result, True) <> 0 Then
+                cFileMD5Result = MD5CalcFile(strDownloadFile)
+                If String.Compare(strDownloadMD5, cFileMD5Result, True) <> 0 Then
                     Throw New Exception("Server hash is different to the local hash..." & vbCrLf & cFileMD5Result & " != expected")
                 End If
             Catch ex As Exception
@@ -338,33 +337,33 @@ Public Class frmUpdater
                 Exit Sub
             End Try
 
-            If Not strActualDownload = String.Empty Then
+            If Not strNotifyURL = String.Empty Then
                 Try
-                    Dim sPingWebRequest = WebRequest.Create(strActualDownload)
+                    Dim sPingWebRequest = WebRequest.Create(strNotifyURL)
                     Dim sPingWebResponse = sPingWebRequest.GetResponse
                     sPingWebResponse.Close()
                 Catch
 
                 End Try
             End If
-            If strActualDownload2 = String.Empty Then
-                If MsgBox(strAssemblyTitle & " " & strCurrentVersion & " downloaded OK." & vbCrLf & "Install now?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
-                    LaunchExecutable()
+            If strInstallerURL = String.Empty Then
+                If MsgBox(strAssemblyTitle & " " & strServerVersion & " downloaded OK." & vbCrLf & "Install now?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+                    ShowDownloadedFile()
                 End If
             Else
                 'The order of business: 1)Download File; 2)Download Installer; 3)Launch Installer
-                If MsgBox(strAssemblyTitle & " " & strCurrentVersion & " downloaded OK." & vbCrLf & "Run the installer now?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.No Then
+                If MsgBox(strAssemblyTitle & " " & strServerVersion & " downloaded OK." & vbCrLf & "Run the installer now?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.No Then
                     Exit Sub
                 End If
 RunInstaller:
                 Dim sManualDownloadHint As String = "Please download the installer manually."
-                If Not File.Exists(strLocalUserAppDataPath) OrElse String.Compare(strActualDownloadMD5_2, MD5CalcFile(strLocalUserAppDataPath), True) <> 0 Then
+                If Not File.Exists(strInstallerPath) OrElse String.Compare(strInstallerMD5, MD5CalcFile(strInstallerPath), True) <> 0 Then
                     Try
-                        If Not System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(strLocalUserAppDataPath)) Then System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(strLocalUserAppDataPath))
-                        My.Computer.Network.DownloadFile(strActualDownload2, strLocalUserAppDataPath, String.Empty, String.Empty, False, 30000, True)
+                        If Not System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(strInstallerPath)) Then System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(strInstallerPath))
+                        My.Computer.Network.DownloadFile(strInstallerURL, strInstallerPath, String.Empty, String.Empty, False, 30000, True)
                     Catch ex As Exception
                         Try
-                            File.Delete(strLocalUserAppDataPath)
+                            File.Delete(strInstallerPath)
                         Catch dex As Exception
                         End Try
                         If ex.Message = "Unable to connect to the remote server" Then
@@ -374,27 +373,27 @@ RunInstaller:
                             AppSettings.Log(sExceptionMessage & vbCrLf & ex.ToString, True, AppSettings.LogLevel.Error)
                             MsgBox(sExceptionMessage, MsgBoxStyle.Critical)
                         End If
-                        LaunchExecutable()
+                        ShowDownloadedFile()
                         Exit Sub
                     End Try
                 End If
 
                 Try
                     'check the MD5 hash
-                    cFileMD5Result = MD5CalcFile(strLocalUserAppDataPath)
-                    If String.Compare(strActualDownloadMD5_2, cFileMD5Result, True) <> 0 Then
+                    cFileMD5Result = MD5CalcFile(strInstallerPath)
+                    If String.Compare(strInstallerMD5, cFileMD5Result, True) <> 0 Then
                         Throw New Exception("Server hash is different to the local hash..." & vbCrLf & cFileMD5Result & " != expected")
                     End If
                     Dim sCmdLineArgs As String = String.Empty
                     Dim sArgument As String
                     For Each sArgument In My.Application.CommandLineArgs
-                        If sArgument.Contains(AppState) Then
+                        If sArgument.Contains(SpaceChar) Then
                             sCmdLineArgs &= """" & sArgument & """ "
                         Else
-                            sCmdLineArgs &= sArgument & AppState
+                            sCmdLineArgs &= sArgument & SpaceChar
                         End If
                     Next
-                    Using proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(strLocalUserAppDataPath, "--UpdateMode """ & Application.ProductName & AppState & strCurrentVersion & AppState & Application.StartupPath & AppState & strInstallerFile & AppState & Application.ExecutablePath & AppState & sCmdLineArgs.Trim & AppState & Process.GetCurrentProcess().Id)
+                    Using proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(strInstallerPath, "--UpdateMode """ & Application.ProductName & SpaceChar & strServerVersion & SpaceChar & Application.StartupPath & SpaceChar & strDownloadFile & SpaceChar & Application.ExecutablePath & SpaceChar & sCmdLineArgs.Trim & SpaceChar & Process.GetCurrentProcess().Id)
                     End Using
                     ' Quit the application ...
                     Application.Exit()
@@ -403,7 +402,7 @@ RunInstaller:
                     AppSettings.Log(sExceptionMessage & vbCrLf & ex.ToString, True, AppSettings.LogLevel.Error)
                     MsgBox(sExceptionMessage, MsgBoxStyle.Critical)
                     'Show the downloaded file instead ...
-                    LaunchExecutable()
+                    ShowDownloadedFile()
                     Exit Sub
                 End Try
             End If
@@ -423,14 +422,14 @@ RunInstaller:
         End Try
     End Sub
 
-    Private Sub LaunchExecutable()
+    Private Sub ShowDownloadedFile()
         Try
             ' Show the downloaded file in the explorer ...
-            If System.IO.File.Exists(strInstallerFile) Then
-                Dim Proc As System.Diagnostics.Process = System.Diagnostics.Process.Start("explorer.exe", "/select,""" & strInstallerFile & """")
+            If System.IO.File.Exists(strDownloadFile) Then
+                System.Diagnostics.Process.Start("explorer.exe", "/select,""" & strDownloadFile & """")
             Else
                 ' To alert people that the downloaded file doesn't exist ...
-                Dim sDontHaveTheUpdater As MsgBoxResult = MsgBox("Application's new updater not found." & vbCrLf & strInstallerFile, MsgBoxStyle.Exclamation)
+                MsgBox("Application's new updater not found." & vbCrLf & strDownloadFile, MsgBoxStyle.Exclamation)
             End If
         Catch ex As Exception
             Dim sExceptionMessage As String = "I couldn't launch the executable...sorry." & vbCrLf & ex.Message

@@ -71,7 +71,7 @@ Public Class UpdaterTests
 
             ' With an installer listed and the offer to run it taken, the installer is fetched to the
             ' updater file in the application data folder; its listed hash does not match, so it is not run.
-            Dim updaterFile As String = GetType(frmUpdater).GetField("strLocalUserAppDataPath", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Static).GetValue(Nothing)
+            Dim updaterFile As String = GetType(frmUpdater).GetField("strInstallerPath", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Static).GetValue(Nothing)
             File.WriteAllText(folder.File("installer.bin"), "the installer")
             WriteUpdateFile(folder, _newer, _updater.MD5CalcFile(folder.File("download.bin")), New Uri(folder.File("installer.bin")).AbsoluteUri)
             user.SaveAs = folder.File("third.exe")
@@ -103,7 +103,7 @@ Public Class UpdaterTests
     ''' with the update notice on), and pumps messages until its completion has run here.
     ''' </summary>
     Private Sub Check(ByVal folder As TempFolder, ByVal userAction As Boolean)
-        Dim locations As String() = GetType(frmUpdater).GetField("arrDontAllowDownload", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Static).GetValue(Nothing)
+        Dim locations As String() = GetType(frmUpdater).GetField("arrUpdateLocations", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Static).GetValue(Nothing)
         Dim previousLocation As String = locations(0)
         Dim previousContext As System.Threading.SynchronizationContext = System.Threading.SynchronizationContext.Current
         Dim completedOn As Integer = -1
