@@ -10,7 +10,7 @@ Friend Module NativeMethods
     ''' Screen point in pixels, laid out as the native POINT structure (two 32-bit fields, X first).
     ''' </summary>
     <System.Runtime.InteropServices.StructLayout(System.Runtime.InteropServices.LayoutKind.Sequential)>
-    Public Structure CoolbarState
+    Public Structure NativePoint
         Public X As Integer
         Public Y As Integer
     End Structure
@@ -31,7 +31,7 @@ Friend Module NativeMethods
     ''' The point is passed by value, as the native function takes it.
     ''' </summary>
     <System.Runtime.InteropServices.DllImport("user32.dll", EntryPoint:="WindowFromPoint")>
-    Friend Function WindowFromPoint(ByVal point As CoolbarState) As IntPtr
+    Friend Function WindowFromPoint(ByVal point As NativePoint) As IntPtr
     End Function
 
     ''' <summary>

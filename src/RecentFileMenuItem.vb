@@ -6,7 +6,7 @@ Partial Public NotInheritable Class RecentFileMenuItem
     Private p_startcheck As Boolean = False
     Private p_morecheck As Boolean = False
     Private p_ItemText As String
-    Private p_NodeName As String
+    Private p_Path As String
 
 #End Region
 
@@ -40,15 +40,15 @@ Partial Public NotInheritable Class RecentFileMenuItem
     ''' The path the item stands for.
     ''' </summary>
     Private Sub f_Path_Item(ByVal value As String)
-        p_NodeName = value
+        p_Path = value
     End Sub
 
     Private Function f_Path_Item() As String
-        Return p_NodeName
+        Return p_Path
     End Function
 
     Public Function GetFullPath() As String
-        Return p_NodeName
+        Return p_Path
     End Function
 
     ''' <summary>

@@ -56,9 +56,9 @@ Imports System.ComponentModel
             ' A failure here covers both an unparsable value and an unresolvable type.
             Return TypeDescriptor.GetConverter(Me.GetValueType()).ConvertFromString(Me._ValueString)
         Catch ex As Exception
-            Dim string1 As String
-            string1 = StringTable.GetString(-2071410176)
-            MsgBox(string1 + ex.Message, MsgBoxStyle.Critical, Name)
+            Dim message As String
+            message = StringTable.GetString(-2071410176)
+            MsgBox(message + ex.Message, MsgBoxStyle.Critical, Name)
             ' The bad value is overwritten so it is not tried again, and the reset is kept if
             ' the setting is saved later.
             _ValueString = _DefaultValueString
@@ -100,9 +100,9 @@ Imports System.ComponentModel
         Try
             Return TypeDescriptor.GetConverter(Me.GetValueType()).ConvertFromString(Me._DefaultValueString)
         Catch ex As Exception
-            Dim string1 As String
-            string1 = StringTable.GetString(-2071410176)
-            MsgBox(string1 + ex.Message, MsgBoxStyle.Critical, Name)
+            Dim message As String
+            message = StringTable.GetString(-2071410176)
+            MsgBox(message + ex.Message, MsgBoxStyle.Critical, Name)
             ' On failure the caller gets a String, not the setting's type.
             Return String.Empty
         End Try
@@ -116,9 +116,9 @@ Imports System.ComponentModel
     Public Sub SetDefaultValue(ByVal value As Object)
         Dim twc As ComponentModel.TypeConverter
         twc = TypeDescriptor.GetConverter(value.GetType())
-        Dim m2 As String
-        m2 = value.GetType.AssemblyQualifiedName
-        If m2 <> GetValueType().AssemblyQualifiedName Then
+        Dim typeName As String
+        typeName = value.GetType.AssemblyQualifiedName
+        If typeName <> GetValueType().AssemblyQualifiedName Then
         End If
 
         If twc.CanConvertFrom(GetType(String)) Then

@@ -202,12 +202,12 @@ Public NotInheritable Class SettingsStore
         If Contains(strName) Then Return False
 
         Try
-            Dim checkPred As Boolean
+            Dim cannotConvert As Boolean
             Dim tc As TypeConverter
             tc = TypeDescriptor.GetConverter(value.GetType())
             ' Only types whose TypeConverter can convert from String are accepted.
-            checkPred = Not tc.CanConvertFrom(GetType(String))
-            If checkPred Then Throw New Exception("Checking Creating Settings Type - No Conversion Path Exists" & vbCrLf & value.GetType().ToString())
+            cannotConvert = Not tc.CanConvertFrom(GetType(String))
+            If cannotConvert Then Throw New Exception("Checking Creating Settings Type - No Conversion Path Exists" & vbCrLf & value.GetType().ToString())
             _settings.Add(New XmlSetting(strName, value))
             AppSettings.Log("Creating Settings Path - " & strName & " as type " & value.ToString(), True, AppSettings.LogLevel.Info)
             _modified = True

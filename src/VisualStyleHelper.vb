@@ -11,9 +11,9 @@ Friend Module VisualStyleHelper
 
     Friend Function IsVisualStyleSupported() As Boolean 'Supports XP styles/themes.
         Dim dvi As DllVersionInfo
-        Dim vrs As OperatingSystem = OSVersion
+        Dim os As OperatingSystem = OSVersion
         ' And binds tighter than Or: NT 5.1 or later passes, 5.0 fails, 6.x passes.
-        If vrs.Platform = PlatformID.Win32NT AndAlso (vrs.Version.Major = 5 And vrs.Version.Minor >= 1 Or vrs.Version.Major > 5) Then
+        If os.Platform = PlatformID.Win32NT AndAlso (os.Version.Major = 5 And os.Version.Minor >= 1 Or os.Version.Major > 5) Then
             Dim strDLLPath = StringTable.GetString(-2071410261)
             ' The library must load and export the named entry before the theme functions are
             ' called.
@@ -58,8 +58,8 @@ Friend Module VisualStyleHelper
     ''' </summary>
     Friend Function IsVisualStyleEnabled() As Boolean
         Dim dvi As DllVersionInfo
-        Dim vrs As OperatingSystem = OSVersion
-        If vrs.Platform = PlatformID.Win32NT AndAlso (vrs.Version.Major = 5 And vrs.Version.Minor >= 1 Or vrs.Version.Major > 5) Then
+        Dim os As OperatingSystem = OSVersion
+        If os.Platform = PlatformID.Win32NT AndAlso (os.Version.Major = 5 And os.Version.Minor >= 1 Or os.Version.Major > 5) Then
             dvi.Size = Len(dvi)
             If DllGetVersion(dvi) = 0 Then
                 If dvi.MajorVersion > 5 AndAlso IsThemeActive() = True AndAlso IsAppThemed() = True Then

@@ -9,7 +9,7 @@ Partial Public Class frmMain
 
 #Region " Alignment & Side Menu checkboxes "
 
-    Private Sub SyncToolbarSelection(ByVal sender As Object, ByVal e As EventArgs) Handles chkAlwaysVisibleLeft.CheckedChanged, chkAlwaysVisibleTop.CheckedChanged, chkAlwaysVisibleRight.CheckedChanged, chkAlwaysVisibleBottom.CheckedChanged
+    Private Sub ApplyAlwaysVisibleOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkAlwaysVisibleLeft.CheckedChanged, chkAlwaysVisibleTop.CheckedChanged, chkAlwaysVisibleRight.CheckedChanged, chkAlwaysVisibleBottom.CheckedChanged
         Try
             Cursor = Cursors.WaitCursor
 
@@ -23,8 +23,8 @@ Partial Public Class frmMain
 
                 ' Indexing (0) throws if no control with this name exists; the Catch below reports
                 ' that.
-                Dim toolbarCheckBox As CheckBox = DirectCast(Controls.Find(StringTable.GetString(-2071420261) & toolbar._dockPosition.ToString(), True)(0), CheckBox)
-                toolbarCheckBox.Enabled = checkBox.Checked
+                Dim topmostCheckBox As CheckBox = DirectCast(Controls.Find(StringTable.GetString(-2071420261) & toolbar._dockPosition.ToString(), True)(0), CheckBox)
+                topmostCheckBox.Enabled = checkBox.Checked
                 If checkBox.Checked Then
                     ' The stored value is one string of dock position names joined without
                     ' separators, so membership is a substring test. Checking appends the name
@@ -54,7 +54,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SyncToolbarSelectionByEnd(ByVal sender As Object, ByVal e As EventArgs) Handles chkTopmostLeft.CheckedChanged, chkTopmostTop.CheckedChanged, chkTopmostRight.CheckedChanged, chkTopmostBottom.CheckedChanged
+    Private Sub ApplyTopmostOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkTopmostLeft.CheckedChanged, chkTopmostTop.CheckedChanged, chkTopmostRight.CheckedChanged, chkTopmostBottom.CheckedChanged
         Try
             Cursor = Cursors.WaitCursor
 
@@ -64,7 +64,7 @@ Partial Public Class frmMain
             For Each toolbar As Coolbar In Coolbars
                 If Not checkBox.Name.EndsWith(toolbar._dockPosition.ToString()) Then Continue For
 
-                Dim toolbarCheckBox As CheckBox = DirectCast(Controls.Find(StringTable.GetString(-2071420261) & toolbar._dockPosition.ToString(), True)(0), CheckBox)
+                Dim topmostCheckBox As CheckBox = DirectCast(Controls.Find(StringTable.GetString(-2071420261) & toolbar._dockPosition.ToString(), True)(0), CheckBox)
                 If checkBox.Checked Then
                     If Not savedValue.Contains(toolbar._dockPosition.ToString()) Then savedValue += toolbar._dockPosition.ToString()
                 Else
@@ -92,15 +92,15 @@ Partial Public Class frmMain
 
 #Region " Unsorted "
 
-    Private Sub SaveOptionOne(ByVal sender As Object, ByVal e As EventArgs) Handles chkProtectTopLeft.CheckedChanged
+    Private Sub SaveProtectTopLeftOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkProtectTopLeft.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413946), chkProtectTopLeft.Checked)
     End Sub
 
-    Private Sub SaveOptionTwo(ByVal sender As Object, ByVal e As EventArgs) Handles chkProtectTopRight.CheckedChanged
+    Private Sub SaveProtectTopRightOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkProtectTopRight.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413925), chkProtectTopRight.Checked)
     End Sub
 
-    Private Sub SaveOptionThree(ByVal sender As Object, ByVal e As EventArgs) Handles chkAlwaysAccessible.CheckedChanged
+    Private Sub SaveAlwaysAccessibleOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkAlwaysAccessible.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414358), chkAlwaysAccessible.Checked)
     End Sub
 
@@ -153,11 +153,11 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SaveOptionFour(ByVal sender As Object, ByVal e As EventArgs) Handles chkFolderParsingMenu.CheckedChanged
+    Private Sub SaveFolderParsingMenuOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkFolderParsingMenu.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414437), chkFolderParsingMenu.Checked)
     End Sub
 
-    Private Sub SaveOptionAndReset(ByVal sender As Object, ByVal e As EventArgs) Handles chkStartWithWindows.CheckedChanged
+    Private Sub SaveStartWithWindowsOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkStartWithWindows.CheckedChanged
         Cursor = Cursors.WaitCursor
 
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414677), chkStartWithWindows.Checked)
@@ -166,11 +166,11 @@ Partial Public Class frmMain
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub SaveOptionFive(ByVal sender As Object, ByVal e As EventArgs) Handles chkStartHidden.CheckedChanged
+    Private Sub SaveStartHiddenOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkStartHidden.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414780), chkStartHidden.Checked)
     End Sub
 
-    Private Sub SaveOptionSix(ByVal sender As Object, ByVal e As EventArgs) Handles chkUpdates.CheckedChanged
+    Private Sub SaveUpdateCheckOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkUpdates.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414766), chkUpdates.Checked)
     End Sub
 
@@ -178,19 +178,19 @@ Partial Public Class frmMain
         My.Forms.frmUpdater.CheckUpdates(True, False)
     End Sub
 
-    Private Sub ResetStoredPath(ByVal sender As Object, ByVal e As EventArgs) Handles lblClearIgnoredVersions.Click
+    Private Sub ClearIgnoredVersions(ByVal sender As Object, ByVal e As EventArgs) Handles lblClearIgnoredVersions.Click
         Try
             Cursor = Cursors.WaitCursor
 
-            Dim resetDefaultValues As Boolean = False
+            Dim clearConfirmed As Boolean = False
             ' With nothing stored, only an information message is shown and nothing is reset.
             If My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)) = String.Empty Then
                 MsgBox(StringTable.GetString(-2071403942), MsgBoxStyle.Information)
             Else
-                resetDefaultValues = MsgBox(StringTable.GetString(-2071404031) & My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)), MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes
+                clearConfirmed = MsgBox(StringTable.GetString(-2071404031) & My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414740)), MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes
             End If
 
-            If resetDefaultValues Then
+            If clearConfirmed Then
                 My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414740), String.Empty)
                 ' Unlike the other handlers, this one writes the store out at once.
                 My.Application.SettingsStore.Save(String.Empty)
@@ -206,14 +206,14 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SaveActiveOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkShowTooltips.CheckedChanged
+    Private Sub SaveShowTooltipsOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkShowTooltips.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414306), chkShowTooltips.Checked)
 
         ' The hint tooltip is active only while this option is checked.
         Me.tipInfo.Active = chkShowTooltips.Checked
     End Sub
 
-    Private Sub SaveVisibleOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkShowTrayIcon.CheckedChanged
+    Private Sub SaveShowTrayIconOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkShowTrayIcon.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414335), chkShowTrayIcon.Checked)
 
         Me.TrayIcon.Visible = chkShowTrayIcon.Checked
@@ -237,14 +237,14 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SaveAndApplyFlagOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkReducePhysicalRam.CheckedChanged
+    Private Sub SaveReducePhysicalRamOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkReducePhysicalRam.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414377), chkReducePhysicalRam.Checked)
 
         AppSettings.IsCompact = chkReducePhysicalRam.Checked
         If AppSettings.IsCompact Then AppSettings.ApplyCompact()
     End Sub
 
-    Private Sub UpdateMemoryTooltip(ByVal sender As Object, ByVal e As EventArgs) Handles numLogSize.ValueChanged
+    Private Sub ApplyLogSizeLimit(ByVal sender As Object, ByVal e As EventArgs) Handles numLogSize.ValueChanged
         ' The limit is shown in three scales. For example, 2097152 shows as 2097152, 2048 and 2.
         Dim tip As String = Format(numLogSize.Value, StringTable.GetString(-2071403696)) & _
             StringTable.GetString(-2071403666) & _
@@ -269,14 +269,14 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SaveFlagOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkLogInfo.CheckedChanged
+    Private Sub SaveLogInfoOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkLogInfo.CheckedChanged
         If AppSettings.IsStartingUp Then Return
 
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414413), chkLogInfo.Checked)
         AppSettings.LogInfoEntries = chkLogInfo.Checked
     End Sub
 
-    Private Sub SaveCompactOption(ByVal sender As Object, ByVal e As EventArgs) Handles radLogDate.CheckedChanged, radLogClear.CheckedChanged
+    Private Sub SaveLogOverflowOption(ByVal sender As Object, ByVal e As EventArgs) Handles radLogDate.CheckedChanged, radLogClear.CheckedChanged
         ' Also skipped while AppSettings.IsRestoringDefaults is True.
         If AppSettings.IsStartingUp OrElse AppSettings.IsRestoringDefaults Then Return
 
@@ -286,7 +286,7 @@ Partial Public Class frmMain
         AppSettings.RollLogByDate = radLogDate.Checked
     End Sub
 
-    Private Sub ToggleDependentControls(ByVal sender As Object, ByVal e As EventArgs) Handles chkFadeToolbars.CheckedChanged
+    Private Sub ApplyFadeToolbarsOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkFadeToolbars.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413679), chkFadeToolbars.Checked)
 
         ' The dependent groups and the fade checkbox are usable only while this option is checked.
@@ -296,11 +296,11 @@ Partial Public Class frmMain
         FadeDialogCheckBox.Enabled = chkFadeToolbars.Checked
     End Sub
 
-    Private Sub SaveEnabledOption(ByVal sender As Object, ByVal e As EventArgs) Handles FadeDialogCheckBox.CheckedChanged
+    Private Sub SaveFadeDialogOption(ByVal sender As Object, ByVal e As EventArgs) Handles FadeDialogCheckBox.CheckedChanged
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413651), FadeDialogCheckBox.Checked)
     End Sub
 
-    Private Sub ApplyToolbarTimerInterval(ByVal sender As Object, ByVal e As EventArgs) Handles numFadeInTimer.ValueChanged
+    Private Sub ApplyFadeInTimerInterval(ByVal sender As Object, ByVal e As EventArgs) Handles numFadeInTimer.ValueChanged
         If AppSettings.IsStartingUp Then Return
 
         Try
@@ -317,7 +317,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ApplyToolbarAnimationInterval(ByVal sender As Object, ByVal e As EventArgs) Handles numFadeOutTimer.ValueChanged
+    Private Sub ApplyFadeOutTimerInterval(ByVal sender As Object, ByVal e As EventArgs) Handles numFadeOutTimer.ValueChanged
         If AppSettings.IsStartingUp Then Return
 
         Try
@@ -336,17 +336,17 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SetPrimaryOpacity(ByVal sender As Object, ByVal e As EventArgs) Handles tbFadeInInterval.Scroll
+    Private Sub ApplyFadeInAmount(ByVal sender As Object, ByVal e As EventArgs) Handles tbFadeInInterval.Scroll
         ' The slider works in permille. For example, 500 gives 0.5, shown as 50.
         AppSettings.FadeInAmount = tbFadeInInterval.Value / 1000
-        FadeStep = AppSettings.FadeInAmount
+        _fadeInAmount = AppSettings.FadeInAmount
         lblFadeInInterval.Text = CStr(AppSettings.FadeInAmount * 100) & StringTable.GetString(-2071403372)
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413742), AppSettings.FadeInAmount)
     End Sub
 
-    Private Sub SetSecondaryOpacity(ByVal sender As Object, ByVal e As EventArgs) Handles tbFadeOutInterval.Scroll
+    Private Sub ApplyFadeOutAmount(ByVal sender As Object, ByVal e As EventArgs) Handles tbFadeOutInterval.Scroll
         AppSettings.FadeOutAmount = tbFadeOutInterval.Value / 1000
-        SecondaryOpacity = AppSettings.FadeOutAmount
+        _fadeOutAmount = AppSettings.FadeOutAmount
         lblFadeOutInterval.Text = CStr(AppSettings.FadeOutAmount * 100) & StringTable.GetString(-2071403372)
         My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413299), AppSettings.FadeOutAmount)
     End Sub

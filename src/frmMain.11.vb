@@ -4,7 +4,7 @@ Partial Public Class frmMain
 
 #Region "For TransColor..."
 
-    Private Sub ApplyCheckedState(ByVal sender As Object, ByVal e As EventArgs) Handles chkPreviewCoolbars.CheckedChanged
+    Private Sub ApplyPreviewCoolbarsOption(ByVal sender As Object, ByVal e As EventArgs) Handles chkPreviewCoolbars.CheckedChanged
         For Each bar In Coolbars
             ' This flag follows the checkbox on every bar, whether or not the bar is shown below.
             bar._isPreviewing = chkPreviewCoolbars.Checked
@@ -18,7 +18,7 @@ Partial Public Class frmMain
         Next
     End Sub
 
-    Private Sub DisableAndFadeOut(ByVal sender As Object, ByVal e As EventArgs) Handles btnHide.Click
+    Private Sub HideSettingsWindow(ByVal sender As Object, ByVal e As EventArgs) Handles btnHide.Click
         Me.chkPreviewCoolbars.Checked = False
         ' Pending store changes are saved only when something changed, and before the window fades
         ' out.
@@ -36,26 +36,26 @@ Partial Public Class frmMain
     
     '---- For Texts
 
-    Private Sub UpdateStatusText()
+    Private Sub UpdateDisplayInfoLabels()
         Me.lblPrimaryDisplay.Text = "alarm set for " & AppSettings.PrimaryDisplayNumber
         ' One is added to ExtraDisplayCount before display, so 0 shows as "to be completed in 1".
         Me.lblDisplayCount.Text = "to be completed in " & (AppSettings.ExtraDisplayCount + 1)
     End Sub
 
     Private Sub RefreshWindowInfo(ByVal sender As Object, ByVal e As EventArgs) Handles tmrGetCursorPos.Tick
-        ' Static locals keep their values between polls, so one CoolbarState is reused instead of
+        ' Static locals keep their values between polls, so one NativePoint is reused instead of
         ' being created on each call.
-        Static CursorPoint As NativeMethods.CoolbarState = New NativeMethods.CoolbarState()
-        Static ForegroundWindowHandle As String
+        Static CursorPoint As NativeMethods.NativePoint = New NativeMethods.NativePoint()
+        Static activeWindowText As String
         Static WindowUnderCursor As String
         CursorPoint.X = Windows.Forms.Cursor.Position.X
         CursorPoint.Y = Windows.Forms.Cursor.Position.Y
-        ForegroundWindowHandle = "Cursor Winow: " & Hex(NativeMethods.GetForegroundWindow().ToInt32())
+        activeWindowText = "Cursor Winow: " & Hex(NativeMethods.GetForegroundWindow().ToInt32())
         WindowUnderCursor = "Relative to Screen Control: " & Hex(NativeMethods.WindowFromPoint(CursorPoint).ToInt32())
         ' Labels are assigned only when the text differs, so an unchanged label is left alone on
         ' each poll.
-        If ForegroundWindowHandle <> lblActiveWin.Text Then
-            lblActiveWin.Text = ForegroundWindowHandle
+        If activeWindowText <> lblActiveWin.Text Then
+            lblActiveWin.Text = activeWindowText
         End If
         If WindowUnderCursor <> lblCursorWin.Text Then
             lblCursorWin.Text = WindowUnderCursor
@@ -63,11 +63,11 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub StopPollTimer(ByVal sender As Object, ByVal e As EventArgs) Handles tmrDoubleClick.Tick
+    Private Sub StopDoubleClickTimer(ByVal sender As Object, ByVal e As EventArgs) Handles tmrDoubleClick.Tick
         Me.tmrDoubleClick.Enabled = False
     End Sub
 
-    Private Sub DisableAndRunSafely(ByVal sender As Object, ByVal e As EventArgs) Handles tmrDisplayChanged.Tick
+    Private Sub HideBarsAfterDisplayChange(ByVal sender As Object, ByVal e As EventArgs) Handles tmrDisplayChanged.Tick
         ' The timer is stopped before hiding, so no further tick runs. Any error from hiding the
         ' bars is ignored.
         Me.tmrDisplayChanged.Enabled = False
@@ -87,7 +87,7 @@ Partial Public Class frmMain
         Next
     End Sub
 
-    Friend Sub ApplyUpDownIntervals(ByVal sender As Object, ByVal e As EventArgs) Handles numShowDelayLeft.ValueChanged, numShowDelayTop.ValueChanged, numShowDelayRight.ValueChanged, numShowDelayBottom.ValueChanged
+    Friend Sub ApplyShowDelay(ByVal sender As Object, ByVal e As EventArgs) Handles numShowDelayLeft.ValueChanged, numShowDelayTop.ValueChanged, numShowDelayRight.ValueChanged, numShowDelayBottom.ValueChanged
         ' While either setting is on, changes to the numerics are neither stored nor applied.
         If Not (AppSettings.IsStartingUp OrElse AppSettings.IsWindowLoading) Then
             Try
@@ -122,7 +122,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Friend Sub ApplyUpDownIntervalsAlt(ByVal sender As Object, ByVal e As EventArgs) Handles numHideDelayLeft.ValueChanged, numHideDelayTop.ValueChanged, numHideDelayRight.ValueChanged, numHideDelayBottom.ValueChanged
+    Friend Sub ApplyHideDelay(ByVal sender As Object, ByVal e As EventArgs) Handles numHideDelayLeft.ValueChanged, numHideDelayTop.ValueChanged, numHideDelayRight.ValueChanged, numHideDelayBottom.ValueChanged
         If Not (AppSettings.IsStartingUp OrElse AppSettings.IsWindowLoading) Then
             Try
                 For Each bar In Coolbars
@@ -147,7 +147,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ApplyUpDownEnabled(ByVal sender As Object, ByVal e As EventArgs) Handles numButtonWidthLeft.ValueChanged, numButtonWidthTop.ValueChanged, numButtonWidthRight.ValueChanged, numButtonWidthBottom.ValueChanged
+    Private Sub ApplyButtonWidth(ByVal sender As Object, ByVal e As EventArgs) Handles numButtonWidthLeft.ValueChanged, numButtonWidthTop.ValueChanged, numButtonWidthRight.ValueChanged, numButtonWidthBottom.ValueChanged
         If Not (AppSettings.IsStartingUp OrElse AppSettings.IsWindowLoading) Then
             Try
                 Me.Cursor = Windows.Forms.Cursors.WaitCursor
@@ -177,7 +177,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ApplyUpDownIndexValues(ByVal sender As Object, ByVal e As EventArgs) Handles numPointerDistanceLeft.ValueChanged, numPointerDistanceTop.ValueChanged, numPointerDistanceRight.ValueChanged, numPointerDistanceBottom.ValueChanged
+    Private Sub ApplyPointerDistance(ByVal sender As Object, ByVal e As EventArgs) Handles numPointerDistanceLeft.ValueChanged, numPointerDistanceTop.ValueChanged, numPointerDistanceRight.ValueChanged, numPointerDistanceBottom.ValueChanged
         If Not (AppSettings.IsStartingUp OrElse AppSettings.IsWindowLoading) Then
             Try
                 For Each bar In Coolbars
@@ -202,7 +202,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub PromptForGroupOne(ByVal sender As Object, ByVal e As EventArgs) Handles lblShowDelay.Click
+    Private Sub SetAllShowDelays(ByVal sender As Object, ByVal e As EventArgs) Handles lblShowDelay.Click
         Do
             Try
                 Dim input As String = InputBox("Enter a number value that denotes the number of" + vbNewLine + "counts to set all the alarm count intervals." + vbNewLine + vbNewLine + "Values between 900 - 10000 are recommended.", "Counting Intervals Will Be Set To...", 0)
@@ -233,7 +233,7 @@ Partial Public Class frmMain
         Loop
     End Sub
 
-    Private Sub PromptForGroupTwo(ByVal sender As Object, ByVal e As EventArgs) Handles lblHideDelay.Click
+    Private Sub SetAllHideDelays(ByVal sender As Object, ByVal e As EventArgs) Handles lblHideDelay.Click
         Do
             Try
                 Dim input As String = InputBox("Enter a number value that denotes the number of" + vbNewLine + "counts to set all the alarm sound counts to repeat." + vbNewLine + vbNewLine + "Default value of 3 is recommended.", "Sound Counting Intervals Will Be Set To...", 0)
@@ -257,7 +257,7 @@ Partial Public Class frmMain
         Loop
     End Sub
 
-    Private Sub PromptForGroupThree(ByVal sender As Object, ByVal e As EventArgs) Handles lblButtonWidth.Click
+    Private Sub SetAllButtonWidths(ByVal sender As Object, ByVal e As EventArgs) Handles lblButtonWidth.Click
         Do
             Try
                 Me.Cursor = Windows.Forms.Cursors.WaitCursor
@@ -285,7 +285,7 @@ Partial Public Class frmMain
         Loop
     End Sub
 
-    Private Sub PromptForGroupFour(ByVal sender As Object, ByVal e As EventArgs) Handles lblPointerDistance.Click
+    Private Sub SetAllPointerDistances(ByVal sender As Object, ByVal e As EventArgs) Handles lblPointerDistance.Click
         Do
             Try
                 Me.Cursor = Windows.Forms.Cursors.WaitCursor
@@ -319,7 +319,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub SaveComboSelection0(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar1.SelectedIndexChanged
+    Private Sub ApplyDisplayFirstBar(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar1.SelectedIndexChanged
         ' While this setting is on, a combo change is neither saved nor applied.
         If AppSettings.IsFillingScreenList Then Return
         ' Each combo box writes to a fixed bar index (0 to 3), so Coolbars must hold at least four
@@ -327,17 +327,17 @@ Partial Public Class frmMain
         Me.Coolbars(0)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar1.SelectedIndex)
         Coolbars(0).RefreshCoolbar(False)
     End Sub
-    Private Sub SaveComboSelection1(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar2.SelectedIndexChanged
+    Private Sub ApplyDisplaySecondBar(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar2.SelectedIndexChanged
         If AppSettings.IsFillingScreenList Then Return
         Me.Coolbars(1)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar2.SelectedIndex)
         Coolbars(1).RefreshCoolbar(False)
     End Sub
-    Private Sub SaveComboSelection2(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar3.SelectedIndexChanged
+    Private Sub ApplyDisplayThirdBar(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar3.SelectedIndexChanged
         If AppSettings.IsFillingScreenList Then Return
         Me.Coolbars(2)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar3.SelectedIndex)
         Coolbars(2).RefreshCoolbar(False)
     End Sub
-    Private Sub SaveComboSelection3(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar4.SelectedIndexChanged
+    Private Sub ApplyDisplayFourthBar(ByVal sender As Object, ByVal e As EventArgs) Handles cmbDisplayCoolbar4.SelectedIndexChanged
         If AppSettings.IsFillingScreenList Then Return
         Me.Coolbars(3)._settings.SetValue(StringTable.GetString(-2071418312), Me.cmbDisplayCoolbar4.SelectedIndex)
         Coolbars(3).RefreshCoolbar(False)
@@ -360,7 +360,7 @@ Partial Public Class frmMain
             End If
             ' The fade step is read again from the store each time a fade starts, so a changed
             ' setting takes effect on the next fade.
-            FadeStep = CDbl(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413742)))
+            _fadeInAmount = CDbl(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413742)))
             FadeInTimer.Enabled = True
         Else
             If FadeInTimer.Enabled Then
@@ -387,7 +387,7 @@ Partial Public Class frmMain
                 FadeInTimer.Enabled = False
             End If
             ' Read again on each fade, as FadeIn reads its step.
-            SecondaryOpacity = CDbl(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413299)))
+            _fadeOutAmount = CDbl(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413299)))
             FadeOutTimer.Enabled = True
         Else
             Me.Hide()
@@ -396,21 +396,21 @@ Partial Public Class frmMain
 
     Private Sub FadeInStep(ByVal sender As Object, ByVal e As EventArgs) Handles FadeInTimer.Tick
         ' Stops at 0.9999, which FadeIn counts as fully shown.
-        If Me.Opacity + FadeStep >= 0.9999 Then
+        If Me.Opacity + _fadeInAmount >= 0.9999 Then
             Opacity = 0.9999
             FadeInTimer.Enabled = False
         Else
-            Opacity = Me.Opacity + FadeStep
+            Opacity = Me.Opacity + _fadeInAmount
         End If
     End Sub
 
     Private Sub FadeOutStep(ByVal sender As Object, ByVal e As EventArgs) Handles FadeOutTimer.Tick
-        If Me.Opacity - SecondaryOpacity <= 0 Then
+        If Me.Opacity - _fadeOutAmount <= 0 Then
             FadeOutTimer.Enabled = False
             Opacity = 0
             Me.Hide()
         Else
-            Opacity = Me.Opacity - SecondaryOpacity
+            Opacity = Me.Opacity - _fadeOutAmount
         End If
     End Sub
 

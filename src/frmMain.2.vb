@@ -34,7 +34,7 @@ Partial Public Class frmMain
         'forces the screen to reload our bounds
         Me.ResetCoolbars()
         If AppSettings.DebugMode Then
-            Me.UpdateStatusText()
+            Me.UpdateDisplayInfoLabels()
         End If
         ' Restarted after the bars are reset, whatever DebugMode is.
         tmrDisplayChanged().Enabled = True
@@ -45,7 +45,7 @@ Partial Public Class frmMain
     ''' Upper bound 3, so this holds four bars, indices 0 through 3.
     ''' </summary>
     Friend Coolbars(3) As Coolbar
-    Private FadeStep As Double = 0.025
-    Private SecondaryOpacity As Double = 0.025
+    Private _fadeInAmount As Double = 0.025
+    Private _fadeOutAmount As Double = 0.025
 #End Region
 End Class

@@ -192,7 +192,7 @@ Partial Public Class frmMain
                 Next
                 txtExecutablePath.Text = Application.ExecutablePath + GetString(-2071398442) + arguments.TrimEnd
                 tmrGetCursorPos.Enabled = True
-                UpdateStatusText()
+                UpdateDisplayInfoLabels()
                 gbLog.Visible = True
                 mnuRefreshCoolbars.Visible = True
             End If
@@ -257,7 +257,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ToggleVisibility(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+    Private Sub HideIfStartingHidden(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
         ' A Static local keeps its value between calls, so this block runs on the first Shown
         ' event only.
         Static firstShow As Boolean = True
@@ -284,9 +284,9 @@ Partial Public Class frmMain
         If msg = WM_SYSCOMMAND Then
             Const SC_MINIMIZE As Integer = 61472
             ' A minimize request is handled here and never reaches MyBase.WndProc, so the window
-            ' fades out through DisableAndFadeOut instead of being minimized by Windows.
+            ' fades out through HideSettingsWindow instead of being minimized by Windows.
             If m.WParam = New IntPtr(SC_MINIMIZE) Then
-                DisableAndFadeOut(Me, Nothing)
+                HideSettingsWindow(Me, Nothing)
                 Return
             End If
         End If

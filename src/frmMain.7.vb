@@ -40,20 +40,20 @@ Partial Public Class frmMain
 
                 With Me.Coolbars(n)
 
-                    Dim specVersionCuPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName, Me.Coolbars(n).Name & StringTable.GetString(-2071414682))
-                    Dim exeVersionCuFilepath As String = IO.Path.Combine(My.Application.Info.DirectoryPath, Me.Coolbars(n).Name & StringTable.GetString(-2071414682))
+                    Dim profileSettingsPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName, Me.Coolbars(n).Name & StringTable.GetString(-2071414682))
+                    Dim programSettingsPath As String = IO.Path.Combine(My.Application.Info.DirectoryPath, Me.Coolbars(n).Name & StringTable.GetString(-2071414682))
 
                     ' UseProfileFolder forces the profile path and UseProgramFolder forces the program
                     ' folder. Otherwise the program-folder file is used only if it already exists.
                     If AppSettings.UseProfileFolder Then
-                        ._settings = New SettingsStore(specVersionCuPath)
+                        ._settings = New SettingsStore(profileSettingsPath)
                     ElseIf AppSettings.UseProgramFolder Then
-                        ._settings = New SettingsStore(exeVersionCuFilepath)
+                        ._settings = New SettingsStore(programSettingsPath)
                     Else
-                        If System.IO.File.Exists(exeVersionCuFilepath) Then
-                            ._settings = New SettingsStore(exeVersionCuFilepath)
+                        If System.IO.File.Exists(programSettingsPath) Then
+                            ._settings = New SettingsStore(programSettingsPath)
                         Else
-                            ._settings = New SettingsStore(specVersionCuPath)
+                            ._settings = New SettingsStore(profileSettingsPath)
                         End If
                     End If
 
@@ -79,9 +79,9 @@ Partial Public Class frmMain
                         ' free edge is chosen. If bars 1 and 2 took 0 and 1, a clashing bar 3 gets
                         ' 3. Any failure here keeps the stored value.
                         If UsedDockPositions.Contains(CType(._settings.GetValue(StringTable.GetString(-2071420382)), Coolbar.DockPosition)) Then
-                            For q As Integer = 0 To 3
-                                If Not UsedDockPositions.Contains(CType(q, Coolbar.DockPosition)) Then
-                                    ._settings.SetValue(StringTable.GetString(-2071420382), CType(q, Coolbar.DockPosition))
+                            For freePosition As Integer = 0 To 3
+                                If Not UsedDockPositions.Contains(CType(freePosition, Coolbar.DockPosition)) Then
+                                    ._settings.SetValue(StringTable.GetString(-2071420382), CType(freePosition, Coolbar.DockPosition))
                                 End If
                             Next
                         End If
@@ -143,9 +143,9 @@ Partial Public Class frmMain
                     End Try
 
                     Try
-                        Dim delayValue As Integer = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413551)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
+                        Dim showDelay As Integer = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413551)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
                         ' Values below 1 become 1. For example, 0 or -5 gives an interval of 1.
-                        ._showDelayTimer.Interval = CInt(IIf(delayValue > 0, delayValue, 1))
+                        ._showDelayTimer.Interval = CInt(IIf(showDelay > 0, showDelay, 1))
                     Catch ex As Exception
                         Dim MsgStr As String = StringTable.GetString(-2071402255) & Me.Coolbars(n).Name & StringTable.GetString(-2071412790) & Me.Coolbars(n)._dockPosition.ToString() & StringTable.GetString(-2071402261) & ex.Message
                         AppSettings.Log(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
@@ -154,8 +154,8 @@ Partial Public Class frmMain
                     End Try
 
                     Try
-                        Dim rateValue As Integer = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413517)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
-                        ._hideDelayTimer.Interval = CInt(IIf(rateValue > 0, rateValue, 1))
+                        Dim hideDelay As Integer = CInt(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413517)).ToString().Split(StringTable.GetString(-2071420360).ToCharArray(), StringSplitOptions.RemoveEmptyEntries)(._dockPosition))
+                        ._hideDelayTimer.Interval = CInt(IIf(hideDelay > 0, hideDelay, 1))
                     Catch ex As Exception
                         Dim MsgStr As String = StringTable.GetString(-2071402326) & Me.Coolbars(n).Name & StringTable.GetString(-2071412790) & Me.Coolbars(n)._dockPosition.ToString() & StringTable.GetString(-2071402261) & ex.Message
                         AppSettings.Log(MsgStr & StringTable.GetString(-2071413321) & ex.ToString(), True, AppSettings.LogLevel.Err)
@@ -198,33 +198,33 @@ Partial Public Class frmMain
 
                     ' Find(...)(0) throws if no control with this name exists, which aborts the
                     ' load through the outer Catch.
-                    Dim MiniSettingsButton As Button = CType(Me.Controls.Find(StringTable.GetString(-2071418021) & .Name, True)(0), Button)
-                    MiniSettingsButton.BackColor = .GetFlowPanel().BackColor
+                    Dim colorButton As Button = CType(Me.Controls.Find(StringTable.GetString(-2071418021) & .Name, True)(0), Button)
+                    colorButton.BackColor = .GetFlowPanel().BackColor
 
-                    Dim DisplayCheckbox As CheckBox = CType(Me.Controls.Find(StringTable.GetString(-2071418037) & .Name, True)(0), CheckBox)
+                    Dim borderCheckBox As CheckBox = CType(Me.Controls.Find(StringTable.GetString(-2071418037) & .Name, True)(0), CheckBox)
 
                     Try
-                        DisplayCheckbox.Checked = CBool(._settings.GetValue(StringTable.GetString(-2071417573)))
+                        borderCheckBox.Checked = CBool(._settings.GetValue(StringTable.GetString(-2071417573)))
                     Catch
-                        DisplayCheckbox.Checked = True
+                        borderCheckBox.Checked = True
                     End Try
 
                     ' This runs after the settings and colours are applied and before the
                     ' shortcuts are loaded.
                     .RestoreControlStates()
 
-                    Dim specVersionCcPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName, Me.Coolbars(n).Name & StringTable.GetString(-2071402397))
-                    Dim exeVersionCcFilepath As String = IO.Path.Combine(My.Application.Info.DirectoryPath, Me.Coolbars(n).Name & StringTable.GetString(-2071402397))
+                    Dim profileShortcutsPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName, Me.Coolbars(n).Name & StringTable.GetString(-2071402397))
+                    Dim programShortcutsPath As String = IO.Path.Combine(My.Application.Info.DirectoryPath, Me.Coolbars(n).Name & StringTable.GetString(-2071402397))
 
                     If AppSettings.UseProfileFolder Then
-                        ._layout = New ShortcutStore(specVersionCcPath)
+                        ._layout = New ShortcutStore(profileShortcutsPath)
                     ElseIf AppSettings.UseProgramFolder Then
-                        ._layout = New ShortcutStore(exeVersionCcFilepath)
+                        ._layout = New ShortcutStore(programShortcutsPath)
                     Else
-                        If System.IO.File.Exists(exeVersionCcFilepath) Then
-                            ._layout = New ShortcutStore(exeVersionCcFilepath)
+                        If System.IO.File.Exists(programShortcutsPath) Then
+                            ._layout = New ShortcutStore(programShortcutsPath)
                         Else
-                            ._layout = New ShortcutStore(specVersionCcPath)
+                            ._layout = New ShortcutStore(profileShortcutsPath)
                         End If
                     End If
 
@@ -313,7 +313,7 @@ Partial Public Class frmMain
                 chkShowTrayIcon.Checked = CBool(.GetValue(StringTable.GetString(-2071414335)))
                 chkReducePhysicalRam.Checked = CBool(.GetValue(StringTable.GetString(-2071414377)))
                 chkFadeToolbars.Checked = CBool(.GetValue(StringTable.GetString(-2071413679)))
-                ToggleDependentControls(Me, Nothing)
+                ApplyFadeToolbarsOption(Me, Nothing)
                 FadeDialogCheckBox.Checked = CBool(.GetValue(StringTable.GetString(-2071413651)))
 
                 ' The interval handlers return while IsStartingUp is set, so the timers are
@@ -325,9 +325,9 @@ Partial Public Class frmMain
 
                 ' The slider handlers set the labels, the steps and AppSettings from the sliders.
                 SetSliderPermille(tbFadeInInterval, CDbl(.GetValue(StringTable.GetString(-2071413742))))
-                SetPrimaryOpacity(Me, Nothing)
+                ApplyFadeInAmount(Me, Nothing)
                 SetSliderPermille(tbFadeOutInterval, CDbl(.GetValue(StringTable.GetString(-2071413299))))
-                SetSecondaryOpacity(Me, Nothing)
+                ApplyFadeOutAmount(Me, Nothing)
                 SetSliderPercent(tbMaxOpacity, CDbl(.GetValue(StringTable.GetString(-2071413280))))
                 ApplyToolbarOpacity(Me, Nothing)
 
@@ -353,7 +353,7 @@ Partial Public Class frmMain
                     alwaysVisible.Checked = CStr(.GetValue(StringTable.GetString(-2071413767))).Contains(side)
                     Dim pinned As CheckBox = DirectCast(Controls.Find(StringTable.GetString(-2071420261) & side, True)(0), CheckBox)
                     pinned.Checked = CStr(.GetValue(StringTable.GetString(-2071413867))).Contains(side)
-                    ' As in SyncToolbarSelection, the topmost box is usable only while the edge
+                    ' As in ApplyAlwaysVisibleOption, the topmost box is usable only while the edge
                     ' stays visible.
                     pinned.Enabled = alwaysVisible.Checked
                     DirectCast(Controls.Find(StringTable.GetString(-2071423875) & side, True)(0), NumericUpDown).Value = CDec(showDelays(bar._dockPosition))

@@ -43,7 +43,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ResetLayout(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuRestoreDefaults.Click
+    Private Sub RestoreDefaults(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuRestoreDefaults.Click
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -63,9 +63,9 @@ Partial Public Class frmMain
 
             ' Every bar's settings are cleared and saved before LoadBars, so the reload runs after
             ' the emptied state is written.
-            For Each cbx As Coolbar In Coolbars
-                cbx._settings.GetSettings(True).Clear()
-                cbx._settings.Save(String.Empty)
+            For Each bar As Coolbar In Coolbars
+                bar._settings.GetSettings(True).Clear()
+                bar._settings.Save(String.Empty)
             Next
 
             LoadBars()
@@ -105,10 +105,10 @@ Partial Public Class frmMain
             Try
                 If System.IO.File.Exists(My.Application.SettingsStore.GetFilePath()) Then System.IO.File.Delete(My.Application.SettingsStore.GetFilePath())
 
-                For Each cbx As Coolbar In Coolbars
-                    cbx._settings.SetWritable(False)
-                    If System.IO.File.Exists(cbx._settings.GetFilePath()) Then System.IO.File.Delete(cbx._settings.GetFilePath())
-                    If System.IO.File.Exists(cbx._layout.GetFilePath()) Then System.IO.File.Delete(cbx._layout.GetFilePath())
+                For Each bar As Coolbar In Coolbars
+                    bar._settings.SetWritable(False)
+                    If System.IO.File.Exists(bar._settings.GetFilePath()) Then System.IO.File.Delete(bar._settings.GetFilePath())
+                    If System.IO.File.Exists(bar._layout.GetFilePath()) Then System.IO.File.Delete(bar._layout.GetFilePath())
                 Next
             Catch ex As Exception
                 Dim msg As String = StringTable.GetString(-2071401262) & ex.Message
@@ -119,9 +119,9 @@ Partial Public Class frmMain
             Try
                 ' ApplicationData, company name and product name; the recursive delete removes
                 ' everything below it.
-                Dim dir As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName)
-                If System.IO.Directory.Exists(dir) = True Then
-                    System.IO.Directory.Delete(dir, True)
+                Dim dataFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), Application.CompanyName, Application.ProductName)
+                If System.IO.Directory.Exists(dataFolder) = True Then
+                    System.IO.Directory.Delete(dataFolder, True)
                 End If
             Catch ex As Exception
                 Dim msg As String = StringTable.GetString(-2071401220) & ex.Message
@@ -132,8 +132,8 @@ Partial Public Class frmMain
             ' Not guarded by an inner Try: a failure here goes to the outer Catch and
             ' Application.Exit is skipped.
             My.Application.SettingsStore.SetWritable(False)
-            For Each cbx As Coolbar In Coolbars
-                cbx._settings.SetWritable(False)
+            For Each bar As Coolbar In Coolbars
+                bar._settings.SetWritable(False)
             Next
             Application.Exit()
         Catch ex As Exception
@@ -145,7 +145,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OpenLogFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuBrowseSettingsFiles.Click
+    Private Sub BrowseSettingsFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuBrowseSettingsFiles.Click
         Try
             Process.Start(StringTable.GetString(-2071416180), StringTable.GetString(-2071416246) & My.Application.SettingsStore.GetFilePath() & StringTable.GetString(-2071416167))
         Catch ex As Exception
@@ -154,7 +154,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SendSupportEmail(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuBrowseApplicationData.Click
+    Private Sub OpenApplicationDataFolder(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuBrowseApplicationData.Click
         Try
             ' Passes the same product data folder that UninstallApplication deletes.
             Process.Start(StringTable.GetString(-2071416180), StringTable.GetString(-2071416167) & System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & StringTable.GetString(-2071414690) & Application.CompanyName & StringTable.GetString(-2071414690) & Application.ProductName & StringTable.GetString(-2071416167))
@@ -167,7 +167,7 @@ Partial Public Class frmMain
         Application.Exit()
     End Sub
 
-    Private Sub RefreshCheckedMenuText(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelp.DropDownOpening
+    Private Sub UpdateSettingsChangedMenuText(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelp.DropDownOpening
         ' The base text is set first so the suffix replaces the previous one instead of piling up
         ' on each call.
         SettingsChangedMenuItem().Text = StringTable.GetString(-2071399718)
@@ -178,7 +178,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub UpdateToolStripState(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelp.DropDownOpening
+    Private Sub UpdateHelpMenuItemStates(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelp.DropDownOpening
 
         'Disable the process if the file does not exist
         If Not System.IO.File.Exists(Application.StartupPath & StringTable.GetString(-2071414690) & Application.ProductName & StringTable.GetString(-2071401454)) Then
@@ -216,7 +216,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub LaunchApplication(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDocumentation.Click, mnuDocumentationTray.Click
+    Private Sub OpenDocumentation(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDocumentation.Click, mnuDocumentationTray.Click
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -236,7 +236,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub SyncEnabledWithPrimary(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDocumentation.EnabledChanged
+    Private Sub SyncDocumentationTrayEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDocumentation.EnabledChanged
         mnuDocumentationTray().Enabled = mnuDocumentation().Enabled
     End Sub
 
@@ -263,11 +263,11 @@ Partial Public Class frmMain
         My.Forms.frmUpdater.CheckUpdates(True, False)
     End Sub
 
-    Private Sub SyncEnabledWithSecondary(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCheckUpdate.EnabledChanged
+    Private Sub SyncCheckUpdateTrayEnabled(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCheckUpdate.EnabledChanged
         mnuCheckUpdateTray().Enabled = mnuCheckUpdate().Enabled
     End Sub
 
-    Private Sub SyncTextWithSecondary(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCheckUpdate.TextChanged
+    Private Sub SyncCheckUpdateTrayText(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCheckUpdate.TextChanged
         mnuCheckUpdateTray().Text = mnuCheckUpdate().Text
     End Sub
 
@@ -281,8 +281,8 @@ Partial Public Class frmMain
             End If
             ' The contact address is used only if it contains this table string; otherwise the
             ' user is offered the fallback target instead of a mail.
-            Dim ok As Boolean = frmUpdater.strContactEmail.Contains(StringTable.GetString(-2071413205))
-            If ok = True Then
+            Dim hasContactAddress As Boolean = frmUpdater.strContactEmail.Contains(StringTable.GetString(-2071413205))
+            If hasContactAddress = True Then
 
                 Dim body As String = String.Empty
 
@@ -293,21 +293,21 @@ Partial Public Class frmMain
 
                 ' Eight parts, indexes 0 to 7, joined in this order into the single string passed
                 ' to Process.Start.
-                Dim bb(7) As String
-                bb(0) = StringTable.GetString(-2071412919)
-                bb(1) = frmUpdater.strContactEmail
-                bb(2) = StringTable.GetString(-2071412901)
-                bb(3) = Application.ProductName
-                bb(4) = StringTable.GetString(-2071412885)
-                bb(5) = Application.ProductVersion.ToString()
-                bb(6) = StringTable.GetString(-2071401170)
-                bb(7) = body
+                Dim mailtoParts(7) As String
+                mailtoParts(0) = StringTable.GetString(-2071412919)
+                mailtoParts(1) = frmUpdater.strContactEmail
+                mailtoParts(2) = StringTable.GetString(-2071412901)
+                mailtoParts(3) = Application.ProductName
+                mailtoParts(4) = StringTable.GetString(-2071412885)
+                mailtoParts(5) = Application.ProductVersion.ToString()
+                mailtoParts(6) = StringTable.GetString(-2071401170)
+                mailtoParts(7) = body
 
-                Using p As Process = Process.Start(String.Concat(bb))
+                Using p As Process = Process.Start(String.Concat(mailtoParts))
                 End Using
             Else
-                Dim ff As MsgBoxResult = MsgBox(StringTable.GetString(-2071401160), MsgBoxStyle.Information + MsgBoxStyle.YesNo, StringTable.GetString(-2071416716))
-                If ff = MsgBoxResult.Yes Then
+                Dim answer As MsgBoxResult = MsgBox(StringTable.GetString(-2071401160), MsgBoxStyle.Information + MsgBoxStyle.YesNo, StringTable.GetString(-2071416716))
+                If answer = MsgBoxResult.Yes Then
                     Try
                         Using p As Process = Process.Start(StringTable.GetString(-2071416827))
                         End Using
@@ -319,8 +319,8 @@ Partial Public Class frmMain
         Catch ex As Exception
             ' Any failure above, including the clipboard step, offers the same fallback as the
             ' Else branch.
-            Dim ff As MsgBoxResult = MsgBox(ex.Message & StringTable.GetString(-2071400921), MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question)
-            If ff = MsgBoxResult.Yes Then
+            Dim answer As MsgBoxResult = MsgBox(ex.Message & StringTable.GetString(-2071400921), MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question)
+            If answer = MsgBoxResult.Yes Then
                 Try
                     Using p As Process = Process.Start(StringTable.GetString(-2071416827))
                     End Using
@@ -336,13 +336,13 @@ Partial Public Class frmMain
     ''' <summary>
     ''' No Try here: if Reload throws, the wait cursor stays set.
     ''' </summary>
-    Private Sub ReloadWithWaitCursor(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReloadSettingsTray.Click
+    Private Sub ReloadSettings(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReloadSettingsTray.Click
         Me.Cursor = Cursors.WaitCursor
         AppSettings.Reload()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Friend Sub OpenDataFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuViewLog.Click
+    Friend Sub ViewLogFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuViewLog.Click
         Try
             Process.Start(AppSettings.LogFilePath)
         Catch ex As Exception
@@ -350,7 +350,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OpenFileWithArguments(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuBrowseLog.Click
+    Private Sub BrowseLogFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuBrowseLog.Click
         Try
             Process.Start(StringTable.GetString(-2071416180), StringTable.GetString(-2071416246) & AppSettings.LogFilePath & StringTable.GetString(-2071416167))
         Catch ex As Exception
@@ -358,7 +358,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ShowOptionsDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAbout.Click, mnuAboutTray.Click
+    Private Sub ShowAbout(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAbout.Click, mnuAboutTray.Click
         ' ShowDialog on a form that is already visible throws, so a shown dialog is only
         ' activated. A hidden window, faded out to no opacity, is brought back as the tray's
         ' settings item does.
@@ -376,8 +376,8 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub RefreshToolStripState(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrayContextMenu.Opening
-        UpdateToolStripState(Me, Nothing)
+    Private Sub UpdateTrayMenuItemStates(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrayContextMenu.Opening
+        UpdateHelpMenuItemStates(Me, Nothing)
     End Sub
 
     Private Sub ActivateMainWindow(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSettingsTray.Click

@@ -9,15 +9,15 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.WaitCursor
             ' If one bar throws, the bars after it are not refreshed. The Finally still restores
             ' the cursor.
-            For Each cr As Coolbar In Me.Coolbars
-                cr.RefreshCoolbar(True)
+            For Each bar As Coolbar In Me.Coolbars
+                bar.RefreshCoolbar(True)
             Next
         Catch ex As Exception
             ' The dialog shows only the short message. The log adds the full exception text after
             ' a separator string.
-            Dim Errz As String = StringTable.GetString(-2071404328) & ex.Message
-            AppSettings.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
-            MsgBox(Errz, MsgBoxStyle.Critical)
+            Dim errorMessage As String = StringTable.GetString(-2071404328) & ex.Message
+            AppSettings.Log(errorMessage & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
+            MsgBox(errorMessage, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
         End Try
@@ -69,21 +69,21 @@ Partial Public Class frmMain
     Private Sub ApplyDockPositionFirstBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPositionCoolbar1.SelectedIndexChanged
         ' The combo's SelectedIndex is cast straight to Coolbar.DockPosition. The combo items must
         ' stay in the same order as the enum values.
-        Dim bChanged As Boolean = If(CInt(Me.Coolbars(0)._dockPosition) <> Me.cmbPositionCoolbar1.SelectedIndex, True, False)
+        Dim positionChanged As Boolean = If(CInt(Me.Coolbars(0)._dockPosition) <> Me.cmbPositionCoolbar1.SelectedIndex, True, False)
         ' The position is applied only when it differs, so picking the current edge does nothing.
-        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(0), CType(Me.cmbPositionCoolbar1.SelectedIndex, Coolbar.DockPosition))
+        If positionChanged Then Me.ApplyDockPosition(Me.Coolbars(0), CType(Me.cmbPositionCoolbar1.SelectedIndex, Coolbar.DockPosition))
     End Sub
     Private Sub ApplyDockPositionSecondBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPositionCoolbar2.SelectedIndexChanged
-        Dim bChanged As Boolean = If(CInt(Me.Coolbars(1)._dockPosition) <> Me.cmbPositionCoolbar2.SelectedIndex, True, False)
-        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(1), CType(Me.cmbPositionCoolbar2.SelectedIndex, Coolbar.DockPosition))
+        Dim positionChanged As Boolean = If(CInt(Me.Coolbars(1)._dockPosition) <> Me.cmbPositionCoolbar2.SelectedIndex, True, False)
+        If positionChanged Then Me.ApplyDockPosition(Me.Coolbars(1), CType(Me.cmbPositionCoolbar2.SelectedIndex, Coolbar.DockPosition))
     End Sub
     Private Sub ApplyDockPositionThirdBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPositionCoolbar3.SelectedIndexChanged
-        Dim bChanged As Boolean = If(CInt(Me.Coolbars(2)._dockPosition) <> Me.cmbPositionCoolbar3.SelectedIndex, True, False)
-        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(2), CType(Me.cmbPositionCoolbar3.SelectedIndex, Coolbar.DockPosition))
+        Dim positionChanged As Boolean = If(CInt(Me.Coolbars(2)._dockPosition) <> Me.cmbPositionCoolbar3.SelectedIndex, True, False)
+        If positionChanged Then Me.ApplyDockPosition(Me.Coolbars(2), CType(Me.cmbPositionCoolbar3.SelectedIndex, Coolbar.DockPosition))
     End Sub
     Private Sub ApplyDockPositionFourthBar(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPositionCoolbar4.SelectedIndexChanged
-        Dim bChanged As Boolean = If(CInt(Me.Coolbars(3)._dockPosition) <> Me.cmbPositionCoolbar4.SelectedIndex, True, False)
-        If bChanged Then Me.ApplyDockPosition(Me.Coolbars(3), CType(Me.cmbPositionCoolbar4.SelectedIndex, Coolbar.DockPosition))
+        Dim positionChanged As Boolean = If(CInt(Me.Coolbars(3)._dockPosition) <> Me.cmbPositionCoolbar4.SelectedIndex, True, False)
+        If positionChanged Then Me.ApplyDockPosition(Me.Coolbars(3), CType(Me.cmbPositionCoolbar4.SelectedIndex, Coolbar.DockPosition))
     End Sub
 
     Private Sub OpenBarEditorForAll(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblColorCoolbar.Click
@@ -91,7 +91,7 @@ Partial Public Class frmMain
         ' does not reset bEditAll afterwards.
         My.Forms.frmStyle.Bar = Nothing
         My.Forms.frmStyle.bEditAll = True
-        Dim m_Result As DialogResult = My.Forms.frmStyle.ShowDialog
+        My.Forms.frmStyle.ShowDialog()
     End Sub
     Private Sub OpenBarEditorForButton(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnColorCoolbar1.Click, btnColorCoolbar2.Click, btnColorCoolbar3.Click, btnColorCoolbar4.Click
         Try
@@ -99,32 +99,32 @@ Partial Public Class frmMain
             Dim clickedButton As System.Windows.Forms.Button = DirectCast(sender, System.Windows.Forms.Button)
             ' The colour picker starts from the clicked button's back colour.
             Me.dlgColor.Color = clickedButton.BackColor
-            Dim thisTB As Coolbar = Nothing
-            For Each cr As Coolbar In Me.Coolbars
+            Dim selectedBar As Coolbar = Nothing
+            For Each bar As Coolbar In Me.Coolbars
                 ' A bar matches when its Name appears anywhere in the button's name. The loop does
                 ' not stop early, so the last match wins. With no match, the editor gets Nothing.
-                If Not clickedButton.Name.Contains(cr.Name) Then
+                If Not clickedButton.Name.Contains(bar.Name) Then
                 Else
-                    thisTB = cr
+                    selectedBar = bar
                 End If
             Next
-            My.Forms.frmStyle.Bar = thisTB
+            My.Forms.frmStyle.Bar = selectedBar
             My.Forms.frmStyle.ShowDialog()
         Catch ex As Exception
-            Dim aErr As String = StringTable.GetString(-2071404410) & ex.Message
-            AppSettings.Log(aErr & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
-            MsgBox(aErr, MsgBoxStyle.Critical)
+            Dim errorMessage As String = StringTable.GetString(-2071404410) & ex.Message
+            AppSettings.Log(errorMessage & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
+            MsgBox(errorMessage, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
         End Try
     End Sub
 
 #Region " Other Stuff "
-    Private Sub ToggleSecondaryCheckboxes(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblBorderCoolbar.Click
+    Private Sub ToggleAllBarBorders(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblBorderCoolbar.Click
         ' Each of the four toggles is inverted on its own rather than set to match one master.
         ' Boxes that were out of step stay out of step.
-        Dim vMaster As CheckBox = Me.chkBorderCoolbar1
-        vMaster.Checked = Not Me.chkBorderCoolbar1.Checked
+        Dim firstBorderBox As CheckBox = Me.chkBorderCoolbar1
+        firstBorderBox.Checked = Not Me.chkBorderCoolbar1.Checked
         Me.chkBorderCoolbar2.Checked = Not Me.chkBorderCoolbar2.Checked
         Me.chkBorderCoolbar3.Checked = Not Me.chkBorderCoolbar3.Checked
         Me.chkBorderCoolbar4.Checked = Not Me.chkBorderCoolbar4.Checked
@@ -132,264 +132,264 @@ Partial Public Class frmMain
     Private Sub ApplyBarBorderVisibility(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkBorderCoolbar1.CheckedChanged, chkBorderCoolbar2.CheckedChanged, chkBorderCoolbar3.CheckedChanged, chkBorderCoolbar4.CheckedChanged
         ' The sender must be a CheckBox. This handler has no Try, so a failed cast or refresh goes
         ' up to the caller.
-        Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
-        For Each cr As Coolbar In Me.Coolbars
+        Dim changedBox As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
+        For Each bar As Coolbar In Me.Coolbars
             ' A bar matches when its Name appears in the checkbox name. Only the first match is
             ' changed (Exit For).
-            If Not vMaster.Name.Contains(cr.Name) Then
+            If Not changedBox.Name.Contains(bar.Name) Then
             Else
                 ' The choice is stored in the bar's settings before the panel border and refresh,
                 ' so the redraw reads the new value.
-                cr._settings.SetValue(StringTable.GetString(-2071417573), vMaster.Checked)
+                bar._settings.SetValue(StringTable.GetString(-2071417573), changedBox.Checked)
 
-                If vMaster.Checked Then
-                    cr.GetFlowPanel.BorderStyle = BorderStyle.FixedSingle
+                If changedBox.Checked Then
+                    bar.GetFlowPanel.BorderStyle = BorderStyle.FixedSingle
                 Else
-                    cr.GetFlowPanel.BorderStyle = BorderStyle.None
+                    bar.GetFlowPanel.BorderStyle = BorderStyle.None
                 End If
 
-                cr.RefreshCoolbar(False)
-                cr.NeedsRepaint = True
+                bar.RefreshCoolbar(False)
+                bar.NeedsRepaint = True
                 Exit For
             End If
-        Next cr
+        Next bar
     End Sub
     Private Sub ToggleButtonIconSizeStyle(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkLargeIconLeft.CheckedChanged, chkLargeIconTop.CheckedChanged, chkLargeIconRight.CheckedChanged, chkLargeIconBottom.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
-            Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
-            For Each cr As Coolbar In Me.Coolbars
+            Dim changedBox As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
+            For Each bar As Coolbar In Me.Coolbars
                 ' The checkbox name must equal the prefix plus the dock position name exactly, not
                 ' merely contain it.
-                If Not vMaster.Name = StringTable.GetString(-2071420496) & cr._dockPosition.ToString Then
+                If Not changedBox.Name = StringTable.GetString(-2071420496) & bar._dockPosition.ToString Then
                 Else
                     ' Opacity is dropped to 0 while the style changes and refreshes, then
                     ' restored, so the redraw is not seen.
-                    Dim iOpacity As Double = cr.Opacity
-                    cr.Opacity = 0.0
+                    Dim savedOpacity As Double = bar.Opacity
+                    bar.Opacity = 0.0
                     ' Only icon size changes; the caption part is kept. LargeIconText and
                     ' SmallIconText swap, and LargeIcon and SmallIcon swap. Any other style is
                     ' left as is.
-                    If Not vMaster.Checked Then
-                        If cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText Then
-                            cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIconText
-                        ElseIf cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon Then
-                            cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIcon
+                    If Not changedBox.Checked Then
+                        If bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText Then
+                            bar._buttonStyle = CoolbarButton.ButtonStyles.SmallIconText
+                        ElseIf bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon Then
+                            bar._buttonStyle = CoolbarButton.ButtonStyles.SmallIcon
                         End If
                     Else
-                        If cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIconText Then
-                            cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText
-                        ElseIf cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIcon Then
-                            cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon
+                        If bar._buttonStyle = CoolbarButton.ButtonStyles.SmallIconText Then
+                            bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText
+                        ElseIf bar._buttonStyle = CoolbarButton.ButtonStyles.SmallIcon Then
+                            bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon
                         End If
                     End If
 
                     ' The style is saved under a key made of a prefix plus the dock position name,
                     ' so each edge keeps its own style.
-                    Dim sStateVar As String = StringTable.GetString(-2071418325) & cr._dockPosition.ToString
-                    My.Application.SettingsStore.SetValue(sStateVar, cr._buttonStyle)
-                    cr.RefreshCoolbar(True)
-                    cr.NeedsRepaint = True
-                    cr.Opacity = iOpacity
+                    Dim styleKey As String = StringTable.GetString(-2071418325) & bar._dockPosition.ToString
+                    My.Application.SettingsStore.SetValue(styleKey, bar._buttonStyle)
+                    bar.RefreshCoolbar(True)
+                    bar.NeedsRepaint = True
+                    bar.Opacity = savedOpacity
                     Exit For
                 End If
-            Next cr
+            Next bar
         Catch ex As Exception
-            Dim Errz As String = StringTable.GetString(-2071404382) & ex.Message
-            AppSettings.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
-            MsgBox(Errz, MsgBoxStyle.Critical)
+            Dim errorMessage As String = StringTable.GetString(-2071404382) & ex.Message
+            AppSettings.Log(errorMessage & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
+            MsgBox(errorMessage, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub ToggleButtonLargeIconStyle(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkTextLeft.CheckedChanged, chkTextTop.CheckedChanged, chkTextRight.CheckedChanged, chkTextBottom.CheckedChanged
+    Private Sub ToggleButtonTextStyle(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkTextLeft.CheckedChanged, chkTextTop.CheckedChanged, chkTextRight.CheckedChanged, chkTextBottom.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
-            Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
-            For Each cr As Coolbar In Me.Coolbars
-                If Not vMaster.Name = StringTable.GetString(-2071420558) & cr._dockPosition.ToString Then
+            Dim changedBox As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
+            For Each bar As Coolbar In Me.Coolbars
+                If Not changedBox.Name = StringTable.GetString(-2071420558) & bar._dockPosition.ToString Then
                 Else
-                    Dim iOpacity As Double = cr.Opacity
-                    cr.Opacity = 0.0
+                    Dim savedOpacity As Double = bar.Opacity
+                    bar.Opacity = 0.0
                     ' Only the caption part changes; icon size is kept. LargeIcon becomes
                     ' LargeIconText, SmallIcon becomes SmallIconText, and the reverse on uncheck.
-                    If vMaster.Checked Then
-                        If cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon Then
-                            cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText
-                        ElseIf cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIcon Then
-                            cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIconText
+                    If changedBox.Checked Then
+                        If bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon Then
+                            bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText
+                        ElseIf bar._buttonStyle = CoolbarButton.ButtonStyles.SmallIcon Then
+                            bar._buttonStyle = CoolbarButton.ButtonStyles.SmallIconText
                         End If
                     Else
-                        If cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText Then
-                            cr._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon
-                        ElseIf cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIconText Then
-                            cr._buttonStyle = CoolbarButton.ButtonStyles.SmallIcon
+                        If bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIconText Then
+                            bar._buttonStyle = CoolbarButton.ButtonStyles.LargeIcon
+                        ElseIf bar._buttonStyle = CoolbarButton.ButtonStyles.SmallIconText Then
+                            bar._buttonStyle = CoolbarButton.ButtonStyles.SmallIcon
                         End If
                     End If
 
-                    Dim sStateVar As String = StringTable.GetString(-2071418325) & cr._dockPosition.ToString
-                    My.Application.SettingsStore.SetValue(sStateVar, cr._buttonStyle)
-                    cr.RefreshCoolbar(True)
-                    cr.Opacity = iOpacity
-                    cr.NeedsRepaint = True
+                    Dim styleKey As String = StringTable.GetString(-2071418325) & bar._dockPosition.ToString
+                    My.Application.SettingsStore.SetValue(styleKey, bar._buttonStyle)
+                    bar.RefreshCoolbar(True)
+                    bar.Opacity = savedOpacity
+                    bar.NeedsRepaint = True
                     Exit For
                 End If
-            Next cr
+            Next bar
         Catch ex As Exception
-            Dim Errz As String = StringTable.GetString(-2071404464) & ex.Message
-            AppSettings.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
-            MsgBox(Errz, MsgBoxStyle.Critical)
+            Dim errorMessage As String = StringTable.GetString(-2071404464) & ex.Message
+            AppSettings.Log(errorMessage & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
+            MsgBox(errorMessage, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub UpdateButtonNameList(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkScrollLeft.CheckedChanged, chkScrollTop.CheckedChanged, chkScrollRight.CheckedChanged, chkScrollBottom.CheckedChanged
+    Private Sub ApplyScrollOption(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkScrollLeft.CheckedChanged, chkScrollTop.CheckedChanged, chkScrollRight.CheckedChanged, chkScrollBottom.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
-            Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
+            Dim changedBox As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
             ' This setting is one string of dock position names joined with no separator. If it
             ' holds two names, unchecking one bar removes its name and leaves only the other.
-            Dim sTextEnableds As String = CStr(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413794)))
-            For Each cr As Coolbar In Me.Coolbars
+            Dim scrollSides As String = CStr(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071413794)))
+            For Each bar As Coolbar In Me.Coolbars
                 ' The match is by substring of the checkbox name, so a position name that is part
                 ' of another name would also match.
-                If Not vMaster.Name.Contains(cr._dockPosition.ToString) Then
+                If Not changedBox.Name.Contains(bar._dockPosition.ToString) Then
                 Else
-                    Dim iOpacity As Double = cr.Opacity
-                    cr.Opacity = 0.0
-                    If vMaster.Checked Then
+                    Dim savedOpacity As Double = bar.Opacity
+                    bar.Opacity = 0.0
+                    If changedBox.Checked Then
                         ' The name is appended only if absent, so checking twice does not
                         ' duplicate it.
-                        If Not sTextEnableds.Contains(cr._dockPosition.ToString) Then sTextEnableds = sTextEnableds & cr._dockPosition.ToString
+                        If Not scrollSides.Contains(bar._dockPosition.ToString) Then scrollSides = scrollSides & bar._dockPosition.ToString
                     Else
                         ' Replace removes every occurrence of the name, including inside a longer
                         ' name.
-                        If sTextEnableds.Contains(cr._dockPosition.ToString) Then sTextEnableds = sTextEnableds.Replace(cr._dockPosition.ToString, String.Empty)
+                        If scrollSides.Contains(bar._dockPosition.ToString) Then scrollSides = scrollSides.Replace(bar._dockPosition.ToString, String.Empty)
                     End If
 
-                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413794), sTextEnableds)
-                    cr.RefreshCoolbar(False)
-                    cr.Opacity = iOpacity
-                    cr.NeedsRepaint = True
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071413794), scrollSides)
+                    bar.RefreshCoolbar(False)
+                    bar.Opacity = savedOpacity
+                    bar.NeedsRepaint = True
                     Exit For
                 End If
-            Next cr
+            Next bar
         Catch ex As Exception
-            Dim Errz As String = StringTable.GetString(-2071420534) & ex.Message
-            AppSettings.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
-            MsgBox(Errz, MsgBoxStyle.Critical)
+            Dim errorMessage As String = StringTable.GetString(-2071420534) & ex.Message
+            AppSettings.Log(errorMessage & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
+            MsgBox(errorMessage, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub UpdateHiddenButtonList(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkStretchLeft.CheckedChanged, chkStretchTop.CheckedChanged, chkStretchRight.CheckedChanged, chkStretchBottom.CheckedChanged
+    Private Sub ApplyStretchOption(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkStretchLeft.CheckedChanged, chkStretchTop.CheckedChanged, chkStretchRight.CheckedChanged, chkStretchBottom.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
-            Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
+            Dim changedBox As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
             ' This works the same way as the caption list: one string of joined dock position
             ' names, added on check and removed on uncheck.
-            Dim sIconEnableds As String = CStr(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414075)))
-            For Each cr As Coolbar In Me.Coolbars
-                If Not vMaster.Name.Contains(cr._dockPosition.ToString) Then
+            Dim stretchSides As String = CStr(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414075)))
+            For Each bar As Coolbar In Me.Coolbars
+                If Not changedBox.Name.Contains(bar._dockPosition.ToString) Then
                 Else
-                    If vMaster.Checked Then
-                        If Not sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds & cr._dockPosition.ToString
+                    If changedBox.Checked Then
+                        If Not stretchSides.Contains(bar._dockPosition.ToString) Then stretchSides = stretchSides & bar._dockPosition.ToString
                         ' The shared Coolbar._isClearingAlignBoxes flag is True only while the two other
                         ' boxes are being cleared from code, and is set back to False right after.
                         Coolbar._isClearingAlignBoxes = True
                         ' Controls.Find searches nested containers too. If no box has that name,
                         ' index 0 throws, and the Catch below reports it.
-                        Dim m_One As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420925) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
+                        Dim centerBox As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420925) & bar._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
                         ' Checking this option clears two other boxes for the same bar. Each of
                         ' the three handlers clears the other two, so the three options stay
                         ' mutually exclusive.
-                        m_One.Checked = False
-                        Dim m_Two As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420867) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
-                        m_Two.Checked = False
+                        centerBox.Checked = False
+                        Dim reverseAlignBox As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420867) & bar._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
+                        reverseAlignBox.Checked = False
                         Coolbar._isClearingAlignBoxes = False
                     Else
-                        If sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds.Replace(cr._dockPosition.ToString, String.Empty)
+                        If stretchSides.Contains(bar._dockPosition.ToString) Then stretchSides = stretchSides.Replace(bar._dockPosition.ToString, String.Empty)
                     End If
 
-                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414075), sIconEnableds)
-                    cr.RefreshCoolbar(False)
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414075), stretchSides)
+                    bar.RefreshCoolbar(False)
                     Exit For
                 End If
-            Next cr
+            Next bar
         Catch ex As Exception
-            Dim Errz As String = StringTable.GetString(-2071404464) & ex.Message
-            AppSettings.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
-            MsgBox(Errz, MsgBoxStyle.Critical)
+            Dim errorMessage As String = StringTable.GetString(-2071404464) & ex.Message
+            AppSettings.Log(errorMessage & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
+            MsgBox(errorMessage, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub UpdateHiddenButtonListAlt(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCenterLeft.CheckedChanged, chkCenterTop.CheckedChanged, chkCenterRight.CheckedChanged, chkCenterBottom.CheckedChanged
+    Private Sub ApplyCenterOption(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCenterLeft.CheckedChanged, chkCenterTop.CheckedChanged, chkCenterRight.CheckedChanged, chkCenterBottom.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
-            Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
-            ' Same pattern as UpdateHiddenButtonList, but with its own settings key and its own
+            Dim changedBox As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
+            ' Same pattern as ApplyStretchOption, but with its own settings key and its own
             ' pair of boxes to clear.
-            Dim sIconEnableds As String = CStr(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414172)))
-            For Each cr As Coolbar In Me.Coolbars
-                If Not vMaster.Name.Contains(cr._dockPosition.ToString) Then
+            Dim centerSides As String = CStr(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414172)))
+            For Each bar As Coolbar In Me.Coolbars
+                If Not changedBox.Name.Contains(bar._dockPosition.ToString) Then
                 Else
-                    If vMaster.Checked Then
-                        If Not sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds & cr._dockPosition.ToString
+                    If changedBox.Checked Then
+                        If Not centerSides.Contains(bar._dockPosition.ToString) Then centerSides = centerSides & bar._dockPosition.ToString
                         Coolbar._isClearingAlignBoxes = True
-                        Dim m_One As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420853) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
-                        m_One.Checked = False
-                        Dim m_Two As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420867) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
-                        m_Two.Checked = False
+                        Dim stretchBox As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420853) & bar._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
+                        stretchBox.Checked = False
+                        Dim reverseAlignBox As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420867) & bar._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
+                        reverseAlignBox.Checked = False
                         Coolbar._isClearingAlignBoxes = False
                     Else
-                        If sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds.Replace(cr._dockPosition.ToString, String.Empty)
+                        If centerSides.Contains(bar._dockPosition.ToString) Then centerSides = centerSides.Replace(bar._dockPosition.ToString, String.Empty)
                     End If
 
-                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414172), sIconEnableds)
-                    cr.RefreshCoolbar(False)
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414172), centerSides)
+                    bar.RefreshCoolbar(False)
                     Exit For
                 End If
-            Next cr
+            Next bar
         Catch ex As Exception
-            Dim Errz As String = StringTable.GetString(-2071404530) & ex.Message
-            AppSettings.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
-            MsgBox(Errz, MsgBoxStyle.Critical)
+            Dim errorMessage As String = StringTable.GetString(-2071404530) & ex.Message
+            AppSettings.Log(errorMessage & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
+            MsgBox(errorMessage, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub UpdateHiddenButtonListOther(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkReverseAlignLeft.CheckedChanged, chkReverseAlignTop.CheckedChanged, chkReverseAlignRight.CheckedChanged, chkReverseAlignBottom.CheckedChanged
+    Private Sub ApplyReverseAlignOption(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkReverseAlignLeft.CheckedChanged, chkReverseAlignTop.CheckedChanged, chkReverseAlignRight.CheckedChanged, chkReverseAlignBottom.CheckedChanged
         Try
             Me.Cursor = Cursors.WaitCursor
-            Dim vMaster As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
-            ' Same pattern as UpdateHiddenButtonList, but with its own settings key and its own
+            Dim changedBox As CheckBox = DirectCast(sender, System.Windows.Forms.CheckBox)
+            ' Same pattern as ApplyStretchOption, but with its own settings key and its own
             ' pair of boxes to clear.
-            Dim sIconEnableds As String = CStr(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414215)))
-            For Each cr As Coolbar In Me.Coolbars
-                If Not vMaster.Name.Contains(cr._dockPosition.ToString) Then
+            Dim reverseAlignSides As String = CStr(My.Application.SettingsStore.GetValue(StringTable.GetString(-2071414215)))
+            For Each bar As Coolbar In Me.Coolbars
+                If Not changedBox.Name.Contains(bar._dockPosition.ToString) Then
                 Else
-                    If vMaster.Checked Then
-                        If Not sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds & cr._dockPosition.ToString
+                    If changedBox.Checked Then
+                        If Not reverseAlignSides.Contains(bar._dockPosition.ToString) Then reverseAlignSides = reverseAlignSides & bar._dockPosition.ToString
                         Coolbar._isClearingAlignBoxes = True
-                        Dim m_One As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420853) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
-                        m_One.Checked = False
-                        Dim m_Two As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420925) & cr._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
-                        m_Two.Checked = False
+                        Dim stretchBox As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420853) & bar._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
+                        stretchBox.Checked = False
+                        Dim centerBox As CheckBox = DirectCast(Me.Controls.Find(StringTable.GetString(-2071420925) & bar._dockPosition.ToString, True)(0), System.Windows.Forms.CheckBox)
+                        centerBox.Checked = False
                         Coolbar._isClearingAlignBoxes = False
                     Else
-                        If sIconEnableds.Contains(cr._dockPosition.ToString) Then sIconEnableds = sIconEnableds.Replace(cr._dockPosition.ToString, String.Empty)
+                        If reverseAlignSides.Contains(bar._dockPosition.ToString) Then reverseAlignSides = reverseAlignSides.Replace(bar._dockPosition.ToString, String.Empty)
                     End If
 
-                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414215), sIconEnableds)
-                    cr.RefreshCoolbar(False)
+                    My.Application.SettingsStore.SetValue(StringTable.GetString(-2071414215), reverseAlignSides)
+                    bar.RefreshCoolbar(False)
                     Exit For
                 End If
-            Next cr
+            Next bar
         Catch ex As Exception
-            Dim Errz As String = StringTable.GetString(-2071404496) & ex.Message
-            AppSettings.Log(Errz & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
-            MsgBox(Errz, MsgBoxStyle.Critical)
+            Dim errorMessage As String = StringTable.GetString(-2071404496) & ex.Message
+            AppSettings.Log(errorMessage & StringTable.GetString(-2071413321) & ex.ToString, True, AppSettings.LogLevel.Error)
+            MsgBox(errorMessage, MsgBoxStyle.Critical)
         Finally
             Me.Cursor = Cursors.Default
         End Try

@@ -113,8 +113,8 @@ Public Class SettingsMenuTests
         Using answerer As New DialogAnswerer(DialogResult.OK)
             _main.mnuBrowseApplicationData.PerformClick()
             _main.mnuBrowseSettingsFiles.PerformClick()
-            Run(_main, "OpenDataFile", _main.mnuViewLog, EventArgs.Empty)
-            Run(_main, "OpenFileWithArguments", _main.mnuBrowseLog, EventArgs.Empty)
+            Run(_main, "ViewLogFile", _main.mnuViewLog, EventArgs.Empty)
+            Run(_main, "BrowseLogFile", _main.mnuBrowseLog, EventArgs.Empty)
             Assert.Equal(4, answerer.Texts.Count)
             Assert.Contains(S(-2071401407), answerer.Texts(0))
             Assert.Contains(S(-2071401407), answerer.Texts(1))
@@ -174,7 +174,7 @@ Public Class SettingsMenuTests
     Public Sub HelpItemsDoTheirJobOrShowTheCodesMessage()
         Using answerer As New DialogAnswerer(DialogResult.Yes)
             ' Documentation: the companion program is looked for first.
-            Run(_main, "LaunchApplication", _main.mnuDocumentation, EventArgs.Empty)
+            Run(_main, "OpenDocumentation", _main.mnuDocumentation, EventArgs.Empty)
             Assert.Contains(S(-2071401433), answerer.Texts.Last())
             ' Online documentation: hidden and only a message until an address is known.
             Assert.False(_main.mnuOnlineDocumentation.Available)

@@ -120,10 +120,10 @@ Public Class SettingsWindowTests
         _main.chkBorderCoolbar1.Checked = False
         Assert.Equal(BorderStyle.None, bars(0).GetFlowPanel().BorderStyle)
         Assert.Equal(False, bars(0)._settings.GetValue(S(-2071417573)))
-        Run(_main, "ToggleSecondaryCheckboxes", _main.lblBorderCoolbar, EventArgs.Empty)
+        Run(_main, "ToggleAllBarBorders", _main.lblBorderCoolbar, EventArgs.Empty)
         Assert.Equal({True, False, False, False}, {_main.chkBorderCoolbar1.Checked, _main.chkBorderCoolbar2.Checked, _main.chkBorderCoolbar3.Checked, _main.chkBorderCoolbar4.Checked})
         Assert.Equal(BorderStyle.None, bars(3).GetFlowPanel().BorderStyle)
-        Run(_main, "ToggleSecondaryCheckboxes", _main.lblBorderCoolbar, EventArgs.Empty)
+        Run(_main, "ToggleAllBarBorders", _main.lblBorderCoolbar, EventArgs.Empty)
 
         ' Colour: the bar's button opens the style dialog for that bar, the heading for all bars.
         Dim styled As New List(Of Object)
@@ -210,12 +210,12 @@ Public Class SettingsWindowTests
 
         ' A set-all link sets the family's four numbers; a value out of range is refused and asked again.
         Using answerer As New ModalAnswerer(Sub(form) ModalAnswerer.Type(form, "250")), boxes As New DialogAnswerer
-            Run(_main, "PromptForGroupTwo", _main.lblHideDelay, EventArgs.Empty)
+            Run(_main, "SetAllHideDelays", _main.lblHideDelay, EventArgs.Empty)
         End Using
         Assert.Equal({"250", "250", "250", "250"}, List(-2071413517))
         Dim answers As New Queue(Of String)({"10", ""})
         Using answerer As New ModalAnswerer(Sub(form) ModalAnswerer.Type(form, answers.Dequeue())), boxes As New DialogAnswerer
-            Run(_main, "PromptForGroupThree", _main.lblButtonWidth, EventArgs.Empty)
+            Run(_main, "SetAllButtonWidths", _main.lblButtonWidth, EventArgs.Empty)
             Assert.Single(boxes.Texts)
         End Using
         Assert.Equal(120D, _main.numButtonWidthLeft.Value)
@@ -291,14 +291,14 @@ Public Class SettingsWindowTests
 
         ' The sliders: fade-in step, fade-out step and the bars' opacity, each with its own label.
         _main.tbFadeInInterval.Value = 30
-        Run(_main, "SetPrimaryOpacity", _main.tbFadeInInterval, EventArgs.Empty)
+        Run(_main, "ApplyFadeInAmount", _main.tbFadeInInterval, EventArgs.Empty)
         _main.tbFadeOutInterval.Value = 40
-        Run(_main, "SetSecondaryOpacity", _main.tbFadeOutInterval, EventArgs.Empty)
+        Run(_main, "ApplyFadeOutAmount", _main.tbFadeOutInterval, EventArgs.Empty)
         _main.chkPreviewCoolbars.Checked = True
         _main.tbMaxOpacity.Value = 80
         Run(_main, "ApplyToolbarOpacity", _main.tbMaxOpacity, EventArgs.Empty)
         Assert.Equal({0.03, 0.04, 0.8}, {Store.GetValue(S(-2071413742)), Store.GetValue(S(-2071413299)), Store.GetValue(S(-2071413280))})
-        Assert.Equal({0.03, 0.04}, {Field(_main, "FadeStep"), Field(_main, "SecondaryOpacity")})
+        Assert.Equal({0.03, 0.04}, {Field(_main, "_fadeInAmount"), Field(_main, "_fadeOutAmount")})
         Assert.Equal({"3" & S(-2071403372), "4" & S(-2071403372), S(-2071403364) & "80" & S(-2071403372)}, {_main.lblFadeInInterval.Text, _main.lblFadeOutInterval.Text, _main.gbTransparency.Text})
 
         ' Showing all bars shows every bar that is on, at the chosen opacity.
