@@ -33,7 +33,8 @@ Friend Module AppSettings
     Friend IsRestoringDefaults As Boolean = False
 
     ''' <summary>
-    ''' Information entries reach the file only when LogInfoEntries is on; errors and critical ones always do.
+    ''' Information entries reach the file only when LogInfoEntries is on; errors and critical
+    ''' ones always do.
     ''' </summary>
     Friend Enum LogLevel
         Information

@@ -294,8 +294,9 @@ Partial Public Class frmMain
                 Else
                     If changedBox.Checked Then
                         If Not stretchSides.Contains(bar._dockPosition.ToString) Then stretchSides = stretchSides & bar._dockPosition.ToString
-                        ' The shared Coolbar._isClearingAlignBoxes flag is True only while the two other
-                        ' boxes are being cleared from code, and is set back to False right after.
+                        ' The shared Coolbar._isClearingAlignBoxes flag is True only while the two
+                        ' other boxes are being cleared from code, and is set back to False right
+                        ' after.
                         Coolbar._isClearingAlignBoxes = True
                         ' Controls.Find searches nested containers too. If no box has that name,
                         ' index 0 throws, and the Catch below reports it.

@@ -160,8 +160,8 @@ Partial Public Class frmMain
                     Me.numButtonWidthTop.Value & StringTable.GetString(-2071420360) & _
                     Me.numButtonWidthRight.Value & StringTable.GetString(-2071420360) & _
                     Me.numButtonWidthBottom.Value)
-                    ' Zero or a negative value is ignored, so the bar keeps its current button width and
-                    ' is not refreshed.
+                    ' Zero or a negative value is ignored, so the bar keeps its current button width
+                    ' and is not refreshed.
                     If DirectCast(sender, NumericUpDown).Value > 0 Then
                         bar.MaxButtonWidth = Convert.ToInt32(DirectCast(sender, NumericUpDown).Value)
                         bar.RefreshCoolbar(True)

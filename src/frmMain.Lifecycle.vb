@@ -262,8 +262,8 @@ Partial Public Class frmMain
         ' event only.
         Static firstShow As Boolean = True
         If firstShow Then
-            ' This is true when StartedMinimized is set or the start-hidden setting is on. It is the same case
-            ' in which startup skipped the fade-in and minimized the window.
+            ' This is true when StartedMinimized is set or the start-hidden setting is on. It is the
+            ' same case in which startup skipped the fade-in and minimized the window.
             If Not (Not StartedMinimized AndAlso Not CBool(My.Application.SettingsStore.GetValue(GetString(-2071414780)))) Then
                 Hide()
             End If
